@@ -1,0 +1,57 @@
+Partial Class FrmLetters
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtCMailMerge01 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge12 As System.Windows.Forms.TextBox
+    Public WithEvents Label435 As System.Windows.Forms.Label
+    Public WithEvents Label436 As System.Windows.Forms.Label
+    Public WithEvents Label437 As System.Windows.Forms.Label
+    Public WithEvents Label438 As System.Windows.Forms.Label
+    Public WithEvents Label439 As System.Windows.Forms.Label
+    Public WithEvents Label440 As System.Windows.Forms.Label
+    Public WithEvents Label441 As System.Windows.Forms.Label
+    Public WithEvents Label442 As System.Windows.Forms.Label
+    Public WithEvents Label443 As System.Windows.Forms.Label
+    Public WithEvents Label444 As System.Windows.Forms.Label
+    Public WithEvents Label445 As System.Windows.Forms.Label
+    Public WithEvents Label446 As System.Windows.Forms.Label
+    Public WithEvents Label447 As System.Windows.Forms.Label
+    Public WithEvents Label448 As System.Windows.Forms.Label
+    Public WithEvents Label449 As System.Windows.Forms.Label
+    Public WithEvents txtCMailMerge10 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge09 As System.Windows.Forms.TextBox
+    Friend WithEvents Label451 As System.Windows.Forms.Label
+    Public WithEvents txtCMailMerge08 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge07 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge06 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge05 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge04 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge03 As System.Windows.Forms.TextBox
+    Public WithEvents txtCMailMerge02 As System.Windows.Forms.TextBox
+    Public WithEvents Label453 As System.Windows.Forms.Label
+    Public WithEvents txtCMailMerge11 As System.Windows.Forms.TextBox
+    Public WithEvents Label454 As System.Windows.Forms.Label
+    Public WithEvents Label450 As System.Windows.Forms.Label
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel50 As System.Windows.Forms.Panel
+    Friend WithEvents pnlClientWatchC3 As System.Windows.Forms.Panel
+    Friend WithEvents lnkClientWatchC3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdClientWatchC3 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink25 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse25 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink24 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse24 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink23 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse23 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink22 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse22 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink21 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse21 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink20 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse20 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink19 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse19 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink18 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdCBrowse18 As System.Windows.Forms.Button
+    Friend WithEvents lnkCMergeLink17 As System.Windows.Forms.LinkLabel
+End Class

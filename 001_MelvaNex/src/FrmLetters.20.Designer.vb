@@ -1,0 +1,56 @@
+Partial Class FrmLetters
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cmdJBrowse10 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink09 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse09 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink08 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse08 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink07 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse07 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink06 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse06 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink05 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse05 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink04 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse04 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink03 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse03 As System.Windows.Forms.Button
+    Friend WithEvents lnkJMergeLink02 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdJBrowse02 As System.Windows.Forms.Button
+    Public WithEvents txtJMailMergePath14 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge14 As System.Windows.Forms.TextBox
+    Public WithEvents Label455 As System.Windows.Forms.Label
+    Public WithEvents txtJMailMergePath13 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath12 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath11 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath10 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath09 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath08 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath07 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath06 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath05 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath04 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath03 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMergePath02 As System.Windows.Forms.TextBox
+    Friend WithEvents lnkJMergeLink01 As System.Windows.Forms.LinkLabel
+    Public WithEvents txtJMailMergePath01 As System.Windows.Forms.TextBox
+    Public WithEvents cmdJBrowse01 As System.Windows.Forms.Button
+    Public WithEvents txtJMailMerge13 As System.Windows.Forms.TextBox
+    Public WithEvents Label462 As System.Windows.Forms.Label
+    Public WithEvents txtJMailMerge01 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge12 As System.Windows.Forms.TextBox
+    Public WithEvents Label476 As System.Windows.Forms.Label
+    Public WithEvents Label477 As System.Windows.Forms.Label
+    Public WithEvents Label478 As System.Windows.Forms.Label
+    Public WithEvents Label479 As System.Windows.Forms.Label
+    Public WithEvents Label480 As System.Windows.Forms.Label
+    Public WithEvents Label481 As System.Windows.Forms.Label
+    Public WithEvents Label482 As System.Windows.Forms.Label
+    Public WithEvents Label483 As System.Windows.Forms.Label
+    Public WithEvents Label484 As System.Windows.Forms.Label
+    Public WithEvents Label485 As System.Windows.Forms.Label
+    Public WithEvents Label486 As System.Windows.Forms.Label
+    Public WithEvents Label487 As System.Windows.Forms.Label
+    Public WithEvents Label488 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class FrmLetters
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label489 As System.Windows.Forms.Label
+    Public WithEvents Label490 As System.Windows.Forms.Label
+    Public WithEvents txtJMailMerge10 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge09 As System.Windows.Forms.TextBox
+    Friend WithEvents Label491 As System.Windows.Forms.Label
+    Public WithEvents txtJMailMerge08 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge07 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge06 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge05 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge04 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge03 As System.Windows.Forms.TextBox
+    Public WithEvents txtJMailMerge02 As System.Windows.Forms.TextBox
+    Public WithEvents Label492 As System.Windows.Forms.Label
+    Public WithEvents txtJMailMerge11 As System.Windows.Forms.TextBox
+    Public WithEvents Label493 As System.Windows.Forms.Label
+    Public WithEvents Label494 As System.Windows.Forms.Label
+    Friend WithEvents TabPage8 As TabPage
+    Friend WithEvents Panel52 As Panel
+    Friend WithEvents pnlClientWatchJ3 As Panel
+    Friend WithEvents LnkClientWatchJ3 As LinkLabel
+    Friend WithEvents cmdClientWatchJ3 As Button
+    Friend WithEvents LinkLabel2 As LinkLabel
+    Friend WithEvents Label75 As Label
+    Public WithEvents txtJMailMergeAmount16 As TextBox
+    Public WithEvents txtJMailMergeAmount17 As TextBox
+    Public WithEvents txtJMailMergeAmount15 As TextBox
+    Public WithEvents Label456 As Label
+    Friend WithEvents lnkJMergeLink25 As LinkLabel
+    Public WithEvents cmdJBrowse25 As Button
+    Friend WithEvents lnkJMergeLink24 As LinkLabel
+    Public WithEvents cmdJBrowse24 As Button
+    Friend WithEvents lnkJMergeLink23 As LinkLabel
+    Public WithEvents cmdJBrowse23 As Button
+    Friend WithEvents lnkJMergeLink22 As LinkLabel
+    Public WithEvents cmdJBrowse22 As Button
+    Friend WithEvents lnkJMergeLink21 As LinkLabel
+    Public WithEvents cmdJBrowse21 As Button
+    Friend WithEvents lnkJMergeLink20 As LinkLabel
+    Public WithEvents cmdJBrowse20 As Button
+    Friend WithEvents lnkJMergeLink19 As LinkLabel
+    Public WithEvents cmdJBrowse19 As Button
+    Friend WithEvents lnkJMergeLink18 As LinkLabel
+    Public WithEvents cmdJBrowse18 As Button
+    Friend WithEvents lnkJMergeLink17 As LinkLabel
+    Public WithEvents cmdJBrowse17 As Button
+    Friend WithEvents lnkJMergeLink16 As LinkLabel
+    Public WithEvents cmdJBrowse16 As Button
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmMDRecords
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Line6 As Label
+    Friend WithEvents txtDateEnd As TextBox
+    Friend WithEvents rdoBetween As RadioButton
+    Friend WithEvents txtDateStart As TextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents rdoBefore As RadioButton
+    Friend WithEvents txtDate As TextBox
+    Friend WithEvents rdoAllDates As RadioButton
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents lblCounter As Label
+    Friend WithEvents lblPercent1 As Label
+    Friend WithEvents lblBad As Label
+    Friend WithEvents lblSkip As Label
+    Friend WithEvents lblPercent As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents lblOut As Label
+    Friend WithEvents cmdFind As Button
+    Friend WithEvents Label12 As Label
+    Friend WithEvents txtBatchSearch As TextBox
+    Friend WithEvents cmdHide As Button
+    Public WithEvents cmdStats As Button
+    Public WithEvents cmdHank As Button
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txtBatchNumber As TextBox
+    Friend WithEvents rdoAfter As RadioButton
+    Friend WithEvents rdoCounty As RadioButton
+    Friend WithEvents txtByZip As TextBox
+    Friend WithEvents txtValue As TextBox
+    Friend WithEvents chkByZip As CheckBox
+    Friend WithEvents cmdProcessCorporation As Button
+    Friend WithEvents txtCounty As TextBox
+    Friend WithEvents cmdMain2 As Button
+    Friend WithEvents rdoAllValue As RadioButton
+    Friend WithEvents Label9 As Label
+    Public WithEvents lstCorporation As ListBox
+    Friend WithEvents rdoBelow As RadioButton
+    Friend WithEvents rdoAbove As RadioButton
+    Friend WithEvents chkCorporate As CheckBox
+    Friend WithEvents chkSkipped As CheckBox
+    Friend WithEvents rdoAllCounty As RadioButton
+    Friend WithEvents cmdCorporate As Button
+    Public WithEvents cmdProcDone As Button
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents cmdProcessSkip As Button
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents chkProcDone As CheckBox
+    Friend WithEvents cmdProcessDelete As Button
+    Friend WithEvents chkMulti As CheckBox
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Label8 As Label
+    Public WithEvents cmdProcess As Button
+End Class

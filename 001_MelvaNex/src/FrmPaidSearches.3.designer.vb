@@ -1,0 +1,54 @@
+Partial Class FrmPaidSearches
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents lstDB As System.Windows.Forms.ListBox
+    Public WithEvents cmdExit As System.Windows.Forms.Button
+    Friend WithEvents chkNoUsePaidList As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents lstMyFieldName As System.Windows.Forms.ListBox
+    Friend WithEvents cmdMoveUp As System.Windows.Forms.Button
+    Friend WithEvents cmdMoveDown As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lstPOELocateList As System.Windows.Forms.ListBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lstAvailableName As System.Windows.Forms.ListBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtLocateName As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtNumberofdays As System.Windows.Forms.TextBox
+    Friend WithEvents cmdSaveLocate As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteLocate As System.Windows.Forms.Button
+    Friend WithEvents cmdPopulateLocate As System.Windows.Forms.Button
+    Friend WithEvents cmdNewLocate As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtNumberOnList As System.Windows.Forms.TextBox
+    Friend WithEvents cmdRename As System.Windows.Forms.Button
+    Friend WithEvents txtRename As System.Windows.Forms.TextBox
+    Friend WithEvents cmdRemoveField As System.Windows.Forms.Button
+    Friend WithEvents chkNoUseOnOther As System.Windows.Forms.CheckBox
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents chkNeedSSN As System.Windows.Forms.CheckBox
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents Line6 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtExtraName As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtExtraNumber As System.Windows.Forms.TextBox
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtDaysOnList As System.Windows.Forms.TextBox
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents chkDoCollection As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDoJudgment As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents rdoTypeSkip As RadioButton
+    Friend WithEvents rdoTypeBank As RadioButton
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmPreferences
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label347 As System.Windows.Forms.Label
+    Friend WithEvents TabLetterHead As System.Windows.Forms.TabPage
+    Friend WithEvents pnlLetterHeads As System.Windows.Forms.Panel
+    Public WithEvents Label384 As System.Windows.Forms.Label
+    Public WithEvents Label386 As System.Windows.Forms.Label
+    Public WithEvents txtAddress1LH As System.Windows.Forms.TextBox
+    Public WithEvents Label385 As System.Windows.Forms.Label
+    Public WithEvents txtAddress2LH As System.Windows.Forms.TextBox
+    Friend WithEvents CboDefaultHeader As System.Windows.Forms.ComboBox
+    Public WithEvents Label288 As System.Windows.Forms.Label
+    Public WithEvents txtContactLH As System.Windows.Forms.TextBox
+    Public WithEvents txtHeaderName As System.Windows.Forms.TextBox
+    Public WithEvents txtPhoneLH As System.Windows.Forms.TextBox
+    Public WithEvents cmdSaveHeader As System.Windows.Forms.Button
+    Public WithEvents txtWebsiteLH As System.Windows.Forms.TextBox
+    Public WithEvents lstLetterHeaders As System.Windows.Forms.ListBox
+    Public WithEvents Label289 As System.Windows.Forms.Label
+    Public WithEvents cmdNewHeader As System.Windows.Forms.Button
+    Public WithEvents txtCoNameLH As System.Windows.Forms.TextBox
+    Public WithEvents cmdDeleteHeader As System.Windows.Forms.Button
+    Public WithEvents Label291 As System.Windows.Forms.Label
+    Public WithEvents Label286 As System.Windows.Forms.Label
+    Public WithEvents Label287 As System.Windows.Forms.Label
+    Public WithEvents Label292 As System.Windows.Forms.Label
+    Public WithEvents Label290 As System.Windows.Forms.Label
+    Public WithEvents txtEnvelopeReturnName As System.Windows.Forms.TextBox
+    Public WithEvents Label249 As System.Windows.Forms.Label
+    Friend WithEvents Label399 As System.Windows.Forms.Label
+    Friend WithEvents pnlUsers As System.Windows.Forms.Panel
+    Friend WithEvents Panel46 As System.Windows.Forms.Panel
+    Friend WithEvents ProgressBar2 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label578 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label284 As System.Windows.Forms.Label
+    Friend WithEvents Label257 As System.Windows.Forms.Label
+    Public WithEvents cmdSaveUser As System.Windows.Forms.Button
+    Public WithEvents lstUsers As System.Windows.Forms.ListBox
+    Public WithEvents cmdNewUser As System.Windows.Forms.Button
+    Public WithEvents cmdDeleteUser As System.Windows.Forms.Button
+    Public WithEvents Label251 As System.Windows.Forms.Label
+    Public WithEvents txtUserName As System.Windows.Forms.TextBox
+    Public WithEvents Label250 As System.Windows.Forms.Label
+    Public WithEvents txtUserPassword As System.Windows.Forms.TextBox
+    Public WithEvents Label324 As System.Windows.Forms.Label
+    Public WithEvents cmdLogOut As System.Windows.Forms.Button
+    Public WithEvents Label323 As System.Windows.Forms.Label
+    Public WithEvents Label322 As System.Windows.Forms.Label
+    Public WithEvents txtUserIdNumber As System.Windows.Forms.TextBox
+    Public WithEvents Label321 As System.Windows.Forms.Label
+    Public WithEvents Label259 As System.Windows.Forms.Label
+    Public WithEvents Label258 As System.Windows.Forms.Label
+End Class

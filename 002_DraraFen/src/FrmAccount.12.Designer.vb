@@ -1,0 +1,56 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkLetter072 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter092 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter082 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate032 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate042 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate052 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate122 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate062 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate072 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate082 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate092 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate102 As System.Windows.Forms.TextBox
+    Friend WithEvents chkLetter062 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate022 As System.Windows.Forms.TextBox
+    Public WithEvents lblPrintedDate022 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate032 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate042 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate052 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate062 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate102 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate092 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate082 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate072 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate122 As System.Windows.Forms.Label
+    Friend WithEvents txtDueDate082 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate092 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate102 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate062 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate072 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate032 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate042 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate052 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate122 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate022 As System.Windows.Forms.TextBox
+    Friend WithEvents chkNeedLetter022 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter032 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter042 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter052 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter062 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter072 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter082 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter092 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter102 As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl75 As Label
+    Friend WithEvents lbl74 As Label
+    Friend WithEvents lbl73 As Label
+    Friend WithEvents lbl76 As Label
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label78 As Label
+    Friend WithEvents lbl79 As Label
+    Friend WithEvents lbl80 As Label
+    Friend WithEvents lbl81 As Label
+End Class

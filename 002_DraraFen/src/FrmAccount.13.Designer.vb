@@ -1,0 +1,49 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabExpense_s As TabPage
+    Friend WithEvents txtAPR1 As TextBox
+    Public WithEvents Label82 As Label
+    Friend WithEvents chkChangeRate2 As CheckBox
+    Friend WithEvents chkChangeRate3 As CheckBox
+    Friend WithEvents chkChangeRate4 As CheckBox
+    Friend WithEvents chkChangeRate1 As CheckBox
+    Friend WithEvents txtAPR3 As TextBox
+    Friend WithEvents txtAPR4 As TextBox
+    Public WithEvents Label83 As Label
+    Friend WithEvents txtAPR2 As TextBox
+    Public WithEvents Label85 As Label
+    Public WithEvents Label84 As Label
+    Friend WithEvents txtAPR5 As TextBox
+    Friend WithEvents chkChangeRate5 As CheckBox
+    Friend WithEvents txtTempDate2 As TextBox
+    Friend WithEvents txtTempDate5 As TextBox
+    Friend WithEvents txtTempDate4 As TextBox
+    Friend WithEvents txtTempDate3 As TextBox
+    Friend WithEvents txtTempDate1 As TextBox
+    Public WithEvents Label86 As Label
+    Public WithEvents Label88 As Label
+    Public WithEvents lblTotalPaidOJC As Label
+    Public WithEvents Label96 As Label
+    Friend WithEvents cmdViewAllPayments As Button
+    Friend WithEvents txtExpenseDate15 As TextBox
+    Friend WithEvents txtExpenseMemo15 As TextBox
+    Friend WithEvents txtExpenseAmount15 As TextBox
+    Friend WithEvents txtExpenseDate14 As TextBox
+    Friend WithEvents txtExpenseMemo14 As TextBox
+    Friend WithEvents txtExpenseAmount14 As TextBox
+    Friend WithEvents txtExpenseDate13 As TextBox
+    Friend WithEvents txtExpenseMemo13 As TextBox
+    Friend WithEvents txtExpenseAmount13 As TextBox
+    Friend WithEvents txtExpenseDate12 As TextBox
+    Friend WithEvents txtExpenseMemo12 As TextBox
+    Friend WithEvents txtExpenseAmount12 As TextBox
+    Friend WithEvents txtExpenseDate11 As TextBox
+    Friend WithEvents txtExpenseMemo11 As TextBox
+    Friend WithEvents txtExpenseAmount11 As TextBox
+    Friend WithEvents txtExpenseDate10 As TextBox
+    Friend WithEvents txtExpenseMemo10 As TextBox
+    Friend WithEvents txtExpenseAmount10 As TextBox
+    Friend WithEvents txtExpenseDate9 As TextBox
+    Friend WithEvents txtExpenseMemo9 As TextBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtExpenseAmount9 As System.Windows.Forms.TextBox
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Public WithEvents txtCreditorsIDName1 As System.Windows.Forms.TextBox
+    Friend WithEvents chkCourtCostInterest As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCompoundAPR As System.Windows.Forms.CheckBox
+    Friend WithEvents txtExpenseDate18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseMemo18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseAmount18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseDate17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseMemo17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseAmount17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseDate16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseMemo16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtExpenseAmount16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents lbl99 As System.Windows.Forms.Label
+    Friend WithEvents lbl100 As System.Windows.Forms.Label
+    Friend WithEvents lbl101 As System.Windows.Forms.Label
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents lbl103 As System.Windows.Forms.Label
+    Friend WithEvents lbl104 As System.Windows.Forms.Label
+    Friend WithEvents lbl105 As System.Windows.Forms.Label
+    Friend WithEvents lbl106 As System.Windows.Forms.Label
+    Friend WithEvents chkNeedLetter021 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter031 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter041 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter051 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter061 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter071 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter081 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter091 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter101 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtDueDate081 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate091 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate101 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate061 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate071 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate031 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate041 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate051 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate011 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDueDate021 As System.Windows.Forms.TextBox
+    Public WithEvents lblPrintedDate021 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate031 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate041 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate051 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate061 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate101 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate091 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate081 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate071 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate011 As System.Windows.Forms.Label
+    Friend WithEvents chkLetter011 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkLetter021 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter031 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter041 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter051 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter101 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter071 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter091 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter081 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate031 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate041 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate051 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate011 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate061 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate071 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate081 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate091 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate101 As System.Windows.Forms.TextBox
+    Friend WithEvents chkLetter061 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate021 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdResetDates2 As System.Windows.Forms.Button
+    Friend WithEvents rdoMonthly2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDays2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoMonthly1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDays1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Public WithEvents Label116 As System.Windows.Forms.Label
+    Public WithEvents Label117 As System.Windows.Forms.Label
+    Public WithEvents Label118 As System.Windows.Forms.Label
+    Public WithEvents Label119 As System.Windows.Forms.Label
+    Public WithEvents Label120 As System.Windows.Forms.Label
+    Public WithEvents Label121 As System.Windows.Forms.Label
+    Public WithEvents Label122 As System.Windows.Forms.Label
+    Public WithEvents Label123 As System.Windows.Forms.Label
+    Public WithEvents Label124 As System.Windows.Forms.Label
+    Public WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents cmdResetDates1 As System.Windows.Forms.Button
+    Friend WithEvents txtNumberofDays2 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl131 As System.Windows.Forms.Label
+    Friend WithEvents txtNumberofDays1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtDueDate012 As System.Windows.Forms.TextBox
+    Public WithEvents lblPrintedDate012 As Label
+    Friend WithEvents chkLetter012 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter112 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtDueDate112 As System.Windows.Forms.TextBox
+    Public WithEvents lblPrintedDate112 As Label
+    Friend WithEvents chkLetter112 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate112 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate012 As System.Windows.Forms.TextBox
+    Friend WithEvents chkNeedLetter111 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtDueDate111 As System.Windows.Forms.TextBox
+    Public WithEvents lblPrintedDate111 As Label
+    Friend WithEvents chkLetter111 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate111 As System.Windows.Forms.TextBox
+    Friend WithEvents cboDebtorPay4 As ComboBox
+    Friend WithEvents cboDebtorPay3 As ComboBox
+    Friend WithEvents cboDebtorPay2 As ComboBox
+    Friend WithEvents cboDebtorPay1 As ComboBox
+    Public WithEvents Label135 As Label
+    Public WithEvents Label134 As Label
+    Public WithEvents Label133 As Label
+    Friend WithEvents cboDebtorPay5 As ComboBox
+    Public WithEvents Label138 As Label
+    Friend WithEvents chkDeleteReview1 As CheckBox
+    Friend WithEvents txtReviewDate1 As TextBox
+    Friend WithEvents lbl140 As Label
+    Friend WithEvents Label139 As Label
+    Friend WithEvents txtReviewDescription1 As TextBox
+    Friend WithEvents lbl141 As Label
+    Friend WithEvents txtReviewDescription10 As TextBox
+    Friend WithEvents chkDeleteReview10 As CheckBox
+    Friend WithEvents txtReviewDate10 As TextBox
+    Friend WithEvents txtReviewDescription9 As TextBox
+    Friend WithEvents chkDeleteReview9 As CheckBox
+    Friend WithEvents txtReviewDate9 As TextBox
+    Friend WithEvents txtReviewDescription8 As TextBox
+    Friend WithEvents chkDeleteReview8 As CheckBox
+    Friend WithEvents txtReviewDate8 As TextBox
+    Friend WithEvents txtReviewDescription7 As TextBox
+    Friend WithEvents chkDeleteReview7 As CheckBox
+    Friend WithEvents txtReviewDate7 As TextBox
+    Friend WithEvents txtReviewDescription6 As TextBox
+    Friend WithEvents chkDeleteReview6 As CheckBox
+    Friend WithEvents txtReviewDate6 As TextBox
+    Friend WithEvents txtReviewDescription5 As TextBox
+    Friend WithEvents chkDeleteReview5 As CheckBox
+End Class

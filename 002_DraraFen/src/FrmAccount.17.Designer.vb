@@ -1,0 +1,60 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtReviewDate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReviewDescription4 As System.Windows.Forms.TextBox
+    Friend WithEvents chkDeleteReview4 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtReviewDate4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReviewDescription3 As System.Windows.Forms.TextBox
+    Friend WithEvents chkDeleteReview3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtReviewDate3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReviewDescription2 As System.Windows.Forms.TextBox
+    Friend WithEvents chkDeleteReview2 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtReviewDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReviewHeader As System.Windows.Forms.Label
+    Friend WithEvents tbcControl3 As System.Windows.Forms.TabControl
+    Friend WithEvents TabStyle As System.Windows.Forms.TabPage
+    Friend WithEvents TabSolicitationLetters As System.Windows.Forms.TabPage
+
+    Friend WithEvents chkNeedLetter11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter09 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter02 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter08 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter07 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents Label156 As System.Windows.Forms.Label
+    Friend WithEvents chkNeedLetter03 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter04 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter05 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNeedLetter06 As System.Windows.Forms.CheckBox
+    Public WithEvents lblPrintedDate03 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate04 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate05 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate06 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate07 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate11 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate10 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate09 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate08 As System.Windows.Forms.Label
+    Public WithEvents lblPrintedDate02 As System.Windows.Forms.Label
+    Friend WithEvents chkLetter02 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter03 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter04 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter05 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter06 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter08 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLetter09 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtToPrintDate04 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate05 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate06 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate02 As System.Windows.Forms.TextBox
+    Friend WithEvents txtToPrintDate07 As System.Windows.Forms.TextBox
+End Class

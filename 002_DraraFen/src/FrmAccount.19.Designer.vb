@@ -1,0 +1,55 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label57 As System.Windows.Forms.Label
+    Public WithEvents Label59 As System.Windows.Forms.Label
+    Public WithEvents txtAccountType4 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType5 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType3 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType2 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType1 As System.Windows.Forms.TextBox
+    Public WithEvents Label60 As System.Windows.Forms.Label
+    Public WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtASSETS11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtASSETSDATE11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents txtOTHER31 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOTHER41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOtherDate41 As System.Windows.Forms.TextBox
+    Friend WithEvents Label251 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate31 As System.Windows.Forms.TextBox
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate21 As System.Windows.Forms.TextBox
+    Friend WithEvents Label154 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate42 As System.Windows.Forms.TextBox
+    Friend WithEvents Label252 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate32 As System.Windows.Forms.TextBox
+    Friend WithEvents Label254 As System.Windows.Forms.Label
+    Friend WithEvents txtOTHER32 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOTHER42 As System.Windows.Forms.TextBox
+    Friend WithEvents txtASSETS22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtASSETSDATE22 As System.Windows.Forms.TextBox
+    Friend WithEvents Label260 As System.Windows.Forms.Label
+    Friend WithEvents Label262 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate22 As System.Windows.Forms.TextBox
+    Friend WithEvents Label265 As System.Windows.Forms.Label
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate12 As System.Windows.Forms.TextBox
+    Friend WithEvents Label297 As System.Windows.Forms.Label
+    Public WithEvents txtAccountValue As System.Windows.Forms.TextBox
+    Friend WithEvents chkMarkDebtor1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIsJudgment1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIsCollection1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkActivePayment1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkActiveExecution1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkActiveDebtor1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkActiveDebtor2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkActiveExecution2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkActivePayment2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIsCollection2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIsJudgment2 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label557 As Label
+    Public WithEvents lblAge2 As Label
+    Public WithEvents lblTotalJCFees As Label
+    Public WithEvents lblTotalRecoveryFees As Label
+    Public WithEvents lblTotalRebates As Label
+    Public WithEvents lblTotalPayments As Label
+    Public WithEvents Label558 As Label
+    Public WithEvents lblTotalInterest As Label
+    Public WithEvents lblTotalPrinInt As Label
+    Public WithEvents lblTotalCourtCosts As Label
+    Public WithEvents lblInterestSince5 As Label
+    Public WithEvents txtReasonForClose As TextBox
+    Friend WithEvents TabPrint As TabPage
+    Friend WithEvents lstLetters As ListBox
+    Public WithEvents lblLetterName As Label
+    Friend WithEvents Label565 As Label
+    Public WithEvents lblPathName As Label
+    Friend WithEvents Label562 As Label
+    Public WithEvents txtCopies As TextBox
+    Friend WithEvents Label563 As Label
+    Public WithEvents Label566 As Label
+    Friend WithEvents txtDateOwed As TextBox
+    Friend WithEvents cmdMonthlyStatement1 As Button
+    Friend WithEvents cmdStatementOfAccount1 As Button
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents rdoNoUpdates1 As RadioButton
+    Friend WithEvents Label567 As Label
+    Friend WithEvents rdoAnnualUpdates1 As RadioButton
+    Friend WithEvents rdoBiAnnualUpdates1 As RadioButton
+    Friend WithEvents rdoQuarterlyUpdates1 As RadioButton
+    Friend WithEvents rdoMonthlyUpdates1 As RadioButton
+    Friend WithEvents cmdPayAsYouGo1 As Button
+    Friend WithEvents cmdJDStatementOfAccount As Button
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents rdoDebtor2 As RadioButton
+    Friend WithEvents rdoDebtor1 As RadioButton
+    Friend WithEvents lbl568 As Label
+    Friend WithEvents txtLastWorked As TextBox
+    Friend WithEvents TabNotes1 As TabPage
+    Friend WithEvents TabRemarks2 As TabPage
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Public WithEvents txtAttachedIDNumber1 As TextBox
+    Friend WithEvents Label569 As Label
+    Public WithEvents txtLetterName1 As TextBox
+    Friend WithEvents Label570 As Label
+    Friend WithEvents CmdNamePath1 As Button
+    Public WithEvents cmdDelete1 As Button
+    Public WithEvents cmdNew1 As Button
+    Public WithEvents lstDocList1 As ListBox
+    Public WithEvents cmdLetterSave1 As Button
+    Friend WithEvents Label573 As Label
+    Friend WithEvents txtGarnishDays As TextBox
+End Class

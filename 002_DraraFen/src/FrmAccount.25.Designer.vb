@@ -1,0 +1,52 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtGarnOther4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblUserDefinedG3 As System.Windows.Forms.Label
+    Friend WithEvents txtGarnOther3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblUserDefinedG8 As System.Windows.Forms.Label
+    Friend WithEvents txtGarnOther8 As System.Windows.Forms.TextBox
+    Friend WithEvents lblUserDefinedG7 As System.Windows.Forms.Label
+    Friend WithEvents txtGarnOther7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblUserDefinedG6 As System.Windows.Forms.Label
+    Friend WithEvents txtGarnOther6 As System.Windows.Forms.TextBox
+    Friend WithEvents lblUserDefinedG5 As System.Windows.Forms.Label
+    Friend WithEvents txtGarnOther5 As System.Windows.Forms.TextBox
+    Public WithEvents cmdNext As System.Windows.Forms.Button
+    Public WithEvents cmdPrevious As System.Windows.Forms.Button
+    Friend WithEvents lblDebtorCount As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents txtCourtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankPhone As System.Windows.Forms.Label
+    Friend WithEvents txtBankPhone11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label256 As System.Windows.Forms.Label
+    Friend WithEvents txtBankPhone12 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker10 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker9 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents cmdRequestClose As System.Windows.Forms.Button
+    Friend WithEvents Label261 As System.Windows.Forms.Label
+    Friend WithEvents cboLastResult1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboLastResult2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label605 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker13 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker14 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label608 As System.Windows.Forms.Label
+    Public WithEvents txtSettlement As System.Windows.Forms.TextBox
+    Friend WithEvents Label240 As System.Windows.Forms.Label
+    Friend WithEvents txtLetterSettle1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLetterSettlePer1 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdNote2Debtor1 As System.Windows.Forms.Button
+    Friend WithEvents cmdNote2Debtor2 As System.Windows.Forms.Button
+    Friend WithEvents txtLetterSettle2 As System.Windows.Forms.TextBox
+End Class

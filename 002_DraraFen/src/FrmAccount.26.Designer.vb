@@ -1,0 +1,52 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtLetterSettlePer2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label242 As System.Windows.Forms.Label
+    Friend WithEvents PanelLetter1 As System.Windows.Forms.Panel
+    Friend WithEvents lblClose1 As System.Windows.Forms.Label
+    Friend WithEvents lbl243 As System.Windows.Forms.Label
+    Public WithEvents txtNotes1 As System.Windows.Forms.TextBox
+    Friend WithEvents PanelLetter2 As System.Windows.Forms.Panel
+    Public WithEvents txtNotes2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblClose2 As System.Windows.Forms.Label
+    Friend WithEvents lbl611 As System.Windows.Forms.Label
+    Friend WithEvents Pick3_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick4_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick5_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick6_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick7_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick8_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick9_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick10_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick11_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick12_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick13_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick14_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick15_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick2_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick1_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick1_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick2_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick3_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick4_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick5_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick6_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick7_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick8_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick10_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick12_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick9_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick11_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick14_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick13_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Pick15_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents rdoSettleDollar2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoSettlePer2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label612 As System.Windows.Forms.Label
+    Friend WithEvents rdoSettleDollar1 As RadioButton
+    Friend WithEvents rdoSettlePer1 As RadioButton
+    Public WithEvents cmdScore1 As Button
+End Class

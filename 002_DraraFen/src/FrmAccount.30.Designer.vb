@@ -1,0 +1,52 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtUserDefined29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserDefined28 As System.Windows.Forms.TextBox
+    Public WithEvents Label629 As System.Windows.Forms.Label
+    Friend WithEvents Label630 As System.Windows.Forms.Label
+    Friend WithEvents Label633 As System.Windows.Forms.Label
+    Friend WithEvents Label632 As System.Windows.Forms.Label
+    Friend WithEvents Label631 As System.Windows.Forms.Label
+    Friend WithEvents cboDef1Address As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDef3Address As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDef2Address As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPlain2Address As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPlain1Address As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPlain3Address As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPNameLine2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPNameLine1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDNameLine3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDNameLine2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDNameLine1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPNameLine3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorName1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorName4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorName3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorName2 As System.Windows.Forms.ComboBox
+    Public WithEvents lblOnlineDocName1 As System.Windows.Forms.Label
+    Friend WithEvents cboEmployer1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank21 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboEmployer2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank22 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBank12 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label564 As Label
+    Friend WithEvents Label576 As Label
+    Friend WithEvents txtBANKDATE21 As TextBox
+    Friend WithEvents txtACCOUNT21 As TextBox
+    Friend WithEvents txtROUTINGNUMBER21 As TextBox
+    Friend WithEvents txtBADDRESS21 As TextBox
+    Friend WithEvents txtBANKNAME21 As TextBox
+    Friend WithEvents txtBankPhone21 As TextBox
+    Friend WithEvents Label577 As Label
+End Class

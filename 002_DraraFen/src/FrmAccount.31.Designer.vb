@@ -1,0 +1,54 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtBANKDATE22 As System.Windows.Forms.TextBox
+    Friend WithEvents Label610 As System.Windows.Forms.Label
+    Friend WithEvents txtBankPhone22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtACCOUNT22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtROUTINGNUMBER22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBADDRESS22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBANKNAME22 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdNewEmployOrBank1 As System.Windows.Forms.Button
+    Friend WithEvents cmdNewEmployOrBank2 As System.Windows.Forms.Button
+    Friend WithEvents txtEmployID1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployID2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankID11 As System.Windows.Forms.TextBox
+    Friend WithEvents cmdCourtsSheriffs As System.Windows.Forms.Button
+    Friend WithEvents cmdOtherAddresses As System.Windows.Forms.Button
+    Friend WithEvents chkUpLowD1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUpLowD2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUpLowC1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PickerLettersS As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label249 As System.Windows.Forms.Label
+    Friend WithEvents Label250 As System.Windows.Forms.Label
+    Friend WithEvents Label594 As System.Windows.Forms.Label
+    Public WithEvents Label592 As System.Windows.Forms.Label
+    Public WithEvents Label590 As System.Windows.Forms.Label
+    Public WithEvents Label596 As System.Windows.Forms.Label
+    Friend WithEvents lblAdmin As System.Windows.Forms.Label
+    Friend WithEvents lblAdmin1 As System.Windows.Forms.Label
+    Friend WithEvents lblAdmin2 As System.Windows.Forms.Label
+    Friend WithEvents Label638 As System.Windows.Forms.Label
+    Friend WithEvents CboAccountStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdSpellCheck1 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpellCheck2 As System.Windows.Forms.Button
+    Friend WithEvents cmdSpellCheck As System.Windows.Forms.Button
+    Friend WithEvents txtNewNotes As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmdSpellCheck3 As System.Windows.Forms.Button
+    Friend WithEvents txtClientNotes As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtNewNotes1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtNewNotes2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtDebtorRemarks2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtDebtorRemarks1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtMemo As System.Windows.Forms.RichTextBox
+    Friend WithEvents Panel99 As System.Windows.Forms.Panel
+    Friend WithEvents Label639 As System.Windows.Forms.Label
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Label640 As System.Windows.Forms.Label
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents Label642 As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label420 As System.Windows.Forms.Label
+    Friend WithEvents Label427 As System.Windows.Forms.Label
+    Friend WithEvents TxtGarnisheeNotes As System.Windows.Forms.RichTextBox
+    Friend WithEvents PickerDefined1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined9 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined10 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined11 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined12 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined13 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined14 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined15 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined30 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined29 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined28 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined27 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined26 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined25 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined24 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined23 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined22 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined21 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined20 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined19 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined18 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined17 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerDefined16 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkSkipStatement1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSkipStatement2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label571 As System.Windows.Forms.Label
+    Friend WithEvents txtLastContact As System.Windows.Forms.TextBox
+    Friend WithEvents PickContactDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkShowCause As System.Windows.Forms.CheckBox
+    Public WithEvents Label637 As System.Windows.Forms.Label
+    Friend WithEvents Label419 As System.Windows.Forms.Label
+    Friend WithEvents lblActivePaymentNotice As System.Windows.Forms.Label
+    Friend WithEvents lblActiveGarnishmentNotice As System.Windows.Forms.Label
+    Public WithEvents cmdCopy1 As System.Windows.Forms.Button
+    Public WithEvents cmdCopy2 As System.Windows.Forms.Button
+    Public WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents lblAttachedDocumentsNotice As System.Windows.Forms.Label
+    Friend WithEvents txtAttorneyDate As System.Windows.Forms.TextBox
+End Class

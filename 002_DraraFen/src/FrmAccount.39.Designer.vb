@@ -1,0 +1,52 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label572 As Label
+    Friend WithEvents PickAttorneyDate As DateTimePicker
+    Friend WithEvents Label271 As Label
+    Friend WithEvents cboStandardReviews As ComboBox
+    Friend WithEvents chkGarnDoSearch As CheckBox
+    Friend WithEvents TabScheduledMailMerge As TabPage
+    Friend WithEvents lblMailMerge121 As Label
+    Friend WithEvents txtPrintDateMerge121 As TextBox
+    Friend WithEvents PickDateMerge121 As DateTimePicker
+    Friend WithEvents lblMailMerge161 As Label
+    Friend WithEvents txtPrintDateMerge161 As TextBox
+    Friend WithEvents PickDateMerge161 As DateTimePicker
+    Friend WithEvents lblMailMerge201 As Label
+    Friend WithEvents txtPrintDateMerge201 As TextBox
+    Friend WithEvents PickDateMerge201 As DateTimePicker
+    Friend WithEvents lblMailMerge191 As Label
+    Friend WithEvents txtPrintDateMerge191 As TextBox
+    Friend WithEvents PickDateMerge191 As DateTimePicker
+    Friend WithEvents lblMailMerge181 As Label
+    Friend WithEvents txtPrintDateMerge181 As TextBox
+    Friend WithEvents PickDateMerge181 As DateTimePicker
+    Friend WithEvents Label700 As Label
+    Friend WithEvents lblMailMerge171 As Label
+    Friend WithEvents txtPrintDateMerge171 As TextBox
+    Friend WithEvents PickDateMerge171 As DateTimePicker
+    Friend WithEvents lblMailMerge251 As Label
+    Friend WithEvents txtPrintDateMerge251 As TextBox
+    Friend WithEvents PickDateMerge251 As DateTimePicker
+    Friend WithEvents lblMailMerge241 As Label
+    Friend WithEvents txtPrintDateMerge241 As TextBox
+    Friend WithEvents PickDateMerge241 As DateTimePicker
+    Friend WithEvents lblMailMerge231 As Label
+    Friend WithEvents txtPrintDateMerge231 As TextBox
+    Friend WithEvents PickDateMerge231 As DateTimePicker
+    Friend WithEvents lblMailMerge221 As Label
+    Friend WithEvents txtPrintDateMerge221 As TextBox
+    Friend WithEvents PickDateMerge221 As DateTimePicker
+    Friend WithEvents lblMailMerge211 As Label
+    Friend WithEvents txtPrintDateMerge211 As TextBox
+    Friend WithEvents PickDateMerge211 As DateTimePicker
+    Friend WithEvents lblMailMerge011 As Label
+    Friend WithEvents txtPrintDateMerge011 As TextBox
+    Friend WithEvents PickDateMerge011 As DateTimePicker
+    Friend WithEvents lblMailMerge151 As Label
+    Friend WithEvents txtPrintDateMerge151 As TextBox
+    Friend WithEvents PickDateMerge151 As DateTimePicker
+    Friend WithEvents lblMailMerge141 As Label
+    Friend WithEvents txtPrintDateMerge141 As TextBox
+End Class

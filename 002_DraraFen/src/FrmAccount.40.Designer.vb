@@ -1,0 +1,51 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PickDateMerge141 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge131 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge131 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge131 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge111 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge111 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge111 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge101 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge101 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge101 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge091 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge091 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge091 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge081 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge081 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge081 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge071 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge071 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge071 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge061 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge061 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge061 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge051 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge051 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge051 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge041 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge041 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge041 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge031 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge031 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge031 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label586 As System.Windows.Forms.Label
+    Friend WithEvents Label599 As System.Windows.Forms.Label
+    Friend WithEvents lblMailMerge021 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge021 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge021 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label702 As System.Windows.Forms.Label
+    Friend WithEvents Label691 As System.Windows.Forms.Label
+    Friend WithEvents cboMergeGarnName251 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboMergeGarnName241 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboMergeGarnName231 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboMergeGarnName221 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboMergeGarnName211 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtMergeGarnID251 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMergeGarnID241 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMergeGarnID231 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMergeGarnID221 As System.Windows.Forms.TextBox
+End Class

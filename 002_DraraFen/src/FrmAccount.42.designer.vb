@@ -1,0 +1,53 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblMailMerge012 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge012 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge012 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge152 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge152 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge152 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge142 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge142 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge142 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge132 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge132 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge132 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge112 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge112 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge112 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge102 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge102 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge102 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge092 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge092 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge092 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge082 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge082 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge082 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge072 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge072 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge072 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge062 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge062 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge062 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge052 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge052 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge052 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge042 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge042 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge042 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMailMerge032 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge032 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge032 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label706 As System.Windows.Forms.Label
+    Friend WithEvents Label707 As System.Windows.Forms.Label
+    Friend WithEvents lblMailMerge022 As System.Windows.Forms.Label
+    Friend WithEvents txtPrintDateMerge022 As System.Windows.Forms.TextBox
+    Friend WithEvents PickDateMerge022 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lstMergeGarnNameList As System.Windows.Forms.ListBox
+    Friend WithEvents lstMergeGarnIDList As System.Windows.Forms.ListBox
+    Friend WithEvents chkSaveClientNote As System.Windows.Forms.CheckBox
+    Friend WithEvents cboSubStatusJ As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel51 As Panel
+End Class

@@ -1,0 +1,51 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboExpenseMemo15 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboExpenseMemo14 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboExpenseMemo13 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboExpenseMemo12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboExpenseMemo11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboExpenseMemo10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboExpenseMemo09 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo01 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo02 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo03 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo04 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo05 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo06 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo07 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo08 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo09 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo13 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboNonExpenseMemo14 As System.Windows.Forms.ComboBox
+    Public WithEvents Label97 As System.Windows.Forms.Label
+    Public WithEvents lblPrincipalPaid2Date As System.Windows.Forms.Label
+    Public WithEvents cmdShowAllAccounts As System.Windows.Forms.Button
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents lnkCloseCreditorAccounts As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblCreditorAccounts As System.Windows.Forms.Label
+    Public WithEvents lstCreditorMainList As System.Windows.Forms.ListBox
+    Friend WithEvents TabAttachedDocsMotions As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl3 As System.Windows.Forms.TabControl
+    Friend WithEvents TabAttachedDocs As System.Windows.Forms.TabPage
+    Friend WithEvents TabMotion1 As System.Windows.Forms.TabPage
+    Friend WithEvents cmdPaths As System.Windows.Forms.Button
+    Friend WithEvents Label409 As System.Windows.Forms.Label
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdAttDocsPath As Button
+    Friend WithEvents cmdMergeDocsPath As Button
+    Friend WithEvents cmdNonSchDocsPath As Button
+    Public WithEvents lblNonSchDocsPath As Label
+    Public WithEvents lblMergeDocsPath As Label
+    Public WithEvents lblAttDocsPath As Label
+    Friend WithEvents LinkLabel2 As LinkLabel
+    Public WithEvents Label692 As Label
+    Public WithEvents Label681 As Label
+    Friend WithEvents Label680 As Label
+    Friend WithEvents Label679 As Label
+End Class

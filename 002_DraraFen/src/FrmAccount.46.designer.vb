@@ -1,0 +1,57 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label677 As Label
+    Friend WithEvents Label693 As Label
+    Friend WithEvents txtD_Name4Court1 As TextBox
+    Friend WithEvents Label694 As Label
+    Friend WithEvents txtD_Name4Court2 As TextBox
+    Friend WithEvents chkAddFees As CheckBox
+    Friend WithEvents txtServeDate As TextBox
+    Friend WithEvents Label695 As Label
+    Friend WithEvents PickServeDate As DateTimePicker
+    Friend WithEvents lstCreditorsPaid As ListBox
+    Friend WithEvents cboCPPay As ComboBox
+    Friend WithEvents lstOtherCreditors As ListBox
+    Public WithEvents cmdRemoveOtherCreditors As Button
+    Public WithEvents cmdSaveOtherCreditors As Button
+    Public WithEvents cmdRemoveCreditorsPaid As Button
+    Public WithEvents cmdSaveCreditorsPaid As Button
+    Friend WithEvents txtOJCPayment As TextBox
+    Friend WithEvents txtPaymentMemo As TextBox
+    Friend WithEvents txtOJCDate As TextBox
+    Public WithEvents cmdEditOtherCreditors As Button
+    Public WithEvents cmdClearOtherCreditors As Button
+    Public WithEvents lblCreditor2Name As Label
+    Public WithEvents txtCostsPerC2 As TextBox
+    Public WithEvents txtOJCFeesPerC2 As TextBox
+    Public WithEvents txtPrincipalPerC2 As TextBox
+    Friend WithEvents lstOwedCreditors As ListBox
+    Public WithEvents cmdEditCreditorsPaid As Button
+    Public WithEvents cmdClearCreditorsPaid As Button
+    Public WithEvents Label89 As Label
+    Friend WithEvents txtCreditorsPaidRecordID As TextBox
+    Public WithEvents Label91 As Label
+    Public WithEvents Label90 As Label
+    Public WithEvents Label95 As Label
+    Public WithEvents Label92 As Label
+    Friend WithEvents Label58 As Label
+    Public WithEvents txtCreditor2ID As TextBox
+    Friend WithEvents Label93 As Label
+    Public WithEvents Label162 As Label
+    Friend WithEvents Label163 As Label
+    Public WithEvents Label164 As Label
+    Friend WithEvents txtOtherCreditorsRecordID As TextBox
+    Friend WithEvents Label161 As Label
+    Friend WithEvents Label602 As Label
+    Friend WithEvents Label584 As Label
+    Friend WithEvents Label583 As Label
+    Friend WithEvents Label582 As Label
+    Friend WithEvents Label581 As Label
+    Friend WithEvents Label580 As Label
+    Friend WithEvents Label579 As Label
+    Friend WithEvents Label423 As Label
+    Friend WithEvents Label411 As Label
+    Friend WithEvents Label410 As Label
+    Friend WithEvents Label408 As Label
+End Class

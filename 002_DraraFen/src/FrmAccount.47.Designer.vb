@@ -1,0 +1,57 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label407 As System.Windows.Forms.Label
+    Friend WithEvents Label404 As System.Windows.Forms.Label
+    Friend WithEvents Label397 As System.Windows.Forms.Label
+    Friend WithEvents Label335 As System.Windows.Forms.Label
+    Friend WithEvents Label334 As System.Windows.Forms.Label
+    Friend WithEvents Label326 As System.Windows.Forms.Label
+    Friend WithEvents Label325 As System.Windows.Forms.Label
+    Friend WithEvents Label324 As System.Windows.Forms.Label
+    Friend WithEvents Label322 As System.Windows.Forms.Label
+    Friend WithEvents Label203 As System.Windows.Forms.Label
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents Label184 As System.Windows.Forms.Label
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker11 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkAnswerReceived As System.Windows.Forms.CheckBox
+    Public WithEvents Label625 As Label
+    Public WithEvents Label174 As Label
+    Friend WithEvents chkChargeOJC12 As CheckBox
+    Friend WithEvents chkChargeOJC13 As CheckBox
+    Friend WithEvents chkChargeOJC14 As CheckBox
+    Friend WithEvents chkChargeOJC15 As CheckBox
+    Friend WithEvents chkChargeOJC11 As CheckBox
+    Friend WithEvents chkChargeOJC16 As CheckBox
+    Friend WithEvents chkChargeOJC17 As CheckBox
+    Friend WithEvents chkChargeOJC18 As CheckBox
+    Friend WithEvents chkChargeOJC20 As CheckBox
+    Friend WithEvents chkChargeOJC21 As CheckBox
+    Friend WithEvents chkChargeOJC22 As CheckBox
+    Friend WithEvents chkChargeOJC23 As CheckBox
+    Friend WithEvents chkChargeOJC24 As CheckBox
+    Friend WithEvents chkChargeOJC25 As CheckBox
+    Friend WithEvents chkChargeOJC26 As CheckBox
+    Friend WithEvents chkChargeOJC27 As CheckBox
+    Friend WithEvents chkChargeOJC28 As CheckBox
+    Friend WithEvents chkChargeOJC29 As CheckBox
+    Friend WithEvents chkChargeOJC30 As CheckBox
+    Friend WithEvents chkChargeOJC31 As CheckBox
+    Friend WithEvents chkChargeOJC32 As CheckBox
+    Friend WithEvents chkChargeOJC01 As CheckBox
+    Friend WithEvents chkChargeOJC02 As CheckBox
+    Friend WithEvents chkChargeOJC03 As CheckBox
+    Friend WithEvents chkChargeOJC04 As CheckBox
+    Friend WithEvents chkChargeOJC05 As CheckBox
+    Friend WithEvents chkChargeOJC06 As CheckBox
+    Friend WithEvents chkChargeOJC07 As CheckBox
+    Friend WithEvents chkChargeOJC08 As CheckBox
+    Friend WithEvents chkChargeOJC09 As CheckBox
+End Class

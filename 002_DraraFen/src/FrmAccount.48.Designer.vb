@@ -1,0 +1,54 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkChargeOJC10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkChargeOJC19 As System.Windows.Forms.CheckBox
+    Public WithEvents Label626 As System.Windows.Forms.Label
+    Public WithEvents lblTotalChargeExpenses As System.Windows.Forms.Label
+    Public WithEvents Label628 As System.Windows.Forms.Label
+    Public WithEvents lblTotalChargeExpenses1 As System.Windows.Forms.Label
+    Friend WithEvents chkNoBillOJC As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoBillOJC2 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblActiveMotionNotice As System.Windows.Forms.Label
+    Friend WithEvents chkActiveMotion As System.Windows.Forms.CheckBox
+    Friend WithEvents lstSearches1 As System.Windows.Forms.ListBox
+    Friend WithEvents lstSearches2 As System.Windows.Forms.ListBox
+    Friend WithEvents chkNoDoPOESearches1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoDoPOESearches2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents Label219 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Public WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents chkMotionActive As System.Windows.Forms.CheckBox
+    Friend WithEvents cboMotionType As System.Windows.Forms.ComboBox
+    Public WithEvents cmdMotionRemove As System.Windows.Forms.Button
+    Public WithEvents cmdMotionNew As System.Windows.Forms.Button
+    Public WithEvents cmdMotionSave As System.Windows.Forms.Button
+    Friend WithEvents Label264 As System.Windows.Forms.Label
+    Friend WithEvents txtMotionNotes As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtMotionStartDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtMotionDate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMotionDate4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMotionDate3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMotionDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMotionDate1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMotionDate3 As System.Windows.Forms.Label
+    Friend WithEvents lblMotionDate6 As System.Windows.Forms.Label
+    Friend WithEvents lblMotionStartDate As System.Windows.Forms.Label
+    Friend WithEvents lblMotionDate5 As System.Windows.Forms.Label
+    Friend WithEvents lblMotionDate1 As System.Windows.Forms.Label
+    Friend WithEvents lblMotionDate2 As System.Windows.Forms.Label
+    Friend WithEvents lblMotionDate4 As System.Windows.Forms.Label
+    Friend WithEvents lstMotions As System.Windows.Forms.ListBox
+    Friend WithEvents txtMotionRI As System.Windows.Forms.TextBox
+    Public WithEvents lblMotionName As System.Windows.Forms.Label
+    Friend WithEvents txtMotionTypeRI As System.Windows.Forms.TextBox
+    Friend WithEvents chkNoDoBankSearches1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNoDoBankSearches2 As System.Windows.Forms.CheckBox
+    Friend WithEvents lstMotionTypesRI As System.Windows.Forms.ListBox
+    Friend WithEvents lstMotionTypesNRI As System.Windows.Forms.ListBox
+    Friend WithEvents PickerMotion01 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerMotion02 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerMotion03 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents PickerMotion04 As System.Windows.Forms.DateTimePicker
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtD_PHONE22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhone2Date2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_CITY2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_ADDRESS2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_State2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_Zip2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress_Date2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_DL_STATE2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress_Verified_Date2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_EMAIL2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCountyResidence2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLandlor_Date2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLandlord2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_DL2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch02_Date2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_SSN2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch05_Date2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch10_Date2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIdNumber1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtIdNumber2 As System.Windows.Forms.TextBox
+    Friend WithEvents rdoSolicitation As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoPurged As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoJudgment As System.Windows.Forms.RadioButton
+    Friend WithEvents RdoCollection As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoSatisfied As System.Windows.Forms.RadioButton
+    Public WithEvents CmdLockUnlock As System.Windows.Forms.Button
+    Friend WithEvents CmdCancel As System.Windows.Forms.Button
+    Public WithEvents CmdSave As System.Windows.Forms.Button
+    Friend WithEvents cboInActiveCreditor1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboActiveCreditor1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents Label183 As System.Windows.Forms.Label
+    Friend WithEvents Label185 As System.Windows.Forms.Label
+    Friend WithEvents Label186 As System.Windows.Forms.Label
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents Label191 As System.Windows.Forms.Label
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents Label194 As System.Windows.Forms.Label
+    Friend WithEvents Label195 As System.Windows.Forms.Label
+    Friend WithEvents Label198 As System.Windows.Forms.Label
+    Public WithEvents Label199 As System.Windows.Forms.Label
+    Public WithEvents Label200 As System.Windows.Forms.Label
+    Public WithEvents Label201 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtInterestDate As System.Windows.Forms.TextBox
+    Public WithEvents txtOJCFees As System.Windows.Forms.TextBox
+    Public WithEvents txtCourtCost As System.Windows.Forms.TextBox
+    Public WithEvents txtCountyPostfix As System.Windows.Forms.TextBox
+    Public WithEvents txtState As System.Windows.Forms.TextBox
+    Public WithEvents txtCountyPrefix As System.Windows.Forms.TextBox
+    Public WithEvents txtAPR As System.Windows.Forms.TextBox
+    Public WithEvents txtCollected As System.Windows.Forms.TextBox
+    Public WithEvents txtJCAgreementName As System.Windows.Forms.TextBox
+    Public WithEvents txtJDAgreementName As System.Windows.Forms.TextBox
+    Public WithEvents txtSatisfiedDate As System.Windows.Forms.TextBox
+    Public WithEvents txtAgreementExpires As System.Windows.Forms.TextBox
+    Public WithEvents txtAgreementReceived As System.Windows.Forms.TextBox
+    Public WithEvents txtFollowUp2 As System.Windows.Forms.TextBox
+    Public WithEvents txtFollowUp1 As System.Windows.Forms.TextBox
+    Public WithEvents txtAgreementSent As System.Windows.Forms.TextBox
+    Public WithEvents txtSOL As System.Windows.Forms.TextBox
+    Public WithEvents txtMy_Fee As System.Windows.Forms.TextBox
+    Public WithEvents txtJC_Fee As System.Windows.Forms.TextBox
+    Public WithEvents txtPrincipalPerC1 As System.Windows.Forms.TextBox
+    Public WithEvents txtOJCFeesPerC1 As System.Windows.Forms.TextBox
+    Public WithEvents txtCostsPerC1 As System.Windows.Forms.TextBox
+    Public WithEvents txtAttorneyAddress As System.Windows.Forms.TextBox
+    Public WithEvents txtAttorney As System.Windows.Forms.TextBox
+    Public WithEvents txtAwardDate As System.Windows.Forms.TextBox
+    Public WithEvents txtAmount As System.Windows.Forms.TextBox
+    Friend WithEvents chkActiveExecution As System.Windows.Forms.CheckBox
+    Friend WithEvents Label246 As System.Windows.Forms.Label
+    Public WithEvents txtCourtOrderedPayment As System.Windows.Forms.TextBox
+    Friend WithEvents chkMarked As System.Windows.Forms.CheckBox
+    Public WithEvents txtJudgmentCreditor1ID As System.Windows.Forms.TextBox
+    Friend WithEvents Label253 As System.Windows.Forms.Label
+    Public WithEvents txtNoteToSelf As System.Windows.Forms.TextBox
+    Public WithEvents CmdRecordPayment As System.Windows.Forms.Button
+    Public WithEvents lblTotal As System.Windows.Forms.Label
+    Public WithEvents lblOwedtoCreditor As System.Windows.Forms.Label
+    Public WithEvents lblOwedRecoveryFees1 As System.Windows.Forms.Label
+    Public WithEvents lblStillOwedRecoveryFees As System.Windows.Forms.Label
+    Public WithEvents lblHeaderOwed As System.Windows.Forms.Label
+    Public WithEvents lblOwedCourtCosts2 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCreditorFees2 As System.Windows.Forms.Label
+    Public WithEvents lblOwedRecoveryFees2 As System.Windows.Forms.Label
+    Public WithEvents lblPaymentsReceivedPrior As System.Windows.Forms.Label
+    Public WithEvents lblPercentCreditorFees As System.Windows.Forms.Label
+    Public WithEvents lblPercentPrincipal As System.Windows.Forms.Label
+End Class

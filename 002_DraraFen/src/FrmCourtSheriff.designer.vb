@@ -1,0 +1,55 @@
+Partial Class FrmCourtSheriff
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdClose As Button
+    Public WithEvents cmdNew As Button
+    Public WithEvents lblHeader As Label
+    Public WithEvents cmdDelete As Button
+    Public WithEvents lstCountyNames As ListBox
+    Public WithEvents Label14 As Label
+    Public WithEvents txtCourtOther1 As TextBox
+    Public WithEvents Label13 As Label
+    Public WithEvents txtPrefix As TextBox
+    Public WithEvents Label12 As Label
+    Public WithEvents txtCourtPhone2 As TextBox
+    Public WithEvents Label11 As Label
+    Public WithEvents txtCourtFax As TextBox
+    Public WithEvents Label9 As Label
+    Public WithEvents txtCourtPhone1 As TextBox
+    Public WithEvents Label8 As Label
+    Public WithEvents txtCourtZip As TextBox
+    Public WithEvents Label7 As Label
+    Public WithEvents txtState As TextBox
+    Public WithEvents Label6 As Label
+    Public WithEvents txtCourtCity As TextBox
+    Public WithEvents Label5 As Label
+    Public WithEvents txtCourtAddress2 As TextBox
+    Public WithEvents Label4 As Label
+    Public WithEvents txtCourtAddress1 As TextBox
+    Public WithEvents Label3 As Label
+    Public WithEvents txtCourtName2 As TextBox
+    Public WithEvents lblFirstName As Label
+    Public WithEvents txtCourtName1 As TextBox
+    Public WithEvents lblLastName As Label
+    Public WithEvents txtCounty As TextBox
+    Public WithEvents Label34 As Label
+    Public WithEvents txtDistrictNumber As TextBox
+    Public WithEvents cmdSave As Button
+    Public WithEvents Label1 As Label
+    Public WithEvents txtIdNumber As TextBox
+    Public WithEvents Label2 As Label
+    Public WithEvents txtCourtOther2 As TextBox
+    Public WithEvents Label10 As Label
+    Public WithEvents txtSheriffOther2 As TextBox
+    Public WithEvents Label15 As Label
+    Public WithEvents txtSheriffOther1 As TextBox
+    Public WithEvents Label17 As Label
+    Public WithEvents txtSheriffPhone2 As TextBox
+    Public WithEvents Label18 As Label
+    Public WithEvents txtSheriffFax As TextBox
+    Public WithEvents Label19 As Label
+    Public WithEvents txtSheriffPhone1 As TextBox
+    Public WithEvents Label20 As Label
+    Public WithEvents txtSheriffZip As TextBox
+    Public WithEvents Label21 As Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmDebtor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAddress_Date As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_DL_STATE As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress_Verified_Date As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_EMAIL As System.Windows.Forms.TextBox
+    Friend WithEvents txtCountyResidence As System.Windows.Forms.TextBox
+    Friend WithEvents txtLandlor_Date As System.Windows.Forms.TextBox
+    Friend WithEvents txtLandlor As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_DL As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch02_Date As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_SSN As System.Windows.Forms.TextBox
+    Friend WithEvents cmdCancel As System.Windows.Forms.Button
+    Public WithEvents lstDebtorMainList As System.Windows.Forms.ListBox
+    Public WithEvents cmdSave As System.Windows.Forms.Button
+    Public WithEvents lblDebtorFormListHeader As System.Windows.Forms.Label
+    Friend WithEvents txtENAME As System.Windows.Forms.TextBox
+    Friend WithEvents txtBANKNAME1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_SPOUSE_DL As System.Windows.Forms.TextBox
+    Friend WithEvents txtD_SPOUSE_DL_STATE As System.Windows.Forms.TextBox
+    Friend WithEvents chkDead_End As System.Windows.Forms.CheckBox
+    Friend WithEvents txtBADDRESS1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblDebtorForm9 As System.Windows.Forms.Label
+    Friend WithEvents txtEDATE As System.Windows.Forms.TextBox
+    Friend WithEvents lblDebtorForm8 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabEmployment As System.Windows.Forms.TabPage
+    Friend WithEvents TabAssets As System.Windows.Forms.TabPage
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents chkMarked As System.Windows.Forms.CheckBox
+    Friend WithEvents txtIdNumber As System.Windows.Forms.TextBox
+    Friend WithEvents lblIDNumber As System.Windows.Forms.Label
+    Friend WithEvents chkActiveDebtor As System.Windows.Forms.CheckBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtOtherDate1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOther3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOther4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtAssetDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAsset2 As System.Windows.Forms.TextBox
+    Friend WithEvents chkActiveExecution As System.Windows.Forms.CheckBox
+    Friend WithEvents chkActivePayment As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIsCollection As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmGarnishees
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtEmail As TextBox
+    Public WithEvents txtWebSite As TextBox
+    Public WithEvents cmdNew As Button
+    Public WithEvents lblHeader As Label
+    Public WithEvents Label1 As Label
+    Public WithEvents txtIdNumber As TextBox
+    Public WithEvents lstOtherNames As ListBox
+    Public WithEvents Label14 As Label
+    Public WithEvents Label13 As Label
+    Public WithEvents Label12 As Label
+    Public WithEvents txtPhone1 As TextBox
+    Public WithEvents Label11 As Label
+    Public WithEvents txtPhone2 As TextBox
+    Public WithEvents Label10 As Label
+    Public WithEvents txtCell As TextBox
+    Public WithEvents Label7 As Label
+    Public WithEvents txtContact As TextBox
+    Public WithEvents Label6 As Label
+    Public WithEvents txtAddress2 As TextBox
+    Public WithEvents Label5 As Label
+    Public WithEvents txtAddress1 As TextBox
+    Public WithEvents lblLastName As Label
+    Public WithEvents txtFullName As TextBox
+    Public WithEvents Label34 As Label
+    Public WithEvents txtFax As TextBox
+    Public WithEvents cmdSave As Button
+    Friend WithEvents cmdClose As Button
+    Public WithEvents cmdDelete As Button
+    Public WithEvents Label3 As Label
+    Public WithEvents txtListName As TextBox
+    Friend WithEvents TimerDelay As Timer
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label4 As Label
+    Friend WithEvents lstDB As ListBox
+    Public WithEvents lblLetterName As Label
+    Friend WithEvents Label565 As Label
+    Public WithEvents lblPathName As Label
+    Friend WithEvents Label562 As Label
+    Friend WithEvents lstLetters As ListBox
+    Public WithEvents cmdOpenLetter3 As Button
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents LinkLabel3 As LinkLabel
+    Friend WithEvents chkUpLow As CheckBox
+    Friend WithEvents chkGroup6 As CheckBox
+    Friend WithEvents chkGroup5 As CheckBox
+    Friend WithEvents chkGroup2 As CheckBox
+    Friend WithEvents chkGroup3 As CheckBox
+    Friend WithEvents chkGroup4 As CheckBox
+    Friend WithEvents chkGroup1 As CheckBox
+End Class

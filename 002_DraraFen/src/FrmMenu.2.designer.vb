@@ -1,0 +1,56 @@
+Partial Class FrmMenu
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents CmdWIP As Button
+    Public WithEvents cmdMain As Button
+    Public WithEvents txtNewCaseNumber As TextBox
+    Public WithEvents cmdFindCaseNumber As Button
+    Public WithEvents cmdPreferences As Button
+    Public WithEvents LstMain As ListBox
+    Public WithEvents cmdCollections As Button
+    Public WithEvents CmdSolicitations As Button
+    Public WithEvents CmdExit As Button
+    Public WithEvents cmdJudgments As Button
+    Public WithEvents lblListCount As Label
+    Public WithEvents lblListCountLabel As Label
+    Public WithEvents lblCaseNumberHeader As Label
+    Public WithEvents Line9 As Label
+    Public WithEvents Line6 As Label
+    Public WithEvents Line2 As Label
+    Public WithEvents Line5 As Label
+    Public WithEvents Line4 As Label
+    Public WithEvents Line3 As Label
+    Public WithEvents Line1 As Label
+    Public WithEvents LabelHeader As Label
+    Public WithEvents lblHeaderName As Label
+    Public WithEvents cmdNewCaseNumber As Button
+    Friend WithEvents rdoSolicitation As RadioButton
+    Friend WithEvents rdoJudgment As RadioButton
+    Friend WithEvents rdoCollection As RadioButton
+    Public WithEvents Label1 As Label
+    Public WithEvents txtOldNumber As TextBox
+    Public WithEvents Label2 As Label
+    Public WithEvents txtNewNumber As TextBox
+    Public WithEvents Label3 As Label
+    Public WithEvents Label4 As Label
+    Public WithEvents Label5 As Label
+    Public WithEvents cmdChangeNumber As Button
+    Friend WithEvents cmdColor1 As Button
+    Friend WithEvents cmdColor4 As Button
+    Friend WithEvents cmdColor6 As Button
+    Friend WithEvents cmdColor5 As Button
+    Friend WithEvents cmdColor3 As Button
+    Friend WithEvents cmdColor2 As Button
+    Friend WithEvents cmdDefault1 As Button
+    Friend WithEvents cmdDefault5 As Button
+    Friend WithEvents cmdDefault3 As Button
+    Friend WithEvents cmdDefault4 As Button
+    Friend WithEvents cmdDefault6 As Button
+    Friend WithEvents cmdDefault2 As Button
+    Public WithEvents CmdToDoList As Button
+    Public WithEvents cmdLicensing As Button
+    Friend WithEvents cmdColor7 As Button
+    Friend WithEvents cmdDefault7 As Button
+    Public WithEvents cmdStats As Button
+    Public WithEvents lstSearch As ListBox
+End Class

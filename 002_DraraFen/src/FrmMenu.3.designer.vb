@@ -1,0 +1,51 @@
+Partial Class FrmMenu
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtSearch As TextBox
+    Public WithEvents cmdSearch As Button
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents optFirstName As RadioButton
+    Friend WithEvents optLastName As RadioButton
+    Public WithEvents Label6 As Label
+    Public WithEvents Label7 As Label
+    Public WithEvents cmdFind As Button
+    Public WithEvents cmdOtherAddresses As Button
+    Public WithEvents cmdCourtSheriff As Button
+    Public WithEvents cmdCreditors As Button
+    Public WithEvents cmdDebtors As Button
+    Friend WithEvents lblLicense As Label
+    Public WithEvents CmdMaintenance As Button
+    Public WithEvents cmdOwedCreditors As Button
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents lblSystem As Label
+    Public WithEvents cmdImport As Button
+    Public WithEvents CmdPhoneDialer As Button
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabDaily As TabPage
+    Friend WithEvents TabAdmin1 As TabPage
+    Friend WithEvents TabOther As TabPage
+    Public WithEvents Label8 As Label
+    Public WithEvents cmdUpdates As Button
+    Public WithEvents CmdQuickCollection As Button
+    Friend WithEvents optActive As RadioButton
+    Friend WithEvents optInactive As RadioButton
+    Friend WithEvents optBoth As RadioButton
+    Friend WithEvents Panel2 As Panel
+    Public WithEvents cmdAdmin As Button
+    Public WithEvents Label10 As Label
+    Public WithEvents cmdNewLead As Button
+    Public WithEvents cmdLeads As Button
+    Friend WithEvents PanelNew As Panel
+    Friend WithEvents lblLstNew As Label
+    Friend WithEvents lstNewAccount As ListBox
+    Friend WithEvents ChkUseNextCol As CheckBox
+    Public WithEvents lstMain1 As ListBox
+    Public WithEvents lblLeadTotal As Label
+    Public WithEvents lblLeadHead As Label
+    Public WithEvents cmdGarnishees As Button
+    Friend WithEvents lstNewPool As ListBox
+    Friend WithEvents lstFindAccount As ListBox
+    Friend WithEvents lblSync As Label
+    Friend WithEvents lblRecord As Label
+    Public WithEvents CmdReLog As Button
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmMenu
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cmdOrphaned As System.Windows.Forms.Button
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents ButtonColor As System.Windows.Forms.Button
+    Public WithEvents LblHeader As System.Windows.Forms.Label
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents PnlWhichOne As System.Windows.Forms.Panel
+    Friend WithEvents Label402 As System.Windows.Forms.Label
+    Friend WithEvents lstDebtorMainList As System.Windows.Forms.ListBox
+    Friend WithEvents lstCreditorMainList As System.Windows.Forms.ListBox
+    Public WithEvents CmdMarylandData As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Public WithEvents cmdResetResolution As System.Windows.Forms.Button
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents rdoCreditor As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoDebtor As System.Windows.Forms.RadioButton
+    Friend WithEvents TimerHold As System.Windows.Forms.Timer
+    Friend WithEvents CboSubStatusS As System.Windows.Forms.ComboBox
+    Friend WithEvents CboSubStatusC As System.Windows.Forms.ComboBox
+    Friend WithEvents CboSubStatusJ As System.Windows.Forms.ComboBox
+    Friend WithEvents TimerToFrom As System.Windows.Forms.Timer
+    Friend WithEvents TimerSync As System.Windows.Forms.Timer
+    Public WithEvents cmdUsers As System.Windows.Forms.Button
+    Friend WithEvents lstUsers As System.Windows.Forms.ListBox
+    Friend WithEvents lblSyncUp As System.Windows.Forms.Label
+    Public WithEvents CmdShowDranoRen As System.Windows.Forms.Button
+    Friend WithEvents TabUtilities As System.Windows.Forms.TabPage
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents CmdCancelUpdate As System.Windows.Forms.Button
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents lstHistory As System.Windows.Forms.ListBox
+    Friend WithEvents rdoMST As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoCST As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoEST As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoUniversal As System.Windows.Forms.RadioButton
+    Friend WithEvents cmdReset As System.Windows.Forms.Button
+    Friend WithEvents rdoHST As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoPST As System.Windows.Forms.RadioButton
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents LstImportExport As System.Windows.Forms.ListBox
+    Friend WithEvents ChkIncludeSolicitations As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdDeleteAccount As System.Windows.Forms.Button
+    Friend WithEvents ProgressBar3 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents LblDebtorAccount As System.Windows.Forms.Label
+End Class

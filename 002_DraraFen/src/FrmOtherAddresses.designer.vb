@@ -1,0 +1,53 @@
+Partial Class FrmOtherAddresses
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdClose As Button
+    Public WithEvents cmdSave As Button
+    Public WithEvents Label34 As Label
+    Public WithEvents txtFax As TextBox
+    Public WithEvents lblLastName As Label
+    Public WithEvents txtLastName As TextBox
+    Public WithEvents lblFirstName As Label
+    Public WithEvents txtFirstName As TextBox
+    Public WithEvents Label3 As Label
+    Public WithEvents txtMailName1 As TextBox
+    Public WithEvents Label4 As Label
+    Public WithEvents txtMailName2 As TextBox
+    Public WithEvents Label5 As Label
+    Public WithEvents txtAddress1 As TextBox
+    Public WithEvents Label6 As Label
+    Public WithEvents txtAddress2 As TextBox
+    Public WithEvents Label7 As Label
+    Public WithEvents txtCity As TextBox
+    Public WithEvents Label8 As Label
+    Public WithEvents txtState As TextBox
+    Public WithEvents Label9 As Label
+    Public WithEvents txtZip As TextBox
+    Public WithEvents Label10 As Label
+    Public WithEvents txtCell As TextBox
+    Public WithEvents Label11 As Label
+    Public WithEvents txtPhone2 As TextBox
+    Public WithEvents Label12 As Label
+    Public WithEvents txtPhone1 As TextBox
+    Public WithEvents Label13 As Label
+    Public WithEvents txtOther1 As TextBox
+    Public WithEvents Label14 As Label
+    Public WithEvents txtOther2 As TextBox
+    Public WithEvents lstOtherNames As ListBox
+    Public WithEvents Label1 As Label
+    Public WithEvents txtIdNumber As TextBox
+    Public WithEvents lblHeader As Label
+    Public WithEvents cmdNew As Button
+    Public WithEvents cmdDelete As Button
+    Public WithEvents Label2 As Label
+    Public WithEvents txtEmail As TextBox
+    Public WithEvents Label15 As Label
+    Public WithEvents txtWebSite As TextBox
+    Public WithEvents lblLetterName As Label
+    Friend WithEvents Label565 As Label
+    Public WithEvents lblPathName As Label
+    Friend WithEvents Label562 As Label
+    Friend WithEvents lstLetters As ListBox
+    Public WithEvents cmdOpenLetter3 As Button
+    Friend WithEvents LinkLabel3 As LinkLabel
+End Class

@@ -1,0 +1,591 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart30()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmPayments))
+        Me.txtAPR143.TabIndex = 2427
+        Me.txtAPR143.TabStop = False
+        Me.txtAPR143.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.lblTotalIntPrin143.BackColor = System.Drawing.SystemColors.Info
+        Me.lblTotalIntPrin143.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblTotalIntPrin143.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblTotalIntPrin143.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTotalIntPrin143.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblTotalIntPrin143.Location = New System.Drawing.Point(500, 125)
+        Me.lblTotalIntPrin143.Name = "lblTotalIntPrin143"
+        Me.lblTotalIntPrin143.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblTotalIntPrin143.Size = New System.Drawing.Size(60, 19)
+        Me.lblTotalIntPrin143.TabIndex = 2426
+        Me.lblTotalIntPrin143.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.txtRecoveryFees142.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtRecoveryFees142.Location = New System.Drawing.Point(287, 101)
+        Me.txtRecoveryFees142.MaxLength = 16
+        Me.txtRecoveryFees142.Name = "txtRecoveryFees142"
+        Me.txtRecoveryFees142.Size = New System.Drawing.Size(60, 20)
+        Me.txtRecoveryFees142.TabIndex = 2295
+        Me.txtRecoveryFees142.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDate142.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDate142.Location = New System.Drawing.Point(61, 101)
+        Me.txtDate142.MaxLength = 10
+        Me.txtDate142.Name = "txtDate142"
+        Me.txtDate142.Size = New System.Drawing.Size(68, 20)
+        Me.txtDate142.TabIndex = 2292
+        Me.txtDate142.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtCourtCosts142.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCourtCosts142.Location = New System.Drawing.Point(417, 101)
+        Me.txtCourtCosts142.MaxLength = 16
+        Me.txtCourtCosts142.Name = "txtCourtCosts142"
+        Me.txtCourtCosts142.Size = New System.Drawing.Size(60, 20)
+        Me.txtCourtCosts142.TabIndex = 2297
+        Me.txtCourtCosts142.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtCreditorFees142.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCreditorFees142.Location = New System.Drawing.Point(352, 101)
+        Me.txtCreditorFees142.MaxLength = 16
+        Me.txtCreditorFees142.Name = "txtCreditorFees142"
+        Me.txtCreditorFees142.Size = New System.Drawing.Size(60, 20)
+        Me.txtCreditorFees142.TabIndex = 2296
+        Me.txtCreditorFees142.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtRebate142.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtRebate142.Location = New System.Drawing.Point(209, 101)
+        Me.txtRebate142.MaxLength = 16
+        Me.txtRebate142.Name = "txtRebate142"
+        Me.txtRebate142.Size = New System.Drawing.Size(73, 20)
+        Me.txtRebate142.TabIndex = 2294
+        Me.txtRebate142.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtPayment142.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtPayment142.Location = New System.Drawing.Point(131, 101)
+        Me.txtPayment142.MaxLength = 16
+        Me.txtPayment142.Name = "txtPayment142"
+        Me.txtPayment142.Size = New System.Drawing.Size(73, 20)
+        Me.txtPayment142.TabIndex = 2293
+        Me.txtPayment142.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.lblInterestSince142.BackColor = System.Drawing.SystemColors.Info
+        Me.lblInterestSince142.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblInterestSince142.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblInterestSince142.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblInterestSince142.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblInterestSince142.Location = New System.Drawing.Point(570, 101)
+        Me.lblInterestSince142.Name = "lblInterestSince142"
+        Me.lblInterestSince142.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblInterestSince142.Size = New System.Drawing.Size(60, 19)
+        Me.lblInterestSince142.TabIndex = 2420
+        Me.lblInterestSince142.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.chkChangeRate142.AutoSize = True
+        Me.chkChangeRate142.BackColor = System.Drawing.Color.Transparent
+        Me.chkChangeRate142.Location = New System.Drawing.Point(718, 103)
+        Me.chkChangeRate142.Name = "chkChangeRate142"
+        Me.chkChangeRate142.Size = New System.Drawing.Size(89, 17)
+        Me.chkChangeRate142.TabIndex = 2423
+        Me.chkChangeRate142.TabStop = False
+        Me.chkChangeRate142.Text = "Change Rate"
+        Me.chkChangeRate142.UseVisualStyleBackColor = False
+        Me.txtAPR142.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtAPR142.Location = New System.Drawing.Point(653, 101)
+        Me.txtAPR142.MaxLength = 10
+        Me.txtAPR142.Name = "txtAPR142"
+        Me.txtAPR142.Size = New System.Drawing.Size(60, 20)
+        Me.txtAPR142.TabIndex = 2422
+        Me.txtAPR142.TabStop = False
+        Me.txtAPR142.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.lblTotalIntPrin142.BackColor = System.Drawing.SystemColors.Info
+        Me.lblTotalIntPrin142.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblTotalIntPrin142.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblTotalIntPrin142.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTotalIntPrin142.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblTotalIntPrin142.Location = New System.Drawing.Point(500, 101)
+        Me.lblTotalIntPrin142.Name = "lblTotalIntPrin142"
+        Me.lblTotalIntPrin142.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblTotalIntPrin142.Size = New System.Drawing.Size(60, 19)
+        Me.lblTotalIntPrin142.TabIndex = 2421
+        Me.lblTotalIntPrin142.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.txtRecoveryFees141.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtRecoveryFees141.Location = New System.Drawing.Point(287, 77)
+        Me.txtRecoveryFees141.MaxLength = 16
+        Me.txtRecoveryFees141.Name = "txtRecoveryFees141"
+        Me.txtRecoveryFees141.Size = New System.Drawing.Size(60, 20)
+        Me.txtRecoveryFees141.TabIndex = 2289
+        Me.txtRecoveryFees141.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDate141.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDate141.Location = New System.Drawing.Point(61, 77)
+        Me.txtDate141.MaxLength = 10
+        Me.txtDate141.Name = "txtDate141"
+        Me.txtDate141.Size = New System.Drawing.Size(68, 20)
+        Me.txtDate141.TabIndex = 2286
+        Me.txtDate141.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtCourtCosts141.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCourtCosts141.Location = New System.Drawing.Point(417, 77)
+        Me.txtCourtCosts141.MaxLength = 16
+        Me.txtCourtCosts141.Name = "txtCourtCosts141"
+        Me.txtCourtCosts141.Size = New System.Drawing.Size(60, 20)
+        Me.txtCourtCosts141.TabIndex = 2291
+        Me.txtCourtCosts141.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtCreditorFees141.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCreditorFees141.Location = New System.Drawing.Point(352, 77)
+        Me.txtCreditorFees141.MaxLength = 16
+        Me.txtCreditorFees141.Name = "txtCreditorFees141"
+        Me.txtCreditorFees141.Size = New System.Drawing.Size(60, 20)
+        Me.txtCreditorFees141.TabIndex = 2290
+        Me.txtCreditorFees141.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtRebate141.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtRebate141.Location = New System.Drawing.Point(209, 77)
+        Me.txtRebate141.MaxLength = 16
+        Me.txtRebate141.Name = "txtRebate141"
+        Me.txtRebate141.Size = New System.Drawing.Size(73, 20)
+        Me.txtRebate141.TabIndex = 2288
+        Me.txtRebate141.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtPayment141.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtPayment141.Location = New System.Drawing.Point(131, 77)
+        Me.txtPayment141.MaxLength = 16
+        Me.txtPayment141.Name = "txtPayment141"
+        Me.txtPayment141.Size = New System.Drawing.Size(73, 20)
+        Me.txtPayment141.TabIndex = 2287
+        Me.txtPayment141.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.lblInterestSince141.BackColor = System.Drawing.SystemColors.Info
+        Me.lblInterestSince141.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblInterestSince141.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblInterestSince141.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblInterestSince141.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblInterestSince141.Location = New System.Drawing.Point(570, 77)
+        Me.lblInterestSince141.Name = "lblInterestSince141"
+        Me.lblInterestSince141.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblInterestSince141.Size = New System.Drawing.Size(60, 19)
+        Me.lblInterestSince141.TabIndex = 2406
+        Me.lblInterestSince141.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label263.BackColor = System.Drawing.Color.Transparent
+        Me.Label263.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label263.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label263.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label263.Location = New System.Drawing.Point(355, 47)
+        Me.Label263.Name = "Label263"
+        Me.Label263.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label263.Size = New System.Drawing.Size(54, 28)
+        Me.Label263.TabIndex = 2407
+        Me.Label263.Text = "Applied OJC Fees"
+        Me.Label263.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label264.BackColor = System.Drawing.Color.Transparent
+        Me.Label264.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label264.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label264.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label264.Location = New System.Drawing.Point(277, 47)
+        Me.Label264.Name = "Label264"
+        Me.Label264.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label264.Size = New System.Drawing.Size(81, 28)
+        Me.Label264.TabIndex = 2408
+        Me.Label264.Text = "Applied to Recovery Fees"
+        Me.Label264.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label265.BackColor = System.Drawing.Color.Transparent
+        Me.Label265.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label265.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label265.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label265.Location = New System.Drawing.Point(214, 47)
+        Me.Label265.Name = "Label265"
+        Me.Label265.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label265.Size = New System.Drawing.Size(62, 28)
+        Me.Label265.TabIndex = 2409
+        Me.Label265.Text = "Interest Rebate"
+        Me.Label265.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label266.BackColor = System.Drawing.Color.Transparent
+        Me.Label266.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label266.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label266.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label266.Location = New System.Drawing.Point(718, 47)
+        Me.Label266.Name = "Label266"
+        Me.Label266.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label266.Size = New System.Drawing.Size(89, 28)
+        Me.Label266.TabIndex = 2419
+        Me.Label266.Text = "Must Check to Change Interest"
+        Me.Label266.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label267.BackColor = System.Drawing.Color.Transparent
+        Me.Label267.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label267.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label267.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label267.Location = New System.Drawing.Point(131, 60)
+        Me.Label267.Name = "Label267"
+        Me.Label267.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label267.Size = New System.Drawing.Size(73, 17)
+        Me.Label267.TabIndex = 2410
+        Me.Label267.Text = "Payment"
+        Me.Label267.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.chkChangeRate141.AutoSize = True
+        Me.chkChangeRate141.BackColor = System.Drawing.Color.Transparent
+        Me.chkChangeRate141.Location = New System.Drawing.Point(718, 79)
+        Me.chkChangeRate141.Name = "chkChangeRate141"
+        Me.chkChangeRate141.Size = New System.Drawing.Size(89, 17)
+        Me.chkChangeRate141.TabIndex = 2418
+        Me.chkChangeRate141.TabStop = False
+        Me.chkChangeRate141.Text = "Change Rate"
+        Me.chkChangeRate141.UseVisualStyleBackColor = False
+        Me.Label268.BackColor = System.Drawing.Color.Transparent
+        Me.Label268.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label268.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label268.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label268.Location = New System.Drawing.Point(61, 60)
+        Me.Label268.Name = "Label268"
+        Me.Label268.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label268.Size = New System.Drawing.Size(65, 17)
+        Me.Label268.TabIndex = 2411
+        Me.Label268.Text = "Date"
+        Me.Label268.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label269.BackColor = System.Drawing.Color.Transparent
+        Me.Label269.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label269.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label269.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label269.Location = New System.Drawing.Point(653, 60)
+        Me.Label269.Name = "Label269"
+        Me.Label269.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label269.Size = New System.Drawing.Size(60, 17)
+        Me.Label269.TabIndex = 2417
+        Me.Label269.Text = "APR"
+        Me.Label269.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label270.BackColor = System.Drawing.Color.Transparent
+        Me.Label270.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label270.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label270.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label270.Location = New System.Drawing.Point(415, 47)
+        Me.Label270.Name = "Label270"
+        Me.Label270.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label270.Size = New System.Drawing.Size(64, 28)
+        Me.Label270.TabIndex = 2412
+        Me.Label270.Text = "Applied to Court Costs"
+        Me.Label270.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.txtAPR141.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtAPR141.Location = New System.Drawing.Point(653, 77)
+        Me.txtAPR141.MaxLength = 10
+        Me.txtAPR141.Name = "txtAPR141"
+        Me.txtAPR141.Size = New System.Drawing.Size(60, 20)
+        Me.txtAPR141.TabIndex = 2416
+        Me.txtAPR141.TabStop = False
+        Me.txtAPR141.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label271.BackColor = System.Drawing.Color.Transparent
+        Me.Label271.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label271.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label271.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label271.Location = New System.Drawing.Point(564, 47)
+        Me.Label271.Name = "Label271"
+        Me.Label271.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label271.Size = New System.Drawing.Size(73, 28)
+        Me.Label271.TabIndex = 2413
+        Me.Label271.Text = "Interest Since Last Payment"
+        Me.Label271.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label272.BackColor = System.Drawing.Color.Transparent
+        Me.Label272.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label272.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label272.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label272.Location = New System.Drawing.Point(498, 33)
+        Me.Label272.Name = "Label272"
+        Me.Label272.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Label272.Size = New System.Drawing.Size(64, 42)
+        Me.Label272.TabIndex = 2415
+        Me.Label272.Text = "Applied to Interest and Principal"
+        Me.Label272.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblTotalIntPrin141.BackColor = System.Drawing.SystemColors.Info
+        Me.lblTotalIntPrin141.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblTotalIntPrin141.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblTotalIntPrin141.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTotalIntPrin141.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblTotalIntPrin141.Location = New System.Drawing.Point(500, 77)
+        Me.lblTotalIntPrin141.Name = "lblTotalIntPrin141"
+        Me.lblTotalIntPrin141.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblTotalIntPrin141.Size = New System.Drawing.Size(60, 19)
+        Me.lblTotalIntPrin141.TabIndex = 2414
+        Me.lblTotalIntPrin141.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.txtAmountOriginal.AcceptsReturn = True
+        Me.txtAmountOriginal.BackColor = System.Drawing.SystemColors.Window
+        Me.txtAmountOriginal.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtAmountOriginal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtAmountOriginal.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtAmountOriginal.Location = New System.Drawing.Point(18, 37)
+        Me.txtAmountOriginal.MaxLength = 16
+        Me.txtAmountOriginal.Name = "txtAmountOriginal"
+        Me.txtAmountOriginal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtAmountOriginal.Size = New System.Drawing.Size(106, 20)
+        Me.txtAmountOriginal.TabIndex = 0
+        Me.txtAmountOriginal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtInterestDateOriginal.AcceptsReturn = True
+        Me.txtInterestDateOriginal.BackColor = System.Drawing.SystemColors.Window
+        Me.txtInterestDateOriginal.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtInterestDateOriginal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtInterestDateOriginal.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtInterestDateOriginal.Location = New System.Drawing.Point(563, 64)
+        Me.txtInterestDateOriginal.MaxLength = 10
+        Me.txtInterestDateOriginal.Name = "txtInterestDateOriginal"
+        Me.txtInterestDateOriginal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtInterestDateOriginal.Size = New System.Drawing.Size(70, 20)
+        Me.txtInterestDateOriginal.TabIndex = 6
+        Me.txtInterestDateOriginal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtOJCFees.AcceptsReturn = True
+        Me.txtOJCFees.BackColor = System.Drawing.SystemColors.Info
+        Me.txtOJCFees.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtOJCFees.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtOJCFees.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtOJCFees.Location = New System.Drawing.Point(130, 64)
+        Me.txtOJCFees.MaxLength = 16
+        Me.txtOJCFees.Name = "txtOJCFees"
+        Me.txtOJCFees.ReadOnly = True
+        Me.txtOJCFees.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtOJCFees.Size = New System.Drawing.Size(84, 20)
+        Me.txtOJCFees.TabIndex = 1
+        Me.txtOJCFees.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtCourtCostOriginal.AcceptsReturn = True
+        Me.txtCourtCostOriginal.BackColor = System.Drawing.SystemColors.Window
+        Me.txtCourtCostOriginal.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtCourtCostOriginal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCourtCostOriginal.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtCourtCostOriginal.Location = New System.Drawing.Point(130, 37)
+        Me.txtCourtCostOriginal.MaxLength = 16
+        Me.txtCourtCostOriginal.Name = "txtCourtCostOriginal"
+        Me.txtCourtCostOriginal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtCourtCostOriginal.Size = New System.Drawing.Size(84, 20)
+        Me.txtCourtCostOriginal.TabIndex = 1
+        Me.txtCourtCostOriginal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtAPROriginal.AcceptsReturn = True
+        Me.txtAPROriginal.BackColor = System.Drawing.SystemColors.Window
+        Me.txtAPROriginal.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtAPROriginal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtAPROriginal.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtAPROriginal.Location = New System.Drawing.Point(530, 37)
+        Me.txtAPROriginal.MaxLength = 10
+        Me.txtAPROriginal.Name = "txtAPROriginal"
+        Me.txtAPROriginal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtAPROriginal.Size = New System.Drawing.Size(67, 20)
+        Me.txtAPROriginal.TabIndex = 5
+        Me.txtAPROriginal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label237.AutoSize = True
+        Me.Label237.BackColor = System.Drawing.Color.Transparent
+        Me.Label237.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label237.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label237.Location = New System.Drawing.Point(530, 22)
+        Me.Label237.Name = "Label237"
+        Me.Label237.Size = New System.Drawing.Size(31, 14)
+        Me.Label237.TabIndex = 1456
+        Me.Label237.Text = "APR:"
+        Me.Label240.AutoSize = True
+        Me.Label240.BackColor = System.Drawing.Color.Transparent
+        Me.Label240.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label240.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label240.Location = New System.Drawing.Point(18, 22)
+        Me.Label240.Name = "Label240"
+        Me.Label240.Size = New System.Drawing.Size(105, 14)
+        Me.Label240.TabIndex = 1455
+        Me.Label240.Text = "Award/Due Amount:"
+        Me.Label242.BackColor = System.Drawing.Color.Transparent
+        Me.Label242.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label242.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label242.Location = New System.Drawing.Point(436, 67)
+        Me.Label242.Name = "Label242"
+        Me.Label242.Size = New System.Drawing.Size(125, 14)
+        Me.Label242.TabIndex = 1453
+        Me.Label242.Text = "Interest Start Date:"
+        Me.Label242.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label244.AutoSize = True
+        Me.Label244.BackColor = System.Drawing.Color.Transparent
+        Me.Label244.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label244.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label244.Location = New System.Drawing.Point(130, 22)
+        Me.Label244.Name = "Label244"
+        Me.Label244.Size = New System.Drawing.Size(67, 14)
+        Me.Label244.TabIndex = 1451
+        Me.Label244.Text = "Court Costs:"
+        Me.lblCurrentBalance.BackColor = System.Drawing.SystemColors.Info
+        Me.lblCurrentBalance.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblCurrentBalance.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblCurrentBalance.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCurrentBalance.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblCurrentBalance.Location = New System.Drawing.Point(322, 64)
+        Me.lblCurrentBalance.Name = "lblCurrentBalance"
+        Me.lblCurrentBalance.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblCurrentBalance.Size = New System.Drawing.Size(106, 19)
+        Me.lblCurrentBalance.TabIndex = 1554
+        Me.lblCurrentBalance.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label21.BackColor = System.Drawing.Color.Transparent
+        Me.Label21.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label21.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label21.Location = New System.Drawing.Point(220, 67)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(100, 14)
+        Me.Label21.TabIndex = 1555
+        Me.Label21.Text = "Balance Due:"
+        Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.chkCompoundAPR.AutoSize = True
+        Me.chkCompoundAPR.BackColor = System.Drawing.Color.Transparent
+        Me.chkCompoundAPR.Location = New System.Drawing.Point(530, 2)
+        Me.chkCompoundAPR.Name = "chkCompoundAPR"
+        Me.chkCompoundAPR.Size = New System.Drawing.Size(115, 17)
+        Me.chkCompoundAPR.TabIndex = 1557
+        Me.chkCompoundAPR.TabStop = False
+        Me.chkCompoundAPR.Text = "Compound Interest"
+        Me.chkCompoundAPR.UseVisualStyleBackColor = False
+        Me.chkCourtCostInterest.AutoSize = True
+        Me.chkCourtCostInterest.BackColor = System.Drawing.Color.Transparent
+        Me.chkCourtCostInterest.Location = New System.Drawing.Point(100, 2)
+        Me.chkCourtCostInterest.Name = "chkCourtCostInterest"
+        Me.chkCourtCostInterest.Size = New System.Drawing.Size(180, 17)
+        Me.chkCourtCostInterest.TabIndex = 1556
+        Me.chkCourtCostInterest.TabStop = False
+        Me.chkCourtCostInterest.Text = "Calculate Interest on Court Costs"
+        Me.chkCourtCostInterest.UseVisualStyleBackColor = False
+        Me.cmdNormalView.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdNormalView.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdNormalView.Location = New System.Drawing.Point(640, 22)
+        Me.cmdNormalView.Name = "cmdNormalView"
+        Me.cmdNormalView.Size = New System.Drawing.Size(110, 47)
+        Me.cmdNormalView.TabIndex = 1559
+        Me.cmdNormalView.Text = "Normal View"
+        Me.cmdNormalView.UseVisualStyleBackColor = True
+        Me.cmdNormalView.Visible = False
+        Me.CmdEasyView.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CmdEasyView.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdEasyView.Location = New System.Drawing.Point(640, 22)
+        Me.CmdEasyView.Name = "CmdEasyView"
+        Me.CmdEasyView.Size = New System.Drawing.Size(110, 47)
+        Me.CmdEasyView.TabIndex = 1560
+        Me.CmdEasyView.Text = "Easy to Read View"
+        Me.CmdEasyView.UseVisualStyleBackColor = True
+        Me.txtPreJudgmentInterestOriginal.AcceptsReturn = True
+        Me.txtPreJudgmentInterestOriginal.BackColor = System.Drawing.SystemColors.Window
+        Me.txtPreJudgmentInterestOriginal.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtPreJudgmentInterestOriginal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtPreJudgmentInterestOriginal.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtPreJudgmentInterestOriginal.Location = New System.Drawing.Point(400, 37)
+        Me.txtPreJudgmentInterestOriginal.MaxLength = 16
+        Me.txtPreJudgmentInterestOriginal.Name = "txtPreJudgmentInterestOriginal"
+        Me.txtPreJudgmentInterestOriginal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtPreJudgmentInterestOriginal.Size = New System.Drawing.Size(84, 20)
+        Me.txtPreJudgmentInterestOriginal.TabIndex = 4
+        Me.txtPreJudgmentInterestOriginal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label29.AutoSize = True
+        Me.Label29.BackColor = System.Drawing.Color.Transparent
+        Me.Label29.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label29.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label29.Location = New System.Drawing.Point(400, 22)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(115, 14)
+        Me.Label29.TabIndex = 1753
+        Me.Label29.Text = "Pre-Judgment Interest:"
+        Me.Label29.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.txtAttorneyFeesOriginal.AcceptsReturn = True
+        Me.txtAttorneyFeesOriginal.BackColor = System.Drawing.SystemColors.Window
+        Me.txtAttorneyFeesOriginal.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtAttorneyFeesOriginal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtAttorneyFeesOriginal.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtAttorneyFeesOriginal.Location = New System.Drawing.Point(310, 37)
+        Me.txtAttorneyFeesOriginal.MaxLength = 16
+        Me.txtAttorneyFeesOriginal.Name = "txtAttorneyFeesOriginal"
+        Me.txtAttorneyFeesOriginal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtAttorneyFeesOriginal.Size = New System.Drawing.Size(84, 20)
+        Me.txtAttorneyFeesOriginal.TabIndex = 3
+        Me.txtAttorneyFeesOriginal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label30.AutoSize = True
+        Me.Label30.BackColor = System.Drawing.Color.Transparent
+        Me.Label30.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label30.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label30.Location = New System.Drawing.Point(310, 22)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(79, 14)
+        Me.Label30.TabIndex = 1752
+        Me.Label30.Text = "Attorney Fees:"
+        Me.Label30.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.txtCreditorFeesOriginal.AcceptsReturn = True
+        Me.txtCreditorFeesOriginal.BackColor = System.Drawing.SystemColors.Window
+        Me.txtCreditorFeesOriginal.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtCreditorFeesOriginal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCreditorFeesOriginal.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtCreditorFeesOriginal.Location = New System.Drawing.Point(220, 37)
+        Me.txtCreditorFeesOriginal.MaxLength = 16
+        Me.txtCreditorFeesOriginal.Name = "txtCreditorFeesOriginal"
+        Me.txtCreditorFeesOriginal.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtCreditorFeesOriginal.Size = New System.Drawing.Size(84, 20)
+        Me.txtCreditorFeesOriginal.TabIndex = 2
+        Me.txtCreditorFeesOriginal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Label31.AutoSize = True
+        Me.Label31.BackColor = System.Drawing.Color.Transparent
+        Me.Label31.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label31.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label31.Location = New System.Drawing.Point(220, 22)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(75, 14)
+        Me.Label31.TabIndex = 1751
+        Me.Label31.Text = "Creditor Fees:"
+        Me.Label31.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblCreditorFees.BackColor = System.Drawing.Color.Transparent
+        Me.lblCreditorFees.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCreditorFees.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblCreditorFees.Location = New System.Drawing.Point(3, 67)
+        Me.lblCreditorFees.Name = "lblCreditorFees"
+        Me.lblCreditorFees.Size = New System.Drawing.Size(125, 14)
+        Me.lblCreditorFees.TabIndex = 1750
+        Me.lblCreditorFees.Text = "Total Creditor Fees:"
+        Me.lblCreditorFees.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.cmdReCalc.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdReCalc.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdReCalc.Location = New System.Drawing.Point(762, 22)
+        Me.cmdReCalc.Name = "cmdReCalc"
+        Me.cmdReCalc.Size = New System.Drawing.Size(116, 47)
+        Me.cmdReCalc.TabIndex = 1754
+        Me.cmdReCalc.Text = "Re-Calculate Totals"
+        Me.cmdReCalc.UseVisualStyleBackColor = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.AutoScroll = True
+        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.BackgroundImage = My.Resources.Resources.lgrey016
+        Me.ClientSize = New System.Drawing.Size(1008, 704)
+        Me.Controls.Add(Me.cmdReCalc)
+        Me.Controls.Add(Me.lstPayments)
+        Me.Controls.Add(Me.txtPreJudgmentInterestOriginal)
+        Me.Controls.Add(Me.CmdEasyView)
+        Me.Controls.Add(Me.lblCreditorFees)
+        Me.Controls.Add(Me.cmdNormalView)
+        Me.Controls.Add(Me.chkCourtCostInterest)
+        Me.Controls.Add(Me.txtAttorneyFeesOriginal)
+        Me.Controls.Add(Me.txtCreditorFeesOriginal)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.chkCompoundAPR)
+        Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.lblCurrentBalance)
+        Me.Controls.Add(Me.txtAmountOriginal)
+        Me.Controls.Add(Me.txtInterestDateOriginal)
+        Me.Controls.Add(Me.txtOJCFees)
+        Me.Controls.Add(Me.txtCourtCostOriginal)
+        Me.Controls.Add(Me.txtAPROriginal)
+        Me.Controls.Add(Me.Label237)
+        Me.Controls.Add(Me.Label240)
+        Me.Controls.Add(Me.Label242)
+        Me.Controls.Add(Me.Label244)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.cmdSave)
+        Me.Controls.Add(Me.cmdCancel)
+        Me.Controls.Add(Me.Label29)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "FrmPayments"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "DraraFen - All Debtor Payments"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        Me.TabPage1.PerformLayout()
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabPage2.PerformLayout()
+        Me.TabPage3.ResumeLayout(False)
+        Me.TabPage3.PerformLayout()
+        Me.TabPage4.ResumeLayout(False)
+        Me.TabPage4.PerformLayout()
+        Me.TabPage5.ResumeLayout(False)
+        Me.TabPage5.PerformLayout()
+        Me.TabPage6.ResumeLayout(False)
+        Me.TabPage6.PerformLayout()
+        Me.TabPage7.ResumeLayout(False)
+        Me.TabPage7.PerformLayout()
+        Me.TabPage8.ResumeLayout(False)
+        Me.TabPage8.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class

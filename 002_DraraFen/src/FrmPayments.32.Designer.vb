@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents lblTotalIntPrin8 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment7 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince7 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate7 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR7 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin7 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment6 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince6 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate6 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR6 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin6 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment5 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince5 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate5 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR5 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin5 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment4 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince4 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate4 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR4 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin4 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment3 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince3 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR3 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin3 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAPR12 As TextBox
+    Public WithEvents lblTotalIntPrin12 As Label
+    Friend WithEvents txtRecoveryFees11 As TextBox
+    Friend WithEvents txtDate11 As TextBox
+    Friend WithEvents txtCourtCosts11 As TextBox
+    Friend WithEvents txtCreditorFees11 As TextBox
+    Friend WithEvents txtRebate11 As TextBox
+    Friend WithEvents txtPayment11 As TextBox
+    Public WithEvents lblInterestSince11 As Label
+    Friend WithEvents chkChangeRate11 As CheckBox
+    Friend WithEvents txtAPR11 As TextBox
+    Public WithEvents lblTotalIntPrin11 As Label
+    Friend WithEvents chkDelete19 As CheckBox
+    Friend WithEvents txtRecoveryFees19 As TextBox
+    Friend WithEvents txtDate19 As TextBox
+    Friend WithEvents txtCourtCosts19 As TextBox
+    Friend WithEvents txtCreditorFees19 As TextBox
+    Friend WithEvents txtRebate19 As TextBox
+    Friend WithEvents txtPayment19 As TextBox
+    Public WithEvents lblInterestSince19 As Label
+    Friend WithEvents chkChangeRate19 As CheckBox
+    Friend WithEvents txtAPR19 As TextBox
+    Public WithEvents lblTotalIntPrin19 As Label
+    Friend WithEvents chkDelete20 As CheckBox
+    Friend WithEvents txtRecoveryFees20 As TextBox
+    Friend WithEvents txtDate20 As TextBox
+    Friend WithEvents txtCourtCosts20 As TextBox
+    Friend WithEvents txtCreditorFees20 As TextBox
+    Friend WithEvents txtRebate20 As TextBox
+    Friend WithEvents txtPayment20 As TextBox
+    Public WithEvents lblInterestSince20 As Label
+    Friend WithEvents chkChangeRate20 As CheckBox
+    Friend WithEvents txtAPR20 As TextBox
+    Public WithEvents lblTotalIntPrin20 As Label
+    Friend WithEvents chkDelete40 As CheckBox
+    Friend WithEvents txtRecoveryFees40 As TextBox
+    Friend WithEvents txtDate40 As TextBox
+    Friend WithEvents txtCourtCosts40 As TextBox
+    Friend WithEvents txtCreditorFees40 As TextBox
+    Friend WithEvents txtRebate40 As TextBox
+    Friend WithEvents txtPayment40 As TextBox
+    Public WithEvents lblInterestSince40 As Label
+    Friend WithEvents chkChangeRate40 As CheckBox
+    Friend WithEvents txtAPR40 As TextBox
+    Public WithEvents lblTotalIntPrin40 As Label
+    Friend WithEvents chkDelete39 As CheckBox
+    Friend WithEvents txtRecoveryFees39 As TextBox
+    Friend WithEvents txtDate39 As TextBox
+    Friend WithEvents txtCourtCosts39 As TextBox
+    Friend WithEvents txtCreditorFees39 As TextBox
+    Friend WithEvents txtRebate39 As TextBox
+    Friend WithEvents txtPayment39 As TextBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCreditorFees30 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate30 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment30 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince30 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate30 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR30 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin30 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment29 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince29 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate29 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR29 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin29 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees28 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate28 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts28 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees28 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate28 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment28 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince28 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate28 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR28 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin28 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment27 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince27 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate27 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR27 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin27 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment26 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince26 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate26 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR26 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin26 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees25 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents lblInterestSince57 As Label
+    Friend WithEvents chkChangeRate57 As CheckBox
+    Friend WithEvents txtAPR57 As TextBox
+    Public WithEvents lblTotalIntPrin57 As Label
+    Friend WithEvents txtRecoveryFees56 As TextBox
+    Friend WithEvents txtDate56 As TextBox
+    Friend WithEvents txtCourtCosts56 As TextBox
+    Friend WithEvents txtCreditorFees56 As TextBox
+    Friend WithEvents txtRebate56 As TextBox
+    Friend WithEvents txtPayment56 As TextBox
+    Public WithEvents lblInterestSince56 As Label
+    Friend WithEvents chkChangeRate56 As CheckBox
+    Friend WithEvents txtAPR56 As TextBox
+    Public WithEvents lblTotalIntPrin56 As Label
+    Friend WithEvents txtRecoveryFees55 As TextBox
+    Friend WithEvents txtDate55 As TextBox
+    Friend WithEvents txtCourtCosts55 As TextBox
+    Friend WithEvents txtCreditorFees55 As TextBox
+    Friend WithEvents txtRebate55 As TextBox
+    Friend WithEvents txtPayment55 As TextBox
+    Public WithEvents lblInterestSince55 As Label
+    Friend WithEvents chkChangeRate55 As CheckBox
+    Friend WithEvents txtAPR55 As TextBox
+    Public WithEvents lblTotalIntPrin55 As Label
+    Friend WithEvents txtRecoveryFees54 As TextBox
+    Friend WithEvents txtDate54 As TextBox
+    Friend WithEvents txtCourtCosts54 As TextBox
+    Friend WithEvents txtCreditorFees54 As TextBox
+    Friend WithEvents txtRebate54 As TextBox
+    Friend WithEvents txtPayment54 As TextBox
+    Public WithEvents lblInterestSince54 As Label
+    Friend WithEvents chkChangeRate54 As CheckBox
+    Friend WithEvents txtAPR54 As TextBox
+    Public WithEvents lblTotalIntPrin54 As Label
+    Friend WithEvents txtRecoveryFees53 As TextBox
+    Friend WithEvents txtDate53 As TextBox
+    Friend WithEvents txtCourtCosts53 As TextBox
+    Friend WithEvents txtCreditorFees53 As TextBox
+    Friend WithEvents txtRebate53 As TextBox
+    Friend WithEvents txtPayment53 As TextBox
+    Public WithEvents lblInterestSince53 As Label
+    Friend WithEvents chkChangeRate53 As CheckBox
+    Friend WithEvents txtAPR53 As TextBox
+    Public WithEvents lblTotalIntPrin53 As Label
+    Friend WithEvents txtRecoveryFees52 As TextBox
+    Friend WithEvents txtDate52 As TextBox
+    Friend WithEvents txtCourtCosts52 As TextBox
+    Friend WithEvents txtCreditorFees52 As TextBox
+    Friend WithEvents txtRebate52 As TextBox
+    Friend WithEvents txtPayment52 As TextBox
+    Public WithEvents lblInterestSince52 As Label
+    Friend WithEvents chkChangeRate52 As CheckBox
+End Class

@@ -1,0 +1,62 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAPR52 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin52 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees51 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate51 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts51 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees51 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate51 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment51 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince51 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate51 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR51 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin51 As System.Windows.Forms.Label
+    Public WithEvents Label38 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCourtCosts3 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCreditorFees3 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete43 As System.Windows.Forms.CheckBox
+    Public WithEvents lblOwedRecoveryFees3 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete44 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete45 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete46 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete47 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete48 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete49 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete50 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete42 As System.Windows.Forms.CheckBox
+    Public WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete41 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRecoveryFees50 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate50 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts50 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees50 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate50 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment50 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince50 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate50 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR50 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin50 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees49 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate49 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts49 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees49 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate49 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment49 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince49 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate49 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR49 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin49 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees48 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate48 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts48 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees48 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate48 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment48 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince48 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate48 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR48 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin48 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtRecoveryFees47 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate47 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts47 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees47 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate47 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment47 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince47 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate47 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR47 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin47 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees46 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate46 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts46 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees46 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate46 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment46 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince46 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate46 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR46 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin46 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees45 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate45 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts45 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees45 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate45 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment45 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince45 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate45 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR45 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin45 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees44 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate44 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts44 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees44 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate44 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment44 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince44 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate44 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR44 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin44 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment43 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince43 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate43 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR43 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin43 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees42 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtDate42 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts42 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees42 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate42 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment42 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince42 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate42 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR42 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin42 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate41 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment41 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince41 As System.Windows.Forms.Label
+    Public WithEvents Label72 As System.Windows.Forms.Label
+    Public WithEvents Label73 As System.Windows.Forms.Label
+    Public WithEvents Label74 As System.Windows.Forms.Label
+    Public WithEvents Label75 As System.Windows.Forms.Label
+    Public WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate41 As System.Windows.Forms.CheckBox
+    Public WithEvents Label77 As System.Windows.Forms.Label
+    Public WithEvents Label78 As System.Windows.Forms.Label
+    Public WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents txtAPR41 As System.Windows.Forms.TextBox
+    Public WithEvents Label80 As System.Windows.Forms.Label
+    Public WithEvents Label81 As System.Windows.Forms.Label
+    Public WithEvents lblTotalIntPrin41 As System.Windows.Forms.Label
+    Friend WithEvents chkCompoundAPR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCourtCostInterest As System.Windows.Forms.CheckBox
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents cboDebtorPay1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay20 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay19 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay18 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay17 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay16 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay15 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay14 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay13 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay9 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay7 As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,63 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents txtAccountType33 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType32 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType31 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType30 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType29 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType28 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType27 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType26 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType25 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType24 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType23 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType22 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType60 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType59 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType58 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType57 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType56 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType55 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType54 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType53 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType52 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType51 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType50 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType49 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType48 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType47 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType46 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType45 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType44 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType43 As System.Windows.Forms.TextBox
+    Public WithEvents txtAccountType42 As System.Windows.Forms.TextBox
+    Friend WithEvents cboPaidID As System.Windows.Forms.ComboBox
+    Friend WithEvents txtPaidBy20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy40 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy39 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy38 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy37 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy36 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPaidBy35 As System.Windows.Forms.TextBox
+#End Region
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCreditorFees66 As TextBox
+    Friend WithEvents txtRebate66 As TextBox
+    Friend WithEvents txtPayment66 As TextBox
+    Public WithEvents lblInterestSince66 As Label
+    Friend WithEvents chkChangeRate66 As CheckBox
+    Friend WithEvents txtAPR66 As TextBox
+    Public WithEvents lblTotalIntPrin66 As Label
+    Friend WithEvents txtRecoveryFees65 As TextBox
+    Friend WithEvents txtDate65 As TextBox
+    Friend WithEvents txtCourtCosts65 As TextBox
+    Friend WithEvents txtCreditorFees65 As TextBox
+    Friend WithEvents txtRebate65 As TextBox
+    Friend WithEvents txtPayment65 As TextBox
+    Public WithEvents lblInterestSince65 As Label
+    Friend WithEvents chkChangeRate65 As CheckBox
+    Friend WithEvents txtAPR65 As TextBox
+    Public WithEvents lblTotalIntPrin65 As Label
+    Friend WithEvents txtRecoveryFees64 As TextBox
+    Friend WithEvents txtDate64 As TextBox
+    Friend WithEvents txtCourtCosts64 As TextBox
+    Friend WithEvents txtCreditorFees64 As TextBox
+    Friend WithEvents txtRebate64 As TextBox
+    Friend WithEvents txtPayment64 As TextBox
+    Public WithEvents lblInterestSince64 As Label
+    Friend WithEvents chkChangeRate64 As CheckBox
+    Friend WithEvents txtAPR64 As TextBox
+    Public WithEvents lblTotalIntPrin64 As Label
+    Friend WithEvents txtRecoveryFees63 As TextBox
+    Friend WithEvents txtDate63 As TextBox
+    Friend WithEvents txtCourtCosts63 As TextBox
+    Friend WithEvents txtCreditorFees63 As TextBox
+    Friend WithEvents txtRebate63 As TextBox
+    Friend WithEvents txtPayment63 As TextBox
+    Public WithEvents lblInterestSince63 As Label
+    Friend WithEvents chkChangeRate63 As CheckBox
+    Friend WithEvents txtAPR63 As TextBox
+    Public WithEvents lblTotalIntPrin63 As Label
+    Friend WithEvents txtRecoveryFees62 As TextBox
+    Friend WithEvents txtDate62 As TextBox
+    Friend WithEvents txtCourtCosts62 As TextBox
+    Friend WithEvents txtCreditorFees62 As TextBox
+    Friend WithEvents txtRebate62 As TextBox
+    Friend WithEvents txtPayment62 As TextBox
+    Public WithEvents lblInterestSince62 As Label
+    Friend WithEvents chkChangeRate62 As CheckBox
+    Friend WithEvents txtAPR62 As TextBox
+    Public WithEvents lblTotalIntPrin62 As Label
+    Friend WithEvents txtRecoveryFees61 As TextBox
+    Friend WithEvents txtDate61 As TextBox
+    Friend WithEvents txtCourtCosts61 As TextBox
+    Friend WithEvents txtCreditorFees61 As TextBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents lblTotalIntPrin99 As Label
+    Friend WithEvents chkDelete93 As CheckBox
+    Friend WithEvents chkDelete94 As CheckBox
+    Friend WithEvents chkDelete95 As CheckBox
+    Friend WithEvents chkDelete96 As CheckBox
+    Friend WithEvents chkDelete97 As CheckBox
+    Friend WithEvents chkDelete98 As CheckBox
+    Friend WithEvents chkDelete92 As CheckBox
+    Friend WithEvents chkDelete91 As CheckBox
+    Friend WithEvents txtRecoveryFees98 As TextBox
+    Friend WithEvents txtDate98 As TextBox
+    Friend WithEvents txtCourtCosts98 As TextBox
+    Friend WithEvents txtCreditorFees98 As TextBox
+    Friend WithEvents txtRebate98 As TextBox
+    Friend WithEvents txtPayment98 As TextBox
+    Public WithEvents lblInterestSince98 As Label
+    Friend WithEvents chkChangeRate98 As CheckBox
+    Friend WithEvents txtAPR98 As TextBox
+    Public WithEvents lblTotalIntPrin98 As Label
+    Friend WithEvents txtRecoveryFees97 As TextBox
+    Friend WithEvents txtDate97 As TextBox
+    Friend WithEvents txtCourtCosts97 As TextBox
+    Friend WithEvents txtCreditorFees97 As TextBox
+    Friend WithEvents txtRebate97 As TextBox
+    Friend WithEvents txtPayment97 As TextBox
+    Public WithEvents lblInterestSince97 As Label
+    Friend WithEvents chkChangeRate97 As CheckBox
+    Friend WithEvents txtAPR97 As TextBox
+    Public WithEvents lblTotalIntPrin97 As Label
+    Friend WithEvents txtRecoveryFees96 As TextBox
+    Friend WithEvents txtDate96 As TextBox
+    Friend WithEvents txtCourtCosts96 As TextBox
+    Friend WithEvents txtCreditorFees96 As TextBox
+    Friend WithEvents txtRebate96 As TextBox
+    Friend WithEvents txtPayment96 As TextBox
+    Public WithEvents lblInterestSince96 As Label
+    Friend WithEvents chkChangeRate96 As CheckBox
+    Friend WithEvents txtAPR96 As TextBox
+    Public WithEvents lblTotalIntPrin96 As Label
+    Friend WithEvents txtRecoveryFees95 As TextBox
+    Friend WithEvents txtDate95 As TextBox
+    Friend WithEvents txtCourtCosts95 As TextBox
+    Friend WithEvents txtCreditorFees95 As TextBox
+    Friend WithEvents txtRebate95 As TextBox
+    Friend WithEvents txtPayment95 As TextBox
+    Public WithEvents lblInterestSince95 As Label
+    Friend WithEvents chkChangeRate95 As CheckBox
+    Friend WithEvents txtAPR95 As TextBox
+    Public WithEvents lblTotalIntPrin95 As Label
+    Friend WithEvents txtRecoveryFees94 As TextBox
+    Friend WithEvents txtDate94 As TextBox
+    Friend WithEvents txtCourtCosts94 As TextBox
+    Friend WithEvents txtCreditorFees94 As TextBox
+End Class

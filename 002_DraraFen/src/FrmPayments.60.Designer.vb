@@ -1,0 +1,53 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboDebtorPay114 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay113 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay112 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay111 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay110 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay109 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay108 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay107 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay106 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay105 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay104 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay103 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboDebtorPay102 As System.Windows.Forms.ComboBox
+    Public WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents cboDebtorPay101 As System.Windows.Forms.ComboBox
+    Public WithEvents Label34 As System.Windows.Forms.Label
+    Public WithEvents Label35 As System.Windows.Forms.Label
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete120 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRecoveryFees120 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate120 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts120 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees120 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate120 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment120 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince120 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate120 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR120 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin120 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete119 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRecoveryFees119 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate119 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts119 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees119 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate119 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment119 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince119 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate119 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR119 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin119 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete113 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete114 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete115 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete116 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete117 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete118 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete112 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete111 As System.Windows.Forms.CheckBox
+End Class

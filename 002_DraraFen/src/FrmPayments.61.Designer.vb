@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtRecoveryFees118 As TextBox
+    Friend WithEvents txtDate118 As TextBox
+    Friend WithEvents txtCourtCosts118 As TextBox
+    Friend WithEvents txtCreditorFees118 As TextBox
+    Friend WithEvents txtRebate118 As TextBox
+    Friend WithEvents txtPayment118 As TextBox
+    Public WithEvents lblInterestSince118 As Label
+    Friend WithEvents chkChangeRate118 As CheckBox
+    Friend WithEvents txtAPR118 As TextBox
+    Public WithEvents lblTotalIntPrin118 As Label
+    Friend WithEvents txtRecoveryFees117 As TextBox
+    Friend WithEvents txtDate117 As TextBox
+    Friend WithEvents txtCourtCosts117 As TextBox
+    Friend WithEvents txtCreditorFees117 As TextBox
+    Friend WithEvents txtRebate117 As TextBox
+    Friend WithEvents txtPayment117 As TextBox
+    Public WithEvents lblInterestSince117 As Label
+    Friend WithEvents chkChangeRate117 As CheckBox
+    Friend WithEvents txtAPR117 As TextBox
+    Public WithEvents lblTotalIntPrin117 As Label
+    Friend WithEvents txtRecoveryFees116 As TextBox
+    Friend WithEvents txtDate116 As TextBox
+    Friend WithEvents txtCourtCosts116 As TextBox
+    Friend WithEvents txtCreditorFees116 As TextBox
+    Friend WithEvents txtRebate116 As TextBox
+    Friend WithEvents txtPayment116 As TextBox
+    Public WithEvents lblInterestSince116 As Label
+    Friend WithEvents chkChangeRate116 As CheckBox
+    Friend WithEvents txtAPR116 As TextBox
+    Public WithEvents lblTotalIntPrin116 As Label
+    Friend WithEvents txtRecoveryFees115 As TextBox
+    Friend WithEvents txtDate115 As TextBox
+    Friend WithEvents txtCourtCosts115 As TextBox
+    Friend WithEvents txtCreditorFees115 As TextBox
+    Friend WithEvents txtRebate115 As TextBox
+    Friend WithEvents txtPayment115 As TextBox
+    Public WithEvents lblInterestSince115 As Label
+    Friend WithEvents chkChangeRate115 As CheckBox
+    Friend WithEvents txtAPR115 As TextBox
+    Public WithEvents lblTotalIntPrin115 As Label
+    Friend WithEvents txtRecoveryFees114 As TextBox
+    Friend WithEvents txtDate114 As TextBox
+    Friend WithEvents txtCourtCosts114 As TextBox
+    Friend WithEvents txtCreditorFees114 As TextBox
+    Friend WithEvents txtRebate114 As TextBox
+    Friend WithEvents txtPayment114 As TextBox
+    Public WithEvents lblInterestSince114 As Label
+    Friend WithEvents chkChangeRate114 As CheckBox
+    Friend WithEvents txtAPR114 As TextBox
+    Public WithEvents lblTotalIntPrin114 As Label
+    Friend WithEvents txtRecoveryFees113 As TextBox
+End Class

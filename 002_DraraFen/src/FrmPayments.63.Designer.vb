@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCourtCosts109 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees109 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate109 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment109 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince109 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate109 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR109 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin109 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees108 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate108 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts108 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees108 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate108 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment108 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince108 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate108 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR108 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin108 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees107 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate107 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts107 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees107 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate107 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment107 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince107 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate107 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR107 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin107 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees106 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate106 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts106 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees106 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate106 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment106 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince106 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate106 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR106 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin106 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees105 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate105 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts105 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees105 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate105 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment105 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince105 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate105 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR105 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin105 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees104 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate104 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts104 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPayment137 As TextBox
+    Public WithEvents lblInterestSince137 As Label
+    Friend WithEvents chkChangeRate137 As CheckBox
+    Friend WithEvents txtAPR137 As TextBox
+    Public WithEvents lblTotalIntPrin137 As Label
+    Friend WithEvents txtRecoveryFees136 As TextBox
+    Friend WithEvents txtDate136 As TextBox
+    Friend WithEvents txtCourtCosts136 As TextBox
+    Friend WithEvents txtCreditorFees136 As TextBox
+    Friend WithEvents txtRebate136 As TextBox
+    Friend WithEvents txtPayment136 As TextBox
+    Public WithEvents lblInterestSince136 As Label
+    Friend WithEvents chkChangeRate136 As CheckBox
+    Friend WithEvents txtAPR136 As TextBox
+    Public WithEvents lblTotalIntPrin136 As Label
+    Friend WithEvents txtRecoveryFees135 As TextBox
+    Friend WithEvents txtDate135 As TextBox
+    Friend WithEvents txtCourtCosts135 As TextBox
+    Friend WithEvents txtCreditorFees135 As TextBox
+    Friend WithEvents txtRebate135 As TextBox
+    Friend WithEvents txtPayment135 As TextBox
+    Public WithEvents lblInterestSince135 As Label
+    Friend WithEvents chkChangeRate135 As CheckBox
+    Friend WithEvents txtAPR135 As TextBox
+    Public WithEvents lblTotalIntPrin135 As Label
+    Friend WithEvents txtRecoveryFees134 As TextBox
+    Friend WithEvents txtDate134 As TextBox
+    Friend WithEvents txtCourtCosts134 As TextBox
+    Friend WithEvents txtCreditorFees134 As TextBox
+    Friend WithEvents txtRebate134 As TextBox
+    Friend WithEvents txtPayment134 As TextBox
+    Public WithEvents lblInterestSince134 As Label
+    Friend WithEvents chkChangeRate134 As CheckBox
+    Friend WithEvents txtAPR134 As TextBox
+    Public WithEvents lblTotalIntPrin134 As Label
+    Friend WithEvents txtRecoveryFees133 As TextBox
+    Friend WithEvents txtDate133 As TextBox
+    Friend WithEvents txtCourtCosts133 As TextBox
+    Friend WithEvents txtCreditorFees133 As TextBox
+    Friend WithEvents txtRebate133 As TextBox
+    Friend WithEvents txtPayment133 As TextBox
+    Public WithEvents lblInterestSince133 As Label
+    Friend WithEvents chkChangeRate133 As CheckBox
+    Friend WithEvents txtAPR133 As TextBox
+    Public WithEvents lblTotalIntPrin133 As Label
+    Friend WithEvents txtRecoveryFees132 As TextBox
+    Friend WithEvents txtDate132 As TextBox
+    Friend WithEvents txtCourtCosts132 As TextBox
+    Friend WithEvents txtCreditorFees132 As TextBox
+    Friend WithEvents txtRebate132 As TextBox
+    Friend WithEvents txtPayment132 As TextBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAPR128 As TextBox
+    Public WithEvents lblTotalIntPrin128 As Label
+    Friend WithEvents txtRecoveryFees127 As TextBox
+    Friend WithEvents txtDate127 As TextBox
+    Friend WithEvents txtCourtCosts127 As TextBox
+    Friend WithEvents txtCreditorFees127 As TextBox
+    Friend WithEvents txtRebate127 As TextBox
+    Friend WithEvents txtPayment127 As TextBox
+    Public WithEvents lblInterestSince127 As Label
+    Friend WithEvents chkChangeRate127 As CheckBox
+    Friend WithEvents txtAPR127 As TextBox
+    Public WithEvents lblTotalIntPrin127 As Label
+    Friend WithEvents txtRecoveryFees126 As TextBox
+    Friend WithEvents txtDate126 As TextBox
+    Friend WithEvents txtCourtCosts126 As TextBox
+    Friend WithEvents txtCreditorFees126 As TextBox
+    Friend WithEvents txtRebate126 As TextBox
+    Friend WithEvents txtPayment126 As TextBox
+    Public WithEvents lblInterestSince126 As Label
+    Friend WithEvents chkChangeRate126 As CheckBox
+    Friend WithEvents txtAPR126 As TextBox
+    Public WithEvents lblTotalIntPrin126 As Label
+    Friend WithEvents txtRecoveryFees125 As TextBox
+    Friend WithEvents txtDate125 As TextBox
+    Friend WithEvents txtCourtCosts125 As TextBox
+    Friend WithEvents txtCreditorFees125 As TextBox
+    Friend WithEvents txtRebate125 As TextBox
+    Friend WithEvents txtPayment125 As TextBox
+    Public WithEvents lblInterestSince125 As Label
+    Friend WithEvents chkChangeRate125 As CheckBox
+    Friend WithEvents txtAPR125 As TextBox
+    Public WithEvents lblTotalIntPrin125 As Label
+    Friend WithEvents txtRecoveryFees124 As TextBox
+    Friend WithEvents txtDate124 As TextBox
+    Friend WithEvents txtCourtCosts124 As TextBox
+    Friend WithEvents txtCreditorFees124 As TextBox
+    Friend WithEvents txtRebate124 As TextBox
+    Friend WithEvents txtPayment124 As TextBox
+    Public WithEvents lblInterestSince124 As Label
+    Friend WithEvents chkChangeRate124 As CheckBox
+    Friend WithEvents txtAPR124 As TextBox
+    Public WithEvents lblTotalIntPrin124 As Label
+    Friend WithEvents txtRecoveryFees123 As TextBox
+    Friend WithEvents txtDate123 As TextBox
+    Friend WithEvents txtCourtCosts123 As TextBox
+    Friend WithEvents txtCreditorFees123 As TextBox
+    Friend WithEvents txtRebate123 As TextBox
+    Friend WithEvents txtPayment123 As TextBox
+    Public WithEvents lblInterestSince123 As Label
+    Friend WithEvents chkChangeRate123 As CheckBox
+    Friend WithEvents txtAPR123 As TextBox
+End Class

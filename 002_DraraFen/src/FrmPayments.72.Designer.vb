@@ -1,0 +1,60 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtRebate160 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment160 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince160 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate160 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR160 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin160 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete159 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRecoveryFees159 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate159 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts159 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees159 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate159 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment159 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince159 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate159 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR159 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin159 As System.Windows.Forms.Label
+    Friend WithEvents chkDelete153 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete154 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete155 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete156 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete157 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete158 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete152 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDelete151 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRecoveryFees158 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate158 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts158 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees158 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate158 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment158 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince158 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate158 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR158 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin158 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees157 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate157 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts157 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees157 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate157 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment157 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince157 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate157 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR157 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin157 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees156 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate156 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts156 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees156 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate156 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment156 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince156 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate156 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR156 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin156 As System.Windows.Forms.Label
+
+End Class

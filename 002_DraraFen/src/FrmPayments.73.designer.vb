@@ -1,0 +1,56 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtRecoveryFees155 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate155 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts155 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees155 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate155 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment155 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince155 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate155 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR155 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin155 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees154 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate154 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts154 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees154 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate154 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment154 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince154 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate154 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR154 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin154 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees153 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate153 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts153 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees153 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate153 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment153 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince153 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate153 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR153 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin153 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees152 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate152 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts152 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees152 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate152 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment152 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince152 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate152 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR152 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin152 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees151 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate151 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts151 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees151 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate151 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment151 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince151 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate151 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR151 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin151 As System.Windows.Forms.Label
+    Public WithEvents Label235 As System.Windows.Forms.Label
+    Public WithEvents lblOwedCourtCosts8 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,680 @@
+Imports System.Data.OleDb
+Imports System.Math
+
+Partial Public Class FrmPhoneDialer
+    Inherits System.Windows.Forms.Form
+
+    'These variables will be needed by all the forms. Therefore validate they are setup in LOGON
+    Private m_ConnectionH As OleDbConnection
+    Private m_ConnectionDB1 As OleDbConnection
+    Private m_ConnectionDB2 As OleDbConnection
+    Private m_ConnectionDB3 As OleDbConnection
+    Private m_ConnectionDB4 As OleDbConnection
+    Private m_ConnectionDB5 As OleDbConnection
+    Private m_ConnectionHDB1 As OleDbConnection
+    Private m_ConnectionHDB2 As OleDbConnection
+    Private m_ConnectionHDB3 As OleDbConnection
+    Private m_ConnectionHDB4 As OleDbConnection
+    Private m_ConnectionHDB5 As OleDbConnection
+    Private m_ConnectionW As OleDbConnection
+
+    'These variables should only be used in this form
+    ''' <summary>
+    ''' Set to 1 only while CheckBoxes_CheckedChanged is unchecking chkAllNumbers, and 0 at all
+    ''' other times.
+    ''' </summary>
+    Private m_shoCheckChanged As Short
+
+    Friend WithEvents rdoAllAccounts As RadioButton
+    Friend WithEvents rdoResetAll As RadioButton
+    Friend WithEvents rdoUnWorked As RadioButton
+    Friend WithEvents txtDays As TextBox
+    Friend WithEvents chkAmountLow As CheckBox
+    Friend WithEvents chkAmountHigh As CheckBox
+    Friend WithEvents chkState As CheckBox
+    Friend WithEvents chkCreditor As CheckBox
+    Friend WithEvents chkAllNumbers As CheckBox
+    Friend WithEvents chkLastResults As CheckBox
+    Friend WithEvents chkYear As CheckBox
+    Friend WithEvents Panel1 As Panel
+
+    ''' <summary>
+    ''' Opens m_ConnectionDB1 if it is Closed or Broken. On failure it retries silently, then asks
+    ''' the user whether to keep trying or close the form.
+    ''' </summary>
+    Private Sub GetConnectionDB1()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionDB1.State = ConnectionState.Broken Then m_ConnectionDB1.Close()
+        If m_ConnectionDB1.State = ConnectionState.Closed Then m_ConnectionDB1.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        ' Static keeps this count for the life of the form, across calls, and nothing resets it.
+        ' After ten failures in total, any later failure goes straight to the prompt with no
+        ' silent retries.
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        ' With the limit of ten, the first nine failures retry silently. The tenth one shows the
+        ' prompt.
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            ' Resume ReConnect starts again at both state checks, so a connection that became
+            ' Broken during the failed Open is closed before the next attempt.
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        ' The cursor is set back to the default before the prompt, so the user is not shown a wait
+        ' cursor while answering. It goes back to WaitCursor before the next attempt.
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            ' Control comes back here after Close, and Exit Sub returns to the caller with the
+            ' connection still not open.
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionDB2()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionDB2.State = ConnectionState.Broken Then m_ConnectionDB2.Close()
+        If m_ConnectionDB2.State = ConnectionState.Closed Then m_ConnectionDB2.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            ' These flags are set before Me.Close so that any handler run by the close sees the
+            ' new values.
+            m_shoWhereToGo = 0
+            m_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionDB3()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionDB3.State = ConnectionState.Broken Then m_ConnectionDB3.Close()
+        If m_ConnectionDB3.State = ConnectionState.Closed Then m_ConnectionDB3.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            m_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionDB4()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionDB4.State = ConnectionState.Broken Then m_ConnectionDB4.Close()
+        If m_ConnectionDB4.State = ConnectionState.Closed Then m_ConnectionDB4.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            m_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionDB5()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionDB5.State = ConnectionState.Broken Then m_ConnectionDB5.Close()
+        If m_ConnectionDB5.State = ConnectionState.Closed Then m_ConnectionDB5.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            m_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionH()
+        'Attempt to connect to the DataBase
+
+        On Error GoTo CantConnect
+        'Open the Database
+        If m_ConnectionH.State = ConnectionState.Broken Then m_ConnectionH.Close()
+        If m_ConnectionH.State = ConnectionState.Closed Then m_ConnectionH.Open()
+        ' The cursor is reset on success here too, because the caller may have set a wait cursor
+        ' before connecting.
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        ' Dim here sets the count to zero only when the procedure is entered, so it counts
+        ' failures within one call. Resume does not reset it, so the ten silent retries are
+        ' available again on each call.
+        Dim shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            ' Plain Resume re-runs the exact statement that raised the error, either the Close or
+            ' the Open. It does not go back through both state checks.
+            Resume
+        End If
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Your local server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        ' Answering Yes returns to the silent retries only while the count stays below ten. The
+        ' count keeps rising, so every later failure in this call brings the prompt back.
+        If result = MsgBoxResult.No Then
+            MsgBox("You have failed to connect to your (H) database. DraraFen will now close.", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume
+
+    End Sub
+
+    'This is the function that will receive the connection. In theory this should be the only function to call the connection.
+    'This should help avoid programming errors.
+    'From now on whenever you need to connect to the data base call this function
+    Private Sub GetConnectionHDB1()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionHDB1.State = ConnectionState.Broken Then m_ConnectionHDB1.Close()
+        If m_ConnectionHDB1.State = ConnectionState.Closed Then m_ConnectionHDB1.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            ' This sets p_shoSkipShutDown, not this form's m_shoSkipShutDown.
+            p_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionHDB2()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionHDB2.State = ConnectionState.Broken Then m_ConnectionHDB2.Close()
+        If m_ConnectionHDB2.State = ConnectionState.Closed Then m_ConnectionHDB2.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            p_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionHDB3()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionHDB3.State = ConnectionState.Broken Then m_ConnectionHDB3.Close()
+        If m_ConnectionHDB3.State = ConnectionState.Closed Then m_ConnectionHDB3.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            p_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionHDB4()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionHDB4.State = ConnectionState.Broken Then m_ConnectionHDB4.Close()
+        If m_ConnectionHDB4.State = ConnectionState.Closed Then m_ConnectionHDB4.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            p_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    Private Sub GetConnectionHDB5()
+
+        'Attempt to connect to the DataBase
+        On Error GoTo CantConnect
+ReConnect:
+        'Open the Database
+        If m_ConnectionHDB5.State = ConnectionState.Broken Then m_ConnectionHDB5.Close()
+        If m_ConnectionHDB5.State = ConnectionState.Closed Then m_ConnectionHDB5.Open()
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Static shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume ReConnect
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Online server is busy. Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            p_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume ReConnect
+    End Sub
+
+    ''' <summary>
+    ''' Failures here say the local database could not be reached, unlike the DB and HDB methods,
+    ''' which report the online server.
+    ''' </summary>
+    Private Sub GetConnectionW()
+        'If one exists in the local data base then it will be in all the other local data bases
+        'Attempt to connect to the DataBase
+
+        On Error GoTo CantConnect
+        'Open the Database
+        If m_ConnectionW.State = ConnectionState.Broken Then m_ConnectionW.Close()
+        If m_ConnectionW.State = ConnectionState.Closed Then m_ConnectionW.Open()
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+
+        Exit Sub
+
+        'We can't find the drive
+CantConnect:
+        Dim shoMonkey As Short
+        shoMonkey += 1
+        'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
+        'Change this number to the number of times we want to HIT retry.
+        Const NO_SERVER_ATTEMPTS As Short = 10
+
+        If shoMonkey < NO_SERVER_ATTEMPTS Then
+            Resume
+        End If
+
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Dim strMsg As String = "Your local server is busy (W). Do you want to try to reconnect?"
+        Dim strTitle As String = "Server Busy - Retry?"
+        Dim result As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
+        If result = MsgBoxResult.No Then
+            MsgBox("You have failed to connect to your local database. DraraFen will now close.", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
+            m_shoSkipShutDown = 1
+            Me.Close()
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
+        Resume
+
+    End Sub
+
+    'The idea is if someone has a record that has not been converted adding another field will crash the ap because
+    'despite the checking in converstion forn (D6) it still did not convert all records. So I put the validation here
+    'To just make sure everyone has the right fields.
+    Private Sub CheckContactFields()
+
+        Dim strNewQuery As String
+
+        ' The SELECT is only a probe. If it throws for any reason, including a connection that
+        ' still fails, the Catch treats the columns as missing and adds them.
+        Try
+            strNewQuery = "SELECT IDNumber FROM Contact1;"
+
+            ' Checked before every command, because each statement may run against a connection
+            ' that dropped since the last one.
+            If m_Connection6.State = ConnectionState.Closed Or m_Connection6.State = ConnectionState.Broken Then GetConnection6()
+            m_daDataAdapter = New OleDbDataAdapter(strNewQuery, m_Connection6)
+            ' Fill appends to the rows already in the table, so it is cleared first. The probe
+            ' rows are never read.
+            m_recSelect1.Clear()
+            m_daDataAdapter.Fill(m_recSelect1)
+        Catch ex As Exception
+            ' IDNumber and LastPop are added as a pair. If LastPop already exists, that ALTER
+            ' throws here inside the Catch and the exception leaves this method.
+            strNewQuery = "ALTER TABLE Contact1 ADD COLUMN IDNumber CHAR (15);"
+            If m_Connection6.State = ConnectionState.Closed Or m_Connection6.State = ConnectionState.Broken Then GetConnection6()
+            m_command6.CommandText = strNewQuery
+            m_command6.ExecuteNonQuery()
+
+            strNewQuery = "ALTER TABLE Contact1 ADD COLUMN LastPop CHAR (10);"
+            If m_Connection6.State = ConnectionState.Closed Or m_Connection6.State = ConnectionState.Broken Then GetConnection6()
+            m_command6.CommandText = strNewQuery
+            m_command6.ExecuteNonQuery()
+        End Try
+
+        Try
+            strNewQuery = "SELECT WhoAssigned FROM Contact1;"
+            If m_Connection6.State = ConnectionState.Closed Or m_Connection6.State = ConnectionState.Broken Then GetConnection6()
+            m_daDataAdapter = New OleDbDataAdapter(strNewQuery, m_Connection6)
+            m_recSelect1.Clear()
+            m_daDataAdapter.Fill(m_recSelect1)
+        Catch ex As Exception
+            ' A missing WhoAssigned is taken to mean that OnlineID and strDatabase are also
+            ' missing. An error from any of these three ALTERs is not caught in this method.
+            strNewQuery = "ALTER TABLE Contact1 ADD COLUMN WhoAssigned Char(15);"
+            If m_Connection6.State = ConnectionState.Closed Or m_Connection6.State = ConnectionState.Broken Then GetConnection6()
+            m_command6.CommandText = strNewQuery
+            m_command6.ExecuteNonQuery()
+
+            strNewQuery = "ALTER TABLE Contact1 ADD COLUMN OnlineID Char(34);"
+            If m_Connection6.State = ConnectionState.Closed Or m_Connection6.State = ConnectionState.Broken Then GetConnection6()
+            m_command6.CommandText = strNewQuery
+            m_command6.ExecuteNonQuery()
+
+            strNewQuery = "ALTER TABLE Contact1 ADD COLUMN strDatabase Char(1);"
+            If m_Connection6.State = ConnectionState.Closed Or m_Connection6.State = ConnectionState.Broken Then GetConnection6()
+            m_command6.CommandText = strNewQuery
+            m_command6.ExecuteNonQuery()
+        End Try
+    End Sub
+
+    Private Sub RdoAllAccounts_CheckedChanged(sender As Object, e As EventArgs)
+        ' While All Accounts is selected, Reset All is disabled and the selection is moved to
+        ' UnWorked. This way Reset All cannot stay selected alongside it.
+        If rdoAllAccounts.Checked = True Then
+            rdoResetAll.Enabled = False
+            rdoUnWorked.Checked = True
+        Else
+            rdoResetAll.Enabled = True
+        End If
+    End Sub
+
+    Private Sub TxtDays_Leave(sender As Object, e As EventArgs)
+        ' A blank box falls back to 7 days.
+        If sender.text = "" Then
+            sender.text = "7"
+        End If
+        ' IsNumeric also accepts values such as "3.5", "-2" and "1e3". A rejected entry keeps its
+        ' text, and the focus is sent back to the box.
+        If Not IsNumeric(sender.Text) Then
+            MsgBox(sender.text & " is not a valid number!", MsgBoxStyle.Critical)
+            txtDays.Focus()
+        End If
+    End Sub
+
+    Private Sub CheckBoxes_CheckedChanged(sender As Object, e As EventArgs)
+        'Changes some of the other checkboxes to the same setting as the one that was checked.
+        'This works in conjunction with the ChkAllNumber change. The CheckBox will come here to turn all the numbers off and change the other numbers.
+        'It will then go to the ChkAllNubmbers_CheckedChanged routine which will return the highligts.
+        If chkCreditor.Checked = True Or chkState.Checked = True Or chkYear.Checked = True Or chkAmountHigh.Checked = True Or chkAmountLow.Checked = True Or chkLastResults.Checked = True Then
+            ' Set to 1 before unchecking chkAllNumbers. Changing Checked raises
+            ' ChkAllNumbers_CheckedChanged at once, and the flag stops that handler from clearing
+            ' the box the user just ticked.
+            m_shoCheckChanged = 1
+            chkAllNumbers.Checked = False
+        Else
+            chkAllNumbers.Checked = True
+        End If
+        ' Reset only after the nested handler has returned, so later direct clicks on
+        ' chkAllNumbers clear the other boxes again.
+        m_shoCheckChanged = 0
+
+    End Sub
+
+    Private Sub ChkAllNumbers_CheckedChanged(sender As Object, e As EventArgs)
+        'Clear any other box
+        If m_shoCheckChanged = 0 Then
+            ' Setting Checked to True inside its own handler raises the event again when the value
+            ' changes. The second pass finds it already True and only repeats the clearing.
+            chkAllNumbers.Checked = True
+            chkState.Checked = False
+            chkYear.Checked = False
+            chkAmountHigh.Checked = False
+            chkAmountLow.Checked = False
+            chkLastResults.Checked = False
+        End If
+    End Sub
+
+    'Warning this routine only works if it is the last data connection to close and the user can never open more than one connection
+    Private Sub CloseConnections()
+        ' Each connection is closed only when it is Open or Broken, so closed connections are left
+        ' alone. m_ConnectionH and the HDB connections are not closed here.
+        If m_Connection.State = ConnectionState.Open Or m_Connection.State = ConnectionState.Broken Then m_Connection.Close()
+        If m_Connection6.State = ConnectionState.Open Or m_Connection6.State = ConnectionState.Broken Then m_Connection6.Close()
+        If m_Connection7.State = ConnectionState.Open Or m_Connection7.State = ConnectionState.Broken Then m_Connection7.Close()
+        If m_ConnectionDB1.State = ConnectionState.Open Or m_ConnectionDB1.State = ConnectionState.Broken Then m_ConnectionDB1.Close()
+        If m_ConnectionDB2.State = ConnectionState.Open Or m_ConnectionDB2.State = ConnectionState.Broken Then m_ConnectionDB2.Close()
+        If m_ConnectionDB3.State = ConnectionState.Open Or m_ConnectionDB3.State = ConnectionState.Broken Then m_ConnectionDB3.Close()
+        If m_ConnectionDB4.State = ConnectionState.Open Or m_ConnectionDB4.State = ConnectionState.Broken Then m_ConnectionDB4.Close()
+        If m_ConnectionDB5.State = ConnectionState.Open Or m_ConnectionDB5.State = ConnectionState.Broken Then m_ConnectionDB5.Close()
+        If m_ConnectionW.State = ConnectionState.Open Or m_ConnectionW.State = ConnectionState.Broken Then m_ConnectionW.Close()
+    End Sub
+
+    Private Sub CmdResetList_Click(sender As Object, e As EventArgs)
+        ResetLists()
+    End Sub
+
+    Private Sub LstDB_DoubleClick(sender As Object, e As EventArgs)
+        ' SelectedIndex is -1 when nothing is selected, and then the double-click does nothing.
+        If sender.SelectedIndex > -1 Then
+            ' The last character of the item text is read as the database number, so "DB 3" gives
+            ' 3. Val returns 0 when that character is not a digit, and items with numbers above 9
+            ' would keep only their last digit.
+            p_shoDataBase = Val(Strings.Right(sender.Text, 1))
+            Panel1.Visible = False
+            ' DoEvents lets the hidden panel repaint before DoOnShow runs.
+            Application.DoEvents()
+            DoOnShow()
+        End If
+    End Sub
+
+End Class

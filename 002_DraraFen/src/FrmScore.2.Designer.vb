@@ -1,0 +1,53 @@
+Partial Class FrmScore
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboType7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType13 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType14 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType15 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType16 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType17 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType9 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType18 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType19 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType25 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType24 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType23 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType22 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType21 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType20 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboType12 As System.Windows.Forms.ComboBox
+    Friend WithEvents chkDrugs1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents chkPaid1 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblDollarScore1 As System.Windows.Forms.Label
+    Friend WithEvents lblCriminalScore1 As System.Windows.Forms.Label
+    Friend WithEvents lblCriminalTotal As System.Windows.Forms.Label
+    Friend WithEvents lblDollarTotal As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents chkDrugs2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs12 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs13 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs14 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs15 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs16 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs18 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs20 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs19 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs25 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDrugs24 As System.Windows.Forms.CheckBox
+End Class

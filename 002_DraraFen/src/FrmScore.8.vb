@@ -1,0 +1,355 @@
+Imports System.Data.OleDb
+Partial Public Class FrmScore
+    Inherits System.Windows.Forms.Form
+
+    Private m_lngReturn As Long
+    Private m_strNewIDNumber As String
+
+    Private Sub WriteData()
+
+        ' Zero means no database was chosen for this call, so the default p_shoDataBase is used. A
+        ' caller can set m_shoUseDatabase beforehand to send a single write to another database.
+        If m_shoUseDatabase = 0 Then
+            m_shoUseDatabase = p_shoDataBase
+        End If
+
+        ' m_shoUseDatabase also indexes m_shoUseLO, so it must lie within that array's bounds. A
+        ' flag of 1 sends the write through the shared local connection; any other value sends it
+        ' to the numbered online connection below.
+        If m_shoUseLO(m_shoUseDatabase) = 1 Then
+            ' Only a Closed or Broken connection is reopened. A connection in any other state is
+            ' used as it is.
+            If m_Connection.State = ConnectionState.Closed Or m_Connection.State = ConnectionState.Broken Then
+                GetConnection()
+            End If
+
+            ' CommandText is set once, before the attempts, so every retry runs the same
+            ' statement. m_lngReturn gets the rows affected by whichever attempt succeeds.
+            m_command.CommandText = m_strSQL
+
+            Try
+                ' Up to three attempts are made. Between attempts the thread sleeps p_shoTimer * 2
+                ' milliseconds, for example 1000 ms when p_shoTimer is 500, and it is blocked for
+                ' that whole time.
+                m_lngReturn = m_command.ExecuteNonQuery
+            Catch ex As Exception
+                'WriteData - ExecuteNonQuery failed
+                Threading.Thread.Sleep(p_shoTimer * 2)
+
+                If m_Connection.State = ConnectionState.Closed Or m_Connection.State = ConnectionState.Broken Then
+                    GetConnection()
+                End If
+
+                Try
+                    m_lngReturn = m_command.ExecuteNonQuery
+                Catch ex2 As Exception
+                    'WriteData - ExecuteNonQuery failed
+                    Threading.Thread.Sleep(p_shoTimer * 2)
+                    If m_Connection.State = ConnectionState.Closed Or m_Connection.State = ConnectionState.Broken Then
+                        GetConnection()
+                    End If
+
+                    Try
+                        m_lngReturn = m_command.ExecuteNonQuery
+                    Catch ex3 As Exception
+                        'WriteData - ExecuteNonQuery failed
+                        MsgBox("DraraFen - " & Name _
+                               & " - Error Line Number: " & m_strErrorLine _
+                               & "     Run Time Error Number: " & Trim(Str(Err.Number)) _
+                               & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source _
+                               & "    " & vbNewLine _
+                               & "    m_strSQL = " & m_strSQL _
+                               & "       Please contact support at support@helpdesk.example." _
+                               & " Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
+                               vbCritical + vbOKOnly)
+                        ' After the third failure the message is shown and the method returns
+                        ' here. This skips the reset of m_shoUseDatabase at the end, so its value
+                        ' carries into the next call. m_lngReturn still holds the value from an
+                        ' earlier write.
+                        Exit Sub
+                    End Try
+                End Try
+
+            End Try
+
+        Else
+
+
+            ' OnlineSQL runs before m_strSQL is copied into any command, so whatever it leaves in
+            ' m_strSQL is what the online database executes.
+            OnlineSQL()
+
+            ' Only the values 1 to 5 have a connection. Any other value runs no statement and
+            ' shows no message.
+            Select Case m_shoUseDatabase
+                Case 1
+                    If m_ConnectionDB1.State = ConnectionState.Closed Or m_ConnectionDB1.State = ConnectionState.Broken Then
+                        GetConnectionDB1()
+                    End If
+
+                    ' Each online database has its own connection and command, and repeats the
+                    ' three-attempt pattern of the local branch. A change to the retry steps has
+                    ' to be made in all six copies.
+                    m_commandDB1.CommandText = m_strSQL
+
+                    Try
+                        m_lngReturn = m_commandDB1.ExecuteNonQuery
+                    Catch ex As Exception
+                        'WriteData - ExecuteNonQuery failed
+                        Threading.Thread.Sleep(p_shoTimer * 2)
+                        If m_ConnectionDB1.State = ConnectionState.Closed Or m_ConnectionDB1.State = ConnectionState.Broken Then
+                            GetConnectionDB1()
+                        End If
+
+                        Try
+                            m_lngReturn = m_commandDB1.ExecuteNonQuery
+                        Catch ex2 As Exception
+                            'WriteData - ExecuteNonQuery failed
+
+                            Threading.Thread.Sleep(p_shoTimer * 2)
+                            If m_ConnectionDB1.State = ConnectionState.Closed Or m_ConnectionDB1.State = ConnectionState.Broken Then
+                                GetConnectionDB1()
+                            End If
+
+                            Try
+                                m_lngReturn = m_commandDB1.ExecuteNonQuery
+                            Catch ex3 As Exception
+                                'WriteData - ExecuteNonQuery failed
+
+                                MsgBox("DraraFen - " & Name _
+                                      & " - Error Line Number: " & m_strErrorLine _
+                                      & "     Run Time Error Number: " & Trim(Str(Err.Number)) _
+                                      & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source _
+                                      & "    " & vbNewLine _
+                                      & "    m_strSQL = " & m_strSQL _
+                                      & "       Please contact support at support@helpdesk.example." _
+                                      & " Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
+                                      vbCritical + vbOKOnly)
+                                Exit Sub
+                            End Try
+                        End Try
+
+                    End Try
+
+                Case 2
+                    If m_ConnectionDB2.State = ConnectionState.Closed Or m_ConnectionDB2.State = ConnectionState.Broken Then
+                        GetConnectionDB2()
+                    End If
+
+                    m_commandDB2.CommandText = m_strSQL
+
+                    Try
+                        m_lngReturn = m_commandDB2.ExecuteNonQuery
+                    Catch ex As Exception
+                        'WriteData - ExecuteNonQuery failed
+                        Threading.Thread.Sleep(p_shoTimer * 2)
+                        If m_ConnectionDB2.State = ConnectionState.Closed Or m_ConnectionDB2.State = ConnectionState.Broken Then
+                            GetConnectionDB2()
+                        End If
+
+                        Try
+                            m_lngReturn = m_commandDB2.ExecuteNonQuery
+                        Catch ex2 As Exception
+                            'WriteData - ExecuteNonQuery failed
+                            Threading.Thread.Sleep(p_shoTimer * 2)
+                            If m_ConnectionDB2.State = ConnectionState.Closed Or m_ConnectionDB2.State = ConnectionState.Broken Then
+                                GetConnectionDB2()
+                            End If
+
+                            Try
+                                m_lngReturn = m_commandDB2.ExecuteNonQuery
+                            Catch ex3 As Exception
+                                'WriteData - ExecuteNonQuery failed
+
+                                MsgBox("DraraFen - " & Name _
+                                      & " - Error Line Number: " & m_strErrorLine _
+                                      & "     Run Time Error Number: " & Trim(Str(Err.Number)) _
+                                      & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source _
+                                      & "    " & vbNewLine _
+                                      & "    m_strSQL = " & m_strSQL _
+                                      & "       Please contact support at support@helpdesk.example." _
+                                      & " Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
+                                      vbCritical + vbOKOnly)
+                                Exit Sub
+                            End Try
+                        End Try
+
+                    End Try
+
+                Case 3
+                    If m_ConnectionDB3.State = ConnectionState.Closed Or m_ConnectionDB3.State = ConnectionState.Broken Then
+                        GetConnectionDB3()
+                    End If
+
+                    m_commandDB3.CommandText = m_strSQL
+
+                    Try
+                        m_lngReturn = m_commandDB3.ExecuteNonQuery
+                    Catch ex As Exception
+                        'WriteData - ExecuteNonQuery failed
+                        Threading.Thread.Sleep(p_shoTimer * 2)
+                        If m_ConnectionDB3.State = ConnectionState.Closed Or m_ConnectionDB3.State = ConnectionState.Broken Then
+                            GetConnectionDB3()
+                        End If
+
+                        Try
+                            m_lngReturn = m_commandDB3.ExecuteNonQuery
+                        Catch ex2 As Exception
+                            'WriteData - ExecuteNonQuery failed
+                            Threading.Thread.Sleep(p_shoTimer * 2)
+                            If m_ConnectionDB3.State = ConnectionState.Closed Or m_ConnectionDB3.State = ConnectionState.Broken Then
+                                GetConnectionDB3()
+                            End If
+
+                            Try
+                                m_lngReturn = m_commandDB3.ExecuteNonQuery
+                            Catch ex3 As Exception
+                                'WriteData - ExecuteNonQuery failed
+
+                                MsgBox("DraraFen - " & Name _
+                                      & " - Error Line Number: " & m_strErrorLine _
+                                      & "     Run Time Error Number: " & Trim(Str(Err.Number)) _
+                                      & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source _
+                                      & "    " & vbNewLine _
+                                      & "    m_strSQL = " & m_strSQL _
+                                      & "       Please contact support at support@helpdesk.example." _
+                                      & " Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
+                                      vbCritical + vbOKOnly)
+                                Exit Sub
+                            End Try
+                        End Try
+
+                    End Try
+
+                Case 4
+                    If m_ConnectionDB4.State = ConnectionState.Closed Or m_ConnectionDB4.State = ConnectionState.Broken Then
+                        GetConnectionDB4()
+                    End If
+
+                    m_commandDB4.CommandText = m_strSQL
+
+                    Try
+                        m_lngReturn = m_commandDB4.ExecuteNonQuery
+                    Catch ex As Exception
+                        'WriteData - ExecuteNonQuery failed
+                        Threading.Thread.Sleep(p_shoTimer * 2)
+                        If m_ConnectionDB4.State = ConnectionState.Closed Or m_ConnectionDB4.State = ConnectionState.Broken Then
+                            GetConnectionDB4()
+                        End If
+
+                        Try
+                            m_lngReturn = m_commandDB4.ExecuteNonQuery
+                        Catch ex2 As Exception
+                            'WriteData - ExecuteNonQuery failed
+                            Threading.Thread.Sleep(p_shoTimer * 2)
+                            If m_ConnectionDB4.State = ConnectionState.Closed Or m_ConnectionDB4.State = ConnectionState.Broken Then
+                                GetConnectionDB4()
+                            End If
+
+                            Try
+                                m_lngReturn = m_commandDB4.ExecuteNonQuery
+                            Catch ex3 As Exception
+                                'WriteData - ExecuteNonQuery failed
+
+                                MsgBox("DraraFen - " & Name _
+                                      & " - Error Line Number: " & m_strErrorLine _
+                                      & "     Run Time Error Number: " & Trim(Str(Err.Number)) _
+                                      & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source _
+                                      & "    " & vbNewLine _
+                                      & "    m_strSQL = " & m_strSQL _
+                                      & "       Please contact support at support@helpdesk.example." _
+                                      & " Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
+                                      vbCritical + vbOKOnly)
+                                Exit Sub
+                            End Try
+                        End Try
+
+                    End Try
+
+                Case 5
+                    If m_ConnectionDB5.State = ConnectionState.Closed Or m_ConnectionDB5.State = ConnectionState.Broken Then
+                        GetConnectionDB5()
+                    End If
+
+                    m_commandDB5.CommandText = m_strSQL
+
+                    Try
+                        m_lngReturn = m_commandDB5.ExecuteNonQuery
+                    Catch ex As Exception
+                        'WriteData - ExecuteNonQuery failed
+                        Threading.Thread.Sleep(p_shoTimer * 2)
+                        If m_ConnectionDB5.State = ConnectionState.Closed Or m_ConnectionDB5.State = ConnectionState.Broken Then
+                            GetConnectionDB5()
+                        End If
+
+                        Try
+                            m_lngReturn = m_commandDB5.ExecuteNonQuery
+                        Catch ex2 As Exception
+                            'WriteData - ExecuteNonQuery failed
+                            Threading.Thread.Sleep(p_shoTimer * 2)
+                            If m_ConnectionDB5.State = ConnectionState.Closed Or m_ConnectionDB5.State = ConnectionState.Broken Then
+                                GetConnectionDB5()
+                            End If
+
+                            Try
+                                m_lngReturn = m_commandDB5.ExecuteNonQuery
+                            Catch ex3 As Exception
+                                'WriteData - ExecuteNonQuery failed
+
+                                MsgBox("DraraFen - " & Name _
+                                      & " - Error Line Number: " & m_strErrorLine _
+                                      & "     Run Time Error Number: " & Trim(Str(Err.Number)) _
+                                      & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source _
+                                      & "    " & vbNewLine _
+                                      & "    m_strSQL = " & m_strSQL _
+                                      & "       Please contact support at support@helpdesk.example." _
+                                      & " Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
+                                      vbCritical + vbOKOnly)
+                                Exit Sub
+                            End Try
+                        End Try
+
+                    End Try
+
+            End Select
+
+        End If
+
+        ' Resetting to zero makes the next call fall back to p_shoDataBase unless the caller
+        ' selects a database again.
+        m_shoUseDatabase = 0
+
+    End Sub
+    Private Sub NewIDNumber()
+
+        Dim lngPosition As Long
+        Dim strCurrentCharacter As String
+        Dim strTempID As String = ""
+        Dim Date1 As Date = Now.ToUniversalTime
+        ' Trim on a Date turns it into text using the current culture's date and time format. The
+        ' ID's length and content therefore depend on regional settings; the time is UTC, but the
+        ' layout is not fixed.
+        Dim strtempdate As String = Trim(Date1)
+
+        For lngPosition = 1 To Len(strtempdate)
+            strCurrentCharacter = Mid(strtempdate, lngPosition, 1)
+            ' Only spaces, colons and slashes are dropped. Other separators a culture may use,
+            ' such as dots or dashes, and any AM/PM marker stay in the ID. For example, a time
+            ' shown as 2:07:09 PM adds 20709PM.
+            If strCurrentCharacter <> " " And strCurrentCharacter <> ":" And strCurrentCharacter <> "/" Then
+                strTempID = strTempID & strCurrentCharacter
+            End If
+        Next
+
+        ' The computer number is appended so that two machines writing in the same second still
+        ' get different IDs. This holds only if the number differs between machines.
+        m_strNewIDNumber = strTempID & p_strComputerNumber
+
+        ' The ID only goes down to the whole second. This pause of just over one second makes sure
+        ' the next call in this process sees a later second and cannot build the same ID. Without
+        ' it, two quick calls can return identical IDs.
+        System.Threading.Thread.Sleep(1100)
+
+    End Sub
+
+End Class

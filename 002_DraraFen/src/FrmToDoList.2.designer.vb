@@ -1,0 +1,51 @@
+Partial Class FrmToDoList
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cmdExit As System.Windows.Forms.Button
+    Public WithEvents lblPrintingHeader As System.Windows.Forms.Label
+    Public WithEvents Line01 As System.Windows.Forms.Label
+    Friend WithEvents cmdPrintOtherPaper As System.Windows.Forms.Button
+    Friend WithEvents cmdPrintPerforatedPaper As System.Windows.Forms.Button
+    Friend WithEvents cmdPrintRegularPaper As System.Windows.Forms.Button
+    Friend WithEvents reportDocument1 As CrystalDecisions.CrystalReports.Engine.ReportDocument
+    Public WithEvents lblWIPHeader As System.Windows.Forms.Label
+    Public WithEvents lstReview As System.Windows.Forms.ListBox
+    Public WithEvents lblReviewsDue As System.Windows.Forms.Label
+    Public WithEvents Line02 As System.Windows.Forms.Label
+    Public WithEvents Line08 As System.Windows.Forms.Label
+    Public WithEvents Line12 As System.Windows.Forms.Label
+    Public WithEvents lstGarnishment As System.Windows.Forms.ListBox
+    Public WithEvents Line07 As System.Windows.Forms.Label
+    Public WithEvents Line13 As System.Windows.Forms.Label
+    Public WithEvents Line03 As System.Windows.Forms.Label
+    Friend WithEvents lblHeader As System.Windows.Forms.Label
+    Public WithEvents cmdGetReview As System.Windows.Forms.Button
+    Public WithEvents Line06 As System.Windows.Forms.Label
+    Public WithEvents cmdGarnishments As System.Windows.Forms.Button
+    Public WithEvents lblActiveGarnishments As System.Windows.Forms.Label
+    Public WithEvents cmdPossGarnishments As System.Windows.Forms.Button
+    Public WithEvents lblPossGarnishments As System.Windows.Forms.Label
+    Public WithEvents Line05 As System.Windows.Forms.Label
+    Public WithEvents cmdLatePayments As System.Windows.Forms.Button
+    Public WithEvents lblLatePayments As System.Windows.Forms.Label
+    Public WithEvents lstPossGarnishments As System.Windows.Forms.ListBox
+    Public WithEvents lstLatePayments As System.Windows.Forms.ListBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents cmdVerifyAddresses As System.Windows.Forms.Button
+    Public WithEvents lblVerifyAddresses1 As System.Windows.Forms.Label
+    Public WithEvents lstVerifyAddresses As System.Windows.Forms.ListBox
+    Public WithEvents lblNeedToPrint As System.Windows.Forms.Label
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents cmdExpiringSOL As System.Windows.Forms.Button
+    Public WithEvents lblSOLDue As System.Windows.Forms.Label
+    Public WithEvents cmdExpiringAgreements As System.Windows.Forms.Button
+    Public WithEvents lblAgreementsDue As System.Windows.Forms.Label
+    Public WithEvents lstExpiringSOL As System.Windows.Forms.ListBox
+    Public WithEvents lstExpiringAgreements As System.Windows.Forms.ListBox
+    Public WithEvents cmdContractsOut As System.Windows.Forms.Button
+    Public WithEvents lblContractsOut As System.Windows.Forms.Label
+    Public WithEvents lstContractsOut As System.Windows.Forms.ListBox
+    Friend WithEvents chkVerifyLeave As System.Windows.Forms.CheckBox
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cmdPrintE As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmAccount
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPTPAmount10 As TextBox
+    Friend WithEvents txtPTPAmount9 As TextBox
+    Friend WithEvents txtPTPAmount8 As TextBox
+    Friend WithEvents txtPTPAmount7 As TextBox
+    Friend WithEvents txtPTPAmount6 As TextBox
+    Friend WithEvents txtPTPAmount5 As TextBox
+    Friend WithEvents txtPTPAmount4 As TextBox
+    Friend WithEvents txtPTPAmount3 As TextBox
+    Friend WithEvents txtPTPAmount2 As TextBox
+    Friend WithEvents lbl241 As Label
+    Friend WithEvents txtPTPAmount1 As TextBox
+    Public WithEvents cmdScore2 As Button
+    Friend WithEvents PickerLetters1_1 As DateTimePicker
+    Friend WithEvents PickerLetters2_1 As DateTimePicker
+    Friend WithEvents PickerLetters1_2 As DateTimePicker
+    Friend WithEvents PickerLetters2_2 As DateTimePicker
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents LblPanelLabel As Label
+    Friend WithEvents ProgressBar3 As ProgressBar
+    Friend WithEvents PickerDebtorAddress1 As DateTimePicker
+    Friend WithEvents PickerDebtorAddress2 As DateTimePicker
+    Public WithEvents lblAccountNumber1 As Label
+    Friend WithEvents PickerPhone21 As DateTimePicker
+    Friend WithEvents PickerPhone11 As DateTimePicker
+    Friend WithEvents PickerPhone22 As DateTimePicker
+    Friend WithEvents PickerPhone12 As DateTimePicker
+    Public WithEvents Label606 As Label
+    Public WithEvents Label614 As Label
+    Public WithEvents Label613 As Label
+    Public WithEvents Label607 As Label
+    Public WithEvents Label617 As Label
+    Public WithEvents Label616 As Label
+    Public WithEvents Label615 As Label
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents Label618 As Label
+    Friend WithEvents cboGarnishees As ComboBox
+    Friend WithEvents cmdNewGarnishees As Button
+    Friend WithEvents txtGarnishee As TextBox
+    Friend WithEvents txtGarnisheeID As TextBox
+    Public WithEvents cmdDeleteAccount As Button
+    Friend WithEvents cboJudgeType As ComboBox
+    Friend WithEvents Label619 As Label
+    Friend WithEvents lbl620 As Label
+    Friend WithEvents chkPayroll011 As CheckBox
+    Friend WithEvents chkPayroll021 As CheckBox
+    Friend WithEvents chkPayroll031 As CheckBox
+    Friend WithEvents chkPayroll041 As CheckBox
+    Friend WithEvents chkPayroll051 As CheckBox
+End Class

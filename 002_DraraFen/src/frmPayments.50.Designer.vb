@@ -1,0 +1,57 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtDate75 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts75 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees75 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate75 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment75 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince75 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate75 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR75 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin75 As Label
+    Friend WithEvents txtRecoveryFees74 As TextBox
+    Friend WithEvents txtDate74 As TextBox
+    Friend WithEvents txtCourtCosts74 As TextBox
+    Friend WithEvents txtCreditorFees74 As TextBox
+    Friend WithEvents txtRebate74 As TextBox
+    Friend WithEvents txtPayment74 As TextBox
+    Public WithEvents lblInterestSince74 As Label
+    Friend WithEvents chkChangeRate74 As CheckBox
+    Friend WithEvents txtAPR74 As TextBox
+    Public WithEvents lblTotalIntPrin74 As Label
+    Friend WithEvents txtRecoveryFees73 As TextBox
+    Friend WithEvents txtDate73 As TextBox
+    Friend WithEvents txtCourtCosts73 As TextBox
+    Friend WithEvents txtCreditorFees73 As TextBox
+    Friend WithEvents txtRebate73 As TextBox
+    Friend WithEvents txtPayment73 As TextBox
+    Public WithEvents lblInterestSince73 As Label
+    Friend WithEvents chkChangeRate73 As CheckBox
+    Friend WithEvents txtAPR73 As TextBox
+    Public WithEvents lblTotalIntPrin73 As Label
+    Friend WithEvents txtRecoveryFees72 As TextBox
+    Friend WithEvents txtDate72 As TextBox
+    Friend WithEvents txtCourtCosts72 As TextBox
+    Friend WithEvents txtCreditorFees72 As TextBox
+    Friend WithEvents txtRebate72 As TextBox
+    Friend WithEvents txtPayment72 As TextBox
+    Public WithEvents lblInterestSince72 As Label
+    Friend WithEvents chkChangeRate72 As CheckBox
+    Friend WithEvents txtAPR72 As TextBox
+    Public WithEvents lblTotalIntPrin72 As Label
+    Friend WithEvents txtRecoveryFees71 As TextBox
+    Friend WithEvents txtDate71 As TextBox
+    Friend WithEvents txtCourtCosts71 As TextBox
+    Friend WithEvents txtCreditorFees71 As TextBox
+    Friend WithEvents txtRebate71 As TextBox
+    Friend WithEvents txtPayment71 As TextBox
+    Public WithEvents lblInterestSince71 As Label
+    Friend WithEvents chkChangeRate71 As CheckBox
+    Friend WithEvents txtAPR71 As TextBox
+    Public WithEvents lblTotalIntPrin71 As Label
+    Public WithEvents Label62 As Label
+    Public WithEvents lblOwedCourtCosts4 As Label
+    Public WithEvents lblOwedCreditorFees4 As Label
+    Friend WithEvents chkDelete63 As CheckBox
+End Class

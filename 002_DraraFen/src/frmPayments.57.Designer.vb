@@ -1,0 +1,55 @@
+Partial Class FrmPayments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPayment90 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince90 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate90 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR90 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin90 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees89 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate89 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts89 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees89 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate89 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment89 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince89 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate89 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR89 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin89 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees88 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate88 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts88 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees88 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate88 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment88 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince88 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate88 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR88 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin88 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees87 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate87 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts87 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees87 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate87 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment87 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince87 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate87 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR87 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin87 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees86 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate86 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts86 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees86 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate86 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment86 As System.Windows.Forms.TextBox
+    Public WithEvents lblInterestSince86 As System.Windows.Forms.Label
+    Friend WithEvents chkChangeRate86 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAPR86 As System.Windows.Forms.TextBox
+    Public WithEvents lblTotalIntPrin86 As System.Windows.Forms.Label
+    Friend WithEvents txtRecoveryFees85 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate85 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCourtCosts85 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCreditorFees85 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRebate85 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment85 As System.Windows.Forms.TextBox
+End Class
