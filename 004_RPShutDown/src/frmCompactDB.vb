@@ -101,7 +101,7 @@ Public Class frmCompactDB
                 ' If this delete fails, the rename is skipped and the compacted copy stays at
                 ' CompactBK.mdb. No flag is set, because this inner catch swallows the error.
                 Kill(sourceFile)
-                My.Computer.FileSystem.RenameFile(v_strSourceFilePath, "DraraFenData" & ".mdb")
+                File.Move(v_strSourceFilePath, sourceFile)
             Catch ex As Exception
             End Try
         Catch
@@ -185,7 +185,7 @@ Public Class frmCompactDB
                     File.Copy(sourceFile, backupFile)
                 End If
                 Kill("C:\DraraFen\" & "DraraFenH" & ".mdb")
-                My.Computer.FileSystem.RenameFile(v_strSourceFilePath, "DraraFenH" & ".mdb")
+                File.Move(v_strSourceFilePath, sourceFile)
             Catch ex As Exception
             End Try
         Catch
