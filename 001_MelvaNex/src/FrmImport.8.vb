@@ -526,7 +526,33 @@ Partial Public Class FrmImport
         Call CheckRequiredInfo()
     End Sub
 
-    Private Sub ChkCompound_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCompound.CheckedChanged
+    ''' <summary>
+    ''' Maps a spreadsheet column to a DraraFen field. The combo's number is its slot in
+    ''' m_strFieldName and names its label (cboField07 sets m_strFieldName(7) and lblField07); the
+    ''' blank entry clears the mapping.
+    ''' </summary>
+    Private Sub FieldCombos_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        cboField01.SelectedIndexChanged, cboField02.SelectedIndexChanged, cboField03.SelectedIndexChanged, cboField04.SelectedIndexChanged, cboField05.SelectedIndexChanged, cboField06.SelectedIndexChanged, _
+        cboField07.SelectedIndexChanged, cboField08.SelectedIndexChanged, cboField09.SelectedIndexChanged, cboField10.SelectedIndexChanged, cboField11.SelectedIndexChanged, cboField12.SelectedIndexChanged, _
+        cboField13.SelectedIndexChanged, cboField14.SelectedIndexChanged, cboField15.SelectedIndexChanged, cboField16.SelectedIndexChanged, cboField17.SelectedIndexChanged, cboField18.SelectedIndexChanged, _
+        cboField19.SelectedIndexChanged, cboField20.SelectedIndexChanged, cboField21.SelectedIndexChanged, cboField22.SelectedIndexChanged, cboField23.SelectedIndexChanged, cboField24.SelectedIndexChanged, _
+        cboField25.SelectedIndexChanged, cboField26.SelectedIndexChanged, cboField27.SelectedIndexChanged, cboField28.SelectedIndexChanged, cboField29.SelectedIndexChanged, cboField30.SelectedIndexChanged, _
+        cboField31.SelectedIndexChanged, cboField32.SelectedIndexChanged, cboField33.SelectedIndexChanged, cboField34.SelectedIndexChanged, cboField35.SelectedIndexChanged, cboField36.SelectedIndexChanged, _
+        cboField37.SelectedIndexChanged, cboField38.SelectedIndexChanged, cboField39.SelectedIndexChanged, cboField40.SelectedIndexChanged, cboField41.SelectedIndexChanged, cboField42.SelectedIndexChanged, _
+        cboField43.SelectedIndexChanged, cboField44.SelectedIndexChanged, cboField45.SelectedIndexChanged, cboField46.SelectedIndexChanged, cboField47.SelectedIndexChanged, cboField48.SelectedIndexChanged, _
+        cboField49.SelectedIndexChanged, cboField50.SelectedIndexChanged, cboField51.SelectedIndexChanged, cboField52.SelectedIndexChanged, cboField53.SelectedIndexChanged, cboField54.SelectedIndexChanged, _
+        cboField55.SelectedIndexChanged, cboField56.SelectedIndexChanged, cboField57.SelectedIndexChanged, cboField58.SelectedIndexChanged, cboField59.SelectedIndexChanged, cboField60.SelectedIndexChanged, _
+        cboField61.SelectedIndexChanged, cboField62.SelectedIndexChanged, cboField63.SelectedIndexChanged, cboField64.SelectedIndexChanged, cboField65.SelectedIndexChanged, cboField66.SelectedIndexChanged, _
+        cboField67.SelectedIndexChanged, cboField68.SelectedIndexChanged, cboField69.SelectedIndexChanged, cboField70.SelectedIndexChanged, cboField71.SelectedIndexChanged, cboField72.SelectedIndexChanged, _
+        cboField73.SelectedIndexChanged, cboField74.SelectedIndexChanged, cboField75.SelectedIndexChanged, cboField76.SelectedIndexChanged, cboField77.SelectedIndexChanged, cboField78.SelectedIndexChanged, _
+        cboField79.SelectedIndexChanged, cboField80.SelectedIndexChanged, cboField81.SelectedIndexChanged, cboField91.SelectedIndexChanged
+        Dim strNumber As String = Strings.Right(sender.Name, 2)
+        m_strFieldName(CShort(strNumber)) = sender.Text
+        Me.Controls.Find("lblField" & strNumber, True)(0).Text = sender.Text
+        Call CheckRequiredInfo()
+    End Sub
+
+    Private Sub ChkCompound_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCompound.CheckedChanged, txtSOL.TextChanged, txtSettlement.TextChanged, txtPrincipalPerC1.TextChanged, txtOJCFeesPerC1.TextChanged, txtCostsPerC1.TextChanged
         Call CheckRequiredInfo()
     End Sub
 

@@ -2,6 +2,18 @@ Partial Public Class FrmImport
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Heartbeat, as FrmStartUp writes it: FromApps.StillHere every 5 seconds, through m_strSQLW so a
+    ''' statement being built in m_strSQL is left alone.
+    ''' </summary>
+    Private Sub TimerStillHere_Tick(sender As Object, e As EventArgs) Handles TimerStillHere.Tick
+        TimerStillHere.Enabled = False
+        TimerStillHere.Interval = 5000
+        m_strSQLW = "UPDATE FromApps SET StillHere = '" & Now & "';"
+        WriteDataWTick()
+        TimerStillHere.Enabled = True
+    End Sub
+
+    ''' <summary>
     ''' Writes m_strSQLW through the separate W connection and command, which are not the DB1 to DB5
     ''' pairs. This makes up to three attempts.
     ''' </summary>

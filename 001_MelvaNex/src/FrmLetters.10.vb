@@ -8,6 +8,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class FrmLetters
 
   Inherits System.Windows.Forms.Form
+  Private m_shoCount As Short
   ''' <summary>
   ''' Connection routines share a pattern. On an error, Resume re-runs the statement that failed,
   ''' with no delay between attempts.

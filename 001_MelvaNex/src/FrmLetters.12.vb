@@ -6,11 +6,6 @@ Partial Public Class FrmLetters
     ''' </summary>
     Dim m_shoFirstThrough As Short
     ''' <summary>
-    ''' 1-based: element n holds the report path for list item n-1; separators, the heading and the
-    ''' mail-merge entry hold "".
-    ''' </summary>
-    Dim m_strCollectionPath() As String
-    ''' <summary>
     ''' Name of the combo that last opened a mail-merge document; set only after the document
     ''' opened.
     ''' </summary>

@@ -3,11 +3,6 @@ Partial Public Class FrmLetters
 
 #Region "variable and constant declarations"
 
-    ''' <summary>
-    ''' Holds one letter path per combo entry, shifted up by one index.
-    ''' </summary>
-    Private m_strSolicitationPath() As String
-
 #End Region
 
 #Region "functions and subs"

@@ -3,11 +3,6 @@ Partial Public Class FrmLetters
 
 #Region " Judgment Letters "
     ''' <summary>
-    ''' Indexed by combo SelectedIndex + 1, so slot 1 belongs to the first item ("Mail Merge" when
-    ''' index 0 opens the dialog), and slot 0 is never read.
-    ''' </summary>
-    Dim m_strJudgmentPath() As String
-    ''' <summary>
     ''' Fills judgment slot 1's path box from the chosen item. The first item lets staff browse to a
     ''' Word document, and the others map to fixed report files. An item with no path ends with the
     ''' path box and combo text cleared.

@@ -1,24 +1,6 @@
 Partial Public Class FrmLetters
     Inherits System.Windows.Forms.Form
 
-    'WriteData Dim
-    Private m_ConnectionW As System.Data.OleDb.OleDbConnection
-    Private m_commandW As System.Data.OleDb.OleDbCommand
-
-    ''' <summary>
-    ''' One flag per letter number, indexed by m_shoLetterNumber. The check box handler stores
-    ''' chkCreditor into the JC arrays and chkDebtor into the JD arrays.
-    ''' </summary>
-    Private m_blnNeedEnvelope1CJC() As Boolean
-    Private m_blnNeedEnvelope1CJD() As Boolean
-    Private m_blnNeedEnvelope2CJC() As Boolean
-    Private m_blnNeedEnvelope2CJD() As Boolean
-    Private m_blnNeedEnvelope1JJC() As Boolean
-    Private m_blnNeedEnvelope1JJD() As Boolean
-    Private m_blnNeedEnvelope2JJC() As Boolean
-    Private m_blnNeedEnvelope2JJD() As Boolean
-    Private m_blnNeedEnvelope1SJC() As Boolean
-
     Private m_shoLetterNumber As Short
     ''' <summary>
     ''' Selects which array pair the check box handler writes: "1C", "2C", "1J", "2J" or "1S".

@@ -6,59 +6,16 @@ Partial Public Class FrmLetters
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' One local connection plus five online ones. m_shoUseLO and m_shoUseDatabase decide which one
-    ''' a read or write uses.
-    ''' </summary>
-    Private m_Connection As System.Data.OleDb.OleDbConnection
-    Private m_ConnectionDB1 As System.Data.OleDb.OleDbConnection
-    Private m_ConnectionDB2 As System.Data.OleDb.OleDbConnection
-    Private m_ConnectionDB3 As System.Data.OleDb.OleDbConnection
-    Private m_ConnectionDB4 As System.Data.OleDb.OleDbConnection
-    Private m_ConnectionDB5 As System.Data.OleDb.OleDbConnection
-
-    ''' <summary>
-    ''' Each command pairs with the connection of the same suffix. Only CommandText is set in this
-    ''' file; the connection is whatever each command was already given.
-    ''' </summary>
-    Private m_command As System.Data.OleDb.OleDbCommand
-    Private m_commandDB1 As System.Data.OleDb.OleDbCommand
-    Private m_commandDB2 As System.Data.OleDb.OleDbCommand
-    Private m_commandDB3 As System.Data.OleDb.OleDbCommand
-    Private m_commandDB4 As System.Data.OleDb.OleDbCommand
-    Private m_commandDB5 As System.Data.OleDb.OleDbCommand
-
-
-    ''' <summary>
     ''' Shared by all reads. It is rebuilt on every ReadData that reaches a known connection, and
     ''' reused as is by the retries.
     ''' </summary>
     Private m_daDataAdapter As System.Data.OleDb.OleDbDataAdapter
 
     ''' <summary>
-    ''' Fill adds rows to whatever a table already holds, which is why ReadData clears the chosen
-    ''' table first.
-    ''' </summary>
-    Private m_recSelect As DataTable
-    Private m_recSelect1 As DataTable
-    Private m_recSelect2 As DataTable
-    Private m_recSelect_Company As DataTable
-    Private m_recSelect_Other As DataTable
-    Private m_recSelectC As DataTable
-    Private m_recSelectAcc As DataTable
-    Private m_recSelectDel As DataTable
-    Private m_recSelectP1 As DataTable
-    Private m_recSelectRI As DataTable
-
-    ''' <summary>
     ''' Zero (Nothing for a Short) means "use p_shoDataBase". Both methods reset it to zero, so a
     ''' choice of database lasts for one call only.
     ''' </summary>
     Private m_shoUseDatabase As Short
-    ''' <summary>
-    ''' Indexed by database number. A value of 1 sends the statement to the local m_Connection; any
-    ''' other value goes through OnlineSQL and DB1 to DB5.
-    ''' </summary>
-    Private m_shoUseLO() As Short
     ''' <summary>
     ''' Picks the target table in ReadData. Matching is case-insensitive, and an empty or unknown
     ''' value fills m_recSelect.

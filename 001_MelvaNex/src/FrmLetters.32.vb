@@ -7,6 +7,8 @@ Partial Public Class FrmLetters
 
     Inherits System.Windows.Forms.Form
 
+    Private m_daDataAdapterOnline As System.Data.OleDb.OleDbDataAdapter
+
     ''' <summary>
     ''' Sends m_strSQL to one of five databases as a non-query, with up to three attempts.
     ''' m_lngReturn receives the row count from ExecuteNonQuery.

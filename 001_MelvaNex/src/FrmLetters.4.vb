@@ -49,6 +49,7 @@ Partial Public Class FrmLetters
     ''' preferences screen. Any other value means the app is shutting down from here.
     ''' </summary>
     Private Sub FrmPreferences_FormClosed(eventSender As Object, eventArgs As FormClosedEventArgs) Handles Me.FormClosed
+        Dim strSQL As String
         ' Set before the branch so both the return path and the shutdown path record this screen
         ' as "letters".
         p_strFromScreen = "letters"

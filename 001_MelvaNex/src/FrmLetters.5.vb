@@ -1,6 +1,8 @@
 Partial Public Class FrmLetters
     Inherits Form
 #Region "Declarations"
+    Private m_strUserId As String
+    Private m_shoAccessChanged As Short
     ''' <summary>
     ''' Loads every letter setting for the office database chosen by p_shoDataBase into this form.
     ''' It reads NeedEnvelopes, PreferencesCollections, PreferencesJudgments,

@@ -6,6 +6,8 @@ Imports System.Data.OleDb
 Partial Public Class FrmLetters
     Inherits System.Windows.Forms.Form
 
+    Private m_shoIsRPT As Short
+
     ''' <summary>
     ''' Blank becomes 0; bad text is emptied and focus returns to the field, so the next leave
     ''' stores 0 unless a number is typed.

@@ -23,7 +23,7 @@ Partial Class FrmMDRecords
     Friend WithEvents txtBatchSearch As TextBox
     Friend WithEvents cmdHide As Button
     Public WithEvents cmdStats As Button
-    Public WithEvents cmdHank As Button
+    Public WithEvents cmdGarrinix As Button
     Friend WithEvents Label11 As Label
     Friend WithEvents txtBatchNumber As TextBox
     Friend WithEvents rdoAfter As RadioButton

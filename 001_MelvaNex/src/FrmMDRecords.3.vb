@@ -43,7 +43,7 @@ Partial Public Class FrmMDRecords
             'do not change
         ElseIf p_strCompanyID = p_strHankID Then
             m_strDatabase = "MarylandDataClient"
-            cmdHank.Visible = True
+            cmdGarrinix.Visible = True
         End If
 
         If m_strDatabase = "" Then
@@ -63,7 +63,7 @@ Partial Public Class FrmMDRecords
         cmdMain1.BackColor = p_clrBackColorDefault
         cmdMain2.BackColor = p_clrBackColorDefault
         cmdProcess.BackColor = p_clrBackColorDefault
-        cmdHank.BackColor = p_clrBackColorDefault
+        cmdGarrinix.BackColor = p_clrBackColorDefault
         cmdProcessSkip.BackColor = p_clrBackColorDefault
         cmdProcessDelete.BackColor = p_clrBackColorDefault
         cmdProcDone.BackColor = p_clrBackColorDefault
@@ -83,7 +83,7 @@ Partial Public Class FrmMDRecords
         cmdMain1.ForeColor = p_clrFontColorDefault
         cmdMain2.ForeColor = p_clrFontColorDefault
         cmdProcess.ForeColor = p_clrFontColorDefault
-        cmdHank.ForeColor = p_clrFontColorDefault
+        cmdGarrinix.ForeColor = p_clrFontColorDefault
         cmdProcDone.ForeColor = p_clrFontColorDefault
         cmdCorporate.ForeColor = p_clrFontColorDefault
         cmdProcessCorporation.ForeColor = p_clrFontColorDefault
@@ -98,7 +98,7 @@ Partial Public Class FrmMDRecords
         End If
     End Sub
     Private Sub CommandButtons_MouseLeave(ByVal Sender As Object, ByVal e As System.EventArgs) Handles cmdHide.MouseLeave, cmdFind.MouseLeave, _
-            cmdStats.MouseLeave, cmdHank.MouseLeave, _
+            cmdStats.MouseLeave, cmdGarrinix.MouseLeave, _
             cmdCorporate.MouseLeave, cmdProcessCorporation.MouseLeave, cmdProcDone.MouseLeave, _
             cmdProcessSkip.MouseLeave, cmdProcessDelete.MouseLeave, cmdProcess.MouseLeave, cmdMain.MouseLeave, _
             cmdDelete.MouseLeave, cmdSave.MouseLeave, cmdMain1.MouseLeave, cmdMain2.MouseLeave, cmdSkip.MouseLeave, _
@@ -113,7 +113,7 @@ Partial Public Class FrmMDRecords
     Private Sub CommandButtons_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdFind.MouseMove, cmdHide.MouseMove, _
             cmdCorporate.MouseMove, cmdProcessCorporation.MouseMove, cmdProcDone.MouseMove, _
             cmdProcessSkip.MouseMove, cmdProcessDelete.MouseMove, cmdProcess.MouseMove, cmdStats.MouseMove, _
-            cmdDelete.MouseMove, cmdSave.MouseMove, cmdMain2.MouseMove, cmdMain1.MouseMove, cmdMain.MouseMove, cmdHank.MouseMove, cmdSkip.MouseMove, _
+            cmdDelete.MouseMove, cmdSave.MouseMove, cmdMain2.MouseMove, cmdMain1.MouseMove, cmdMain.MouseMove, cmdGarrinix.MouseMove, cmdSkip.MouseMove, _
             cmdSearch.MouseMove, cmdExit.MouseMove
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Hand

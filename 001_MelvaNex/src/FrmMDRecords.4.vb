@@ -183,10 +183,10 @@ DiaErr1:
 		End If
 		If lstMain.Items.Count > 0 Then
 			cmdProcess.Enabled = True
-			cmdHank.Enabled = True
+			cmdGarrinix.Enabled = True
 		Else
 			cmdProcess.Enabled = False
-			cmdHank.Enabled = False
+			cmdGarrinix.Enabled = False
 		End If
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 	End Sub
@@ -453,7 +453,7 @@ DiaErr1:
 		cmdMain2.Enabled = False
 		cmdSave.Enabled = False
 		cmdProcess.Enabled = False
-		cmdHank.Enabled = False
+		cmdGarrinix.Enabled = False
 		cmdProcessSkip.Enabled = False
 		cmdProcessDelete.Enabled = False
 		cmdProcDone.Enabled = False

@@ -68,7 +68,7 @@ Partial Public Class FrmMDRecords
 				' and then "345". With no '#', InStr gives 0, Right returns the whole string, and
 				' the loop ends after one pass.
 				Do 
-					strKey = Right(strKey, Len(strKey) - InStr(strKey, "#"))
+					strKey = Strings.Right(strKey, Len(strKey) - InStr(strKey, "#"))
 				Loop While InStr(strKey, "#") <> 0
 				strSQL = "DELETE FROM " & m_strDatabase
                 strSQL += " WHERE AutoNumber = ?;"
@@ -102,7 +102,7 @@ Partial Public Class FrmMDRecords
 				System.Windows.Forms.Application.DoEvents()
 				strKey = lstSkip.Items.Item(X)
 				Do 
-					strKey = Right(strKey, Len(strKey) - InStr(strKey, "#"))
+					strKey = Strings.Right(strKey, Len(strKey) - InStr(strKey, "#"))
 				Loop While InStr(strKey, "#") <> 0
 				
 				strSQL = "UPDATE " & m_strDatabase
@@ -134,7 +134,7 @@ Partial Public Class FrmMDRecords
                 System.Windows.Forms.Application.DoEvents()
 				strKey = lstCorporation.Items.Item(X)
 				Do 
-					strKey = Right(strKey, Len(strKey) - InStr(strKey, "#"))
+					strKey = Strings.Right(strKey, Len(strKey) - InStr(strKey, "#"))
 				Loop While InStr(strKey, "#") <> 0
 				
 				strSQL = "UPDATE " & m_strDatabase
@@ -182,7 +182,7 @@ Partial Public Class FrmMDRecords
 				System.Windows.Forms.Application.DoEvents()
 				strKey = lstMain.Items.Item(X)
 				Do 
-					strKey = Right(strKey, Len(strKey) - InStr(strKey, "#"))
+					strKey = Strings.Right(strKey, Len(strKey) - InStr(strKey, "#"))
 				Loop While InStr(strKey, "#") <> 0
 				
 				strSQL = "UPDATE " & m_strDatabase
@@ -232,7 +232,7 @@ Partial Public Class FrmMDRecords
             txtBatchNumber.Focus()
 		End If
 	End Sub
-	Private Sub cmdHank_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHank.Click
+	Private Sub cmdHank_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGarrinix.Click
 		m_shoProcess = 2
 		ProcessToMailMerge()
 	End Sub

@@ -356,8 +356,8 @@ Err_Renamed:
             End Try
             ' Only the first row is read; any further rows are ignored.
             If m_recSelect1W.Rows.Count > 0 Then
-                strR = Trim(m_recSelect1W.Rows(0).Item("pw_shoAlexTest").ToString)
-                p_shoBrianTest = Val(strR)
+                strR = Trim(m_recSelect1W.Rows(0).Item("pw_shoBrisanixTest").ToString)
+                p_shoBrisanixTest = Val(strR)
                 strR = Trim(m_recSelect1W.Rows(0).Item("pw_shoNameLengthMain").ToString)
                 p_shoNameLengthMain = Val(strR)
                 strR = Trim(m_recSelect1W.Rows(0).Item("pw_shoTimer").ToString)
@@ -370,8 +370,8 @@ Err_Renamed:
                 p_dblWidthPer = Val(strR)
                 strR = Trim(m_recSelect1W.Rows(0).Item("pw_shoMaster").ToString)
                 p_shoMaster = Val(strR)
-                p_strBrianID = Trim(m_recSelect1W.Rows(0).Item("pw_strAlexID").ToString)
-                p_strHankID = Trim(m_recSelect1W.Rows(0).Item("pw_strSamID").ToString)
+                p_strBrisanixID = Trim(m_recSelect1W.Rows(0).Item("pw_strBrisanixID").ToString)
+                p_strHankID = Trim(m_recSelect1W.Rows(0).Item("pw_strHankID").ToString)
                 p_strConnectionString = Trim(m_recSelect1W.Rows(0).Item("pw_strConnectionString").ToString)
                 p_strPathPath = Trim(m_recSelect1W.Rows(0).Item("pw_strPathPath").ToString)
                 p_strMainPassword = Trim(m_recSelect1W.Rows(0).Item("pw_strMainPassword").ToString)

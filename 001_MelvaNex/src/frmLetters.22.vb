@@ -3,8 +3,6 @@ Imports System.Data.OleDb
 Partial Public Class FrmLetters
     Inherits System.Windows.Forms.Form
 
-    Dim m_Connection4 As OleDbConnection
-
     ''' <summary>
     ''' Builds the online sample URL from the selected list entry and opens it with the default
     ''' handler. Nothing opens while no entry is selected.

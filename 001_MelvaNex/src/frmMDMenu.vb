@@ -94,7 +94,7 @@ Public Class FrmMDMenu
         End If
 
         If p_strCompanyID <> p_strBrisanixID Then
-            If p_strCompanyID = p_strGarrinixID Then
+            If p_strCompanyID = p_strHankID Then
                 m_strDatabase = "MarylandDataGarrinix"
             Else
                 ' Closing here runs FormClosed with m_shoWhereToGo still 0, which writes the
@@ -110,7 +110,7 @@ Public Class FrmMDMenu
             End If
         End If
 
-        If p_strCompanyID = p_strGarrinixID Then
+        If p_strCompanyID = p_strHankID Then
             m_shoDatabase = 1
         End If
 
@@ -1159,7 +1159,7 @@ MyErrorHandler:
         ' shown.
         If p_strCompanyID = p_strBrisanixID Then
             If m_strDatabase = "MarylandDataGarrinix" Then
-                m_strCompanyID = p_strGarrinixID
+                m_strCompanyID = p_strHankID
                 m_shoDatabase = 2
             End If
         End If
