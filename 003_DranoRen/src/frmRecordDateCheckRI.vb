@@ -103,7 +103,7 @@ Public Class frmRecordDateCheckRI
 
         ' When this global flag is 1, the form is shown normally and in the taskbar. Otherwise it
         ' stays hidden, and the designer already starts it minimized and out of the taskbar.
-        If p_shoShowBrian = 1 Then
+        If p_shoShowBrisanix = 1 Then
             Show()
             ShowInTaskbar = True
             WindowState = FormWindowState.Normal

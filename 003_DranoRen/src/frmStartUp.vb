@@ -482,12 +482,14 @@ Public Class frmStartUp
             End If
         Next
         ' The stall checks in StatusTimer measure from these stamps, so they are set to the
-        ' current time before frmSyncRI starts.
+        ' current time before frmSyncRI, frmSyncRI2 and frmSyncRIH start.
         p_dteSyncOther = Now
         p_dteSyncRI = Now
         p_dteSyncRI2 = Now
         p_dteSyncRIH = Now
         frmSyncRI.Show()
+        frmSyncRI2.Show()
+        frmSyncRIH.Show()
 
         ' StatusTimer starts the status and count cycle. TimerSyncCount is enabled only by
         ' StatusTimer.
@@ -543,7 +545,7 @@ Public Class frmStartUp
                 ' WriteOnlineSyncCount and ReadOnlineSyncCount use.
                 m_shoUseSyncCount = lngUse1
                 If p_strOnlineID(lngUse1) > "" Then
-                    For lngUse2 = 1 To 3
+                    For lngUse2 = 1 To 5
                         Label19.Text = "SyncCount Time = " & Now
                         Application.DoEvents()
                         If p_shoNormalClose = 0 Then
@@ -610,8 +612,8 @@ Public Class frmStartUp
                             ' counted. The total per database drives the m_shoUseLO flags below.
                             lngCountTotalSync(lngUse1) = lngCountTotalSync(lngUse1) + m_recSelectSyncCount.Rows.Count
                             ' lngDoneReCheck is indexed by (database, bucket). Bucket 3 collects
-                            ' DranoRenDeleteA and DranoRenWipe rows and bucket 1 collects DranoRenRI
-                            ' rows.
+                            ' DranoRenDeleteA and DranoRenWipe rows and bucket 1 collects DranoRenRI,
+                            ' DranoRenRI2 and DranoRenRIH rows.
                             lngDoneReCheck(lngUse1, shoUseLO) = lngDoneReCheck(lngUse1, shoUseLO) + m_recSelectSyncCount.Rows.Count
 
                             ' A row is released (Tagged and TagTime cleared) only when it still
@@ -656,7 +658,7 @@ Public Class frmStartUp
 
         ' This is the same four steps against the main database, without an OnlineID filter.
         ' Counts go to row 6.
-        For lngUse1 = 1 To 3
+        For lngUse1 = 1 To 5
             Label19.Text = "SyncCount Time = " & Now
             Application.DoEvents()
             If p_shoNormalClose = 0 Then
@@ -777,8 +779,8 @@ Public Class frmStartUp
         lblSyncOther.Text = "SyncOther Database " & p_strSyncOther & " : Count " & lngDoneReCheck(Val(p_strSyncOther), 3)
 
         lblSyncRITime.Text = "SyncRI Time = " & p_dteSyncRI
-        ' Bucket 1 holds DranoRenRI rows. The database number comes from p_strSyncRI and follows the
-        ' same 0 to 15 limit.
+        ' Bucket 1 holds DranoRenRI, RI2 and RIH rows. The database number comes from p_strSyncRI
+        ' and follows the same 0 to 15 limit.
         lblSyncRI.Text = "SyncRI Database " & p_strSyncRI & " : Count " & lngDoneReCheck(Val(p_strSyncRI), 1)
 
         lblSyncRI2Time.Text = ""
@@ -960,10 +962,7 @@ Public Class frmStartUp
         Dim shoJustOnce As Short
         Dim dteBeginOnce As Date
         Dim blnShowSync As Boolean
-        Dim lngShoDoRecordDateCheck As Short
         Dim strRPSything As String
-
-        lngShoDoRecordDateCheck = 0
 
         StatusTimer.Enabled = False
         TimerSyncCount.Enabled = False
@@ -1225,13 +1224,15 @@ Public Class frmStartUp
 
         Application.DoEvents()
 
-        If lngShoDoRecordDateCheck = 1 Then
+        ' frmSyncRI2 and frmSyncRIH are restarted like frmSyncRI.
+        If p_shoRecordCheckRunningRI = 0 And p_shoRecordCheckRunningID = 0 And p_shoRecordCheckRunningA = 0 Then
             Application.DoEvents()
             lngTimerCount = DateDiff(DateInterval.Minute, p_dteSyncRI2, dteSyncTime)
             If lngTimerCount > 3 Then
                 frmSyncRI2.Close()
                 Thread.Sleep(4000)
                 p_shoCloseSyncRI2 = 0
+                frmSyncRI2.Show()
                 m_strFormShutDown = "frmSyncRI2 Shut Down"
             End If
             lngTimerCount = DateDiff(DateInterval.Minute, p_dteSyncRIH, dteSyncTime)
@@ -1239,6 +1240,7 @@ Public Class frmStartUp
                 frmSyncRIH.Close()
                 Thread.Sleep(4000)
                 p_shoCloseSyncRIH = 0
+                frmSyncRIH.Show()
                 m_strFormShutDown = "frmSyncRIH Shut Down"
             End If
         End If

@@ -107,14 +107,6 @@ Partial Public Class frmSyncRI2
         End If
 
     End Sub
-    ''' <summary>
-    ''' Doubles single quotes so a value fits inside a quoted SQL literal; O'Neil becomes O''Neil.
-    ''' Nothing becomes an empty string. This is not for unquoted numbers or identifiers.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal strValue As String) As String
-        If strValue Is Nothing Then Return String.Empty
-        Return strValue.Replace("'", "''")
-    End Function
     Private Sub GetConnectionDB1H()
         ' Once any connection has failed three times, every GetConnection method returns here
         ' without trying. The connection stays closed until p_shoNoConnection is reset elsewhere.

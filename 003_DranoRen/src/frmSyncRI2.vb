@@ -115,6 +115,7 @@ Partial Public Class frmSyncRI2
     Private Sub DranoRenRI2_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         Me.Hide()
 
+        TimerCheck4ShutDown.Enabled = True
         TimerCallSub.Enabled = True
 
     End Sub

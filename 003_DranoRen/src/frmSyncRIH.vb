@@ -195,6 +195,7 @@ Partial Public Class frmSyncRIH
         ' the form is up.
         Me.Hide()
 
+        TimerCheck4ShutDown.Enabled = True
         TimerCallSub.Enabled = True
 
     End Sub
