@@ -1,6 +1,7 @@
 ''' <summary>
-''' A fresh data folder laid out by db/layout.sh, made the working folder, as the README's start
-''' commands do: the programs open C:\DraraFen\… as files of that literal name in it.
+''' A fresh data folder prepared as the README's start command prepares it (start.sh prepare: the
+''' databases laid out by db/layout.sh, the built programs beside them), made the working folder:
+''' the programs open C:\DraraFen\... as files of that literal name in it.
 ''' </summary>
 Public Class DataFolder
     Implements IDisposable
@@ -20,7 +21,7 @@ Public Class DataFolder
 
     Public Sub New()
         Dir = Path.Combine(Path.GetTempPath(), "suite-" & Guid.NewGuid().ToString("N"))
-        Run("bash", """" & Path.Combine(RepoRoot, "db", "layout.sh") & """ """ & Dir & """")
+        Run("bash", """" & Path.Combine(RepoRoot, "start.sh") & """ prepare """ & Dir & """")
         m_strOldDir = Environment.CurrentDirectory
         Environment.CurrentDirectory = Dir
     End Sub
