@@ -2,6 +2,64 @@ Partial Public Class FrmAccount
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Hold the trimmed, quote-doubled copies of the first debtor's fields built by CheckDebtor1.
+    ''' </summary>
+    Dim m_strTxtD_LAST_NAME1 As String
+    Dim m_strTxtD_FIRST_NAME1 As String
+    Dim m_strTxtD_MAILNAME1 As String
+    Dim m_strTxtD_Name4Court1 As String
+    Dim m_strTxtD_ADDRESS1 As String
+    Dim m_strTxtD_CITY1 As String
+    Dim m_strTxtD_State1 As String
+    Dim m_strTxtD_Zip1 As String
+    Dim m_strTxtLandlord1 As String
+    Dim m_strTxtCountyResidence1 As String
+    Dim m_strTxtD_PHONE11 As String
+    Dim m_strTxtD_PHONE21 As String
+    Dim m_strTxtD_SSN1 As String
+    Dim m_strTxtD_EMAIL1 As String
+    Dim m_strTxtD_DL1 As String
+    Dim m_strTxtD_DL_STATE1 As String
+    Dim m_strTxtScore11 As String
+    Dim m_strTxtScore21 As String
+    Dim m_strTxtAKA1 As String
+    Dim m_strTxtD_SPOUSE_NAME1 As String
+    Dim m_strTxtD_SPOUSE_SSN1 As String
+    Dim m_strTxtD_SPOUSE_DL1 As String
+    Dim m_strTxtD_SPOUSE_DL_STATE1 As String
+    Dim m_strTxtENAME1 As String
+    Dim m_strTxtEADDRESS1 As String
+    Dim m_strTxtEPHONE1 As String
+    Dim m_strTxtEContact_Name1 As String
+    Dim m_strTxtBANKNAME11 As String
+    Dim m_strTxtBADDRESS11 As String
+    Dim m_strTxtBankPhone11 As String
+    Dim m_strTxtROUTINGNUMBER11 As String
+    Dim m_strTxtACCOUNT11 As String
+    Dim m_strTxtBANKNAME21 As String
+    Dim m_strTxtBADDRESS21 As String
+    Dim m_strTxtBankPhone21 As String
+    Dim m_strTxtROUTINGNUMBER21 As String
+    Dim m_strTxtACCOUNT21 As String
+    Dim m_strTxtASSETS11 As String
+    Dim m_strTxtASSETS21 As String
+    Dim m_strTxtOTHER11 As String
+    Dim m_strTxtOTHER21 As String
+    Dim m_strTxtOTHER31 As String
+    Dim m_strTxtOTHER41 As String
+    Dim m_strTxtDebtorRemarks1 As String
+    Dim m_strTxtUserDefinedD11 As String
+    Dim m_strTxtUserDefinedD12 As String
+    Dim m_strTxtUserDefinedD13 As String
+    Dim m_strTxtUserDefinedD14 As String
+    Dim m_strTxtUserDefinedD15 As String
+    Dim m_strTxtUserDefinedD16 As String
+    Dim m_strTxtUserDefinedD17 As String
+    Dim m_strTxtUserDefinedD18 As String
+    Dim m_strTxtUserDefinedD19 As String
+    Dim m_strTxtUserDefinedD110 As String
+
+    ''' <summary>
     ''' Prepares the form for saving. New notes are stamped onto the top of the remarks, and an
     ''' empty court name is filled from the mailing name. Then every field is copied into its m_str
     ''' member, trimmed and with each single quote doubled. The text boxes keep what was typed,

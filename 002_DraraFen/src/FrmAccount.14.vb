@@ -5,6 +5,64 @@ Partial Public Class FrmAccount
     Inherits Form
 
     ''' <summary>
+    ''' Hold the trimmed, quote-doubled copies of the second debtor's fields built by CheckDebtor2.
+    ''' </summary>
+    Dim m_strTxtD_LAST_NAME2 As String
+    Dim m_strTxtD_FIRST_NAME2 As String
+    Dim m_strTxtD_MAILNAME2 As String
+    Dim m_strTxtD_Name4Court2 As String
+    Dim m_strTxtD_ADDRESS2 As String
+    Dim m_strTxtD_CITY2 As String
+    Dim m_strTxtD_State2 As String
+    Dim m_strTxtD_Zip2 As String
+    Dim m_strTxtLandlord2 As String
+    Dim m_strTxtCountyResidence2 As String
+    Dim m_strTxtD_PHONE12 As String
+    Dim m_strTxtD_PHONE22 As String
+    Dim m_strTxtD_SSN2 As String
+    Dim m_strTxtD_EMAIL2 As String
+    Dim m_strTxtD_DL2 As String
+    Dim m_strTxtD_DL_STATE2 As String
+    Dim m_strTxtScore12 As String
+    Dim m_strTxtScore22 As String
+    Dim m_strTxtAKA2 As String
+    Dim m_strTxtD_SPOUSE_NAME2 As String
+    Dim m_strTxtD_SPOUSE_SSN2 As String
+    Dim m_strTxtD_SPOUSE_DL2 As String
+    Dim m_strTxtD_SPOUSE_DL_STATE2 As String
+    Dim m_strTxtENAME2 As String
+    Dim m_strTxtEADDRESS2 As String
+    Dim m_strTxtEPHONE2 As String
+    Dim m_strTxtEContact_Name2 As String
+    Dim m_strTxtBANKNAME12 As String
+    Dim m_strTxtBADDRESS12 As String
+    Dim m_strTxtBankPhone12 As String
+    Dim m_strTxtROUTINGNUMBER12 As String
+    Dim m_strTxtACCOUNT12 As String
+    Dim m_strTxtBANKNAME22 As String
+    Dim m_strTxtBADDRESS22 As String
+    Dim m_strTxtBankPhone22 As String
+    Dim m_strTxtROUTINGNUMBER22 As String
+    Dim m_strTxtACCOUNT22 As String
+    Dim m_strTxtASSETS12 As String
+    Dim m_strTxtASSETS22 As String
+    Dim m_strTxtOTHER12 As String
+    Dim m_strTxtOTHER22 As String
+    Dim m_strTxtOTHER32 As String
+    Dim m_strTxtOTHER42 As String
+    Dim m_strTxtDebtorRemarks2 As String
+    Dim m_strTxtUserDefinedD21 As String
+    Dim m_strTxtUserDefinedD22 As String
+    Dim m_strTxtUserDefinedD23 As String
+    Dim m_strTxtUserDefinedD24 As String
+    Dim m_strTxtUserDefinedD25 As String
+    Dim m_strTxtUserDefinedD26 As String
+    Dim m_strTxtUserDefinedD27 As String
+    Dim m_strTxtUserDefinedD28 As String
+    Dim m_strTxtUserDefinedD29 As String
+    Dim m_strTxtUserDefinedD210 As String
+
+    ''' <summary>
     ''' Prepares the second debtor's form for saving. Any new note is stamped and put on top of the
     ''' remarks, and an empty court name is filled from the mailing name. Each field is then trimmed
     ''' and copied into its m_ member with every apostrophe doubled. Nothing is written to the

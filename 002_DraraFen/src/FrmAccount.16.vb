@@ -6,6 +6,42 @@ Imports Microsoft.Office.Interop.Word
 Imports IWshRuntimeLibrary
 Partial Public Class FrmAccount
     Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Hold the trimmed, quote-doubled copies of the expense and non-expense memos.
+    ''' </summary>
+    Dim m_strTxtExpenseMemo1 As String
+    Dim m_strTxtExpenseMemo2 As String
+    Dim m_strTxtExpenseMemo3 As String
+    Dim m_strTxtExpenseMemo4 As String
+    Dim m_strTxtExpenseMemo5 As String
+    Dim m_strTxtExpenseMemo6 As String
+    Dim m_strTxtExpenseMemo7 As String
+    Dim m_strTxtExpenseMemo8 As String
+    Dim m_strTxtExpenseMemo9 As String
+    Dim m_strTxtExpenseMemo10 As String
+    Dim m_strTxtExpenseMemo11 As String
+    Dim m_strTxtExpenseMemo12 As String
+    Dim m_strTxtExpenseMemo13 As String
+    Dim m_strTxtExpenseMemo14 As String
+    Dim m_strTxtExpenseMemo15 As String
+    Dim m_strTxtExpenseMemo16 As String
+    Dim m_strTxtExpenseMemo17 As String
+    Dim m_strTxtExpenseMemo18 As String
+    Dim m_strTxtNonExpenseMemo1 As String
+    Dim m_strTxtNonExpenseMemo2 As String
+    Dim m_strTxtNonExpenseMemo3 As String
+    Dim m_strTxtNonExpenseMemo4 As String
+    Dim m_strTxtNonExpenseMemo5 As String
+    Dim m_strTxtNonExpenseMemo6 As String
+    Dim m_strTxtNonExpenseMemo7 As String
+    Dim m_strTxtNonExpenseMemo8 As String
+    Dim m_strTxtNonExpenseMemo9 As String
+    Dim m_strTxtNonExpenseMemo10 As String
+    Dim m_strTxtNonExpenseMemo11 As String
+    Dim m_strTxtNonExpenseMemo12 As String
+    Dim m_strTxtNonExpenseMemo13 As String
+    Dim m_strTxtNonExpenseMemo14 As String
 #Region "Subs"
     ''' <summary>
     ''' Copies each expense and non-expense memo into its matching m_ field, trimmed, with every

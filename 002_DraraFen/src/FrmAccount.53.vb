@@ -11,14 +11,6 @@ Imports CrystalDecisions.Shared
 Partial Public Class FrmAccount
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Doubles each single quote so the value can sit inside a '...' SQL literal, so it's becomes
-    ''' it''s. Every text value below goes through this. Values built with CDec, CDate or
-    ''' FormatCurrency are concatenated without it.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal strValue As String) As String
-        Return Replace(strValue, "'", "''")
-    End Function
-    ''' <summary>
     ''' Copies the current account in three steps: creditor, then judgment, then payment record.
     ''' Each step reads its row through ReadData, deletes the matching row through the write
     ''' connection, then inserts the copy. A step runs only when its SELECT returns a row, and only

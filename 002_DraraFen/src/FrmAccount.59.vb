@@ -5,6 +5,12 @@ Imports System.Windows.Forms.ComponentModel.Com2Interop
 Partial Public Class FrmAccount
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Hold the trimmed, quote-doubled copies of the debtors' notes.
+    ''' </summary>
+    Dim m_strTxtNotes1 As String
+    Dim m_strTxtNotes2 As String
+
 #Region "Update Checks"
     Private Sub CheckLetterTable()
 

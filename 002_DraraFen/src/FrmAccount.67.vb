@@ -553,7 +553,7 @@ Partial Public Class FrmAccount
                 Case Is = 4
                     l_strSQL = "UPDATE DefinedFields SET"
                     'Now what if a principal wrote it, as if from Company
-                    If p_strOnlineID(p_shoDataBase) = p_strGarrinixID Or p_strOnlineID(p_shoDataBase) = p_strFensabexID Then
+                    If p_strOnlineID(p_shoDataBase) = p_strHankID Or p_strOnlineID(p_shoDataBase) = p_strFensabexID Then
                         l_strUserDefined30 = "Northwind Holdings, LLC dba Contoso Collections"
                         Dim l_shoMax1 As Short
                         Dim l_strList() As String
@@ -569,7 +569,7 @@ Partial Public Class FrmAccount
                             If l_datAA < l_datBB Then
                                 l_strUserDefined30 = "Contoso Collections II"
                             End If
-                            l_strArray1 = Left$(Trim$(m_strAccountNumber), 4)
+                            l_strArray1 = Strings.Left$(Trim$(m_strAccountNumber), 4)
                             If l_strArray1 = "0601" Or l_strArray1 = "0602" Or UCase(Trim$(txtCounty.Text)) = UCase("Montgomery County") Then
                                 l_strUserDefined30 = "Northwind Holdings, LLC dba Contoso Collections"
                             End If
@@ -586,7 +586,7 @@ Partial Public Class FrmAccount
                         l_strList(3) = "0602"
                         l_strList(4) = "0501"
                         l_strList(5) = "0502"
-                        l_strArray1 = Left$(Trim$(m_strAccountNumber), 4)
+                        l_strArray1 = Strings.Left$(Trim$(m_strAccountNumber), 4)
                         For l_shoCounter1 = 1 To l_shoMax1
                             If UCase(l_strList(l_shoCounter1)) = UCase(l_strArray1) Then
                                 l_shoSaveIt = 0
@@ -604,7 +604,7 @@ Partial Public Class FrmAccount
                         Next
                         If l_shoSaveIt = 1 Then
                             'This is a principal signing off for Company
-                            l_strUserDefined14 = p_strGarrinixSignature
+                            l_strUserDefined14 = p_strHankSignature
                             l_strUserDefined15 = p_strFensabexSignature
                         End If
 

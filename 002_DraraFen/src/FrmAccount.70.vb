@@ -82,7 +82,7 @@ Partial Public Class FrmAccount
             txtCourtAddress.Text = Trim(txtCourtAddress.Text)
             ' The cut to 80 characters can leave a trailing space, so the text is trimmed again.
             If Len(txtCourtAddress.Text) > 80 Then
-                txtCourtAddress.Text = Trim(Left(txtCourtAddress.Text, 80))
+                txtCourtAddress.Text = Trim(Strings.Left(txtCourtAddress.Text, 80))
             End If
             If strPrefix > "" Then
                 txtCountyPrefix.Text = strPrefix
@@ -294,7 +294,7 @@ Handles lstGarnishmentList.DoubleClick
         ' is kept whole.
         strID = sender.Text
         Do
-            strID = Right(strID, Len(strID) - InStr(strID, "#"))
+            strID = Strings.Right(strID, Len(strID) - InStr(strID, "#"))
         Loop While InStr(strID, "#") <> 0
         ' Double-clicking the garnishment that is already open does nothing.
         If strID = txtGarnishmentID.Text Then
@@ -477,7 +477,7 @@ Handles CmdDeleteGarn.Click
                     strSnapAddress = strSnapAddress & " " & Trim(txtD_Zip1.Text)
                     ' The combined address is capped at 60 characters.
                     If Len(strSnapAddress) > 60 Then
-                        strSnapAddress = Left(strSnapAddress, 60)
+                        strSnapAddress = Strings.Left(strSnapAddress, 60)
                     End If
                     txtDebtorAddress1.Text = strSnapAddress
                     txtDebtorSSN1.Text = Trim(txtD_SSN1.Text)
@@ -485,7 +485,7 @@ Handles CmdDeleteGarn.Click
                     ' The last four digits are filled only when the SSN has at least four
                     ' characters.
                     If Len(txtDebtorSSN1.Text) > 3 Then
-                        txtLast4SSN1.Text = Right(txtDebtorSSN1.Text, 4)
+                        txtLast4SSN1.Text = Strings.Right(txtDebtorSSN1.Text, 4)
                     End If
                     txtDOB1.Text = txtD_DOB1.Text
                     txtDebtorID1.Text = txtIdNumber1.Text
@@ -497,13 +497,13 @@ Handles CmdDeleteGarn.Click
                     strSnapAddress = strSnapAddress & ", " & Trim(txtD_State2.Text)
                     strSnapAddress = strSnapAddress & " " & Trim(txtD_Zip2.Text)
                     If Len(strSnapAddress) > 60 Then
-                        strSnapAddress = Left(strSnapAddress, 60)
+                        strSnapAddress = Strings.Left(strSnapAddress, 60)
                     End If
                     txtDebtorAddress1.Text = strSnapAddress
                     txtDebtorSSN1.Text = Trim(txtD_SSN2.Text)
                     txtLast4SSN1.Text = ""
                     If Len(txtDebtorSSN1.Text) > 3 Then
-                        txtLast4SSN1.Text = Right(txtDebtorSSN1.Text, 4)
+                        txtLast4SSN1.Text = Strings.Right(txtDebtorSSN1.Text, 4)
                     End If
                     txtDOB1.Text = txtD_DOB2.Text
                     txtDebtorID1.Text = txtIdNumber2.Text
@@ -525,13 +525,13 @@ Handles CmdDeleteGarn.Click
                     strSnapAddress = strSnapAddress & ", " & Trim(txtD_State1.Text)
                     strSnapAddress = strSnapAddress & " " & Trim(txtD_Zip1.Text)
                     If Len(strSnapAddress) > 60 Then
-                        strSnapAddress = Left(strSnapAddress, 60)
+                        strSnapAddress = Strings.Left(strSnapAddress, 60)
                     End If
                     txtDebtorAddress2.Text = strSnapAddress
                     txtDebtorSSN2.Text = Trim(txtD_SSN1.Text)
                     txtLast4SSN2.Text = ""
                     If Len(txtDebtorSSN2.Text) > 3 Then
-                        txtLast4SSN2.Text = Right(txtDebtorSSN2.Text, 4)
+                        txtLast4SSN2.Text = Strings.Right(txtDebtorSSN2.Text, 4)
                     End If
                     txtDOB2.Text = txtD_DOB1.Text
                     txtDebtorID2.Text = txtIdNumber1.Text
@@ -543,13 +543,13 @@ Handles CmdDeleteGarn.Click
                     strSnapAddress = strSnapAddress & ", " & Trim(txtD_State2.Text)
                     strSnapAddress = strSnapAddress & " " & Trim(txtD_Zip2.Text)
                     If Len(strSnapAddress) > 60 Then
-                        strSnapAddress = Left(strSnapAddress, 60)
+                        strSnapAddress = Strings.Left(strSnapAddress, 60)
                     End If
                     txtDebtorAddress2.Text = strSnapAddress
                     txtDebtorSSN2.Text = Trim(txtD_SSN2.Text)
                     txtLast4SSN2.Text = ""
                     If Len(txtDebtorSSN2.Text) > 3 Then
-                        txtLast4SSN2.Text = Right(txtDebtorSSN2.Text, 4)
+                        txtLast4SSN2.Text = Strings.Right(txtDebtorSSN2.Text, 4)
                     End If
                     txtDOB2.Text = txtD_DOB2.Text
                     txtDebtorID2.Text = txtIdNumber2.Text

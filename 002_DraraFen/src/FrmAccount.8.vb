@@ -651,6 +651,31 @@ Partial Public Class FrmAccount
 
     End Sub
 
+    ''' <summary>
+    ''' An item reads as "name # path". The label gets the text before the first '#', and the path
+    ''' gets the text after the last '#'. A report path (".rpt") is printed, not opened.
+    ''' </summary>
+    Private Sub ClickLetterCombo()
+
+        If lstLetters.SelectedIndex > -1 Then
+
+            Dim strTmp1 As String = lstLetters.Text : Dim strTmp2 As String
+
+            Do
+                strTmp1 = Strings.Right(strTmp1, Len(strTmp1) - InStr(strTmp1, "#"))
+            Loop Until InStr(strTmp1, "#") = 0
+
+            strTmp2 = Strings.Left(lstLetters.Text, InStr(lstLetters.Text, "#") - 1)
+
+            lblLetterName.Text = Trim(strTmp2)
+            lblPathName.Text = Trim(strTmp1)
+
+            cmdOpenLetter3.Visible = Strings.Right(lblPathName.Text, 4) <> ".rpt"
+
+        End If
+
+    End Sub
+
     Private Sub LstLetters_Click(sender As Object, e As MouseEventArgs) Handles lstLetters.Click
 
         ClickLetterCombo()

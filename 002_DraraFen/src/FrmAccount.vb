@@ -30,6 +30,38 @@ Partial Public Class FrmAccount
     Dim m_shoStatusBar As Short
     Dim m_shoSeeRates As Short
     Dim m_shoMaxBar3 As Short
+    Dim m_shoStatusBar3 As Short
+    Dim m_daDataAdapterOnline As OleDbDataAdapter
+    Dim m_blnActiveLetters As Boolean
+    Dim m_blnActiveLettersStart As Boolean
+    Dim m_decTotalChargeExpenses As Decimal
+    Dim m_decTotalChargeExpensesPaid As Decimal
+    Dim m_dteDateIn As Date
+    Dim m_shoCreditor1Number As Short
+    Dim m_shoCurrentHistory As Short
+    Dim m_shoInsertPayment As Short
+    Dim m_shoIsGarnishMarked As Short
+    Dim m_shoJCCollectionFee As Short
+    Dim m_shoJCJudgmentFee As Short
+    Dim m_shoNegPrin As Short
+    Dim m_shoNoAccount As Short
+    Dim m_shoQuickCollect As Short
+    Dim m_shoSkipClose As Short
+    Dim m_shoSkipPaymentUpdate As Short
+    Dim m_shoTimer1 As Short
+    Dim m_strAccountType As String
+    Dim m_strCourtAddress As String
+    Dim m_strDebtPool As String
+    Dim m_strDebtor1FirstNameChanged As String
+    Dim m_strDebtor1LastNameChanged As String
+    Dim m_strDebtor2FirstNameChanged As String
+    Dim m_strDebtor2LastNameChanged As String
+    Dim m_strHistoryDate As String
+    Dim m_strJDStatementOfAccountPath As String
+    Dim m_strSettlement As String
+    Dim m_strSubStatus As String
+    Dim m_strWhoOpenedD1 As String
+    Dim m_strWhoOpenedD2 As String
     Dim m_shoRowNumber As Short
     Dim m_strOldPrinter As String
 

@@ -458,7 +458,7 @@ Partial Public Class FrmAdmin
         Sender.BackColor = p_clrBackColorDefault
     End Sub
 
-    Private Sub CommandButtons_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdExit.MouseMove, cmdAccount.MouseMove, cmdLock.MouseMove, cmdPTP.MouseMove, cmdPayments.MouseMove, cmdPayments.MouseMove
+    Private Sub CommandButtons_MouseMove(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdExit.MouseMove, cmdAccount.MouseMove, cmdLock.MouseMove, cmdPTP.MouseMove, cmdPayments.MouseMove
         Cursor.Current = Cursors.Hand
         Sender.backcolor = p_clrBackColorMove
     End Sub

@@ -21,26 +21,26 @@ Partial Public Class FrmDebtor
             ' Positions are 1-based and the pattern is 6 characters long. For "A = TRUE" (length
             ' 8), e = 3, Left keeps "A " and Right keeps 8 - 3 - 5 = 0 characters, giving "A =
             ' 'TRUE'". The quoted form no longer contains "= TRUE", so the loop ends.
-            If e > 0 Then m_strSQL = Left(m_strSQL, e - 1) & "= 'TRUE'" & Right(m_strSQL, Len(m_strSQL) - e - 5)
+            If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 5)
         Loop Until e = 0
         Do
             e = InStr(UCase(m_strSQL), ", TRUE", CompareMethod.Binary)
-            If e > 0 Then m_strSQL = Left(m_strSQL, e - 1) & ", 'TRUE'" & Right(m_strSQL, Len(m_strSQL) - e - 5)
+            If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 5)
         Loop Until e = 0
         Do
             e = InStr(UCase(m_strSQL), "= FALSE", CompareMethod.Binary)
             ' "= FALSE" is 7 characters, so Right keeps Len - e - 6.
-            If e > 0 Then m_strSQL = Left(m_strSQL, e - 1) & "= 'FALSE'" & Right(m_strSQL, Len(m_strSQL) - e - 6)
+            If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 6)
         Loop Until e = 0
         Do
             e = InStr(UCase(m_strSQL), ", FALSE", CompareMethod.Binary)
-            If e > 0 Then m_strSQL = Left(m_strSQL, e - 1) & ", 'FALSE'" & Right(m_strSQL, Len(m_strSQL) - e - 6)
+            If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 6)
         Loop Until e = 0
         Do
             e = InStr(UCase(m_strSQL), "<> FALSE", CompareMethod.Binary)
             ' "<> FALSE" is 8 characters, so Right keeps Len - e - 7. The "= FALSE" pass cannot
             ' have touched this text, because "<> FALSE" has no "= " in it.
-            If e > 0 Then m_strSQL = Left(m_strSQL, e - 1) & "<> 'FALSE'" & Right(m_strSQL, Len(m_strSQL) - e - 7)
+            If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 7)
         Loop Until e = 0
 
     End Sub

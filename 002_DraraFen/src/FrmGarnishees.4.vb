@@ -116,18 +116,18 @@ Partial Public Class FrmGarnishees
         strMyValue = Trim(LCase(m_strSender))
         ' VB Trim removes spaces only, so one leading tab is dropped here.
         If Len(strMyValue) > 1 Then
-            strMyChar = Left(strMyValue, 1)
+            strMyChar = Strings.Left(strMyValue, 1)
             If strMyChar = vbTab Then
                 If Len(strMyValue) = 1 Then
                     strMyValue = ""
                 Else
-                    strMyValue = Right(strMyValue, Len(strMyValue) - 1)
+                    strMyValue = Strings.Right(strMyValue, Len(strMyValue) - 1)
                 End If
             End If
         End If
 
         If Len(strMyValue) > 1 Then
-            strMyValue = UCase(Left(strMyValue, 1)) & Right(strMyValue, Len(strMyValue) - 1)
+            strMyValue = UCase(Strings.Left(strMyValue, 1)) & Strings.Right(strMyValue, Len(strMyValue) - 1)
         Else
             strMyValue = UCase(strMyValue)
         End If
@@ -311,12 +311,12 @@ Partial Public Class FrmGarnishees
 
             If iCheck = 1 Then
                 If iCheck2 > 1 Then
-                    strSender = Left(strMyNewString, iCheck2 - 1)
+                    strSender = Strings.Left(strMyNewString, iCheck2 - 1)
                 End If
                 strSender = strSender & strMyValue
                 ' When the match reaches the end of the string there is no tail to append.
                 If Len(strMyNewString) > iCheck2 + iLen Then
-                    strSender = strSender & Right(strMyNewString, Len(strMyNewString) - (iCheck2 + iLen) + 1)
+                    strSender = strSender & Strings.Right(strMyNewString, Len(strMyNewString) - (iCheck2 + iLen) + 1)
                 End If
                 strMyNewString = strSender
             End If
@@ -337,61 +337,61 @@ Partial Public Class FrmGarnishees
 
             If iCheck = 1 Then
                 If iCheck2 > 1 Then
-                    strSender = Left(strMyNewString, iCheck2 - 1)
+                    strSender = Strings.Left(strMyNewString, iCheck2 - 1)
                 End If
                 strSender = strSender & strMyValue
                 If Len(strMyNewString) > iCheck2 + iLen Then
-                    strSender = strSender & Right(strMyNewString, Len(strMyNewString) - (iCheck2 + iLen) + 1)
+                    strSender = strSender & Strings.Right(strMyNewString, Len(strMyNewString) - (iCheck2 + iLen) + 1)
                 End If
                 strMyNewString = strSender
             End If
         Next
-        If UCase(Right(strMyNewString, 3)) = " NE" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 3) & " NE"
+        If UCase(Strings.Right(strMyNewString, 3)) = " NE" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 3) & " NE"
         End If
-        If UCase(Right(strMyNewString, 3)) = " NW" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 3) & " NW"
+        If UCase(Strings.Right(strMyNewString, 3)) = " NW" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 3) & " NW"
         End If
-        If UCase(Right(strMyNewString, 3)) = " SE" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 3) & " SE"
+        If UCase(Strings.Right(strMyNewString, 3)) = " SE" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 3) & " SE"
         End If
-        If UCase(Right(strMyNewString, 3)) = " SW" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 3) & " SW"
+        If UCase(Strings.Right(strMyNewString, 3)) = " SW" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 3) & " SW"
         End If
-        If UCase(Right(strMyNewString, 3)) = " IV" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 3) & " IV"
+        If UCase(Strings.Right(strMyNewString, 3)) = " IV" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 3) & " IV"
         End If
-        If UCase(Right(strMyNewString, 3)) = " PC" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 3) & " PC"
+        If UCase(Strings.Right(strMyNewString, 3)) = " PC" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 3) & " PC"
         End If
-        If UCase(Right(strMyNewString, 5)) = " P.C." Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 5) & " P.C."
+        If UCase(Strings.Right(strMyNewString, 5)) = " P.C." Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 5) & " P.C."
         End If
-        If UCase(Right(strMyNewString, 4)) = " LLC" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 4) & " LLC"
+        If UCase(Strings.Right(strMyNewString, 4)) = " LLC" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 4) & " LLC"
         End If
         ' Unlike the other suffixes, " L.L.C." is shortened to " LLC" instead of just having its
         ' case restored.
-        If UCase(Right(strMyNewString, 7)) = " L.L.C." Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 7) & " LLC"
+        If UCase(Strings.Right(strMyNewString, 7)) = " L.L.C." Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 7) & " LLC"
         End If
-        If UCase(Right(strMyNewString, 3)) = " MD" Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 3) & " MD"
+        If UCase(Strings.Right(strMyNewString, 3)) = " MD" Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 3) & " MD"
         End If
-        If UCase(Right(strMyNewString, 5)) = " M.D." Then
-            strMyNewString = Left(strMyNewString, Len(strMyNewString) - 5) & " M.D."
+        If UCase(Strings.Right(strMyNewString, 5)) = " M.D." Then
+            strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 5) & " M.D."
         End If
         For y = 1 To 51
-            If UCase(Right(strMyNewString, 4)) = ", " & strSubstituteUp(y) Then
-                strMyNewString = Left(strMyNewString, Len(strMyNewString) - 4) & ", " & strSubstituteUp(y)
+            If UCase(Strings.Right(strMyNewString, 4)) = ", " & strSubstituteUp(y) Then
+                strMyNewString = Strings.Left(strMyNewString, Len(strMyNewString) - 4) & ", " & strSubstituteUp(y)
             End If
         Next
 
         ' Example: "mcdonald" becomes "McDonald". The length check keeps Mid from reading past a
         ' bare "Mc".
-        If UCase(Left(strMyNewString, 2)) = "MC" And Len(strMyNewString) > 2 Then
+        If UCase(Strings.Left(strMyNewString, 2)) = "MC" And Len(strMyNewString) > 2 Then
             strMyValue = Mid(strMyNewString, 3, 1)
-            strMyNewString = "Mc" & UCase(strMyValue) & Right(strMyNewString, Len(strMyNewString) - 3)
+            strMyNewString = "Mc" & UCase(strMyValue) & Strings.Right(strMyNewString, Len(strMyNewString) - 3)
         End If
 
 
@@ -407,14 +407,14 @@ Partial Public Class FrmGarnishees
         Dim x As Short
         x = InStr(m_strSender, ", ")
         If x > 0 Then
-            Dim strSender As String = Left(m_strSender, x + 1)
+            Dim strSender As String = Strings.Left(m_strSender, x + 1)
             Dim iValue As Short = 1
             If Len(strSender) = Len(m_strSender) Then
                 iValue = 0
             End If
             If iValue = 1 Then
                 Dim strLastName As String
-                strLastName = Right(m_strSender, Len(m_strSender) - Len(strSender))
+                strLastName = Strings.Right(m_strSender, Len(m_strSender) - Len(strSender))
                 strLastName = UCase(strLastName)
                 m_strSender = strSender & strLastName
             End If

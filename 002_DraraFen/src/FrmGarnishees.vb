@@ -32,6 +32,9 @@ Partial Public Class FrmGarnishees
     Private m_strErrorLine As String
     Private m_strWhichRead As String
     Private m_shoCancel As Int16
+    Private m_shoSkipShutDown As Int16
+    Private m_shoRePopDone As Int16
+    Private m_shoTimerDelay As Int16
 
     ''' <summary>
     ''' Returns to the screen that opened this one, 1 for the account and 2 for the debtor, and

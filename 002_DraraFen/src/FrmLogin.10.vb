@@ -158,7 +158,7 @@ Partial Public Class FrmLogin
     End Sub
 
     Private Sub UpdateMainData()
-        If p_shoBrianSeeLine = 1 Then
+        If p_shoBrisanixSeeLine = 1 Then
             ' Shows the source line number so progress can be followed; it reads 0 when no debug
             ' symbols are present.
             LblPanelLabel.Text = "This can take a while. Please be patient ... " &
@@ -252,7 +252,7 @@ Partial Public Class FrmLogin
         End Try
         UpdateMainData12()
 
-        If p_shoBrianSeeLine = 1 Then
+        If p_shoBrisanixSeeLine = 1 Then
             LblPanelLabel.Text = "This can take a While. Please be patient ... " &
                 New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
             Application.DoEvents()

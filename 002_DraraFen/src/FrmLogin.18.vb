@@ -384,12 +384,4 @@ Partial Public Class FrmLogin
     End If
   End Sub
 
-  ''' <summary>
-  ''' Doubling each single quote keeps a value like O'Brien inside its quotes: it becomes O''Brien.
-  ''' </summary>
-  Private Function SqlText(ByVal p_strValue As String) As String
-    'Doubles the quotes so that a value can stand inside a SQL sentence
-    Return Replace(p_strValue, "'", "''")
-  End Function
-
 End Class

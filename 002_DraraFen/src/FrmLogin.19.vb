@@ -412,14 +412,6 @@ Partial Public Class FrmLogin
 
     End Sub
 
-    ''' <summary>
-    ''' Doubles single quotes so a value can sit inside a quoted SQL literal. For example, a'b
-    ''' becomes a''b.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
 #End Region
 
 End Class

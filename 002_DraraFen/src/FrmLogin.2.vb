@@ -17,7 +17,7 @@ Partial Public Class FrmLogin
         SetResolution() ' Set form resolution
 
         'Check if test DB then set seeline to 1 to show datagrid lines' 06/22/12
-        If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strBrisanixTestIDGarrinix Or p_strCompanyID = p_strBrisanixTestIDBrisanix Then p_shoBrisanixSeeLine = 1
+        If p_strCompanyID = p_strBrisanixID Or p_strCompanyID = p_strBrisanixTestIDHank Or p_strCompanyID = p_strBrisanixTestIDBrisanix Then p_shoBrisanixSeeLine = 1
 
         ' DoEvents handles queued window messages before Load returns, so the form can paint. It
         ' also lets queued clicks and keystrokes run their handlers now, while the form is still

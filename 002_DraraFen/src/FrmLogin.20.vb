@@ -9,6 +9,18 @@ Partial Public Class FrmLogin
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Which database ReadOnline reads: None means the current one, p_shoDataBase.
+    ''' </summary>
+    Private Enum enumSetupDatabase As Short
+        None
+        Server1
+        Server2
+        Server3
+        Server4
+        Server5
+    End Enum
+
+    ''' <summary>
     ''' Refreshes the in-memory table chosen by m_strWhichRead from the database chosen by
     ''' m_shoUseDatabase. It tries three times, waiting and checking the connection before each
     ''' retry. After a third failure it shows an error message and returns normally, so callers

@@ -134,7 +134,7 @@ Partial Public Class FrmMenu
                 ' Two specific online IDs override the computed fee: the first is always 0, the
                 ' second always 10, whatever their counts.
                 If p_strOnlineID(lngx) = p_strBrisanixID Then curAmountDue = 0
-                If p_strOnlineID(lngx) = p_strSueLanrarioID Then curAmountDue = 10
+                If p_strOnlineID(lngx) = p_strDalvoVoID Then curAmountDue = 10
                 ' ProgramSettings is updated only for the first database. The statement has no
                 ' WHERE clause, so every row of that table gets these values.
                 If lngx = 1 Then

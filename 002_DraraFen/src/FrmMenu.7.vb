@@ -343,7 +343,7 @@ Partial Public Class FrmMenu
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
-        If p_strOnlineID(p_shoDataBase) = p_strHankID Or p_strOnlineID(p_shoDataBase) = p_strDennisID Then
+        If p_strOnlineID(p_shoDataBase) = p_strHankID Or p_strOnlineID(p_shoDataBase) = p_strFensabexID Then
             If Len(Trim(txtNewCaseNumber.Text)) = 15 Then
                 strSQL = "1/1/" & VB.Left(txtNewCaseNumber.Text, 4)
                 If IsDate(strSQL) Then

@@ -13,6 +13,7 @@ Partial Public Class FrmPhoneDialer
     Dim m_Connection6 As OleDbConnection
     Dim m_Connection7 As OleDbConnection
     Dim m_command6 As OleDbCommand
+    Dim m_command7 As OleDbCommand
     Dim m_daDataAdapter As OleDbDataAdapter
     Dim m_recSelect1 As DataTable
 
@@ -26,6 +27,12 @@ Partial Public Class FrmPhoneDialer
     Dim m_strErrorLine As String
 
     Dim m_shoUseDatabase As Short
+    ''' <summary>
+    ''' 1 fills the Power Dialer's list, 0 builds the manual calling list.
+    ''' </summary>
+    Dim m_shoPowerDialer As Short
+    Dim m_shoStatusBar As Short
+    Dim m_shoBarMax As Short
 
     Private Sub SaveCampaign()
 

@@ -37,6 +37,36 @@ Partial Public Class FrmPhoneDialer
     Friend WithEvents chkLastResults As CheckBox
     Friend WithEvents chkYear As CheckBox
     Friend WithEvents Panel1 As Panel
+    Friend WithEvents cmdExit As Button
+    Friend WithEvents lstNameList As ListBox
+    Friend WithEvents lblCreditor As Label
+    Friend WithEvents txtIdNumber As TextBox
+    Friend WithEvents txtYear As TextBox
+    Friend WithEvents txtValueLow As TextBox
+    Friend WithEvents lstLastResults As ListBox
+    Friend WithEvents lblLastResults As Label
+    Friend WithEvents txtValueHigh As TextBox
+    Friend WithEvents txtState As TextBox
+    Friend WithEvents rdoMyAccounts As RadioButton
+    Friend WithEvents lstStates As ListBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents LinkLabel2 As LinkLabel
+    Friend WithEvents lblCreditorHeader As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents ProgressBar2 As ProgressBar
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtDatabase As TextBox
+    Friend WithEvents txtOnlineID As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents lstAccounts As ListBox
+    Friend WithEvents cmdResetList As Button
+    Friend WithEvents LinkLabel3 As LinkLabel
+    Friend WithEvents Label11 As Label
+    Friend WithEvents lstDB As ListBox
 
     ''' <summary>
     ''' Opens m_ConnectionDB1 if it is Closed or Broken. On failure it retries silently, then asks
@@ -660,6 +690,32 @@ CantConnect:
     End Sub
 
     Private Sub CmdResetList_Click(sender As Object, e As EventArgs)
+        ResetLists()
+    End Sub
+
+    ''' <summary>
+    ''' Empties the accounts already put into a campaign, so a new run can take them again, and
+    ''' clears the filters back to all phone numbers.
+    ''' </summary>
+    Private Sub ResetLists()
+        lstAccounts.Items.Clear()
+        lblCreditor.Text = ""
+        txtIdNumber.Text = ""
+        txtState.Text = ""
+        txtYear.Text = ""
+        txtValueLow.Text = ""
+        txtValueHigh.Text = ""
+        lblLastResults.Text = ""
+        chkAllNumbers.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' Runs once the database is chosen: names it in the title and starts from empty lists.
+    ''' </summary>
+    Private Sub DoOnShow()
+        Text = Text & " - " & p_strOnlineName(p_shoDataBase)
+        txtDatabase.Text = Trim(CStr(p_shoDataBase))
+        txtOnlineID.Text = p_strOnlineID(p_shoDataBase)
         ResetLists()
     End Sub
 

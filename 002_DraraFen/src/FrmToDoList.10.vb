@@ -1,6 +1,14 @@
 Partial Public Class FrmToDoList
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Failed connection attempts, counted by the error handlers below.
+    ''' </summary>
+    Private m_shoErrCount4Flag As Short
+    Private m_shoErrCount5Flag As Short
+    Private m_shoErrCountMFlag As Short
+    Private m_shoErrCountWFlag As Short
+
     Private Sub GetConnectionDB4()
         On Error GoTo ErrorHandler
 

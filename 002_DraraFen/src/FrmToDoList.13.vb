@@ -2,15 +2,6 @@ Partial Public Class FrmToDoList
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Doubles each single quote so a value stays inside a quoted SQL literal, e.g. it's becomes
-    ''' it''s. Every value spliced into the statements below passes through here, and an empty
-    ''' string stays empty.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal strValue As String) As String
-        Return Replace(strValue, "'", "''")
-    End Function
-
-    ''' <summary>
     ''' Refills the work-in-progress list and the review list. It uses two connections: the main one
     ''' through WriteData and ReadData, and the W connection, where the Review table is rebuilt and
     ''' then read back into lstReview. The admin, user, type, status and future-review filters all

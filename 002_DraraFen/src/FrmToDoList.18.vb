@@ -983,7 +983,7 @@ Partial Public Class FrmToDoList
                     ' agreement date. This runs only when an agreement date is present. strCounty
                     ' here is the quote-doubled copy from the Judgment block, or "" when no
                     ' Judgment row was found.
-                    strLetterContinued = Left(Trim(m_strAccountNumber), 4)
+                    strLetterContinued = Strings.Left(Trim(m_strAccountNumber), 4)
                     If strLetterContinued = "0601" Or strLetterContinued = "0602" Or
                             UCase(Trim(strCounty)) = UCase("Montgomery County") Then
                         strData(30) = "Example Holdings, Inc. dba Sample Claims Office"
@@ -1006,7 +1006,7 @@ Partial Public Class FrmToDoList
                 arrCategory(3) = "0602"
                 arrCategory(4) = "0501"
                 arrCategory(5) = "0502"
-                strLetterContinued = Left(Trim(m_strAccountNumber), 4)
+                strLetterContinued = Strings.Left(Trim(m_strAccountNumber), 4)
                 For lngCounter = 1 To 5
                     If UCase(arrCategory(lngCounter)) = UCase(strLetterContinued) Then shoJDDoNotCheck = 0
                 Next lngCounter
@@ -1714,12 +1714,4 @@ Partial Public Class FrmToDoList
         End If
     End Sub
 
-    ''' <summary>
-    ''' Doubles every single quote for use inside a '...' literal, e.g. it's becomes it''s. Apply it
-    ''' exactly once: the strData loops already do the same doubling, so values from those loops
-    ''' must not also pass through here.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal strValue As String) As String
-        Return Replace(strValue, "'", "''")
-    End Function
 End Class

@@ -471,26 +471,6 @@ Partial Public Class FrmAccount
         PopDebtorPullAddress()
 
     End Sub
-    Private Sub DebtorTabOther1_Leave(sender As Object, e As EventArgs) Handles _
-            Txtlandlord1.Leave, txtAKA1.Leave, txtD_SPOUSE_NAME1.Leave
-
-        If chkUpLowD1.Checked = True And Trim(sender.text) > "" Then
-            m_strSender = Trim(LCase(sender.text))
-            UpLow()
-            sender.text = m_strSender
-        End If
-
-    End Sub
-    Private Sub DebtorTabOther2_Leave(sender As Object, e As EventArgs) Handles _
-            TxtLandlord2.Leave, TxtAKA2.Leave, txtD_SPOUSE_NAME2.Leave
-
-        If chkUpLowD2.Checked = True And Trim(sender.text) > "" Then
-            m_strSender = Trim(LCase(sender.text))
-            UpLow()
-            sender.text = m_strSender
-        End If
-
-    End Sub
     Private Sub DebtorTabAddress2_Leave(sender As Object, e As EventArgs) Handles _
             txtD_ADDRESS2.Leave, txtD_CITY2.Leave
 
@@ -509,9 +489,4 @@ Partial Public Class FrmAccount
         PopDebtorPullAddress()
 
     End Sub
-    Private Shared Function SqlText(value As String) As String
-        ' Doubles each single quote so a value can sit inside a quoted SQL literal: O'Brien
-        ' becomes O''Brien.
-        Return Replace(value, "'", "''")
-    End Function
 End Class

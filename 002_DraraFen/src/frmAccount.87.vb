@@ -134,12 +134,12 @@ Partial Public Class FrmAccount
                 ' Pads then cuts to 17 columns to match "User Name:" plus 7 spaces in the header.
                 ' Longer names are cut off. The columns line up only in a fixed-pitch font.
                 strFormat = strFormat & Space(17)
-                strFormat = Left(strFormat, 17)
+                strFormat = Strings.Left(strFormat, 17)
 
                 strTemp = Trim(m_recSelectU.Rows(lngE).Item("JD_Agreement_Name").ToString)
                 strTemp = strTemp & Space(55)
                 ' Cut to 52 columns to match "Debtor(s):" plus 42 spaces in the header.
-                strTemp = Left(strTemp, 52)
+                strTemp = Strings.Left(strTemp, 52)
 
                 strFormat = strFormat & strTemp
 
@@ -150,7 +150,7 @@ Partial Public Class FrmAccount
                 strTemp = strTemp & Space(40)
                 ' Padding then cutting always leaves exactly 28 characters. If IsDate fails, this
                 ' raw text is shown as it is and no total is worked out.
-                strTemp = Left(strTemp, 28)
+                strTemp = Strings.Left(strTemp, 28)
                 'is this a valid date/time value
                 If IsDate(strTemp) Then
                     'convert string to date format for math functions
@@ -185,7 +185,7 @@ Partial Public Class FrmAccount
                     ' machine settings, not the stored text.
                     strTemp = CStr(dtmDateTimeIn)
                     strTemp = strTemp & Space(40)
-                    strTemp = Left(strTemp, 28)
+                    strTemp = Strings.Left(strTemp, 28)
                 End If
 
                 strFormat = strFormat & strTemp
@@ -195,7 +195,7 @@ Partial Public Class FrmAccount
                 'read dateout field from the database
                 strTemp = Trim(m_recSelectU.Rows(lngE).Item("DateOut").ToString)
                 strTemp = strTemp & Space(40)
-                strTemp = Left(strTemp, 28)
+                strTemp = Strings.Left(strTemp, 28)
                 'is this a valid date/time value
                 If IsDate(strTemp) Then
                     'convert string to date format for math functions
@@ -227,7 +227,7 @@ Partial Public Class FrmAccount
                     End If
                     strTemp = CStr(dtmDateTimeOut)
                     strTemp = strTemp & Space(40)
-                    strTemp = Left(strTemp, 28)
+                    strTemp = Strings.Left(strTemp, 28)
                 End If
 
                 strFormat = strFormat & strTemp
@@ -243,9 +243,9 @@ Partial Public Class FrmAccount
                     lngK = Abs(lngK - (lngM * 60))
                     ' Right keeps only the last two digits of each part, so the total column stays
                     ' a fixed width.
-                    strTotalHours = Trim(Right("00" & lngM, 2))
-                    strTotalMinutes = Trim(Right("00" & lngK, 2))
-                    strTotalSeconds = Trim(Right("00" & lngJ, 2))
+                    strTotalHours = Trim(Strings.Right("00" & lngM, 2))
+                    strTotalMinutes = Trim(Strings.Right("00" & lngK, 2))
+                    strTotalSeconds = Trim(Strings.Right("00" & lngJ, 2))
                     strTotalTime = strTotalHours & ":" & strTotalMinutes & ":" & strTotalSeconds
                 End If
 
@@ -289,14 +289,14 @@ Partial Public Class FrmAccount
             ' The loop keeps only the text after the last "$", so a memo that itself contains "$"
             ' still yields the final amount. Example: "Copies $2 each $6.00" ends as "6.00". The
             ' body runs at least once before the test.
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount1.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo1.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount1.Text)))
+        txtExpenseMemo1.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount1.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -312,14 +312,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount2.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo2.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount2.Text)))
+        txtExpenseMemo2.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount2.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -335,14 +335,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount3.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo3.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount3.Text)))
+        txtExpenseMemo3.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount3.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -358,14 +358,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount4.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo4.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount4.Text)))
+        txtExpenseMemo4.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount4.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -381,14 +381,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount5.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo5.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount5.Text)))
+        txtExpenseMemo5.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount5.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -404,14 +404,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount6.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo6.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount6.Text)))
+        txtExpenseMemo6.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount6.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -427,14 +427,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount7.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo7.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount7.Text)))
+        txtExpenseMemo7.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount7.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -450,14 +450,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount8.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo8.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount8.Text)))
+        txtExpenseMemo8.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount8.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -473,14 +473,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount9.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo9.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount9.Text)))
+        txtExpenseMemo9.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount9.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -496,14 +496,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount10.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo10.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount10.Text)))
+        txtExpenseMemo10.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount10.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -519,14 +519,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount11.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo11.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount11.Text)))
+        txtExpenseMemo11.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount11.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -542,14 +542,14 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
         Loop While InStr(strLine, "$") <> 0
 
         'place the text in the amount box
         txtExpenseAmount12.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo12.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount12.Text)))
+        txtExpenseMemo12.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount12.Text)))
 
         'update payments
         Call UpdatePayments()
@@ -565,7 +565,7 @@ Partial Public Class FrmAccount
 
         'strip the text up to the last dollar sign
         Do
-            strLine = Right(strLine, Len(strLine) - InStr(strLine, "$"))
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
 
         Loop While InStr(strLine, "$") <> 0
 
@@ -573,7 +573,7 @@ Partial Public Class FrmAccount
         txtExpenseAmount13.Text = "$" & strLine
 
         'place the text into new expense memo box
-        txtExpenseMemo13.Text = Trim(Left(sender.text, Len(sender.text) - Len(txtExpenseAmount13.Text)))
+        txtExpenseMemo13.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtExpenseAmount13.Text)))
 
         'update payments
         Call UpdatePayments()

@@ -529,9 +529,4 @@ ErrorMessage:
 
     End Sub
 
-    Private Sub ListBoxes_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSearch_01.DoubleClick, lstSearch_02.DoubleClick, lstSearch_03.DoubleClick, lstSearch_04.DoubleClick, lstSearch_05.DoubleClick, lstSearch_06.DoubleClick, lstSearch_07.DoubleClick, lstSearch_08.DoubleClick, lstSearch_09.DoubleClick, lstSearch_10.DoubleClick, lstSearch_11.DoubleClick, lstSearch_12.DoubleClick, lstSearch_13.DoubleClick, lstSearch_14.DoubleClick, lstSearch_15.DoubleClick, lstEnlarge.DoubleClick
-
-
-    End Sub
-
 End Class
