@@ -185,7 +185,7 @@ Public NotInheritable Class FrmSplashScreen
             End If
             p_strDraraFenPathH = p_strDraraFenPath
             If Len(p_strDraraFenPathH) > 16 Then
-                p_strDraraFenPathH = Strings.Left(p_strDraraFenPathH, Len(p_strDraraFenPathH) - 19) & "DraraFenH.mdb"
+                p_strDraraFenPathH = Strings.Left(p_strDraraFenPathH, Len(p_strDraraFenPathH) - 16) & "DraraFenH.mdb"
             End If
             ' Each stored path replaces the default only when it is not blank.
             strNewPath = Trim(m_recSelect.Rows(0).Item("InitialDirectoryMain").ToString)
@@ -433,7 +433,7 @@ Public NotInheritable Class FrmSplashScreen
 
                 m_command3.Parameters.Clear()
                 m_command3.Parameters.AddWithValue("@PathMain", strNewFileName)
-                m_command3.Parameters.AddWithValue("@InitialDirectoryMain", Strings.Left(strNewFileName, Len(strNewFileName) - 19))
+                m_command3.Parameters.AddWithValue("@InitialDirectoryMain", Strings.Left(strNewFileName, Len(strNewFileName) - 16))
                 ' Up to three attempts are made, with pauses between them. The last failure only
                 ' shows a message, and the new path is still used for this session.
                 Try

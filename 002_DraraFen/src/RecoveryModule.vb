@@ -237,7 +237,7 @@ Module RecoveryModule
     ''' strings below do.
     ''' </summary>
     Public p_strConnectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;Data Source="
-    Public p_shoNameLengthMain As Short = 19
+    Public p_shoNameLengthMain As Short = 16
     Public p_strPathPath As String = "C:\DraraFen\Path.mdb"
     Public p_strImportPath As String = "C:\DraraFen\XMLImport.mdb"
     ''' <summary>
