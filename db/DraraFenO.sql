@@ -953,7 +953,7 @@ CREATE TABLE Debtors (
     D_DL TEXT,
     D_DL_STATE TEXT,
     D_DOB TEXT,
-    D_EMAIL TEXT,
+    D_Email TEXT,
     D_First_Name TEXT,
     D_GENDER TEXT,
     D_last_NAME TEXT,
@@ -1027,6 +1027,8 @@ CREATE TABLE Debtors (
     SoundExLast TEXT,
     SSI YESNO,
     UpLow YESNO,
+    User10 TEXT,
+    User9 TEXT,
     UserDefinedD1 TEXT,
     UserDefinedD10 TEXT,
     UserDefinedD2 TEXT,
@@ -1045,6 +1047,7 @@ CREATE TABLE DefinedFields (
     AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
     AccountNumber TEXT,
     HistoryDate DATETIME,
+    NeedDelete YESNO,
     OnlineID TEXT,
     Ready4Sync YESNO,
     RecordStamp TEXT,
@@ -1235,6 +1238,8 @@ CREATE TABLE Judgment (
     Marked YESNO,
     MarkLetter YESNO,
     My_Fee TEXT,
+    NeedDelete YESNO,
+    NewDate DATETIME,
     OJCFees CURRENCY,
     OnlineID TEXT,
     OriginalAmount CURRENCY,
@@ -2264,7 +2269,7 @@ CREATE TABLE RPTablesLocal (
     WhichFieldSync TEXT
 );
 
--- tables FrmLogin.CheckDBMainStructure would check (unreached code); empty
+-- tables FrmLogin.CheckDBMainStructure checks against RP<Table>; empty, so it checks none
 CREATE TABLE RPTablesW (
     TableName TEXT
 );
@@ -2311,8 +2316,8 @@ CREATE TABLE DranoRenWipe (
 
 -- Field lists RP<Table> (and RP<Table>1, the rest of a long list) read by DranoRen (SyncRI, SyncWipe),
 -- FrmToDoList.12 (merge copies) and CompanyInfo copies (RPCompanyInfo): FieldName, FieldType
--- (text / bit / money / datetime / numeric, as the code tests), FieldDesign (SQL type, for the
--- unreached FrmLogin.CheckDBMainStructure).
+-- (text / bit / money / datetime / numeric, as the code tests), FieldDesign (SQL type, used by
+-- FrmLogin.CheckDBMainStructure).
 
 CREATE TABLE RPAttachedDocuments (
     FieldDesign TEXT,
@@ -2646,9 +2651,9 @@ INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) V
 INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('Garnishees', 'IDNumber', 1, 1);
 INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('Garnishments', 'IDNumber', 1, 1);
 INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('OtherAddresses', 'IDNumber', 1, 1);
-INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('DefinedFields', 'AccountNumber', 1, 0);
-INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('Expenses', 'AccountNumber', 1, 0);
-INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('Judgment', 'AccountNumber', 1, 0);
+INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('DefinedFields', 'AccountNumber', 1, 1);
+INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('Expenses', 'AccountNumber', 1, 1);
+INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('Judgment', 'AccountNumber', 1, 1);
 INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('Payment1', 'AccountNumber', 1, 1);
 INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('ReviewsRemarks', 'AccountNumber', 1, 0);
 INSERT INTO DranoRenRI (TableName, HasAccountNumber) VALUES ('AttachedDocuments', 1);
@@ -3036,7 +3041,7 @@ INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_City', 'tex
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_DL', 'text', 'varchar(255)');
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_DL_STATE', 'text', 'varchar(255)');
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_DOB', 'text', 'varchar(255)');
-INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_EMAIL', 'text', 'varchar(255)');
+INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_Email', 'text', 'varchar(255)');
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_First_Name', 'text', 'varchar(255)');
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_GENDER', 'text', 'varchar(255)');
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('D_last_NAME', 'text', 'varchar(255)');
@@ -3070,7 +3075,7 @@ INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('Phone1Date', 
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('Phone2Date', 'text', 'varchar(255)');
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('Poss_Execution', 'bit', 'bit');
 INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('RecNum', 'text', 'varchar(255)');
-INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('RecordStamp', 'text', 'varchar(255)');
+INSERT INTO RPDebtors (FieldName, FieldType, FieldDesign) VALUES ('RecordStamp', 'text', 'varchar(255)');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('Remarks', 'text', 'varchar(255)');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('Score1', 'text', 'varchar(255)');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('Score2', 'text', 'varchar(255)');
@@ -3108,6 +3113,8 @@ INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('SoundExFirst
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('SoundExLast', 'text', 'varchar(255)');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('SSI', 'bit', 'bit');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('UpLow', 'bit', 'bit');
+INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('User10', 'text', 'varchar(255)');
+INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('User9', 'text', 'varchar(255)');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('UserDefinedD1', 'text', 'varchar(255)');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('UserDefinedD10', 'text', 'varchar(255)');
 INSERT INTO RPDebtors1 (FieldName, FieldType, FieldDesign) VALUES ('UserDefinedD2', 'text', 'varchar(255)');
@@ -3156,10 +3163,12 @@ INSERT INTO RPDebtorsOther (FieldName, FieldType, FieldDesign) VALUES ('ROUTINGN
 INSERT INTO RPDebtPools (FieldName, FieldType, FieldDesign) VALUES ('OnlineID', 'text', 'varchar(255)');
 INSERT INTO RPDebtPools (FieldName, FieldType, FieldDesign) VALUES ('DebtPool', 'text', 'varchar(255)');
 INSERT INTO RPDebtPools (FieldName, FieldType, FieldDesign) VALUES ('HeaderName', 'text', 'varchar(255)');
+INSERT INTO RPDebtPools (FieldName, FieldType, FieldDesign) VALUES ('RecordID', 'text', 'varchar(255)');
 INSERT INTO RPDebtPools (FieldName, FieldType, FieldDesign) VALUES ('RecordStamp', 'text', 'varchar(255)');
 INSERT INTO RPDefinedFields (FieldName, FieldType, FieldDesign) VALUES ('AccountNumber', 'text', 'varchar(255)');
 INSERT INTO RPDefinedFields (FieldName, FieldType, FieldDesign) VALUES ('OnlineID', 'text', 'varchar(255)');
 INSERT INTO RPDefinedFields (FieldName, FieldType, FieldDesign) VALUES ('HistoryDate', 'datetime', 'datetime');
+INSERT INTO RPDefinedFields (FieldName, FieldType, FieldDesign) VALUES ('NeedDelete', 'bit', 'bit');
 INSERT INTO RPDefinedFields (FieldName, FieldType, FieldDesign) VALUES ('Ready4Sync', 'bit', 'bit');
 INSERT INTO RPDefinedFields (FieldName, FieldType, FieldDesign) VALUES ('RecordStamp', 'text', 'varchar(255)');
 INSERT INTO RPDefinedFields (FieldName, FieldType, FieldDesign) VALUES ('UserDefinedDF1', 'text', 'varchar(255)');
@@ -3400,6 +3409,7 @@ INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('ExpenseMemo7
 INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('ExpenseMemo8', 'text', 'varchar(255)');
 INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('ExpenseMemo9', 'text', 'varchar(255)');
 INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('HistoryDate', 'datetime', 'datetime');
+INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('NeedDelete', 'bit', 'bit');
 INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('NoBillOJC', 'bit', 'bit');
 INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('NoBillOJC2', 'bit', 'bit');
 INSERT INTO RPExpenses (FieldName, FieldType, FieldDesign) VALUES ('NonExpenseAmount1', 'money', 'money');
@@ -3595,13 +3605,15 @@ INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('LastWorked',
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('Marked', 'bit', 'bit');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('MarkLetter', 'bit', 'bit');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('My_Fee', 'text', 'varchar(255)');
+INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('NeedDelete', 'bit', 'bit');
+INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('NewDate', 'datetime', 'datetime');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('OJCFees', 'money', 'money');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('OriginalAmount', 'money', 'money');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('OriginalPreInterest', 'money', 'money');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('OtherStatus', 'text', 'varchar(255)');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('PendingBK', 'bit', 'bit');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('PercentCourtCosts', 'text', 'varchar(255)');
-INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('PercentCourtCosts2', 'text', 'varchar(255)');
+INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentCourtCosts2', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentCreditorFees', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentCreditorFees2', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentPrincipal', 'text', 'varchar(255)');
@@ -3679,6 +3691,7 @@ INSERT INTO RPLetterHeaders (FieldName, FieldType, FieldDesign) VALUES ('Contact
 INSERT INTO RPLetterHeaders (FieldName, FieldType, FieldDesign) VALUES ('EnvelopeReturnName', 'text', 'varchar(255)');
 INSERT INTO RPLetterHeaders (FieldName, FieldType, FieldDesign) VALUES ('HeaderName', 'text', 'varchar(255)');
 INSERT INTO RPLetterHeaders (FieldName, FieldType, FieldDesign) VALUES ('PhoneLH', 'text', 'varchar(255)');
+INSERT INTO RPLetterHeaders (FieldName, FieldType, FieldDesign) VALUES ('RecordID', 'text', 'varchar(255)');
 INSERT INTO RPLetterHeaders (FieldName, FieldType, FieldDesign) VALUES ('RecordStamp', 'text', 'varchar(255)');
 INSERT INTO RPLetterHeaders (FieldName, FieldType, FieldDesign) VALUES ('WebsiteLH', 'text', 'varchar(255)');
 INSERT INTO RPLetterTable (FieldName, FieldType, FieldDesign) VALUES ('AccountNumber', 'text', 'varchar(255)');

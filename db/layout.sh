@@ -17,7 +17,6 @@
 #   C:\DraraFen\Path.mdb                                            Path.sql (one seed row)
 #   C:\DraraFen\DraraFenData.mdb                                    DraraFenData.sql (ProgramSettings row)
 #   C:\DraraFen\DraraFenH.mdb                                       DraraFenH.sql
-#   C:\DraraFDraraFenH.mdb  -> symlink to C:\DraraFen\DraraFenH.mdb (see below)
 #   C:\DraraFen\DraraFenO.mdb                                       DraraFenO.sql (hand-over rows, sync lists)
 #   C:\DraraFen\DraraFenW.mdb, C:\DraraFen\DraraFenM.mdb            copies of DraraFenO.mdb (DraraFen recopies
 #                                                                   them from O at every start)
@@ -38,11 +37,6 @@
 #                                               FrmAccount.76); the file names are literal too, e.g.
 #                                               "C:\DraraFen\PDF Statements\Name.pdf" in DIR
 #
-# The history database: FrmSplashScreen.vb:186-188 derives its path from Path.PathMain by cutting 19
-# characters (p_shoNameLengthMain) where "DraraFenData.mdb" has 16, so DraraFen and DranoRen open
-# "C:\DraraFDraraFenH.mdb" while RPShutDown compacts "C:\DraraFen\DraraFenH.mdb". The symlink makes both
-# names reach one file until the code is mended.
-
 set -euo pipefail
 
 usage() { echo "usage: $0 DIR [--force]" >&2; exit 2; }
@@ -87,9 +81,6 @@ for w in 'C:\DraraFen\DraraFenW.mdb' 'C:\DraraFen\DraraFenM.mdb'; do
     rm -f "$DIR/$w" "$DIR/$w-journal"
     cp "$DIR/C:\DraraFen\DraraFenO.mdb" "$DIR/$w"
 done
-
-rm -f "$DIR/C:\DraraFDraraFenH.mdb"
-ln -s 'C:\DraraFen\DraraFenH.mdb' "$DIR/C:\DraraFDraraFenH.mdb"
 
 mkdir -p "$DIR/online"
 rm -f "$DIR/online/template.db" "$DIR/online/appdata.db"
