@@ -178,6 +178,10 @@ Namespace Global.System.Data.OleDb
                         If TypeOf v Is Double OrElse TypeOf v Is Long OrElse TypeOf v Is Integer Then Return Date.FromOADate(Convert.ToDouble(v))
                         Return DBNull.Value
                     Case JetKind.Decimal
+                        ' Text such as FormatCurrency's "$60.00" is read as Jet coerces it, in the current culture.
+                        Dim m As Decimal
+                        If TypeOf v Is String AndAlso Not Decimal.TryParse(DirectCast(v, String), NumberStyles.Float, CultureInfo.InvariantCulture, m) _
+                            AndAlso Decimal.TryParse(DirectCast(v, String), NumberStyles.Currency, CultureInfo.CurrentCulture, m) Then Return m
                         If TypeOf v Is String Then Return Decimal.Parse(DirectCast(v, String), NumberStyles.Float, CultureInfo.InvariantCulture)
                         Return Convert.ToDecimal(v, CultureInfo.InvariantCulture)
                     Case JetKind.Int32
