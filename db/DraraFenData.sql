@@ -1072,6 +1072,7 @@ CREATE TABLE Judgment (
 );
 
 CREATE TABLE LetterHeaders (
+    AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
     Address1LH TEXT,
     Address2LH TEXT,
     CoNameLH TEXT,
@@ -2226,6 +2227,11 @@ CREATE TABLE ProgramSettings (
     AcceptedAgreement TEXT,
     AmountDue CURRENCY,
     AssignDefault TEXT,
+    DB1Date DATETIME,
+    DB2Date DATETIME,
+    DB3Date DATETIME,
+    DB4Date DATETIME,
+    DB5Date DATETIME,
     AssignDeleted TEXT,
     CompanyID TEXT,
     ComputerNumber TEXT,
