@@ -118,6 +118,7 @@ CREATE TABLE Courts_Sheriffs (
 );
 
 CREATE TABLE Creditors (
+    AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
     Active_Creditor YESNO,
     AltEmail TEXT,
     AnnualUpdates YESNO,
@@ -1072,6 +1073,7 @@ CREATE TABLE Judgment (
 );
 
 CREATE TABLE LetterHeaders (
+    AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
     Address1LH TEXT,
     Address2LH TEXT,
     CoNameLH TEXT,
@@ -1401,6 +1403,7 @@ CREATE TABLE OtherCreditors (
 );
 
 CREATE TABLE Payment1 (
+    AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
     AccountNumber TEXT,
     AccountSubStatus TEXT,
     AccountType TEXT,

@@ -49,6 +49,7 @@ CREATE TABLE RPSUsers (
     OnlineName3 TEXT,
     OnlineName4 TEXT,
     OnlineName5 TEXT,
+    OpSystem TEXT,
     ResetLogin TEXT,
     RPdb1 TEXT,
     RPdb2 TEXT,

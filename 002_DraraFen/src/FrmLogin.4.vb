@@ -1470,6 +1470,7 @@ Partial Public Class FrmLogin
             Next lngReads
 
             If strOnlineDB(1) > "" Then
+                p_shoDataBase = 1
                 CheckForOnlineData()
             End If
             Call AfterLogin()
