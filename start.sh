@@ -33,4 +33,6 @@ done
 [ "$prog" = prepare ] && exit 0
 
 cd "$data"
+# The programs format and read money and dates as in the United States.
+export LANG=en_US.UTF-8
 if [ -n "${DISPLAY:-}" ]; then exec mono "$prog.exe"; else exec xvfb-run -a mono "$prog.exe"; fi

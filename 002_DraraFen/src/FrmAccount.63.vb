@@ -364,7 +364,9 @@ Partial Public Class FrmAccount
 
     End Sub
 
-    Private Sub TxtPTPAmount_Leave(sender As Object, e As EventArgs) Handles txtPTPAmount1.Leave, txtPTPAmount2.Leave, txtPTPAmount3.Leave, txtPTPAmount4.Leave, txtPTPAmount5.Leave, txtPTPAmount6.Leave, txtPTPAmount7.Leave, txtPTPAmount8.Leave, txtPTPAmount9.Leave, txtPTPAmount10.Leave
+    Private Sub TxtPTPAmount_Leave(sender As Object, e As EventArgs) Handles txtPTPAmount1.Leave, txtPTPAmount2.Leave, txtPTPAmount3.Leave, txtPTPAmount4.Leave, txtPTPAmount5.Leave, txtPTPAmount6.Leave, txtPTPAmount7.Leave, txtPTPAmount8.Leave, txtPTPAmount9.Leave, txtPTPAmount10.Leave, _
+    txtCourtOrderedPayment.Leave, txtLetterSettle1.Leave, txtLetterSettle2.Leave, txtOJCPayment.Leave, _
+    txtPaymentAmount1.Leave, txtPaymentAmount2.Leave
 
         ' An empty amount is allowed and stays blank.
         If sender.text = "" Then

@@ -9,7 +9,7 @@ Partial Public Class FrmAccount
 
 #Region " Account Balance Fields Events "
 
-    Private Sub DateFieldsAward_Interest_Leave(Sender As Object, e As System.EventArgs) Handles txtInterestDate.Leave, txtAwardDate.Leave
+    Private Sub DateFieldsAward_Interest_Leave(Sender As Object, e As System.EventArgs) Handles txtInterestDate.Leave, txtAwardDate.Leave, txtDate1.Leave, txtDate4.Leave
         ' The flag is cleared on every leave and set to 1 only when the entry is rejected and the
         ' field is emptied.
         m_shoGotError = 0
@@ -137,6 +137,131 @@ Partial Public Class FrmAccount
         MsgBox(Sender.Text & " is not a valid Choice - You can only use J, C, A, P, or leave blank.")
         Sender.text = ""
         Sender.Focus()
+
+    End Sub
+
+    Private Sub CurrencyFieldsBalances_Leave(sender As Object, e As System.EventArgs) Handles _
+    txtAmount.Leave, txtCollected.Leave, txtCourtCost.Leave, txtCourtCosts1.Leave, _
+    txtCourtCosts2.Leave, txtCourtCosts3.Leave, txtCourtCosts4.Leave, txtCreditorFees1.Leave, _
+    txtCreditorFees2.Leave, txtCreditorFees3.Leave, txtCreditorFees4.Leave, txtExpenseAmount10.Leave, _
+    txtExpenseAmount11.Leave, txtExpenseAmount12.Leave, txtExpenseAmount13.Leave, _
+    txtExpenseAmount14.Leave, txtExpenseAmount15.Leave, txtExpenseAmount16.Leave, _
+    txtExpenseAmount17.Leave, txtExpenseAmount18.Leave, txtExpenseAmount9.Leave, _
+    txtNonExpenseAmount1.Leave, txtNonExpenseAmount10.Leave, txtNonExpenseAmount11.Leave, _
+    txtNonExpenseAmount12.Leave, txtNonExpenseAmount13.Leave, txtNonExpenseAmount14.Leave, _
+    txtNonExpenseAmount2.Leave, txtNonExpenseAmount3.Leave, txtNonExpenseAmount4.Leave, _
+    txtNonExpenseAmount5.Leave, txtNonExpenseAmount6.Leave, txtNonExpenseAmount7.Leave, _
+    txtNonExpenseAmount8.Leave, txtNonExpenseAmount9.Leave, txtPaidPreAssignment.Leave, _
+    txtPayment1.Leave, txtPayment2.Leave, txtPayment3.Leave, txtPayment4.Leave, txtRebate1.Leave, _
+    txtRebate2.Leave, txtRebate3.Leave, txtRebate4.Leave, txtRecoveryFees1.Leave, _
+    txtRecoveryFees2.Leave, txtRecoveryFees3.Leave, txtRecoveryFees4.Leave
+        ' The amounts that the balance is worked from: a bad entry is emptied before UpdatePayments
+        ' would fail to format it.
+        m_shoGotError = 0
+        If sender.text = "" Then
+            UpdatePayments()
+            Exit Sub
+        End If
+
+        If IsNumeric(sender.Text) Then
+            sender.text = FormatCurrency(sender.text)
+            UpdatePayments()
+        Else
+            MsgBox(sender.Text & " is not a valid currency")
+            m_shoGotError = 1
+            sender.text = ""
+            sender.Focus()
+        End If
+
+    End Sub
+
+    Private Sub DateFields_Leave(sender As Object, e As System.EventArgs) Handles _
+    TxtWorkDate.Leave, txtASSETSDATE11.Leave, txtASSETSDATE12.Leave, txtASSETSDATE21.Leave, _
+    txtASSETSDATE22.Leave, txtAddress_Date1.Leave, txtAddress_Date2.Leave, _
+    txtAddress_Verified_Date1.Leave, txtAddress_Verified_Date2.Leave, txtAgreementExpires.Leave, _
+    txtAgreementReceived.Leave, txtAgreementSent.Leave, txtAttorneyDate.Leave, txtBANKDATE11.Leave, _
+    txtBANKDATE12.Leave, txtC_PrimaryDOB1.Leave, txtClosedDate.Leave, txtDOB1.Leave, txtDOB2.Leave, _
+    txtDOB3.Leave, txtDOB4.Leave, txtD_DOB1.Leave, txtD_DOB2.Leave, txtD_SPOUSE_DOB1.Leave, _
+    txtD_SPOUSE_DOB2.Leave, txtDueDate011.Leave, txtDueDate012.Leave, txtDueDate021.Leave, _
+    txtDueDate022.Leave, txtDueDate031.Leave, txtDueDate032.Leave, txtDueDate041.Leave, _
+    txtDueDate042.Leave, txtDueDate051.Leave, txtDueDate052.Leave, txtDueDate061.Leave, _
+    txtDueDate062.Leave, txtDueDate071.Leave, txtDueDate072.Leave, txtDueDate081.Leave, _
+    txtDueDate082.Leave, txtDueDate091.Leave, txtDueDate092.Leave, txtDueDate101.Leave, _
+    txtDueDate102.Leave, txtDueDate111.Leave, txtDueDate112.Leave, txtDueDate121.Leave, _
+    txtDueDate122.Leave, txtEDATE1.Leave, txtEDATE2.Leave, txtEndDate.Leave, txtExpenseDate10.Leave, _
+    txtExpenseDate11.Leave, txtExpenseDate12.Leave, txtExpenseDate13.Leave, txtExpenseDate14.Leave, _
+    txtExpenseDate15.Leave, txtExpenseDate16.Leave, txtExpenseDate17.Leave, txtExpenseDate18.Leave, _
+    txtExpenseDate9.Leave, txtFollowUp1.Leave, txtFollowUp2.Leave, txtLandlor_Date1.Leave, _
+    txtLandlor_Date2.Leave, txtLastContact.Leave, txtLetterReviewDate1.Leave, _
+    txtLetterReviewDate2.Leave, txtNonExpenseDate1.Leave, txtNonExpenseDate10.Leave, _
+    txtNonExpenseDate11.Leave, txtNonExpenseDate12.Leave, txtNonExpenseDate13.Leave, _
+    txtNonExpenseDate14.Leave, txtNonExpenseDate2.Leave, txtNonExpenseDate3.Leave, _
+    txtNonExpenseDate4.Leave, txtNonExpenseDate5.Leave, txtNonExpenseDate6.Leave, _
+    txtNonExpenseDate7.Leave, txtNonExpenseDate8.Leave, txtNonExpenseDate9.Leave, txtOJCDate.Leave, _
+    txtOtherDate11.Leave, txtOtherDate12.Leave, txtOtherDate21.Leave, txtOtherDate22.Leave, _
+    txtOtherDate31.Leave, txtOtherDate32.Leave, txtOtherDate41.Leave, txtOtherDate42.Leave, _
+    txtPaymentStartDate.Leave, txtPaymentStartDate1.Leave, txtPaymentStartDate2.Leave, _
+    txtPhone1Date1.Leave, txtPhone1Date2.Leave, txtPhone2Date1.Leave, txtPhone2Date2.Leave, _
+    txtPrintDateMerge011.Leave, txtPrintDateMerge012.Leave, txtPrintDateMerge021.Leave, _
+    txtPrintDateMerge022.Leave, txtPrintDateMerge031.Leave, txtPrintDateMerge032.Leave, _
+    txtPrintDateMerge041.Leave, txtPrintDateMerge042.Leave, txtPrintDateMerge051.Leave, _
+    txtPrintDateMerge052.Leave, txtPrintDateMerge061.Leave, txtPrintDateMerge062.Leave, _
+    txtPrintDateMerge071.Leave, txtPrintDateMerge072.Leave, txtPrintDateMerge081.Leave, _
+    txtPrintDateMerge082.Leave, txtPrintDateMerge091.Leave, txtPrintDateMerge092.Leave, _
+    txtPrintDateMerge101.Leave, txtPrintDateMerge102.Leave, txtPrintDateMerge111.Leave, _
+    txtPrintDateMerge112.Leave, txtPrintDateMerge121.Leave, txtPrintDateMerge122.Leave, _
+    txtPrintDateMerge131.Leave, txtPrintDateMerge132.Leave, txtPrintDateMerge141.Leave, _
+    txtPrintDateMerge142.Leave, txtPrintDateMerge151.Leave, txtPrintDateMerge152.Leave, _
+    txtPrintDateMerge161.Leave, txtPrintDateMerge162.Leave, txtPrintDateMerge171.Leave, _
+    txtPrintDateMerge172.Leave, txtPrintDateMerge181.Leave, txtPrintDateMerge182.Leave, _
+    txtPrintDateMerge191.Leave, txtPrintDateMerge192.Leave, txtPrintDateMerge201.Leave, _
+    txtPrintDateMerge202.Leave, txtPrintDateMerge211.Leave, txtPrintDateMerge212.Leave, _
+    txtPrintDateMerge221.Leave, txtPrintDateMerge222.Leave, txtPrintDateMerge231.Leave, _
+    txtPrintDateMerge232.Leave, txtPrintDateMerge241.Leave, txtPrintDateMerge242.Leave, _
+    txtPrintDateMerge251.Leave, txtPrintDateMerge252.Leave, txtReviewDate.Leave, txtReviewDate1.Leave, _
+    txtReviewDate10.Leave, txtReviewDate2.Leave, txtReviewDate3.Leave, txtReviewDate4.Leave, _
+    txtReviewDate5.Leave, txtReviewDate6.Leave, txtReviewDate7.Leave, txtReviewDate8.Leave, _
+    txtReviewDate9.Leave, txtSOLStartDate.Leave, txtSatisfiedDate.Leave, txtSearch02_Date1.Leave, _
+    txtSearch02_Date2.Leave, txtSearch03_Date1.Leave, txtSearch03_Date2.Leave, txtSearch04_Date1.Leave, _
+    txtSearch04_Date2.Leave, txtSearch05_Date1.Leave, txtSearch05_Date2.Leave, txtSearch06_Date1.Leave, _
+    txtSearch06_Date2.Leave, txtSearch07_Date1.Leave, txtSearch07_Date2.Leave, txtSearch08_Date1.Leave, _
+    txtSearch08_Date2.Leave, txtSearch09_Date1.Leave, txtSearch09_Date2.Leave, txtSearch10_Date1.Leave, _
+    txtSearch10_Date2.Leave, txtSearch11_Date1.Leave, txtSearch11_Date2.Leave, txtSearch12_Date1.Leave, _
+    txtSearch12_Date2.Leave, txtSearch13_Date1.Leave, txtSearch13_Date2.Leave, txtSearch14_Date1.Leave, _
+    txtSearch14_Date2.Leave, txtSearch15_Date1.Leave, txtSearch15_Date2.Leave, txtServeDate.Leave, _
+    txtSkiptrace_Date1.Leave, txtSkiptrace_Date2.Leave, txtStartDate.Leave, txtToPrintDate011.Leave, _
+    txtToPrintDate012.Leave, txtToPrintDate02.Leave, txtToPrintDate021.Leave, txtToPrintDate022.Leave, _
+    txtToPrintDate03.Leave, txtToPrintDate031.Leave, txtToPrintDate032.Leave, txtToPrintDate04.Leave, _
+    txtToPrintDate041.Leave, txtToPrintDate042.Leave, txtToPrintDate05.Leave, txtToPrintDate051.Leave, _
+    txtToPrintDate052.Leave, txtToPrintDate06.Leave, txtToPrintDate061.Leave, txtToPrintDate062.Leave, _
+    txtToPrintDate07.Leave, txtToPrintDate071.Leave, txtToPrintDate072.Leave, txtToPrintDate08.Leave, _
+    txtToPrintDate081.Leave, txtToPrintDate082.Leave, txtToPrintDate09.Leave, txtToPrintDate091.Leave, _
+    txtToPrintDate092.Leave, txtToPrintDate10.Leave, txtToPrintDate101.Leave, txtToPrintDate102.Leave, _
+    txtToPrintDate11.Leave, txtToPrintDate111.Leave, txtToPrintDate112.Leave, txtToPrintDate121.Leave, _
+    txtToPrintDate122.Leave
+        ' An empty date is allowed; any other entry must be a date and is rewritten in the short
+        ' date format.
+        If sender.text = "" Then Exit Sub
+
+        If IsDate(sender.Text) Then
+            sender.text = CDate(sender.text)
+        Else
+            MsgBox(sender.Text & " is not a valid date")
+            sender.text = ""
+            sender.Focus()
+        End If
+
+    End Sub
+
+    Private Sub TxtSOL_Leave(sender As Object, e As System.EventArgs) Handles txtSOL.Leave
+        ' The statute of limitations is a number of years.
+        If sender.text = "" Then Exit Sub
+
+        If IsNumeric(sender.Text) = False Then
+            MsgBox(sender.Text & " is not a valid number")
+            sender.text = ""
+            sender.Focus()
+        End If
 
     End Sub
 
@@ -475,6 +600,23 @@ Partial Public Class FrmAccount
     Private Sub PaymentCheckBoxes_CheckedChanged(sender As Object, e As System.EventArgs) Handles chkChangeRate2.CheckedChanged, chkChangeRate1.CheckedChanged, chkChangeRate4.CheckedChanged, chkChangeRate3.CheckedChanged
         If m_shoOnShow = 1 Then Exit Sub
         m_shoPaymentChanged = 1
+        UpdatePayments()
+    End Sub
+
+    Private Sub ChargeOJC_CheckedChanged(sender As Object, e As System.EventArgs) Handles _
+    chkChargeOJC01.CheckedChanged, chkChargeOJC02.CheckedChanged, chkChargeOJC03.CheckedChanged, _
+    chkChargeOJC04.CheckedChanged, chkChargeOJC05.CheckedChanged, chkChargeOJC06.CheckedChanged, _
+    chkChargeOJC07.CheckedChanged, chkChargeOJC08.CheckedChanged, chkChargeOJC09.CheckedChanged, _
+    chkChargeOJC10.CheckedChanged, chkChargeOJC11.CheckedChanged, chkChargeOJC12.CheckedChanged, _
+    chkChargeOJC13.CheckedChanged, chkChargeOJC14.CheckedChanged, chkChargeOJC15.CheckedChanged, _
+    chkChargeOJC16.CheckedChanged, chkChargeOJC17.CheckedChanged, chkChargeOJC18.CheckedChanged, _
+    chkChargeOJC19.CheckedChanged, chkChargeOJC20.CheckedChanged, chkChargeOJC21.CheckedChanged, _
+    chkChargeOJC22.CheckedChanged, chkChargeOJC23.CheckedChanged, chkChargeOJC24.CheckedChanged, _
+    chkChargeOJC25.CheckedChanged, chkChargeOJC26.CheckedChanged, chkChargeOJC27.CheckedChanged, _
+    chkChargeOJC28.CheckedChanged, chkChargeOJC29.CheckedChanged, chkChargeOJC30.CheckedChanged, _
+    chkChargeOJC31.CheckedChanged, chkChargeOJC32.CheckedChanged
+        If m_shoOnShow <> 0 Then Exit Sub
+        m_shoExpensesChanged = 1
         UpdatePayments()
     End Sub
 

@@ -579,5 +579,52 @@ Partial Public Class FrmAccount
         Call UpdatePayments()
 
     End Sub
+    ''' <summary>
+    ''' The remaining expense and the non-expense combos do what CboExpenseMemo01 does, each for the
+    ''' amount and memo boxes of its own number: cboNonExpenseMemo01 fills txtNonExpenseAmount1 and
+    ''' txtNonExpenseMemo1.
+    ''' </summary>
+    Private Sub CboExpenseMemo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles _
+    cboExpenseMemo14.SelectedIndexChanged, cboExpenseMemo15.SelectedIndexChanged, _
+    cboExpenseMemo16.SelectedIndexChanged, cboExpenseMemo17.SelectedIndexChanged, _
+    cboExpenseMemo18.SelectedIndexChanged, cboNonExpenseMemo01.SelectedIndexChanged, _
+    cboNonExpenseMemo02.SelectedIndexChanged, cboNonExpenseMemo03.SelectedIndexChanged, _
+    cboNonExpenseMemo04.SelectedIndexChanged, cboNonExpenseMemo05.SelectedIndexChanged, _
+    cboNonExpenseMemo06.SelectedIndexChanged, cboNonExpenseMemo07.SelectedIndexChanged, _
+    cboNonExpenseMemo08.SelectedIndexChanged, cboNonExpenseMemo09.SelectedIndexChanged, _
+    cboNonExpenseMemo10.SelectedIndexChanged, cboNonExpenseMemo11.SelectedIndexChanged, _
+    cboNonExpenseMemo12.SelectedIndexChanged, cboNonExpenseMemo13.SelectedIndexChanged, _
+    cboNonExpenseMemo14.SelectedIndexChanged
+
+        'define the variables
+        Dim strLine As String
+        Dim strBox As String
+        Dim txtAmountBox As Control
+        Dim txtMemoBox As Control
+
+        'the boxes are named after the combo: "Expense" or "NonExpense" and the number
+        strBox = Mid(sender.Name, 4, Len(sender.Name) - 9)
+        strLine = CStr(Val(Strings.Right(sender.Name, 2)))
+        txtAmountBox = Me.Controls.Find("txt" & strBox & "Amount" & strLine, True)(0)
+        txtMemoBox = Me.Controls.Find("txt" & strBox & "Memo" & strLine, True)(0)
+
+        'define the first line
+        strLine = sender.text
+
+        'strip the text up to the last dollar sign
+        Do
+            strLine = Strings.Right(strLine, Len(strLine) - InStr(strLine, "$"))
+        Loop While InStr(strLine, "$") <> 0
+
+        'place the text in the amount box
+        txtAmountBox.Text = "$" & strLine
+
+        'place the text into new expense memo box
+        txtMemoBox.Text = Trim(Strings.Left(sender.text, Len(sender.text) - Len(txtAmountBox.Text)))
+
+        'update payments
+        Call UpdatePayments()
+
+    End Sub
 
 End Class
