@@ -2760,6 +2760,7 @@ CREATE TABLE JudgmentH (
 
 CREATE TABLE DebtorsH (
     AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
+    Ready4Sync YESNO,
     Active_Debtor YESNO,
     Active_Execution YESNO,
     Active_Payment YESNO,

@@ -147,6 +147,24 @@ Partial Public Class FrmPayments
         End If
         m_shoTotalRecords = intRow
 
+        ' The payers the combos offer: a blank, then the account's debtors, each with his ID at the
+        ' same index in cboPaidID, as on the account screen.
+        m_strSQL = "SELECT Debtors.IDNumber, D_FIRST_NAME, D_LAST_NAME FROM DebtorIndex INNER JOIN Debtors ON DebtorIndex.IDNumber = Debtors.IDNumber" &
+            " WHERE DebtorIndex.AccountNumber = ? AND DebtorIndex.OnlineID = ? AND Debtors.OnlineID = ? AND (DebtorIndex.NeedDelete = FALSE OR DebtorIndex.NeedDelete IS NULL);"
+        ReadWith(m_recSelect2, p_strAccountNumber, p_strOnlineID(p_shoDataBase), p_strOnlineID(p_shoDataBase))
+        cboPaidID.Items.Clear() : cboPaidID.Items.Add("")
+        For intRow = 0 To m_shoTotalFields - 1
+            cboDebtorPay(intRow).Items.Clear() : cboDebtorPay(intRow).Items.Add("")
+        Next
+        For Each rowP In m_recSelect2.Rows
+            strTemp = Trim(rowP("D_LAST_NAME").ToString)
+            If Trim(rowP("D_FIRST_NAME").ToString) > "" Then strTemp = strTemp & ", " & Trim(rowP("D_FIRST_NAME").ToString)
+            cboPaidID.Items.Add(Trim(rowP("IDNumber").ToString))
+            For intRow = 0 To m_shoTotalFields - 1
+                cboDebtorPay(intRow).Items.Add(strTemp)
+            Next
+        Next
+
         ' The payer's name, from Debtors first and from Garnishees when no debtor has the ID.
         For intRow = 0 To m_shoTotalRecords - 1
             If txtPaidBy(intRow).Text > "" Then
@@ -164,6 +182,43 @@ Partial Public Class FrmPayments
                 cboDebtorPay(intRow).Text = strTemp
             End If
         Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Picking a payer puts his ID, from cboPaidID at the same index, in the row's paid-by box.
+    ''' </summary>
+    Private Sub CboDebtorPay_SelectedIndexChanged(ByVal Sender As Object, ByVal e As EventArgs) Handles cboDebtorPay1.SelectedIndexChanged, cboDebtorPay2.SelectedIndexChanged, cboDebtorPay3.SelectedIndexChanged, cboDebtorPay4.SelectedIndexChanged, cboDebtorPay5.SelectedIndexChanged, cboDebtorPay6.SelectedIndexChanged,
+            cboDebtorPay7.SelectedIndexChanged, cboDebtorPay8.SelectedIndexChanged, cboDebtorPay9.SelectedIndexChanged, cboDebtorPay10.SelectedIndexChanged, cboDebtorPay11.SelectedIndexChanged, cboDebtorPay12.SelectedIndexChanged,
+            cboDebtorPay13.SelectedIndexChanged, cboDebtorPay14.SelectedIndexChanged, cboDebtorPay15.SelectedIndexChanged, cboDebtorPay16.SelectedIndexChanged, cboDebtorPay17.SelectedIndexChanged, cboDebtorPay18.SelectedIndexChanged,
+            cboDebtorPay19.SelectedIndexChanged, cboDebtorPay20.SelectedIndexChanged, cboDebtorPay21.SelectedIndexChanged, cboDebtorPay22.SelectedIndexChanged, cboDebtorPay23.SelectedIndexChanged, cboDebtorPay24.SelectedIndexChanged,
+            cboDebtorPay25.SelectedIndexChanged, cboDebtorPay26.SelectedIndexChanged, cboDebtorPay27.SelectedIndexChanged, cboDebtorPay28.SelectedIndexChanged, cboDebtorPay29.SelectedIndexChanged, cboDebtorPay30.SelectedIndexChanged,
+            cboDebtorPay31.SelectedIndexChanged, cboDebtorPay32.SelectedIndexChanged, cboDebtorPay33.SelectedIndexChanged, cboDebtorPay34.SelectedIndexChanged, cboDebtorPay35.SelectedIndexChanged, cboDebtorPay36.SelectedIndexChanged,
+            cboDebtorPay37.SelectedIndexChanged, cboDebtorPay38.SelectedIndexChanged, cboDebtorPay39.SelectedIndexChanged, cboDebtorPay40.SelectedIndexChanged, cboDebtorPay41.SelectedIndexChanged, cboDebtorPay42.SelectedIndexChanged,
+            cboDebtorPay43.SelectedIndexChanged, cboDebtorPay44.SelectedIndexChanged, cboDebtorPay45.SelectedIndexChanged, cboDebtorPay46.SelectedIndexChanged, cboDebtorPay47.SelectedIndexChanged, cboDebtorPay48.SelectedIndexChanged,
+            cboDebtorPay49.SelectedIndexChanged, cboDebtorPay50.SelectedIndexChanged, cboDebtorPay51.SelectedIndexChanged, cboDebtorPay52.SelectedIndexChanged, cboDebtorPay53.SelectedIndexChanged, cboDebtorPay54.SelectedIndexChanged,
+            cboDebtorPay55.SelectedIndexChanged, cboDebtorPay56.SelectedIndexChanged, cboDebtorPay57.SelectedIndexChanged, cboDebtorPay58.SelectedIndexChanged, cboDebtorPay59.SelectedIndexChanged, cboDebtorPay60.SelectedIndexChanged,
+            cboDebtorPay61.SelectedIndexChanged, cboDebtorPay62.SelectedIndexChanged, cboDebtorPay63.SelectedIndexChanged, cboDebtorPay64.SelectedIndexChanged, cboDebtorPay65.SelectedIndexChanged, cboDebtorPay66.SelectedIndexChanged,
+            cboDebtorPay67.SelectedIndexChanged, cboDebtorPay68.SelectedIndexChanged, cboDebtorPay69.SelectedIndexChanged, cboDebtorPay70.SelectedIndexChanged, cboDebtorPay71.SelectedIndexChanged, cboDebtorPay72.SelectedIndexChanged,
+            cboDebtorPay73.SelectedIndexChanged, cboDebtorPay74.SelectedIndexChanged, cboDebtorPay75.SelectedIndexChanged, cboDebtorPay76.SelectedIndexChanged, cboDebtorPay77.SelectedIndexChanged, cboDebtorPay78.SelectedIndexChanged,
+            cboDebtorPay79.SelectedIndexChanged, cboDebtorPay80.SelectedIndexChanged, cboDebtorPay81.SelectedIndexChanged, cboDebtorPay82.SelectedIndexChanged, cboDebtorPay83.SelectedIndexChanged, cboDebtorPay84.SelectedIndexChanged,
+            cboDebtorPay85.SelectedIndexChanged, cboDebtorPay86.SelectedIndexChanged, cboDebtorPay87.SelectedIndexChanged, cboDebtorPay88.SelectedIndexChanged, cboDebtorPay89.SelectedIndexChanged, cboDebtorPay90.SelectedIndexChanged,
+            cboDebtorPay91.SelectedIndexChanged, cboDebtorPay92.SelectedIndexChanged, cboDebtorPay93.SelectedIndexChanged, cboDebtorPay94.SelectedIndexChanged, cboDebtorPay95.SelectedIndexChanged, cboDebtorPay96.SelectedIndexChanged,
+            cboDebtorPay97.SelectedIndexChanged, cboDebtorPay98.SelectedIndexChanged, cboDebtorPay99.SelectedIndexChanged, cboDebtorPay100.SelectedIndexChanged, cboDebtorPay101.SelectedIndexChanged, cboDebtorPay102.SelectedIndexChanged,
+            cboDebtorPay103.SelectedIndexChanged, cboDebtorPay104.SelectedIndexChanged, cboDebtorPay105.SelectedIndexChanged, cboDebtorPay106.SelectedIndexChanged, cboDebtorPay107.SelectedIndexChanged, cboDebtorPay108.SelectedIndexChanged,
+            cboDebtorPay109.SelectedIndexChanged, cboDebtorPay110.SelectedIndexChanged, cboDebtorPay111.SelectedIndexChanged, cboDebtorPay112.SelectedIndexChanged, cboDebtorPay113.SelectedIndexChanged, cboDebtorPay114.SelectedIndexChanged,
+            cboDebtorPay115.SelectedIndexChanged, cboDebtorPay116.SelectedIndexChanged, cboDebtorPay117.SelectedIndexChanged, cboDebtorPay118.SelectedIndexChanged, cboDebtorPay119.SelectedIndexChanged, cboDebtorPay120.SelectedIndexChanged,
+            cboDebtorPay121.SelectedIndexChanged, cboDebtorPay122.SelectedIndexChanged, cboDebtorPay123.SelectedIndexChanged, cboDebtorPay124.SelectedIndexChanged, cboDebtorPay125.SelectedIndexChanged, cboDebtorPay126.SelectedIndexChanged,
+            cboDebtorPay127.SelectedIndexChanged, cboDebtorPay128.SelectedIndexChanged, cboDebtorPay129.SelectedIndexChanged, cboDebtorPay130.SelectedIndexChanged, cboDebtorPay131.SelectedIndexChanged, cboDebtorPay132.SelectedIndexChanged,
+            cboDebtorPay133.SelectedIndexChanged, cboDebtorPay134.SelectedIndexChanged, cboDebtorPay135.SelectedIndexChanged, cboDebtorPay136.SelectedIndexChanged, cboDebtorPay137.SelectedIndexChanged, cboDebtorPay138.SelectedIndexChanged,
+            cboDebtorPay139.SelectedIndexChanged, cboDebtorPay140.SelectedIndexChanged, cboDebtorPay141.SelectedIndexChanged, cboDebtorPay142.SelectedIndexChanged, cboDebtorPay143.SelectedIndexChanged, cboDebtorPay144.SelectedIndexChanged,
+            cboDebtorPay145.SelectedIndexChanged, cboDebtorPay146.SelectedIndexChanged, cboDebtorPay147.SelectedIndexChanged, cboDebtorPay148.SelectedIndexChanged, cboDebtorPay149.SelectedIndexChanged, cboDebtorPay150.SelectedIndexChanged,
+            cboDebtorPay151.SelectedIndexChanged, cboDebtorPay152.SelectedIndexChanged, cboDebtorPay153.SelectedIndexChanged, cboDebtorPay154.SelectedIndexChanged, cboDebtorPay155.SelectedIndexChanged, cboDebtorPay156.SelectedIndexChanged,
+            cboDebtorPay157.SelectedIndexChanged, cboDebtorPay158.SelectedIndexChanged, cboDebtorPay159.SelectedIndexChanged, cboDebtorPay160.SelectedIndexChanged
+
+        If m_shoSkipCombo = 1 Or Sender.SelectedIndex < 0 Then Exit Sub
+        Dim txtPaidBy() As TextBox = getControlArray(Me, "txtPaidBy")
+        txtPaidBy(CInt(Val(Mid(Sender.Name, Len("cboDebtorPay") + 1))) - 1).Text = cboPaidID.Items(Sender.SelectedIndex)
 
     End Sub
 

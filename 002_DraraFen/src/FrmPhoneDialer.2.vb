@@ -9,13 +9,13 @@ Partial Public Class FrmPhoneDialer
     Public WithEvents cmdSave As Button
     Public WithEvents cmdManualDialer As Button
 
-    Dim m_Connection As OleDbConnection
-    Dim m_Connection6 As OleDbConnection
-    Dim m_Connection7 As OleDbConnection
-    Dim m_command6 As OleDbCommand
-    Dim m_command7 As OleDbCommand
+    Dim m_Connection As New OleDbConnection(p_strConnectionString & p_strDraraFenPath & p_strMainPassword)
+    Dim m_Connection6 As New OleDbConnection(p_strOnlinePath6)
+    Dim m_Connection7 As New OleDbConnection(p_strOnlinePath7)
+    Dim m_command6 As New OleDbCommand("", m_Connection6)
+    Dim m_command7 As New OleDbCommand("", m_Connection7)
     Dim m_daDataAdapter As OleDbDataAdapter
-    Dim m_recSelect1 As DataTable
+    Dim m_recSelect1 As New DataTable
 
     Dim m_shoHasDialer As Short
 

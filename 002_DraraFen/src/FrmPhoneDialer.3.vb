@@ -5,18 +5,18 @@ Partial Public Class FrmPhoneDialer
     Inherits System.Windows.Forms.Form
 
     'These variables will be needed by all the forms. Therefore validate they are setup in LOGON
-    Private m_ConnectionH As OleDbConnection
-    Private m_ConnectionDB1 As OleDbConnection
-    Private m_ConnectionDB2 As OleDbConnection
-    Private m_ConnectionDB3 As OleDbConnection
-    Private m_ConnectionDB4 As OleDbConnection
-    Private m_ConnectionDB5 As OleDbConnection
-    Private m_ConnectionHDB1 As OleDbConnection
-    Private m_ConnectionHDB2 As OleDbConnection
-    Private m_ConnectionHDB3 As OleDbConnection
-    Private m_ConnectionHDB4 As OleDbConnection
-    Private m_ConnectionHDB5 As OleDbConnection
-    Private m_ConnectionW As OleDbConnection
+    Private m_ConnectionH As New OleDbConnection(p_strConnectionString & p_strDraraFenPathH & p_strMainPassword)
+    Private m_ConnectionDB1 As New OleDbConnection(p_strOnlinePathDB(1))
+    Private m_ConnectionDB2 As New OleDbConnection(p_strOnlinePathDB(2))
+    Private m_ConnectionDB3 As New OleDbConnection(p_strOnlinePathDB(3))
+    Private m_ConnectionDB4 As New OleDbConnection(p_strOnlinePathDB(4))
+    Private m_ConnectionDB5 As New OleDbConnection(p_strOnlinePathDB(5))
+    Private m_ConnectionHDB1 As New OleDbConnection(p_strOnlinePathH(1))
+    Private m_ConnectionHDB2 As New OleDbConnection(p_strOnlinePathH(2))
+    Private m_ConnectionHDB3 As New OleDbConnection(p_strOnlinePathH(3))
+    Private m_ConnectionHDB4 As New OleDbConnection(p_strOnlinePathH(4))
+    Private m_ConnectionHDB5 As New OleDbConnection(p_strOnlinePathH(5))
+    Private m_ConnectionW As New OleDbConnection(p_strOnlinePathW)
 
     'These variables should only be used in this form
     ''' <summary>
@@ -617,7 +617,7 @@ CantConnect:
         End Try
     End Sub
 
-    Private Sub RdoAllAccounts_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RdoAllAccounts_CheckedChanged(sender As Object, e As EventArgs) Handles rdoAllAccounts.CheckedChanged
         ' While All Accounts is selected, Reset All is disabled and the selection is moved to
         ' UnWorked. This way Reset All cannot stay selected alongside it.
         If rdoAllAccounts.Checked = True Then
@@ -628,7 +628,7 @@ CantConnect:
         End If
     End Sub
 
-    Private Sub TxtDays_Leave(sender As Object, e As EventArgs)
+    Private Sub TxtDays_Leave(sender As Object, e As EventArgs) Handles txtDays.Leave
         ' A blank box falls back to 7 days.
         If sender.text = "" Then
             sender.text = "7"
@@ -641,7 +641,8 @@ CantConnect:
         End If
     End Sub
 
-    Private Sub CheckBoxes_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxes_CheckedChanged(sender As Object, e As EventArgs) Handles chkCreditor.CheckedChanged, chkState.CheckedChanged,
+            chkYear.CheckedChanged, chkAmountHigh.CheckedChanged, chkAmountLow.CheckedChanged, chkLastResults.CheckedChanged
         'Changes some of the other checkboxes to the same setting as the one that was checked.
         'This works in conjunction with the ChkAllNumber change. The CheckBox will come here to turn all the numbers off and change the other numbers.
         'It will then go to the ChkAllNubmbers_CheckedChanged routine which will return the highligts.
@@ -660,7 +661,7 @@ CantConnect:
 
     End Sub
 
-    Private Sub ChkAllNumbers_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkAllNumbers_CheckedChanged(sender As Object, e As EventArgs) Handles chkAllNumbers.CheckedChanged
         'Clear any other box
         If m_shoCheckChanged = 0 Then
             ' Setting Checked to True inside its own handler raises the event again when the value
@@ -689,7 +690,7 @@ CantConnect:
         If m_ConnectionW.State = ConnectionState.Open Or m_ConnectionW.State = ConnectionState.Broken Then m_ConnectionW.Close()
     End Sub
 
-    Private Sub CmdResetList_Click(sender As Object, e As EventArgs)
+    Private Sub CmdResetList_Click(sender As Object, e As EventArgs) Handles cmdResetList.Click
         ResetLists()
     End Sub
 
@@ -717,9 +718,13 @@ CantConnect:
         txtDatabase.Text = Trim(CStr(p_shoDataBase))
         txtOnlineID.Text = p_strOnlineID(p_shoDataBase)
         ResetLists()
+        ' Probing Contact1 sets m_shoHasDialer; the dialer buttons need a dialer.
+        CheckContactFields()
+        cmdPowerDialer.Enabled = m_shoHasDialer = 1
+        cmdSave.Enabled = m_shoHasDialer = 1
     End Sub
 
-    Private Sub LstDB_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub LstDB_DoubleClick(sender As Object, e As EventArgs) Handles lstDB.DoubleClick
         ' SelectedIndex is -1 when nothing is selected, and then the double-click does nothing.
         If sender.SelectedIndex > -1 Then
             ' The last character of the item text is read as the database number, so "DB 3" gives
@@ -730,6 +735,80 @@ CantConnect:
             ' DoEvents lets the hidden panel repaint before DoOnShow runs.
             Application.DoEvents()
             DoOnShow()
+        End If
+    End Sub
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub FrmPhoneDialer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        SetResolution()
+        Application.DoEvents()
+        ' As on the collection screen: the databases with an online ID and dialer permission, each
+        ' number pushed out of sight at the end of its name.
+        For shoCount As Short = 1 To 5
+            If p_strOnlineID(shoCount) > "" And p_shoPhoneDialerGen(shoCount) = 1 Then
+                lstDB.Items.Add(p_strOnlineName(shoCount) & Space(200) & Trim(shoCount))
+            End If
+        Next shoCount
+        If lstDB.Items.Count = 0 Then
+            MsgBox("You do not have permission to enter this screen!", MsgBoxStyle.Exclamation)
+            p_shoDontCloseMain = 1
+            m_shoCancel = 1
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub FrmPhoneDialer_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        WindowState = FormWindowState.Maximized
+        Application.DoEvents()
+        For shoCount As Short = 1 To 5
+            m_shoUseLO(shoCount) = p_shoUseLO(shoCount)
+        Next shoCount
+        ' With several databases the user picks one on Panel1 (LstDB_DoubleClick runs DoOnShow).
+        If lstDB.Items.Count > 1 Then
+            Panel1.BringToFront()
+            Panel1.Visible = True
+        Else
+            p_shoDataBase = Val(Strings.Right(lstDB.Items(0), 1))
+            DoOnShow()
+        End If
+    End Sub
+
+    Private Sub CmdPowerDialer_Click(sender As Object, e As EventArgs) Handles cmdPowerDialer.Click
+        m_shoPowerDialer = 1
+        PopulateContact1DB()
+    End Sub
+
+    Private Sub CmdManualDialer_Click(sender As Object, e As EventArgs) Handles cmdManualDialer.Click
+        m_shoPowerDialer = 0
+        PopulateContact1DB()
+    End Sub
+
+    Private Sub CmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
+        SaveCampaign()
+    End Sub
+
+    Private Sub CmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A manual list (m_shoWhereToGo = 1) opens the account screen on it, as the collection
+    ''' screen does; otherwise the menu comes back.
+    ''' </summary>
+    Private Sub FrmPhoneDialer_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        CloseConnections()
+        If m_shoCancel = 1 Then
+            FrmMenu.Show()
+            Exit Sub
+        End If
+        p_strFromScreen = "phonedialer"
+        If m_shoWhereToGo = 1 And m_shoSkipShutDown = 0 Then
+            FrmAccount.Show()
+        Else
+            FrmMenu.Show()
         End If
     End Sub
 

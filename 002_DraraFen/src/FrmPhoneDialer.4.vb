@@ -8,13 +8,13 @@ Partial Public Class FrmPhoneDialer
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
 
-    Private m_recSelect As DataTable
-    Private m_recSelect2 As DataTable
-    Private m_recSelectAccounts As DataTable
+    Private m_recSelect As New DataTable
+    Private m_recSelect2 As New DataTable
+    Private m_recSelectAccounts As New DataTable
     ''' <summary>
     ''' Indexed by database number; a value of 1 marks the local database.
     ''' </summary>
-    Private m_shoUseLO() As Short
+    Private m_shoUseLO(5) As Short
 
     ''' <summary>
     ''' Selects which DataTable ReadData fills. ReadData clears it after each read.

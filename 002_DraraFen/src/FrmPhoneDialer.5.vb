@@ -2,13 +2,13 @@ Imports System.Data.OleDb
 Partial Public Class FrmPhoneDialer
    Inherits System.Windows.Forms.Form
 
-   Private m_command As OleDbCommand
-   Private m_commandDB1 As OleDbCommand
-   Private m_commandDB2 As OleDbCommand
-   Private m_commandDB3 As OleDbCommand
-   Private m_commandDB4 As OleDbCommand
-   Private m_commandDB5 As OleDbCommand
-   Private m_commandW As OleDbCommand
+   Private m_command As New OleDbCommand("", m_Connection)
+   Private m_commandDB1 As New OleDbCommand("", m_ConnectionDB1)
+   Private m_commandDB2 As New OleDbCommand("", m_ConnectionDB2)
+   Private m_commandDB3 As New OleDbCommand("", m_ConnectionDB3)
+   Private m_commandDB4 As New OleDbCommand("", m_ConnectionDB4)
+   Private m_commandDB5 As New OleDbCommand("", m_ConnectionDB5)
+   Private m_commandW As New OleDbCommand("", m_ConnectionW)
    ''' <summary>
    ''' Rows affected by the last successful ExecuteNonQuery in WriteData or WriteDataW.
    ''' </summary>

@@ -238,7 +238,7 @@ Partial Public Class FrmPhoneDialer
 
     End Sub ' WriteOnline
 
-    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         ' The flag is set before Close, so it already reads 1 when the closing events run.
         m_shoCancel = 1
         Me.Close()

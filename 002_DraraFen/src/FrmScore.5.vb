@@ -629,7 +629,7 @@ Partial Public Class FrmScore
         ' in 1 or 2. Any other value copies nothing.
         If p_shoScoreFrom = 0 Then
             My.Forms.FrmDebtor.txtScore1.Text = lblCriminalTotal.Text
-            My.Forms.FrmDebtor.txtScore1.Text = lblDollarTotal.Text
+            My.Forms.FrmDebtor.txtScore2.Text = lblDollarTotal.Text
         End If
         If p_shoScoreFrom = 1 Then
             My.Forms.FrmAccount.txtScore11.Text = lblCriminalTotal.Text

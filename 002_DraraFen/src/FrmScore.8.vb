@@ -352,4 +352,62 @@ Partial Public Class FrmScore
 
     End Sub
 
+    Private Sub CmdClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdClose.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Shown flagged the Score rows it read NeedDelete, so every row that has a date is written
+    ''' back as a new Score row, with its sync rows; then the screen that opened this one is shown
+    ''' again (p_shoScoreFrom 0 is the debtor screen, 1 and 2 the account screen).
+    ''' </summary>
+    Private Sub FrmScore_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim shoRow As Short
+        Dim shoUser As Short
+
+        If m_shoSkipShutDown = 0 Then
+            For shoRow = 1 To 25
+                If Controls.Find("txtDate" & shoRow, True)(0).Text > "" Then
+                    NewIDNumber()
+                    m_strSQL = "INSERT INTO Score (IDNumber, OnlineID, CaseNumber, CaseDate, CaseType, Drugs, Paid, RecordID, RecordStamp)" &
+                        " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?);"
+                    WriteWith(lblIDNumber.Text, lblOnlineID.Text, Controls.Find("txtCaseNumber" & shoRow, True)(0).Text,
+                              Controls.Find("txtDate" & shoRow, True)(0).Text, Controls.Find("cboType" & shoRow, True)(0).Text,
+                              CType(Controls.Find("chkDrugs" & shoRow, True)(0), CheckBox).Checked.ToString,
+                              CType(Controls.Find("chkPaid" & shoRow, True)(0), CheckBox).Checked.ToString,
+                              m_strNewIDNumber, CStr(Now.ToUniversalTime))
+                    For shoUser = 1 To p_shoOnlineUsers(p_shoDataBase)
+                        m_strSQL = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable) VALUES (?, ?, ?, ?);"
+                        WriteWith(m_strNewIDNumber, p_strOnlineID(p_shoDataBase), p_strOnlineUsers(p_shoDataBase, shoUser), "Score")
+                    Next
+                End If
+            Next
+        End If
+        CloseConnections()
+
+        If p_shoScoreFrom = 0 Then
+            My.Forms.FrmDebtor.Show()
+        Else
+            My.Forms.FrmAccount.Show()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs m_strSQL through WriteData with the given values as its ? parameters, on whichever
+    ''' command WriteData picks.
+    ''' </summary>
+    Private Sub WriteWith(ByVal ParamArray objValues() As Object)
+        Dim cmdAll() As OleDbCommand = {m_command, m_commandDB1, m_commandDB2, m_commandDB3, m_commandDB4, m_commandDB5}
+        For Each cmdP As OleDbCommand In cmdAll
+            cmdP.Parameters.Clear()
+            For Each objValue As Object In objValues
+                cmdP.Parameters.AddWithValue("?", objValue)
+            Next
+        Next
+        WriteData()
+        For Each cmdP As OleDbCommand In cmdAll
+            cmdP.Parameters.Clear()
+        Next
+    End Sub
+
 End Class

@@ -2,6 +2,49 @@ Partial Public Class FrmScore
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Scores entry 1 by the same steps as Points2_Leave, using slot 1 and the row 1 controls.
+    ''' </summary>
+    Private Sub Points1_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtDate1.Leave, chkPaid1.CheckedChanged, chkDrugs1.CheckedChanged, cboType1.SelectedIndexChanged
+        lblCriminalScore1.Text = 0
+        lblDollarScore1.Text = 0
+        m_shoPointsD(1) = 0
+        m_shoPointsC(1) = 0
+
+        Dim strText As String = txtDate1.Text
+        Dim strCrime As String = cboType1.Text
+        Dim lngDate As Long = 1
+
+        If strText = "" Then Exit Sub
+        If IsDate(strText) Then
+            txtDate1.Text = CDate(strText)
+        Else
+            MsgBox(strText & " is not a valid date.")
+            txtDate1.Focus()
+            Exit Sub
+        End If
+        If strCrime = "" Then Exit Sub
+
+        For i As Long = 1 To 15
+            If CDate(strText) < m_dteDate(i) Then lngDate = i + 1
+        Next
+        If lngDate = 16 Then
+            Call MsgBox("The date entered is greater than 15 years old!", vbCritical)
+            txtDate1.Focus()
+            Exit Sub
+        End If
+
+        ' The offence's column in both tables, as in Points2_Leave; other text scores 0.
+        Dim lngColumn As Long = Array.IndexOf({"Level 1 (Traffic)", "Level 2", "Level 3", "Level 4", "Level 5 (Felony)", "Law Suit"}, strCrime) + 1
+        If lngColumn > 0 Then
+            m_shoPointsC(1) = m_shoPoints(lngDate, lngColumn)
+            If chkPaid1.Checked = False Then m_shoPointsD(1) = m_shoDollars(lngDate, lngColumn)
+        End If
+        If chkDrugs1.Checked = True Then m_shoPointsC(1) = m_shoPointsC(1) + m_shoPoints(lngDate, 7)
+
+        Call PopPoints()
+    End Sub
+
+    ''' <summary>
     ''' Scores entry 2. Leaving the date box or changing the paid flag, drugs flag or offence reruns
     ''' it, so the slot always reflects the current inputs.
     ''' </summary>
