@@ -31,7 +31,7 @@ Partial Public Class FrmPreferences
         Dim strCompanyID As String
         Dim strSQL As String
 
-        strSQL = "SELECT CompanyName, CompanyContact, Companyid FROM VALMEMEXUsers"
+        strSQL = "SELECT CompanyName, CompanyContact, Companyid FROM RPSUsers"
         strSQL = strSQL & " WHERE OnlineID = ?"
         strSQL = strSQL & " AND CompanyID <> ?;"
 
@@ -43,7 +43,7 @@ Partial Public Class FrmPreferences
         m_recSelect1.Clear()
         m_daDataAdapter.Fill(m_recSelect1)
 
-        strSQL = "SELECT CompanyName, CompanyContact, Companyid FROM VALMEMEXUsers"
+        strSQL = "SELECT CompanyName, CompanyContact, Companyid FROM RPSUsers"
         strSQL = strSQL & " WHERE OnlineID2 = ?"
         strSQL = strSQL & " AND CompanyID <> ?;"
 
@@ -54,7 +54,7 @@ Partial Public Class FrmPreferences
         m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@CompanyID", p_strOnlineID(p_shoDataBase))
         m_daDataAdapter.Fill(m_recSelect1)
 
-        strSQL = "SELECT CompanyName, CompanyContact, Companyid FROM VALMEMEXUsers"
+        strSQL = "SELECT CompanyName, CompanyContact, Companyid FROM RPSUsers"
         strSQL = strSQL & " WHERE OnlineID3 = ?"
         strSQL = strSQL & " AND CompanyID <> ?;"
 
@@ -65,7 +65,7 @@ Partial Public Class FrmPreferences
         m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@CompanyID", p_strOnlineID(p_shoDataBase))
         m_daDataAdapter.Fill(m_recSelect1)
 
-        strSQL = "SELECT CompanyName, CompanyContact, ComputerName, Companyid FROM VALMEMEXUsers"
+        strSQL = "SELECT CompanyName, CompanyContact, ComputerName, Companyid FROM RPSUsers"
         strSQL = strSQL & " WHERE OnlineID4 = ?"
         strSQL = strSQL & " AND CompanyID <> ?;"
 
@@ -169,7 +169,7 @@ Partial Public Class FrmPreferences
 
             Dim strSQL As String
             strSQL = "SELECT CompanyID"
-            strSQL = strSQL & " FROM VALMEMEXUsers WHERE CompanyID = ?;"
+            strSQL = strSQL & " FROM RPSUsers WHERE CompanyID = ?;"
             CheckInternet4()
             If m_Connection4.State = ConnectionState.Closed Or m_Connection4.State = ConnectionState.Broken Then GetConnection4()
             m_daDataAdapter = New OleDb.OleDbDataAdapter(strSQL, m_Connection4)
@@ -210,7 +210,7 @@ Partial Public Class FrmPreferences
         End If
 
         Cursor.Current = Cursors.WaitCursor
-        strSQL = "SELECT RPdb1, ConnectString1 FROM VALMEMEXUsers"
+        strSQL = "SELECT RPdb1, ConnectString1 FROM RPSUsers"
         strSQL = strSQL & " WHERE CompanyID = ?;"
         CheckInternet4()
         If m_Connection4.State = ConnectionState.Closed Or m_Connection4.State = ConnectionState.Broken Then GetConnection4()
@@ -224,7 +224,7 @@ Partial Public Class FrmPreferences
             strdatabase2 = Trim(m_recSelect1.Rows(0).Item("ConnectString1").ToString)
         End If
 
-        strSQL = "SELECT OnlineID2, OnlineID3, OnlineID4, OnlineID5 FROM VALMEMEXUsers"
+        strSQL = "SELECT OnlineID2, OnlineID3, OnlineID4, OnlineID5 FROM RPSUsers"
         strSQL = strSQL & " WHERE CompanyID = ?;"
         CheckInternet4()
         If m_Connection4.State = ConnectionState.Closed Or m_Connection4.State = ConnectionState.Broken Then GetConnection4()
@@ -263,7 +263,7 @@ Partial Public Class FrmPreferences
         Dim shoDone As Short
         If strOnlineID2 = "" Then
 
-            strSQL = "UPDATE VALMEMEXUsers SET OnlineID2 = ?,"
+            strSQL = "UPDATE RPSUsers SET OnlineID2 = ?,"
             strSQL = strSQL & " OnlineName2 = '" & strCompanyName & "',"
             strSQL = strSQL & " ConnectString2 = ?,"
             strSQL = strSQL & " RPdb2 = ?,"
@@ -286,7 +286,7 @@ Partial Public Class FrmPreferences
 
         If strOnlineID3 = "" And shoDone = 0 Then
 
-            strSQL = "UPDATE VALMEMEXUsers SET OnlineID3 = ?,"
+            strSQL = "UPDATE RPSUsers SET OnlineID3 = ?,"
             strSQL = strSQL & " OnlineName3 = '" & strCompanyName & "',"
             strSQL = strSQL & " ConnectString3 = ?,"
             strSQL = strSQL & " RPdb3 = ?,"
@@ -309,7 +309,7 @@ Partial Public Class FrmPreferences
 
         If strOnlineID4 = "" And shoDone = 0 Then
 
-            strSQL = "UPDATE VALMEMEXUsers SET OnlineID4 = ?,"
+            strSQL = "UPDATE RPSUsers SET OnlineID4 = ?,"
             strSQL = strSQL & " OnlineName4 = '" & strCompanyName & "',"
             strSQL = strSQL & " ConnectString4 = ?,"
             strSQL = strSQL & " RPdb4 = ?,"
@@ -332,7 +332,7 @@ Partial Public Class FrmPreferences
 
         If strOnlineID5 = "" And shoDone = 0 Then
 
-            strSQL = "UPDATE VALMEMEXUsers SET OnlineID5 = ?,"
+            strSQL = "UPDATE RPSUsers SET OnlineID5 = ?,"
             strSQL = strSQL & " OnlineName5 = '" & strCompanyName & "',"
             strSQL = strSQL & " ConnectString5 = ?,"
             strSQL = strSQL & " RPdb5 = ?,"

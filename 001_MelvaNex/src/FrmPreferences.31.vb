@@ -404,11 +404,7 @@ Leave_Sub:
 
         m_shoPoolIsNew = 1
 
-        If UCase(txtDebtPool.Text) = "MAIN" Then
-            txtDebtPool.Enabled = True
-        Else
-            txtDebtPool.Enabled = False
-        End If
+        txtDebtPool.Enabled = True
         cboHeaderName.Enabled = True
         txtDebtPool.Text = ""
         cboHeaderName.Text = ""

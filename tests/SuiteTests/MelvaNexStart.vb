@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' (FrmMenu.13.vb:99-145): ToApps, the permission tables marked 'ToTo', the company's RPSUsers row;
 ''' then FrmStartUp is shown and its own Shown handler opens the screen. The test's FrmStartUp is not
 ''' the default instance that the screens close on the way home, so their hand-back runs without End.
-''' Message boxes are answered with Answer and their texts kept in Messages.
+''' Message boxes are answered with Answer and their texts kept in Messages; file and folder dialogs pick Pick.
 ''' </summary>
 Friend Class MelvaNexStart
     Implements IDisposable
@@ -13,11 +13,14 @@ Friend Class MelvaNexStart
     Public Const Jet As String = "Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;Data Source="
     Public Const W As String = "C:\DraraFen\DraraFenW.mdb"
     Public Const Main As String = "C:\DraraFen\DraraFenData.mdb"
+    Public Const Rps As String = "C:\DraraFen\Application\Application Files\RPDB\rpssystem.mdb"
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    Public Pick As String ' what a file or folder dialog picks
     Public ReadOnly StartUp As New MelvaNex.FrmStartUp
     Public ReadOnly Screen As Form
     Private ReadOnly m_Closer As New Timer With {.Interval = 200, .Enabled = True}
+    Private m_blnPicking As Boolean
 
     Public Sub New(d As DataFolder, strScreen As String, Optional strCompanyID As String = "COMP1", Optional strWSetUp As String = Nothing)
         Dim rpdb As String = "C:\DraraFen\Application\Application Files\RPDB\"
@@ -37,9 +40,10 @@ Friend Class MelvaNexStart
                   String.Join(", ", cols.Select(Function(c) c & "='" & If(c.EndsWith("1s"), "1", "0") & "'")))
         Next
         If strWSetUp IsNot Nothing Then d.Sql(W, strWSetUp)
-        d.Sql(rpdb & "rpssystem.mdb", "INSERT INTO RPSUsers (OnlineID, CompanyID) VALUES ('ONLINE1', '" & strCompanyID & "')")
+        d.Sql(Rps, "INSERT INTO RPSUsers (OnlineID, CompanyID) VALUES ('ONLINE1', '" & strCompanyID & "')")
         DataFolder.Run("ln", "-s """ & Path.Combine(d.Dir, Main) & """ """ & Path.Combine(d.Dir, rpdb & "DraraFenData.mdb") & """")
         File.AppendAllText(Path.Combine(d.Dir, "sqloledb.map"), "dbserver.example/appdata=online/appdata.db" & vbLf)
+        Directory.CreateDirectory(Path.Combine(d.Dir, "C:\DraraFen\Letters")) ' where file dialogs start
         AddHandler m_Closer.Tick, AddressOf CloseMessageBoxes
         StartUp.Show()
         Screen = WaitFor(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not TypeOf f Is MelvaNex.FrmStartUp AndAlso f.Visible AndAlso Not IsMessageBox(f)))
@@ -55,6 +59,24 @@ Friend Class MelvaNexStart
             Messages.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
                 Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
             f.DialogResult = Answer
+        Next
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "DialogForm" AndAlso Not m_blnPicking).ToList()
+            Dim dlg = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+            Dim field = Function(name As String) DirectCast(GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg), Control)
+            m_blnPicking = True ' typed and accepted outside this tick: the dialog may raise its own message boxes
+            f.BeginInvoke(New Action(Sub()
+                                         Try
+                                             If TypeOf dlg Is FileDialog Then
+                                                 field("fileNameComboBox").Text = Pick
+                                                 DirectCast(field("openSaveButton"), Button).PerformClick()
+                                             Else
+                                                 DirectCast(dlg, FolderBrowserDialog).SelectedPath = Pick
+                                                 f.DialogResult = DialogResult.OK
+                                             End If
+                                         Finally
+                                             m_blnPicking = False
+                                         End Try
+                                     End Sub))
         Next
     End Sub
 
@@ -83,6 +105,12 @@ Friend Class MelvaNexStart
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Types s into c, which must be open to typing.</summary>
+    Public Shared Sub Type(c As Control, s As String)
+        If Not c.Enabled Then Throw New InvalidOperationException(c.Name & " can't be typed in")
+        c.Text = s
+    End Sub
+
     ''' <summary>A mouse click (or double-click) on c, as Windows Forms raises it after selecting.</summary>
     Public Shared Sub MouseClick(c As Control, Optional dbl As Boolean = False)
         GetType(Control).GetMethod(If(dbl, "OnDoubleClick", "OnClick"), BindingFlags.Instance Or BindingFlags.NonPublic).
@@ -99,9 +127,12 @@ Friend Class MelvaNexStart
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' Every FrmStartUp stays open: closing one runs End.
-        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) Not TypeOf x Is MelvaNex.FrmStartUp).ToList()
-            f.Close()
+        ' Every FrmStartUp stays open: closing one runs End. A closing screen may open the one it came from.
+        For i As Integer = 1 To 3
+            For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) Not TypeOf x Is MelvaNex.FrmStartUp).ToList()
+                f.Close()
+            Next
+            Application.DoEvents()
         Next
         StartUp.TimerStillHere.Enabled = False
         StartUp.TimerToFrom.Enabled = False

@@ -14,9 +14,9 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
-    Public Sub Preferences_save_writes_the_company_info()
+    Public Sub Preferences_save_writes_company_info_e_mail_colours_and_statement_choice()
         Using d As New DataFolder()
-            d.Sql(MelvaNexStart.Main, "INSERT INTO CompanyInfo (OnlineID, Company_Name) VALUES ('ONLINE1', 'Old')")
+            d.Sql(MelvaNexStart.Main, "INSERT INTO CompanyInfo (OnlineID, Company_Name) VALUES ('ONLINE1', 'Old'); INSERT INTO PreferencesOther (OnlineID) VALUES ('ONLINE1')")
             Using m As New MelvaNexStart(d, "Preferences")
                 Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
                 f.txtCompanyName.Text = "O'Hara Recovery"
@@ -25,9 +25,16 @@ Public Class MelvaNexTests
                 f.txtCompanyAddress2.Text = "Baltimore, MD 21201"
                 f.txtCompanyPhone1.Text = "555-0100"
                 f.txtCompanyEmail.Text = "ann@example.com"
+                MelvaNexStart.Type(f.txtOutMail, "localhost")
+                MelvaNexStart.Type(f.txtSMPTPort, "25")
+                MelvaNexStart.Click(f.cmdDefault2)
+                MelvaNexStart.Click(f.cmdColor6)
+                f.cboJCMonthlyStatement.SelectedIndex = 3
                 f.CmdSave.PerformClick()
+                Assert.Equal("localhost|25|2|6|C:\DraraFen\Letters\rptCreditorStatementMonthly21.rpt",
+                             d.Sql(MelvaNexStart.Main, "SELECT OutMail, SMPTPort, DefaultColor, MoveColor, JCMonthlyStatement FROM PreferencesOther"))
                 Assert.Equal("O'Hara Recovery", d.Sql(MelvaNexStart.Main, "SELECT Company_Name FROM CompanyInfo WHERE OnlineID = 'ONLINE1'"))
-                Assert.Equal("O'Hara Recovery", d.Sql("C:\DraraFen\Application\Application Files\RPDB\rpssystem.mdb", "SELECT OnlineName1 FROM RPSUsers"))
+                Assert.Equal("O'Hara Recovery", d.Sql(MelvaNexStart.Rps, "SELECT OnlineName1 FROM RPSUsers"))
                 Assert.Equal("|1", d.Sql(MelvaNexStart.W, "SELECT WhichScreen, SendHome FROM ToApps, FromApps"))
                 Assert.Empty(m.Messages)
             End Using
@@ -112,7 +119,7 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
-    Public Sub PaidSearches_defines_a_locate_and_populates_the_locate_file()
+    Public Sub PaidSearches_defines_a_locate_populates_the_locate_file_and_finalizes()
         Using d As New DataFolder()
             d.Sql(MelvaNexStart.Main, "INSERT INTO Debtors (IdNumber, D_First_Name, D_Last_Name, D_SSN, OnlineID) VALUES ('D1', 'John', 'Doe', '111-22-3333', 'ONLINE1'); " &
                   "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A1', 'D1', 'ONLINE1'); " &
@@ -136,6 +143,8 @@ Public Class MelvaNexTests
                 MelvaNexStart.Click(f.cmdPopulateLocate)
                 Assert.Equal("Doe|111-22-3333", d.Sql("C:\DraraFen\ExportLocate.mdb", "SELECT Last_Name, SSN FROM ExportLocate"))
                 Assert.Equal("Last_Name|char(100)" & vbLf & "SSN|char(11)", d.Sql("C:\DraraFen\ExportLocate.mdb", "SELECT name, type FROM pragma_table_info('ExportLocate')").Replace(" ", ""))
+                MelvaNexStart.Click(f.cmdFinalizeLocate)
+                Assert.Equal("D1|1", d.Sql(MelvaNexStart.Main, "SELECT IDNumber, LocateRI = POELocates.RecordID FROM SearchDates, POELocates"))
             End Using
         End Using
     End Sub
@@ -199,6 +208,347 @@ Public Class MelvaNexTests
             Assert.False(f.txtUserName.Enabled)
             f.Close()
             Assert.Equal("0|1", d.Sql(MelvaNexStart.W, "SELECT pw_shoPrefUsers1s, pw_shoPrefGen1s FROM ToFromAppsPermissions2"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_status_lists_take_new_entries_and_lose_deleted_ones()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Status (StatusName, StatusType, OnlineID) VALUES ('Old', '1', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                MelvaNexStart.Click(f.cmdStatusNew3)
+                MelvaNexStart.Type(f.txtStatusName3, "On Hold")
+                MelvaNexStart.Click(f.cmdStatusSave3)
+                Assert.Equal({"On Hold"}, f.lstStatus3.Items.Cast(Of String))
+                f.lstStatus1.SelectedIndex = 0
+                MelvaNexStart.MouseClick(f.lstStatus1)
+                m.Answer = DialogResult.Yes
+                MelvaNexStart.Click(f.cmdStatusDelete1)
+                Assert.Equal("On Hold|3", d.Sql(MelvaNexStart.Main, "SELECT StatusName, StatusType FROM Status"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_letter_headers_debt_pools_and_motion_types_are_saved()
+        Using d As New DataFolder(), m As New MelvaNexStart(d, "Preferences")
+            Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+            MelvaNexStart.Click(f.cmdNewHeader)
+            MelvaNexStart.Type(f.txtHeaderName, "Branch")
+            MelvaNexStart.Type(f.txtCoNameLH, "Acme Branch")
+            MelvaNexStart.Click(f.cmdSaveHeader)
+            Assert.Equal("Branch|Acme Branch", d.Sql(MelvaNexStart.Main, "SELECT HeaderName, CoNameLH FROM LetterHeaders"))
+            MelvaNexStart.Click(f.cmdNewPool)
+            MelvaNexStart.Type(f.txtDebtPool, "Pool B")
+            MelvaNexStart.Type(f.cboHeaderName, "Branch")
+            MelvaNexStart.Click(f.cmdSavePool)
+            Assert.Equal("Pool B|Branch", d.Sql(MelvaNexStart.Main, "SELECT DebtPool, HeaderName FROM DebtPools"))
+            MelvaNexStart.Click(f.cmdNewMotionTypes)
+            MelvaNexStart.Type(f.txtMotionName, "Motion to Compel")
+            MelvaNexStart.Type(f.txtMotionDateName1, "Filed")
+            MelvaNexStart.Click(f.cmdSaveMotionTypes)
+            Assert.Equal("Motion to Compel|Motion to Compel|Filed", d.Sql(MelvaNexStart.Main, "SELECT MotionName, MotionShortName, MotionDateName1 FROM MotionTypes"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_document_folders_are_kept_per_company()
+        Using d As New DataFolder(), m As New MelvaNexStart(d, "Preferences")
+            Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+            m.Pick = Path.Combine(d.Dir, "Attached")
+            MelvaNexStart.Click(f.cmdAttDocsPath)
+            m.Pick = Path.Combine(d.Dir, "Merge")
+            MelvaNexStart.Click(f.cmdMergeDocsPath)
+            Assert.Equal(m.Pick, f.lblMergeDocsPath.Text)
+            Assert.Equal(d.Dir & "/Attached|" & d.Dir & "/Merge|ONLINE1", d.Sql(MelvaNexStart.Main, "SELECT AttDocsPath, MergeDocsPath, OnlineID FROM DocPaths"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_force_log_out_frees_the_records_a_user_holds()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Users (UserName, LoggedIn, OnlineID) VALUES ('bob', 'Yes', 'ONLINE1'); " &
+                  "INSERT INTO Judgment (AccountNumber, WhoOpened, OnlineID) VALUES ('A1', 'bob', 'ONLINE1'), ('A2', 'ann', 'ONLINE1'); " &
+                  "INSERT INTO Debtors (IdNumber, WhoOpened, OnlineID) VALUES ('D1', 'bob', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                f.lstUsers.SelectedIndex = f.lstUsers.FindString("bob")
+                MelvaNexStart.MouseClick(f.lstUsers)
+                MelvaNexStart.Click(f.cmdLogOut)
+                Assert.Equal("No", d.Sql(MelvaNexStart.Main, "SELECT LoggedIn FROM Users"))
+                Assert.Equal("A1|" & vbLf & "A2|ann", d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, WhoOpened FROM Judgment ORDER BY 1"))
+                Assert.Equal("", d.Sql(MelvaNexStart.Main, "SELECT WhoOpened FROM Debtors"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_client_watch_login_takes_only_letters_and_digits()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Creditors (IdNumber, C_CreditorsIDName, OnlineID) VALUES ('CR1', 'Acme', 'ONLINE1'); " &
+                  "INSERT INTO PreferencesOther (OnlineID) VALUES ('ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                d.Sql(MelvaNexStart.Rps, "UPDATE RPSUsers SET CompanyID = 'ONLINE1'") ' as DraraFen's own company row has it
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                MelvaNexStart.Click(f.cmdCreditorsWithOut)
+                f.lstAccess.SelectedIndex = 0
+                MelvaNexStart.MouseClick(f.lstAccess)
+                Assert.Equal("Acme", f.lblClientName.Text)
+                MelvaNexStart.Type(f.txtCompanyUser, "OHARA")
+                MelvaNexStart.Type(f.txtClientUser, "acme1")
+                MelvaNexStart.Type(f.txtClientPass, "pw-9")
+                MelvaNexStart.Click(f.cmdSave1)
+                Assert.Contains("You can only use A - Z and 0 - 9", m.Messages.Single())
+                Assert.Equal("|", d.Sql(MelvaNexStart.Main, "SELECT UserName, CPassword FROM Creditors"))
+                MelvaNexStart.Type(f.txtClientPass, "pw9")
+                MelvaNexStart.Click(f.cmdSave1)
+                Assert.Equal("acme1|pw9", d.Sql(MelvaNexStart.Main, "SELECT UserName, CPassword FROM Creditors"))
+                Assert.Equal("OHARA", d.Sql(MelvaNexStart.Main, "SELECT CompanyUser FROM PreferencesOther"))
+                Assert.Equal("OHARA", d.Sql(MelvaNexStart.Rps, "SELECT CompanyUser FROM RPSUsers"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_remote_user_is_linked_to_this_company_and_removed()
+        Using d As New DataFolder(), m As New MelvaNexStart(d, "Preferences")
+            d.Sql(MelvaNexStart.Rps, "UPDATE RPSUsers SET CompanyID = 'ONLINE1', RPdb1 = '1', ConnectString1 = 'MainDB'; " &
+                  "INSERT INTO RPSUsers (CompanyID, CompanyContact, OnlineID) VALUES ('REMOTE9', 'Bob Remote', 'REMOTE9')")
+            Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+            f.txtCompanyName.Text = "Main Office"
+            MelvaNexStart.Type(f.txtNewID, "REMOTE9")
+            MelvaNexStart.Click(f.cmdEnter)
+            Assert.Equal("ONLINE1|Main Office|MainDB|1", d.Sql(MelvaNexStart.Rps, "SELECT OnlineID2, OnlineName2, ConnectString2, RPdb2 FROM RPSUsers WHERE CompanyID = 'REMOTE9'"))
+            Assert.StartsWith("Bob Remote", CStr(f.lstRemote.Items.Cast(Of String).Single()))
+            f.lstRemote.SelectedIndex = 0
+            MelvaNexStart.MouseClick(f.lstRemote)
+            m.Answer = DialogResult.Yes
+            MelvaNexStart.Click(f.cmdRemove)
+            Assert.Equal("|", d.Sql(MelvaNexStart.Rps, "SELECT OnlineID2, ConnectString2 FROM RPSUsers WHERE CompanyID = 'REMOTE9'"))
+            Assert.Empty(f.lstRemote.Items)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaidSearches_a_spare_field_renamed_goes_into_the_locate()
+        Using d As New DataFolder(), m As New MelvaNexStart(d, "PaidSearches")
+            Dim f = DirectCast(m.Screen, MelvaNex.FrmPaidSearches)
+            MelvaNexStart.Click(f.cmdNewLocate)
+            MelvaNexStart.Type(f.txtLocateName, "Bank Run")
+            f.lstAvailableName.SelectedItem = "Unused_BlankField_1"
+            MelvaNexStart.MouseClick(f.lstAvailableName)
+            MelvaNexStart.Type(f.txtRename, "Batch No")
+            MelvaNexStart.Click(f.cmdRename)
+            Assert.Contains("You can only use upper and lower case letters", m.Messages.Last())
+            MelvaNexStart.Type(f.txtRename, "Batch_No")
+            MelvaNexStart.Click(f.cmdRename)
+            f.lstAvailableName.SelectedItem = "Batch_No"
+            MelvaNexStart.MouseClick(f.lstAvailableName, True)
+            MelvaNexStart.Click(f.cmdSaveLocate)
+            Assert.Equal("Batch_No|Batch_No|13", d.Sql(MelvaNexStart.Main, "SELECT AvailableName13, MyFieldName01, MyOrder01 FROM POELocates"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaidSearches_waterfall_prerequisite_is_added_and_removed()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO POELocates (RecordID, LocateName, TypeBank, OnlineID) VALUES ('L1', 'Bank Run', 1, 'ONLINE1'), ('L2', 'POE Run', 0, 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "PaidSearches")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPaidSearches)
+                f.lstPOELocateList.SelectedIndex = f.lstPOELocateList.FindString("Bank Run")
+                MelvaNexStart.MouseClick(f.lstPOELocateList, True)
+                MelvaNexStart.Click(f.cmdSeeWaterfall)
+                f.cboPOELocatePullDown.SelectedIndex = f.cboPOELocatePullDown.FindString("POE Run")
+                Assert.Equal("L1|L2|", d.Sql(MelvaNexStart.Main, "SELECT POELocatesRI, WaterfallPOELocatesRI, NeedDelete FROM Waterfall"))
+                f.lstWaterfallNames.SelectedIndex = 0
+                MelvaNexStart.MouseClick(f.lstWaterfallNames)
+                MelvaNexStart.Click(f.cmdRemoveWaterfall)
+                Assert.Equal("1", d.Sql(MelvaNexStart.Main, "SELECT NeedDelete FROM Waterfall"))
+                Assert.Empty(f.lstWaterfallNames.Items)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaidSearches_deleting_a_locate_flags_it_and_its_waterfall()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO POELocates (RecordID, LocateName, OnlineID) VALUES ('L1', 'Bank Run', 'ONLINE1'), ('L2', 'POE Run', 'ONLINE1'); " &
+                  "INSERT INTO Waterfall (RecordID, POELocatesRI, WaterfallPOELocatesRI, OnlineID) VALUES ('W1', 'L2', 'L1', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "PaidSearches")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPaidSearches)
+                f.lstPOELocateList.SelectedIndex = f.lstPOELocateList.FindString("POE Run")
+                MelvaNexStart.MouseClick(f.lstPOELocateList)
+                m.Answer = DialogResult.Yes
+                MelvaNexStart.Click(f.cmdDeleteLocate)
+                Assert.Equal("L1|" & vbLf & "L2|1", d.Sql(MelvaNexStart.Main, "SELECT RecordID, NeedDelete FROM POELocates ORDER BY 1"))
+                Assert.Equal("1", d.Sql(MelvaNexStart.Main, "SELECT NeedDelete FROM Waterfall"))
+                Assert.Equal(1, f.lstPOELocateList.Items.Count)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MarylandData_a_record_is_edited_saved_and_deleted()
+        Using d As New DataFolder()
+            d.Sql("online/appdata.db", "INSERT INTO MarylandDataGarrinix (JCName, JDName, CaseNumber, AwardDate) VALUES ('ACME BANK', 'DOE JOHN', 'SP-1', '2019-05-06 00:00:00'), ('ACORN LLC', 'ROE ANN', 'SP-2', '2019-05-07 00:00:00')")
+            Using m As New MelvaNexStart(d, "MDMenu", "J212086A28A20115A22A34X61QD70Q8NSK")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmMDMenu)
+                MelvaNexStart.Type(f.txtSearch, "AC")
+                MelvaNexStart.Click(f.cmdSearch)
+                f.lstMain.SelectedIndex = f.lstMain.FindString("ACME")
+                MelvaNexStart.MouseClick(f.lstMain, True)
+                MelvaNexStart.Type(f.txtJDAddress, "1 Elm St")
+                MelvaNexStart.Click(f.cmdSave)
+                Assert.Equal("1 Elm St", d.Sql("online/appdata.db", "SELECT JDAddress FROM MarylandDataGarrinix WHERE CaseNumber = 'SP-1'"))
+                f.lstMain.SelectedIndex = f.lstMain.FindString("ACORN")
+                MelvaNexStart.MouseClick(f.lstMain)
+                m.Answer = DialogResult.Yes
+                MelvaNexStart.Click(f.cmdDelete)
+                Assert.Equal("SP-1", d.Sql("online/appdata.db", "SELECT CaseNumber FROM MarylandDataGarrinix"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MarylandData_solicitation_batch_is_sorted_processed_and_counted()
+        Using d As New DataFolder()
+            d.Sql("online/appdata.db", "INSERT INTO MarylandDataClient (JCName, JDName, CaseNumber, AwardDate, AwardAmount, MultiJudgment, ContractSent, BatchNumber) VALUES " &
+                  "('ALPHA', 'A', 'SP-1', '2019-05-06 00:00:00', 900, 'True', NULL, NULL), ('BETA', 'B', 'SP-2', '2019-05-06 00:00:00', 50, 'True', NULL, NULL), " &
+                  "('GAMMA', 'C', 'SP-3', '2019-05-06 00:00:00', 70, 'True', NULL, NULL), ('DELTA', 'D', 'SP-4', '2019-05-06 00:00:00', 80, 'True', NULL, NULL), " &
+                  "('OLD', 'E', 'SP-0', '2018-01-01 00:00:00', 10, 'False', 'True', 'B6')")
+            Using m As New MelvaNexStart(d, "MDMenu", "J212086A28A20115A22A34X61QD70Q8NSK")
+                Dim open = Function()
+                               MelvaNexStart.Click(MelvaNexStart.WaitFor(Function() Application.OpenForms.OfType(Of MelvaNex.FrmMDMenu).FirstOrDefault(Function(x) x.Visible)).cmdSolicitation)
+                               Dim r = MelvaNexStart.WaitFor(Function() Application.OpenForms.OfType(Of MelvaNex.FrmMDRecords).FirstOrDefault(Function(x) x.Visible))
+                               MelvaNexStart.Pump(300)
+                               MelvaNexStart.Type(r.txtSearch, "10")
+                               MelvaNexStart.Click(r.cmdSearch)
+                               Return r
+                           End Function
+                Dim f = open()
+                Assert.Equal(4, f.lstMain.Items.Count)
+                MelvaNexStart.Click(f.cmdStats)
+                MelvaNexStart.Type(f.txtBatchSearch, "B6")
+                MelvaNexStart.Type(f.TextBox2, "4")
+                MelvaNexStart.Click(f.cmdFind)
+                Assert.Equal("The Number Of Contracts Out For This Batch Number Is:  1  -  The Percent is:  " & FormatPercent(0.25, 2), f.lblOut.Text)
+                MelvaNexStart.Click(f.cmdHide)
+                For Each pick In {("BETA", f.cmdSkip), ("GAMMA", f.cmdDelete), ("DELTA", f.cmdCorporate)}
+                    f.lstMain.SelectedIndex = f.lstMain.FindString(pick.Item1)
+                    MelvaNexStart.MouseClick(f.lstMain)
+                    MelvaNexStart.Click(pick.Item2)
+                Next
+                m.Answer = DialogResult.Yes
+                MelvaNexStart.Click(f.cmdGarrinix) ' the checking run marks nothing done
+                Assert.Equal("SP-1", d.Sql(MelvaNexStart.W, "SELECT CaseNumber FROM MarylandData"))
+                Assert.Equal("SP-0|||" & vbLf & "SP-1|||" & vbLf & "SP-2||True|False" & vbLf & "SP-4||False|True",
+                             d.Sql("online/appdata.db", "SELECT CaseNumber, RecordDone, SkipRecord, CorporationRecord FROM MarylandDataClient ORDER BY 1"))
+                MelvaNexStart.Click(f.cmdExit)
+                f = open()
+                MelvaNexStart.Type(f.txtBatchNumber, "B7")
+                MelvaNexStart.Click(f.cmdProcess)
+                Assert.Equal("True|B7", d.Sql("online/appdata.db", "SELECT RecordDone, BatchNumber FROM MarylandDataClient WHERE CaseNumber = 'SP-1'"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Statistics_annual_recovery_puts_payments_in_their_year_less_all_fees()
+        Using d As New DataFolder()
+            Dim today As String = Date.Today.ToString("yyyy-MM-dd") & " 00:00:00"
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Payment2 (AccountNumber, PaymentDate, Payment, Recovery_Fees, AccountType, OnlineID) VALUES " &
+                  "('J1', '" & today & "', 1000, 250, 'J', 'ONLINE1'), ('C1', '" & today & "', 200, 50, 'C', 'ONLINE1'), ('J2', '" & (Date.Today.Year - 1) & "-06-01 00:00:00', 99, 0, 'J', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "StatsMenu")
+                MelvaNexStart.Click(DirectCast(m.Screen, MelvaNex.FrmStatsMenu).cmdGrossIncome)
+                Dim f = MelvaNexStart.WaitFor(Function() Application.OpenForms.OfType(Of MelvaNex.FrmStats).FirstOrDefault(Function(x) x.Visible AndAlso x.lblYear1.Text > ""))
+                MelvaNexStart.Pump(300)
+                Assert.Equal({CStr(Date.Today.Year), FormatCurrency(1000), FormatCurrency(700), FormatCurrency(99)},
+                             {f.lblYear1.Text, f.lblJudgment1.Text, f.lblJudgmentN1.Text, f.lblJudgment2.Text})
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Preferences, then its Letters button, as the user reaches the Letters screen.</summary>
+    Private Shared Function OpenLetters(m As MelvaNexStart) As MelvaNex.FrmLetters
+        MelvaNexStart.Click(DirectCast(m.Screen, MelvaNex.FrmPreferences).cmdGoLetters)
+        Dim f = MelvaNexStart.WaitFor(Function() Application.OpenForms.OfType(Of MelvaNex.FrmLetters).FirstOrDefault(Function(x) x.Visible))
+        MelvaNexStart.Pump(500)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Letters_scheduled_mail_merge_document_is_kept_by_name_and_path()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO PreferencesCollections (OnlineID) VALUES ('ONLINE1'); INSERT INTO DefinedLabels (OnlineID) VALUES ('ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                Dim f = OpenLetters(m)
+                m.Pick = Path.Combine(d.Dir, "late.docx")
+                File.WriteAllText(m.Pick, "")
+                MelvaNexStart.Type(f.txtCMailMerge01, "Late notice")
+                MelvaNexStart.Click(f.cmdCBrowse01)
+                Assert.Contains(m.Messages, Function(x) x.Contains("'Get Collection Mail Merge 01' query"))
+                Assert.Contains("Unable to open mail merge document located at: " & m.Pick, m.Messages.Last()) ' nothing here opens .docx
+                MelvaNexStart.Click(f.cmdSave)
+                Assert.Equal(m.Pick, d.Sql(MelvaNexStart.Main, "SELECT MailMergePath01 FROM PreferencesCollections"))
+                Assert.Equal("Late notice", d.Sql(MelvaNexStart.Main, "SELECT CMailMerge01 FROM DefinedLabels"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Letters_non_scheduled_letters_are_added_saved_and_removed()
+        Using d As New DataFolder(), m As New MelvaNexStart(d, "Preferences")
+            Dim f = OpenLetters(m)
+            f.lstMrpt.SelectedIndex = f.lstMrpt.FindString("Release of Wages")
+            MelvaNexStart.MouseClick(f.lstMrpt)
+            MelvaNexStart.Click(f.cmdAdd)
+            MelvaNexStart.Click(f.cmdNew)
+            MelvaNexStart.Type(f.txtLetterName, "Demand 2")
+            m.Pick = Path.Combine(d.Dir, "demand2.doc")
+            File.WriteAllText(m.Pick, "")
+            MelvaNexStart.Click(f.cmdNamePath)
+            MelvaNexStart.Click(f.cmdLetterSave)
+            Assert.Equal("Demand 2|" & m.Pick & "|0|1" & vbLf & "Release of Wages|C:\DraraFen\Letters\Maryland\MrptMDReleaseOfWages.rpt|0|1",
+                         d.Sql(MelvaNexStart.Main, "SELECT LetterName, LetterPath, CourtSheriff, Account FROM NonScheduledLetters ORDER BY 1"))
+            f.lstNameList.SelectedIndex = f.lstNameList.FindString("Demand 2")
+            MelvaNexStart.MouseClick(f.lstNameList)
+            m.Answer = DialogResult.Yes
+            MelvaNexStart.Click(f.cmdDelete)
+            Assert.Equal("1", d.Sql(MelvaNexStart.Main, "SELECT NeedDelete FROM NonScheduledLetters WHERE LetterName = 'Demand 2'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_deleting_a_header_or_pool_hands_its_users_to_the_default_and_spares_Main_and_the_default()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO LetterHeaders (HeaderName, OnlineID) VALUES ('Main', 'ONLINE1'), ('Branch', 'ONLINE1'), ('Old', 'ONLINE1'); " &
+                  "INSERT INTO DebtPools (DebtPool, HeaderName, OnlineID) VALUES ('Main', 'Old', 'ONLINE1'), ('Pool B', 'Main', 'ONLINE1'); " &
+                  "INSERT INTO Judgment (AccountNumber, DebtPool, OnlineID) VALUES ('A1', 'Pool B', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                Dim pick = Sub(l As ListBox, name As String)
+                               l.SelectedIndex = l.FindStringExact(name)
+                               MelvaNexStart.MouseClick(l)
+                           End Sub
+                pick(f.lstLetterHeaders, "Main")
+                Assert.False(f.cmdDeleteHeader.Enabled)
+                pick(f.lstDebtPools, "Main")
+                Assert.False(f.cmdDeletePool.Enabled)
+                f.CboDefaultHeader.SelectedItem = "Branch"
+                pick(f.lstLetterHeaders, "Branch")
+                MelvaNexStart.Click(f.cmdDeleteHeader)
+                Assert.Contains("You can not delete the letter head that is being used as the 'default'", m.Messages.Single())
+                m.Answer = DialogResult.Yes
+                pick(f.lstLetterHeaders, "Old")
+                MelvaNexStart.Click(f.cmdDeleteHeader)
+                Assert.Equal("Branch" & vbLf & "Main", d.Sql(MelvaNexStart.Main, "SELECT HeaderName FROM LetterHeaders ORDER BY 1"))
+                Assert.Equal("Branch", d.Sql(MelvaNexStart.Main, "SELECT HeaderName FROM DebtPools WHERE DebtPool = 'Main'"))
+                pick(f.lstDebtPools, "Pool B")
+                MelvaNexStart.Click(f.cmdDeletePool)
+                Assert.Equal("Main", d.Sql(MelvaNexStart.Main, "SELECT group_concat(DebtPool) FROM DebtPools"))
+                Assert.Equal("Main", d.Sql(MelvaNexStart.Main, "SELECT DebtPool FROM Judgment"))
+            End Using
         End Using
     End Sub
 
