@@ -1,7 +1,7 @@
 -- rpssystem.mdb: the registration database (C:\DraraFen\Application\Application Files\RPDB\rpssystem.mdb).
 --
 -- RPSUsers: one row per registered company (FrmAgreement inserts it at registration); OnlineDBInfo: connection
--- strings of online databases; VALMEMEXUsers: remote users; Searches/Payments: paid searches and payments
+-- strings of online databases; Searches/Payments: paid searches and payments
 -- (FrmLicense). A fresh install holds no rows: no company is registered.
 -- Declared types are the names the OleDb stand-in (stubs/OleDb) maps back to Jet types:
 -- TEXT = String (Jet TEXT and MEMO), YESNO = Boolean, DATETIME = Date, CURRENCY = Decimal,
@@ -65,34 +65,6 @@ CREATE TABLE OnlineDBInfo (
     DBConnection TEXT,
     DBConnectionH TEXT,
     OnlineDBName TEXT
-);
-
-CREATE TABLE VALMEMEXUsers (
-    CompanyContact TEXT,
-    CompanyID TEXT,
-    CompanyName TEXT,
-    ComputerName TEXT,
-    ConnectString1 TEXT,
-    ConnectString2 TEXT,
-    ConnectString3 TEXT,
-    ConnectString4 TEXT,
-    ConnectString5 TEXT,
-    InfoChanged TEXT,
-    OnlineID TEXT,
-    OnlineID2 TEXT,
-    OnlineID3 TEXT,
-    OnlineID4 TEXT,
-    OnlineID5 TEXT,
-    OnlineName2 TEXT,
-    OnlineName3 TEXT,
-    OnlineName4 TEXT,
-    OnlineName5 TEXT,
-    RPdb1 TEXT,
-    RPdb2 TEXT,
-    RPdb3 TEXT,
-    RPdb4 TEXT,
-    RPdb5 TEXT,
-    UpdateAccount YESNO
 );
 
 CREATE TABLE Searches (
