@@ -46,5 +46,14 @@ Partial Public Class FrmCollection
 
 #End Region
 
+    Private Sub LstDB_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDB.DoubleClick
+        If sender.SelectedIndex > -1 Then
+            p_shoDataBase = Val(Strings.Right(sender.Text, 1))
+            Panel1.Visible = False
+            Application.DoEvents()
+            Call DoOnShow()
+        End If
+    End Sub
+
 
 End Class

@@ -8,26 +8,26 @@ Imports Microsoft.VisualBasic
 Partial Public Class FrmGarnishees
     Inherits System.Windows.Forms.Form
 
-    Dim m_Connection As OleDb.OleDbConnection
-    Dim m_ConnectionDB1 As OleDb.OleDbConnection
-    Dim m_ConnectionDB2 As OleDb.OleDbConnection
-    Dim m_ConnectionDB3 As OleDb.OleDbConnection
-    Dim m_ConnectionDB4 As OleDb.OleDbConnection
-    Dim m_ConnectionDB5 As OleDb.OleDbConnection
-    Dim m_ConnectionM As OleDb.OleDbConnection
-    Dim m_ConnectionW As OleDb.OleDbConnection
-    Dim m_command As OleDb.OleDbCommand
-    Dim m_commandDB1 As OleDb.OleDbCommand
-    Dim m_commandDB2 As OleDb.OleDbCommand
-    Dim m_commandDB3 As OleDb.OleDbCommand
-    Dim m_commandDB4 As OleDb.OleDbCommand
-    Dim m_commandDB5 As OleDb.OleDbCommand
-    Dim m_commandM As OleDb.OleDbCommand
-    Dim m_commandW As OleDb.OleDbCommand
+    Dim m_Connection As New OleDb.OleDbConnection(p_strConnectionString & p_strDraraFenPath & p_strMainPassword)
+    Dim m_ConnectionDB1 As New OleDb.OleDbConnection(p_strOnlinePathDB(1))
+    Dim m_ConnectionDB2 As New OleDb.OleDbConnection(p_strOnlinePathDB(2))
+    Dim m_ConnectionDB3 As New OleDb.OleDbConnection(p_strOnlinePathDB(3))
+    Dim m_ConnectionDB4 As New OleDb.OleDbConnection(p_strOnlinePathDB(4))
+    Dim m_ConnectionDB5 As New OleDb.OleDbConnection(p_strOnlinePathDB(5))
+    Dim m_ConnectionM As New OleDb.OleDbConnection(p_strOnlinePathM)
+    Dim m_ConnectionW As New OleDb.OleDbConnection(p_strOnlinePathW)
+    Dim m_command As New OleDb.OleDbCommand("", m_Connection)
+    Dim m_commandDB1 As New OleDb.OleDbCommand("", m_ConnectionDB1)
+    Dim m_commandDB2 As New OleDb.OleDbCommand("", m_ConnectionDB2)
+    Dim m_commandDB3 As New OleDb.OleDbCommand("", m_ConnectionDB3)
+    Dim m_commandDB4 As New OleDb.OleDbCommand("", m_ConnectionDB4)
+    Dim m_commandDB5 As New OleDb.OleDbCommand("", m_ConnectionDB5)
+    Dim m_commandM As New OleDb.OleDbCommand("", m_ConnectionM)
+    Dim m_commandW As New OleDb.OleDbCommand("", m_ConnectionW)
     Dim m_daDataAdapter As OleDb.OleDbDataAdapter
-    Dim m_recSelect As DataTable
-    Dim m_recSelectR As DataTable
-    Dim m_recSelectW As DataTable
+    Dim m_recSelect As New DataTable
+    Dim m_recSelectR As New DataTable
+    Dim m_recSelectW As New DataTable
     ''' <summary>
     ''' 0 means the default p_shoDataBase. It is reset to 0 after each read, and after each
     ''' WriteData call that does not end in a reported failure.

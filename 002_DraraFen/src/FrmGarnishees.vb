@@ -6,7 +6,7 @@ Partial Public Class FrmGarnishees
     Friend WithEvents lstGarnishments As ListBox
     Friend WithEvents LinkLabel2 As LinkLabel
 
-    Private m_recSelect1 As DataTable
+    Private m_recSelect1 As New DataTable
     Private m_shoIsNew As Int16
     Private m_shoIsLocked As Int16
     ''' <summary>
@@ -28,7 +28,7 @@ Partial Public Class FrmGarnishees
     Private m_strSQL As String
     Private m_strSender As String
     Private m_shoCanSave As Int16
-    Private m_shoUseLO() As Int16
+    Private m_shoUseLO(5) As Int16
     Private m_strErrorLine As String
     Private m_strWhichRead As String
     Private m_shoCancel As Int16
@@ -41,7 +41,7 @@ Partial Public Class FrmGarnishees
     ''' clears that screen's garnishee field because nothing was picked here. A cancelled open
     ''' (m_shoCancel = 1) always goes back to the menu.
     ''' </summary>
-    Private Sub FrmGarnishees_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub FrmGarnishees_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
         p_shoOpenfrmGarnishees = 0
         CloseConnections()
@@ -66,7 +66,7 @@ Partial Public Class FrmGarnishees
 
     End Sub
 
-    Private Sub FrmGarnishees_Load(sender As Object, e As EventArgs)
+    Private Sub FrmGarnishees_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         p_shoOpenfrmGarnishees = 1
         SetResolution()
@@ -98,7 +98,7 @@ Partial Public Class FrmGarnishees
 
     End Sub
 
-    Private Sub FrmGarnishees_Shown(sender As Object, e As EventArgs)
+    Private Sub FrmGarnishees_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         WindowState = FormWindowState.Maximized
         Application.DoEvents()
