@@ -2354,6 +2354,7 @@ CREATE TABLE UserDebtPools (
 );
 
 CREATE TABLE Users (
+    AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
     AccChangeAssign YESNO,
     AccChangeJCPay YESNO,
     AccChangeJCPer YESNO,

@@ -4170,6 +4170,7 @@ Partial Class FrmAccount
         Me.rdoSolicitation.Text = "Solicitation"
         Me.rdoPurged.Location = New System.Drawing.Point(160, 40)
         Me.rdoPurged.Name = "rdoPurged"
+        Me.rdoPurged.AutoCheck = False
         Me.rdoPurged.Size = New System.Drawing.Size(150, 20)
         Me.rdoPurged.Text = "Purged"
         Me.rdoJudgment.Location = New System.Drawing.Point(316, 40)
@@ -4182,6 +4183,7 @@ Partial Class FrmAccount
         Me.RdoCollection.Text = "Collection"
         Me.rdoSatisfied.Location = New System.Drawing.Point(628, 40)
         Me.rdoSatisfied.Name = "rdoSatisfied"
+        Me.rdoSatisfied.AutoCheck = False
         Me.rdoSatisfied.Size = New System.Drawing.Size(150, 20)
         Me.rdoSatisfied.Text = "Satisfied"
         Me.CmdLockUnlock.Location = New System.Drawing.Point(784, 40)
@@ -10880,6 +10882,7 @@ Partial Class FrmAccount
         Me.txtNonExpenseAmount8.Size = New System.Drawing.Size(150, 20)
         Me.rdoClosed.Location = New System.Drawing.Point(784, 206)
         Me.rdoClosed.Name = "rdoClosed"
+        Me.rdoClosed.AutoCheck = False
         Me.rdoClosed.Size = New System.Drawing.Size(150, 20)
         Me.rdoClosed.Text = "Closed"
         Me.cmdSend1.Location = New System.Drawing.Point(472, 870)
@@ -12162,6 +12165,7 @@ Partial Class FrmAccount
         Me.Label601.Size = New System.Drawing.Size(150, 20)
         Me.rdoPendingBK.Location = New System.Drawing.Point(4, 260)
         Me.rdoPendingBK.Name = "rdoPendingBK"
+        Me.rdoPendingBK.AutoCheck = False
         Me.rdoPendingBK.Size = New System.Drawing.Size(150, 20)
         Me.rdoPendingBK.Text = "Pending BK"
         Me.cboSubStatusS.Location = New System.Drawing.Point(160, 260)

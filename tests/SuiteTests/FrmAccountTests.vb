@@ -2,7 +2,8 @@ Imports System.Reflection
 
 ''' <summary>
 ''' DraraFen's account workspace (issue 12): FrmAccount opened as the menu opens it, behind the
-''' licence gate set up by DraraFenFixture. Message boxes are answered Yes/OK and their texts kept.
+''' licence gate set up by DraraFenFixture. Message boxes and dialogs (the print dialog) are answered
+''' Yes/OK and their texts kept.
 ''' </summary>
 Public Class FrmAccountTests
     Implements IDisposable
@@ -13,7 +14,7 @@ Public Class FrmAccountTests
     Private ReadOnly m_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Private Sub CloseMessageBoxes(sender As Object, e As EventArgs) Handles m_Closer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "System.Windows.Forms").ToList()
             m_Messages.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
                 Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
             f.DialogResult = If(f.Controls.OfType(Of Button).Any(Function(b) b.DialogResult = DialogResult.Yes), DialogResult.Yes, DialogResult.OK)
@@ -35,10 +36,11 @@ Public Class FrmAccountTests
     ''' Sets what the splash and FrmLogin leave for the fixture's user in company slot 1, shows the
     ''' menu and adds account <paramref name="number"/> from it as a user does.
     ''' </summary>
-    Private Function NewAccount(number As String) As DraraFen.FrmAccount
+    Private Function NewAccount(number As String, Optional preferences As String = Nothing) As DraraFen.FrmAccount
         ' The program's amounts are written for a US machine ("$0.00").
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         DraraFenFixture.Register(m_Data)
+        If preferences IsNot Nothing Then Online("INSERT INTO PreferencesOther (OnlineID, JCJudgmentFee, JCCollectionFee, " & preferences & "')")
         m_Data.Sql(DraraFenFixture.OnlineDb, "UPDATE Users SET UserName = 'TESTER', LoggedIn = 'Yes'")
         DraraFen.RecoveryModule.p_strDraraFenPath = DraraFenFixture.Main
         DraraFen.RecoveryModule.p_strDraraFenPathH = "C:\DraraFen\DraraFenH.mdb"
@@ -61,9 +63,14 @@ Public Class FrmAccountTests
             CType(p.GetValue(Nothing), Short())(1) = 1
         Next
         DraraFen.My.MyProject.Forms.FrmMenu.Show()
+        Return AddFromMenu(number)
+    End Function
+
+    ''' <summary>Adds (or with <paramref name="find"/> finds) account <paramref name="number"/> from the menu.</summary>
+    Private Shared Function AddFromMenu(number As String, Optional find As Boolean = False) As DraraFen.FrmAccount
         Dim menu = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmMenu).FirstOrDefault(Function(x) x.Visible))
         menu.txtNewCaseNumber.Text = number
-        menu.cmdNewCaseNumber.PerformClick()
+        Call If(find, menu.cmdFindCaseNumber, menu.cmdNewCaseNumber).PerformClick()
         Return WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible))
     End Function
 
@@ -71,6 +78,16 @@ Public Class FrmAccountTests
     Private Shared Sub Leave(c As Control, text As String)
         c.Text = text
         GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Clicks a button as a user does: its tab pages are brought up first.</summary>
+    Private Shared Sub Click(b As Button)
+        Dim c As Control = b
+        Do Until c Is Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        Loop
+        b.PerformClick()
     End Sub
 
     Private Function Online(sql As String) As String
@@ -127,6 +144,169 @@ Public Class FrmAccountTests
         Assert.Equal("$25.00", f.txtNonExpenseAmount1.Text)
         Assert.Equal("Filing fee", f.txtNonExpenseMemo1.Text)
         Assert.Equal(2, m_Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J3_RecordPaymentPaysInterestFirstAndTheRowFallingOffGoesToPayment2()
+        Dim f = NewAccount("A400")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtInterestDate, "1/1/2020")
+        Leave(f.txtAPR, "10")
+        Leave(f.txtAmount, "1000")
+        For i = 1 To 5
+            Leave(f.txtDate1, "2/" & i & "/2020")
+            Leave(f.txtPayment1, "100")
+            f.CmdRecordPayment.PerformClick()
+            If i > 1 Then Continue For
+            ' 31 days at 10% on 1,000 is 8.49 of interest; the rest of the 100 pays principal,
+            ' which draws 10% from then to today.
+            Dim principal As Decimal = 1000D - (100D - 1000D * 0.1D * 31 / 365)
+            Assert.Equal(FormatCurrency(principal + principal * 0.1D * (Today - #2/1/2020#).Days / 365), f.lblCurrentBalance.Text)
+            Assert.Equal("$100.00 2/1/2020 $0.00", f.txtPayment2.Text & " " & f.txtDate2.Text & " " & f.txtPayment1.Text)
+        Next
+        f.CmdSave.PerformClick()
+        ' The fifth payment pushes the oldest row off the five slots into Payment2, with the
+        ' interest it paid, queued for the company's one user.
+        Assert.Equal("100|8.49315068493151|100|100", Online("SELECT SavedPayments, SavedInterest, LastPayment2, LastPayment5 FROM Payment1 WHERE AccountNumber = 'A400'"))
+        Assert.Equal("A400|$100.00|8.49315068493151", Online("SELECT AccountNumber, Payment, AppInterest FROM Payment2"))
+        Assert.Equal("1", Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'Payment2'"))
+    End Sub
+
+    <Fact>
+    Public Sub J4_CancelClosesToTheMenuAndDeleteRemovesTheAccount()
+        Dim f = NewAccount("A500")
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.CmdCancel.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.Equal("1", Online("SELECT count(*) FROM DBHistory WHERE AccountNumber = 'A500' AND DateOut > ''"))
+        f = AddFromMenu("A501")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' The delete button shows once the account is marked purged through its sub status.
+        f.cboSubStatusS.SelectedItem = "Purged-S"
+        Assert.True(f.rdoSolicitation.Checked And f.rdoPurged.Checked And f.cmdDeleteAccount.Visible)
+        f.cmdDeleteAccount.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.Equal("A500 A500 A501|" & DraraFenFixture.CompanyID, Online("SELECT group_concat(AccountNumber, ' ') FROM Judgment") & " " &
+                     Online("SELECT group_concat(AccountNumber, ' ') FROM Payment1") & " " & Online("SELECT AccountNumber, WhoFor FROM DranoRenDeleteA"))
+    End Sub
+
+    <Fact>
+    Public Sub J5_DebtorAndCreditorAddedToTheAccountAndRemoved()
+        Dim f = NewAccount("A600")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim debtor As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_FIRST_NAME1.Text = "Jane"
+        Click(f.cmdAddNewCreditor1)
+        f.txtC_CreditorsIDName1.Text = "Acme Bank"
+        f.CmdSave.PerformClick()
+        Dim creditor As String = Online("SELECT IdNumber FROM Creditors WHERE C_CreditorsIDName = 'Acme Bank'")
+        Assert.Equal("Doe|Jane A600|" & debtor & " " & creditor, Online("SELECT D_LAST_NAME, D_FIRST_NAME FROM Debtors WHERE IdNumber = '" & debtor & "'") & " " &
+                     Online("SELECT AccountNumber, IdNumber FROM DebtorIndex") & " " & Online("SELECT CreditorID FROM Judgment"))
+        f = AddFromMenu("A600", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("Acme Bank", f.txtC_CreditorsIDName1.Text)
+        f.lstDebtorList.SelectedIndex = 0
+        Click(f.cmdRemove)
+        Click(f.cmdRemoveCreditor1)
+        f.CmdSave.PerformClick()
+        ' The debtor's link is flagged for deletion, the creditor left the account and, on no
+        ' other account, becomes a lead; both changes are queued for sync.
+        Assert.Equal("1 | 1 debtorindex Creditors", Online("SELECT NeedDelete FROM DebtorIndex") & " |" & Online("SELECT CreditorID FROM Judgment") & " " &
+                     Online("SELECT IsLead FROM Creditors") & " " & Online("SELECT group_concat(WhichTable, ' ') FROM DranoRenRI WHERE WhichTable IN ('debtorindex', 'Creditors')"))
+    End Sub
+
+    <Fact>
+    Public Sub J6_ExpensesAndChargesAddToTheBalanceAsTheirFlagsSay()
+        Dim f = NewAccount("A700")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        Dim totals = Function() String.Join(" ", f.lblTotalExpenses.Text, f.lblTotalNonExpenses.Text, f.lblTotalChargeExpenses.Text, f.lblOwedCourtCosts1.Text, f.lblCurrentBalance.Text)
+        f.cboExpenseMemo01.Items.Add("Filing fee $50.00")
+        f.cboExpenseMemo01.SelectedIndex = 0
+        Assert.Equal("$50.00 $0.00 $0.00 $0.00 $1,050.00", totals())
+        ' Charged to the creditor, the expense moves to the court costs owed.
+        f.chkChargeOJC01.Checked = True
+        Assert.Equal("$0.00 $0.00 $50.00 $50.00 $1,050.00", totals())
+        ' A non-expense charge counts in the balance only with AddFees.
+        f.cboNonExpenseMemo01.Items.Add("Service $25.00")
+        f.cboNonExpenseMemo01.SelectedIndex = 0
+        Assert.Equal("$0.00 $25.00 $50.00 $50.00 $1,050.00", totals())
+        f.chkAddFees.Checked = True
+        Assert.Equal("$25.00 $25.00 $50.00 $50.00 $1,075.00", totals())
+        f.chkChargeOJC19.Checked = True
+        Assert.Equal("$0.00 $0.00 $75.00 $75.00 $1,075.00", totals())
+        f.CmdSave.PerformClick()
+        Assert.Equal("50|1|25|1|75", Online("SELECT ExpenseAmount1, ChargeOJC01, NonExpenseAmount1, ChargeOJC19, TotalChargeExpenses FROM Expenses WHERE AccountNumber = 'A700'"))
+    End Sub
+
+    <Fact>
+    Public Sub J7_AttachedDocumentCopiedIntoTheFolderAndDeleteQueued()
+        ' The company's document folder, as FrmLogin reads it from DocPaths.
+        DraraFen.RecoveryModule.p_strAttDocsPath(1) = "C:\DraraFen\AttDocs"
+        Dim f = NewAccount("A800")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Dim picked As String = Path.Combine(m_Data.Dir, "lease.pdf")
+        File.WriteAllText(picked, "lease")
+        Click(f.cmdNew1)
+        f.txtLetterName1.Text = "Lease"
+        f.lblLetterPath1.Text = picked ' what CmdNamePath1's file dialog leaves
+        Click(f.cmdLetterSave1)
+        Dim stored As String = Online("SELECT OnlineDocName FROM AttachedDocuments WHERE DocName = 'Lease' AND AccountNumber = 'A800'")
+        Dim copy As String = Path.Combine(m_Data.Dir, "C:\DraraFen\AttDocs\" & stored)
+        Assert.Equal("lease", File.ReadAllText(copy))
+        Assert.Equal(1, f.lstDocList1.Items.Count)
+        f.lstDocList1.SelectedIndex = 0
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstDocList1, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Click(f.cmdDelete1)
+        Assert.False(File.Exists(copy))
+        Assert.Equal("C:\DraraFen\AttDocs\" & stored & "|" & Today.AddDays(3).ToString("yyyy-MM-dd") & " 1", m_Data.Sql(DraraFenFixture.Main, "SELECT DocName, date(DeleteDate) FROM DocDelete") & " " &
+                     Online("SELECT NeedDelete FROM AttachedDocuments"))
+    End Sub
+
+    <Fact>
+    Public Sub J8_StatementOfAccountSavedAndPrinted()
+        Dim f = NewAccount("A900", "JCStatementOfAccount) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\SOA.rpt")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        Click(f.cmdStatementOfAccount1)
+        Dim printed = File.ReadAllLines(Path.Combine(m_Data.Dir, "Printed.txt"))
+        Assert.Equal(3, printed.Length)
+        Assert.EndsWith("PrintToPrinter report=C:\DraraFen\Letters\SOA.rpt copies=1 collated=True pages=0-0", printed(1))
+        Assert.Contains("SetDefaultPrinter", printed(0))
+        ' The record is saved before it prints.
+        Assert.Equal("1000", Online("SELECT Amount FROM Judgment WHERE AccountNumber = 'A900'"))
+    End Sub
+
+    <Fact>
+    Public Sub InterestSimpleOrCompoundAndAPaymentPaysFeesThenInterestThenPrincipal()
+        Dim f = NewAccount("A910")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtInterestDate, Today.AddDays(-70).ToShortDateString())
+        Leave(f.txtAPR, "36.5")
+        Leave(f.txtAmount, "1000")
+        Leave(f.txtCourtCost, "25")
+        f.txtOJCFees.Text = "50"
+        f.cboExpenseMemo01.Items.Add("Search $100.00")
+        f.cboExpenseMemo01.SelectedIndex = 0
+        Dim owed = Function() String.Join(" ", f.lblPrincipalOwed.Text, f.lblInterestOwed.Text, f.lblCurrentBalance.Text)
+        ' 70 days at 36.5% is 0.1% a day on 1,000; the fees, court cost and expense are owed too.
+        Assert.Equal("$1,000.00 $70.00 $1,245.00", owed())
+        ' Compounded: two 30-day months (30.00, 30.90) and 10 days on 1,060.90 (10.61).
+        f.chkCompoundAPR.Checked = True
+        Assert.Equal("$1,000.00 $71.51 $1,246.51", owed())
+        f.chkCompoundAPR.Checked = False
+        ' 500 paid 30 days in: 100 recovery fees, 50 creditor fees and 25 court costs come off
+        ' first, then the 30.00 interest; 295 pays principal, which draws interest for 40 days.
+        Leave(f.txtDate1, Today.AddDays(-40).ToShortDateString())
+        Leave(f.txtRecoveryFees1, "100")
+        Leave(f.txtCreditorFees1, "50")
+        Leave(f.txtCourtCosts1, "25")
+        Leave(f.txtPayment1, "500")
+        f.CmdRecordPayment.PerformClick()
+        Assert.Equal("$705.00 $28.20 $733.20 $325.00", owed() & " " & f.lblTotalIntPrin2.Text)
+        Assert.Empty(m_Messages)
     End Sub
 
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
