@@ -1112,6 +1112,11 @@ Namespace Global.System.Data.OleDb
         Public Overrides Function GetSchemaTable() As DataTable
             Dim t As DataTable = m_r.GetSchemaTable()
             If t Is Nothing Then Return Nothing
+            If t.Columns.Contains("ColumnName") Then
+                For Each r As DataRow In t.Rows
+                    r("ColumnName") = JetName(CStr(r("ColumnName")))
+                Next
+            End If
             If t.Columns.Contains("DataType") Then
                 For i As Integer = 0 To Math.Min(t.Rows.Count, m_kinds.Length) - 1
                     Dim ct As Type = JetSql.ClrType(m_kinds(i))
@@ -1120,10 +1125,17 @@ Namespace Global.System.Data.OleDb
             End If
             Return t
         End Function
+        ' SQLite names a column of a parenthesised join "AccountNumber:1"; Jet gives the plain name.
+        Private Shared Function JetName(n As String) As String
+            Return Text.RegularExpressions.Regex.Replace(n, ":\d+$", "")
+        End Function
         Public Overrides Function GetName(ordinal As Integer) As String
-            Return m_r.GetName(ordinal)
+            Return JetName(m_r.GetName(ordinal))
         End Function
         Public Overrides Function GetOrdinal(name As String) As Integer
+            For i As Integer = 0 To m_r.FieldCount - 1
+                If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+            Next
             Return m_r.GetOrdinal(name)
         End Function
         Public Overrides Function GetDataTypeName(ordinal As Integer) As String
