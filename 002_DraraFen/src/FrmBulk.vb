@@ -107,6 +107,7 @@ Public Class FrmBulk
         strSQL = strSQL & " WHERE OnlineID = '" & p_strCompanyID & "'"
         strSQL = strSQL & " AND (WipeRow = False OR WipeRow IS NULL);"
         m_recSelect1.Clear()
+        m_daDataAdapter = New OleDbDataAdapter(strSQL, m_Connection)
         m_daDataAdapter.Fill(m_recSelect1)
         If m_recSelect1.Rows.Count > 0 Then
             For lngC = 0 To m_recSelect1.Rows.Count - 1 + 4
@@ -119,6 +120,7 @@ Public Class FrmBulk
                 strSQL = strSQL & " WHERE WhoAssigned = '" & Trim(strUser) & "'"
                 strSQL = strSQL & " AND OnlineID = '" & p_strCompanyID & "';"
                 m_recSelectVal.Clear()
+                m_daDataAdapter = New OleDbDataAdapter(strSQL, m_Connection)
                 m_daDataAdapter.Fill(m_recSelectVal)
                 dblColl = 0
                 dblJ = 0
@@ -138,6 +140,7 @@ Public Class FrmBulk
                 strSQL = strSQL & " WHERE OnlineID = '" & p_strCompanyID & "'"
                 strSQL = strSQL & " AND WhoAssigned = '" & Trim(strUser) & "';"
                 m_recSelectA.Clear()
+                m_daDataAdapter = New OleDbDataAdapter(strSQL, m_Connection)
                 m_daDataAdapter.Fill(m_recSelectA)
                 strNoAcct = Trim(m_recSelectA.Rows.Count)
                 strListCreditorName = strUser & Space(50)
@@ -450,6 +453,7 @@ L1:
         strSQL = strSQL & " AND WhoAssigned = '" & strUser & "'"
         strSQL = strSQL & " ORDER BY LastWorked;"
         m_recSelectA.Clear()
+        m_daDataAdapter = New OleDbDataAdapter(strSQL, m_Connection)
         m_daDataAdapter.Fill(m_recSelectA)
         If m_recSelectA.Rows.Count > 0 Then
             cmdTransferAccounts.Enabled = False
@@ -470,8 +474,14 @@ L1:
                 strA = m_recSelectA.Rows.Item(lngX)("AccountNumber").ToString
                 strSQL = "UPDATE Payment1 SET WhoAssigned = '" & lblName.Text & "'"
                 strSQL = strSQL & " WHERE AccountNumber = '" & strA & "';"
+                GetConnection()
+                m_command.CommandText = strSQL
+                m_command.ExecuteNonQuery()
                 strSQL = "UPDATE Judgment SET WhoAssigned = '" & lblName.Text & "'"
                 strSQL = strSQL & " WHERE AccountNumber = '" & strA & "';"
+                GetConnection()
+                m_command.CommandText = strSQL
+                m_command.ExecuteNonQuery()
             Next
         End If
         System.Threading.Thread.Sleep(4000)

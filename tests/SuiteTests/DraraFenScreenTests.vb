@@ -153,6 +153,25 @@ Public Class DraraFenScreenTests
     End Sub
 
     <Fact>
+    Public Sub ToDo_late_payment_opens_its_account()
+        Using d As New DataFolder(), s As New Signed(d)
+            Dim id As String = "', '" & DraraFenFixture.CompanyID & "'"
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, WhoAssigned, Judgment, OnlineID) VALUES ('A1', 'TESTER', 1" & id.Substring(1) & "), ('A2', 'TESTER', 1" & id.Substring(1) & ");" &
+                  "INSERT INTO DebtorLetters (AccountNumber, JDAgreementName, Letter12, PaymentStartDate, LastDate2, OnlineID) VALUES ('A1', 'Late Payer', 1, '" & Today.AddDays(-90).ToString("yyyy-MM-dd") & "', '" & Today.AddDays(-40).ToString("yyyy-MM-dd") & id & ")," &
+                  "('A2', 'On Time', 1, '" & Today.AddDays(-90).ToString("yyyy-MM-dd") & "', '" & Today.AddDays(-10).ToString("yyyy-MM-dd") & id & ")")
+            Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+            f.cmdLatePayments.PerformClick()
+            Assert.Equal("Late Payments", f.lblHeader.Text)
+            Assert.StartsWith("Late Payer ", Assert.Single(f.lstLatePayments.Items.Cast(Of String)))
+            f.lstLatePayments.SelectedIndex = 0
+            Click(f.lstLatePayments, "OnDoubleClick")
+            Assert.False(f.Visible)
+            Assert.Empty(s.Messages)
+            Assert.Equal("A1", DraraFen.My.MyProject.Forms.FrmAccount.lblAccountNumber.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Admin_transfers_an_account_only_when_the_collector_owes_nothing()
         Using d As New DataFolder(), s As New Signed(d)
             Dim c As String = "', 'TESTER', 1, '" & DraraFenFixture.CompanyID & "')"
@@ -172,6 +191,39 @@ Public Class DraraFenScreenTests
             Assert.Equal(2, s.Messages.Count)
             Assert.StartsWith("You can not transfer this account since the collector owes money!", s.Messages(0))
             Assert.StartsWith("Are you sure you want to transfer this account to:  Limbo", s.Messages(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bulk_transfers_the_oldest_worked_accounts_to_a_collector()
+        Using d As New DataFolder(), s As New Signed(d)
+            Dim c As String = "', 'Tester', 1, '" & DraraFenFixture.CompanyID & "')"
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, LastWorked, WhoAssigned, Judgment, OnlineID) VALUES ('A1', '2020-01-03" & c & ", ('A2', '2020-01-01" & c & ", ('A3', '2020-01-02" & c & ";" &
+                  "INSERT INTO Payment1 (AccountNumber, CurrentBalance, AccountType, WhoAssigned, OnlineID) SELECT AccountNumber, 10, '1', WhoAssigned, OnlineID FROM Judgment;" &
+                  "INSERT INTO Users (UserName, OnlineID) VALUES ('Tester', '" & DraraFenFixture.CompanyID & "')")
+            Dim f = s.Open(New DraraFen.FrmBulk)
+            f.lstMain.SelectedIndex = f.lstMain.FindString(" Tester")
+            Click(f.lstMain)
+            f.cmdLock.PerformClick()
+            f.lstTransfer.SelectedIndex = f.lstTransfer.FindString("Limbo")
+            Click(f.lstTransfer)
+            f.txtNumber.Text = "2"
+            f.cmdTransferAccounts.PerformClick()
+            Assert.Equal("A1|Tester|Tester" & vbLf & "A2|Limbo|Limbo" & vbLf & "A3|Limbo|Limbo", d.Sql(DraraFenFixture.Main, "SELECT j.AccountNumber, j.WhoAssigned, p.WhoAssigned FROM Judgment j JOIN Payment1 p USING (AccountNumber) ORDER BY 1"))
+            Assert.StartsWith("Are you sure you want to transfer 2 account(s) FROM:  Tester  TO:  Limbo", Assert.Single(s.Messages))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SetResize_stores_the_scale_and_this_screen_size_in_Path()
+        Using d As New DataFolder(), s As New Signed(d)
+            Dim f = s.Open(New DraraFen.FrmSetResize)
+            DirectCast(Ctl(f, "TrackBar1"), TrackBar).Value = 150
+            DirectCast(Ctl(f, "cmdApply"), Button).PerformClick()
+            Signed.Pump()
+            Dim screen As Size = SystemInformation.PrimaryMonitorSize
+            Assert.Equal("1.25|1|" & screen.Width & "|" & screen.Height, d.Sql("C:\DraraFen\Path.mdb", "SELECT WidthPer, HeightPer, WhatWidth, WhatHeight FROM Path"))
+            Assert.StartsWith("Your Settings have been updated", Assert.Single(s.Messages))
         End Using
     End Sub
 
