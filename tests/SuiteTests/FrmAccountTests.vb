@@ -54,6 +54,8 @@ Public Class FrmAccountTests
         DraraFen.RecoveryModule.p_shoDataBase = 1
         DraraFen.RecoveryModule.p_shoUseLO(1) = 0
         DraraFen.RecoveryModule.p_shoUseLocalOnline(1) = 0
+        ' No other screen is open: the admin screen, when left, sets its flag back.
+        DraraFen.RecoveryModule.p_shoAdminAdmin = 0
         DraraFen.RecoveryModule.p_strOnlineID(1) = DraraFenFixture.CompanyID
         DraraFen.RecoveryModule.p_strOnlineName(1) = "Fixture Recovery"
         DraraFen.RecoveryModule.p_strOnlinePathDB(1) = "Provider=sqloledb; Data Source=server.example; Initial Catalog=company1; User ID=u; Password=p;"
