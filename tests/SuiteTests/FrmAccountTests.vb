@@ -36,7 +36,7 @@ Public Class FrmAccountTests
     ''' Sets what the splash and FrmLogin leave for the fixture's user in company slot 1, shows the
     ''' menu and adds account <paramref name="number"/> from it as a user does.
     ''' </summary>
-    Private Function NewAccount(number As String, Optional preferences As String = Nothing) As DraraFen.FrmAccount
+    Private Function NewAccount(number As String, Optional preferences As String = Nothing, Optional useLO As Short = 0) As DraraFen.FrmAccount
         ' The program's amounts are written for a US machine ("$0.00").
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         DraraFenFixture.Register(m_Data)
@@ -52,7 +52,7 @@ Public Class FrmAccountTests
         DraraFen.RecoveryModule.p_dblHeightPer = 1
         DraraFen.RecoveryModule.p_dblWidthPer = 1
         DraraFen.RecoveryModule.p_shoDataBase = 1
-        DraraFen.RecoveryModule.p_shoUseLO(1) = 0
+        DraraFen.RecoveryModule.p_shoUseLO(1) = useLO
         DraraFen.RecoveryModule.p_shoUseLocalOnline(1) = 0
         ' No other screen is open: the admin screen, when left, sets its flag back.
         DraraFen.RecoveryModule.p_shoAdminAdmin = 0
@@ -311,6 +311,45 @@ Public Class FrmAccountTests
         f.CmdRecordPayment.PerformClick()
         Assert.Equal("$705.00 $28.20 $733.20 $325.00", owed() & " " & f.lblTotalIntPrin2.Text)
         Assert.Empty(m_Messages)
+    End Sub
+
+    <Fact>
+    Public Sub J9_GarnishmentNoteCollectorPoolAndClosureRequestSaved()
+        Dim f = NewAccount("A920")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddGarnishment)
+        f.txtGarnishmentDescription.Text = "Wages"
+        Click(f.cmdSaveGarnishment)
+        Assert.Equal("A920|Wages", Online("SELECT AccountNumber, GarnishmentDescription FROM Garnishments"))
+        f.txtNewNotes.Text = "Called debtor"
+        f.lstWhoAssigned.SelectedItem = "Holding C"
+        f.cboDebtPool.Items.Add("North") ' what PopulatePool leaves from DebtPools
+        f.cboDebtPool.SelectedIndex = 0
+        Click(f.cmdRequestClose)
+        Assert.Contains("Request Sent", m_Messages.Last())
+        f.CmdSave.PerformClick()
+        Assert.Contains("Called debtor", Online("SELECT Remarks FROM Judgment WHERE AccountNumber = 'A920'"))
+        Assert.Equal("Holding C|North|1", Online("SELECT WhoAssigned, DebtPool, RequestClose FROM Judgment WHERE AccountNumber = 'A920'"))
+    End Sub
+
+    <Fact>
+    Public Sub J10_JudgmentRestoredFromHistory()
+        ' Restoring is offered where the company works local and online.
+        Dim f = NewAccount("A930", useLO:=1)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A930", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "2000")
+        Click(f.cmdPopRestore)
+        ' Newest first: the 2,000 just saved is current, then the 1,000 saved before.
+        Assert.EndsWith(" - Current", f.lstJudgment.Items(0).ToString())
+        f.lstJudgment.SelectedIndex = 1
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstJudgment, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        Assert.Equal("$1,000.00", f.txtAmount.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("1000", m_Data.Sql(DraraFenFixture.Main, "SELECT Amount FROM Judgment WHERE AccountNumber = 'A930'"))
     End Sub
 
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
