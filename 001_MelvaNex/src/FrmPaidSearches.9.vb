@@ -258,55 +258,35 @@ L0:
     ''' m_lngReturn holds the number of rows affected.
     ''' </summary>
     Private Sub WriteDataW()
-        If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
-        m_commandW.CommandText = m_strSQL
-
-        Try
-            m_lngReturn = m_commandW.ExecuteNonQuery()
-        Catch excpError As Exception
-            If p_shoCloseOut = 1 Then
-                Exit Sub
-            End If
-            Threading.Thread.Sleep(p_shoTimer * 2)
-            If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
-            Try
-                m_lngReturn = m_commandW.ExecuteNonQuery()
-            Catch excpError5 As Exception
-                Threading.Thread.Sleep(p_shoTimer * 2)
-                If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
-                Try
-                    m_lngReturn = m_commandW.ExecuteNonQuery()
-                Catch excpError2 As Exception
-                    MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & excpError2.Message & "    " & excpError2.StackTrace & "    " & excpError2.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
-                    Exit Sub
-                End Try
-            End Try
-        End Try
-
+        WriteDataOn(m_ConnectionW, m_commandW, AddressOf GetConnectionW)
     End Sub
 
     ''' <summary>
     ''' Runs m_strSQL on the locate file ExportLocate.mdb, tried the same way as WriteDataW.
     ''' </summary>
     Private Sub WriteDataX()
-        If m_ConnectionX.State = ConnectionState.Closed Or m_ConnectionX.State = ConnectionState.Broken Then GetConnectionX()
-        m_commandX.CommandText = m_strSQL
+        WriteDataOn(m_ConnectionX, m_commandX, AddressOf GetConnectionX)
+    End Sub
+
+    Private Sub WriteDataOn(connection As System.Data.OleDb.OleDbConnection, command As System.Data.OleDb.OleDbCommand, reconnect As Action)
+        If connection.State = ConnectionState.Closed Or connection.State = ConnectionState.Broken Then reconnect()
+        command.CommandText = m_strSQL
 
         Try
-            m_lngReturn = m_commandX.ExecuteNonQuery()
+            m_lngReturn = command.ExecuteNonQuery()
         Catch excpError As Exception
             If p_shoCloseOut = 1 Then
                 Exit Sub
             End If
             Threading.Thread.Sleep(p_shoTimer * 2)
-            If m_ConnectionX.State = ConnectionState.Closed Or m_ConnectionX.State = ConnectionState.Broken Then GetConnectionX()
+            If connection.State = ConnectionState.Closed Or connection.State = ConnectionState.Broken Then reconnect()
             Try
-                m_lngReturn = m_commandX.ExecuteNonQuery()
+                m_lngReturn = command.ExecuteNonQuery()
             Catch excpError5 As Exception
                 Threading.Thread.Sleep(p_shoTimer * 2)
-                If m_ConnectionX.State = ConnectionState.Closed Or m_ConnectionX.State = ConnectionState.Broken Then GetConnectionX()
+                If connection.State = ConnectionState.Closed Or connection.State = ConnectionState.Broken Then reconnect()
                 Try
-                    m_lngReturn = m_commandX.ExecuteNonQuery()
+                    m_lngReturn = command.ExecuteNonQuery()
                 Catch excpError2 As Exception
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & excpError2.Message & "    " & excpError2.StackTrace & "    " & excpError2.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
                     Exit Sub
