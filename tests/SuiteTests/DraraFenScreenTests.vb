@@ -10,7 +10,7 @@ Imports System.Reflection
 ''' </summary>
 Public Class DraraFenScreenTests
 
-    Private Class Signed
+    Friend Class Signed
         Implements IDisposable
         Public ReadOnly Messages As New List(Of String)
         Private ReadOnly m_Closer As New Timer With {.Interval = 200, .Enabled = True}
