@@ -3,8 +3,8 @@
 #
 # Lays out the data folder the four programs run in: every database the code opens, created
 # from the schema files next to this script with sqlite3, under the exact name the code uses,
-# plus the folders the code looks for. Needs only bash and sqlite3. It does not place the
-# built programs.
+# plus the folders the code looks for. Needs only bash and sqlite3 (3.35 or later, for DROP COLUMN).
+# It does not place the built programs.
 #
 # Under Mono without MONO_IOMAP a Windows path such as C:\DraraFen\Path.mdb is ONE file of that
 # literal name (backslashes included) in the working folder, so the programs are started with
@@ -16,8 +16,10 @@
 # Files laid out (names are literal, relative to DIR):
 #   C:\DraraFen\Path.mdb                                            Path.sql (one seed row)
 #   C:\DraraFen\DraraFenData.mdb                                    DraraFenData.sql (ProgramSettings row)
-#   C:\DraraFen\DraraFenH.mdb                                       DraraFenH.sql
-#   C:\DraraFen\DraraFenO.mdb                                       DraraFenO.sql (hand-over rows, sync lists)
+#   C:\DraraFen\DraraFenH.mdb                                       DraraFenData.sql's tables, then DraraFenH.sql
+#                                                                   (where the history tables differ)
+#   C:\DraraFen\DraraFenO.mdb                                       DraraFenData.sql's tables named on its db line,
+#                                                                   then DraraFenO.sql (hand-over rows, sync lists)
 #   C:\DraraFen\DraraFenW.mdb, C:\DraraFen\DraraFenM.mdb            copies of DraraFenO.mdb (DraraFen recopies
 #                                                                   them from O at every start)
 #   C:\DraraFen\Application\Application Files\RPDB\rpssystem.mdb    rpssystem.sql (no rows)
@@ -55,18 +57,30 @@ if [ -n "$(ls -A "$DIR")" ] && [ $FORCE -eq 0 ]; then
     exit 1
 fi
 
-# db NAME SCHEMA: (re)create database file NAME (relative to DIR) from schema file SCHEMA.
+# main_tables all | TABLE...: DraraFenData.sql's part above its seed rows (all its tables), or the named tables.
+main_tables() {
+    sed '/^-- SEED ROWS/,$d' "$HERE/DraraFenData.sql" |
+        awk -v names=" $* " 'names == " all " { print; next }
+                             /^CREATE TABLE / { keep = index(names, " " $3 " ") > 0 }
+                             keep { print } /^\);/ { keep = 0 }'
+}
+
+# db NAME SCHEMA [all | TABLE...]: (re)create database file NAME (relative to DIR) from schema file SCHEMA,
+# after all of DraraFenData.sql's tables or the named ones.
 db() {
-    local f="$DIR/$1"
+    local f="$DIR/$1" schema=$2
+    shift 2
     rm -f "$f" "$f-journal"
-    sqlite3 -bail "$f" < "$HERE/$2"
+    { [ $# -eq 0 ] || main_tables "$@"; cat "$HERE/$schema"; } | sqlite3 -bail "$f"
     sqlite3 "$f" 'PRAGMA user_version = 0;'   # writes the header even when the schema has no table
 }
 
 db 'C:\DraraFen\Path.mdb'                                          Path.sql
 db 'C:\DraraFen\DraraFenData.mdb'                                  DraraFenData.sql
-db 'C:\DraraFen\DraraFenH.mdb'                                     DraraFenH.sql
-db 'C:\DraraFen\DraraFenO.mdb'                                     DraraFenO.sql
+db 'C:\DraraFen\DraraFenH.mdb'                                     DraraFenH.sql all
+db 'C:\DraraFen\DraraFenO.mdb'                                     DraraFenO.sql CompanyInfo Courts_Sheriffs \
+    Creditors DebtorIndex DebtorLetters Debtors DefinedFields Garnishees Garnishments Judgment LetterTable \
+    Name4Court NonScheduledLetters OtherAddresses Payment1 Payment2 Status MonthlyDetailTable MonthlyStatementsTable
 db 'C:\DraraFen\Application\Application Files\RPDB\rpssystem.mdb'  rpssystem.sql
 db 'C:\DraraFen\XMLImport.mdb'                                     XMLImport.sql
 db 'C:\DraraFen\ExportLocate.mdb'                                  ExportLocate.sql
@@ -84,7 +98,7 @@ done
 
 mkdir -p "$DIR/online"
 rm -f "$DIR/online/template.db" "$DIR/online/appdata.db"
-sed '/^-- SEED ROWS/,$d' "$HERE/DraraFenData.sql" | sqlite3 -bail "$DIR/online/template.db"
+main_tables all | sqlite3 -bail "$DIR/online/template.db"
 sqlite3 -bail "$DIR/online/appdata.db" < "$HERE/MarylandData.sql"
 
 cat > "$DIR/sqloledb.map" <<'EOF'
