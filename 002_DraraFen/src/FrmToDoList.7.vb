@@ -1798,7 +1798,7 @@ Partial Public Class FrmToDoList
                     For lngCCount = 1 To 2
 
                         If lngCCount = 1 Then
-                            strSQL = "SELECT AccountNumber, DebtorID FROM MailMergeLetterC" & AddressString & ";"
+                            strSQL = "SELECT AccountNumber, DebtorID, GarnisheeName FROM MailMergeLetterC" & AddressString & ";"
                         Else
                             strSQL = "SELECT AccountNumber, DebtorID, GarnisheeName FROM MailMergeLetterJ" & AddressString & ";"
                         End If

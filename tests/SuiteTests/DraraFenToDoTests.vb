@@ -86,4 +86,100 @@ Public Class DraraFenToDoTests
         End Using
     End Sub
 
+    ''' <summary>Opens the screen, closes the print dialog as the user's OK, and clicks a print button.</summary>
+    Private Shared Function Print(s As DraraFenScreenTests.Signed, button As String) As DraraFen.FrmToDoList
+        Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+        Using closer As New Timer With {.Interval = 200, .Enabled = True}
+            AddHandler closer.Tick, Sub()
+                                        For Each fm As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().FullName.Contains("CommonDialog")).ToList()
+                                            fm.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            DirectCast(f.Controls.Find(button, True)(0), Button).PerformClick()
+            DraraFenScreenTests.Signed.Pump()
+        End Using
+        Return f
+    End Function
+
+    Private Shared Function Printed() As String
+        Return If(File.Exists("Printed.txt"), File.ReadAllText("Printed.txt"), "")
+    End Function
+
+    <Fact>
+    Public Sub Print_regular_paper_sends_the_due_letter_to_the_report_and_marks_it_printed()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, WhoAssigned, Judgment, DebtPool, OnlineID) VALUES ('A1', 'Jo Smith', 'TESTER', 1, '', '" & C & "');" &
+                "INSERT INTO Payment1 (AccountNumber, CurrentBalance, LastPayment2, OnlineID) VALUES ('A1', 300, 0, '" & C & "');" &
+                "INSERT INTO PreferencesJudgments (OnlineID, Path1_J, CopiesJ1) VALUES ('" & C & "', 'C:\DraraFen\Reports\JLetter1.rpt', '2');" &
+                "INSERT INTO DebtorLetters (AccountNumber, IDNumber, Letter1, OnlineID) VALUES ('A1', 'D1', 1, '" & C & "');" &
+                "INSERT INTO LetterTable (AccountNumber, IDNumber, Type, LetterNumber, PrintDate, MailingName, Address, City, State, Zip, OnlineID) VALUES ('A1', 'D1', 'J', '1', '" & Today.ToShortDateString() & "', 'Jo Smith', '1 Main St', 'Towson', 'MD', '21204', '" & C & "')")
+            Dim f = Print(s, "cmdPrintRegularPaper")
+            Assert.Contains(" PrintToPrinter report=C:\DraraFen\Reports\JLetter1.rpt copies=2 ", Printed())
+            Assert.Matches("^A1\|.* TESTER:Letter: Demand Letter - Printed for Jo Smith, 1 Main St, Towson, MD  21204 : Current Balance: \$300\.00$", d.Sql(DraraFenFixture.OnlineDb, "SELECT AccountNumber, HistoryRemark FROM PrintHistory"))
+            Assert.Equal("0|" & Today.ToShortDateString(), d.Sql(DraraFenFixture.OnlineDb, "SELECT Letter1, PrintedDateLetter1 FROM DebtorLetters"))
+            Assert.Equal("0", d.Sql(DraraFenFixture.OnlineDb, "SELECT count(*) FROM PrintLock"))
+            Assert.Equal("0", f.lblRegularPaper.Text)
+            Assert.Equal(3, s.Messages.Count)
+            Assert.StartsWith("1 letter(s) sent to printer.", s.Messages(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Print_other_paper_fills_the_mail_merge_tables_and_opens_each_document()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, WhoAssigned, Judgment, Collection, DebtPool, OnlineID) VALUES ('A1', 'Jo Smith', 'TESTER', 1, 0, '', '" & C & "'), ('A2', 'Al Jones', 'TESTER', 0, 1, '', '" & C & "');" &
+                "INSERT INTO DefinedLabels (OnlineID, JMailMerge01, CMailMerge01) VALUES ('" & C & "', 'Court Notice', 'Dunning Notice');" &
+                "INSERT INTO PreferencesJudgments (OnlineID, MailMergePath01) VALUES ('" & C & "', 'C:\DraraFen\Forms\JMerge01.doc');" &
+                "INSERT INTO PreferencesCollections (OnlineID, MailMergePath01) VALUES ('" & C & "', 'C:\DraraFen\Forms\CMerge01.doc');" &
+                "INSERT INTO DebtorLetters (AccountNumber, IDNumber, PrintDateMerge01, OnlineID) VALUES ('A1', 'D1', '" & Today.ToShortDateString() & "', '" & C & "'), ('A2', 'D2', '" & Today.ToShortDateString() & "', '" & C & "');" &
+                "INSERT INTO Debtors (IDNumber, D_LAST_NAME, D_FIRST_NAME, OnlineID) VALUES ('D1', 'Smith', 'Jo', '" & C & "'), ('D2', 'Jones', 'Al', '" & C & "')")
+            Dim f = Print(s, "cmdPrintOtherPaper")
+            Dim w As String = "C:\DraraFen\DraraFenW.mdb"
+            Assert.Equal("A1|D1|C:\DraraFen\Forms\JMerge01.doc", d.Sql(w, "SELECT AccountNumber, DebtorID, LetterPath FROM MailMergeLetterJ01"))
+            Assert.Equal("A2|D2|C:\DraraFen\Forms\CMerge01.doc", d.Sql(w, "SELECT AccountNumber, DebtorID, LetterPath FROM MailMergeLetterC01"))
+            Assert.Equal("D1|Smith" & vbLf & "D2|Jones", d.Sql("C:\DraraFen\DraraFenM.mdb", "SELECT IDNumber, D_LAST_NAME FROM Debtors ORDER BY 1"))
+            Assert.Contains("Unable to open mail merge document located at: C:\DraraFen\Forms\CMerge01.doc", s.Messages(1))
+            Assert.Contains("Unable to open mail merge document located at: C:\DraraFen\Forms\JMerge01.doc", s.Messages(2))
+            Assert.StartsWith("2 letter(s) sent to printer.", s.Messages(3))
+            Dim history As String = d.Sql(DraraFenFixture.OnlineDb, "SELECT AccountNumber, HistoryRemark FROM PrintHistory ORDER BY 1")
+            Assert.Matches("^A1\|.* TESTER:Document: Court Notice - Printed: Current Balance: \$0\.00\nA2\|.* TESTER:Document: Dunning Notice - Printed: Current Balance: \$0\.00$", history)
+            Assert.Equal("2", d.Sql(DraraFenFixture.OnlineDb, "SELECT count(*) FROM DebtorLetters WHERE PrintDateMerge01 IS NULL"))
+            Assert.DoesNotContain("PrintToPrinter", Printed())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Printing_is_refused_without_permission_or_while_another_user_holds_the_lock()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO PrintLock (WhoOpened, OnlineID) VALUES ('OTHER', '" & C & "')")
+            Dim f = Print(s, "cmdPrintRegularPaper")
+            Assert.Equal("Printing has been locked by: OTHER", f.Label3.Text)
+            Assert.StartsWith("You do not have any Regular Paper letters to print!", Assert.Single(s.Messages))
+        End Using
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Dim rights = DirectCast(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen.RecoveryModule").GetField("p_shoToDoPrintLetters").GetValue(Nothing), Short())
+            rights(1) = 0
+            Print(s, "cmdPrintOtherPaper")
+            Assert.StartsWith("You do not have permission to print!", Assert.Single(s.Messages))
+        End Using
+        Assert.Equal("", Printed())
+    End Sub
+
+    <Fact>
+    Public Sub Labels_and_envelopes_list_the_users_due_letters_for_the_documents()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            For Each db As String In {DraraFenFixture.Main, DraraFenFixture.OnlineDb}
+                d.Sql(db, "INSERT INTO Judgment (AccountNumber, WhoAssigned, Judgment, OnlineID) VALUES ('A1', 'TESTER', 1, '" & C & "'), ('A2', 'OTHER', 1, '" & C & "');" &
+                    "INSERT INTO LetterTable (AccountNumber, Type, LetterNumber, PrintDate, MailingName, Address, City, State, Zip, OnlineID) VALUES ('A1', 'J', '1', '" & Today.ToShortDateString() & "', 'Jo O''Smith', '1 Main St', 'Towson', 'MD', '21204', '" & C & "'), ('A2', 'J', '1', '" & Today.ToShortDateString() & "', 'Al Jones', '2 Main St', 'Towson', 'MD', '21204', '" & C & "')")
+            Next
+            Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+            For Each button As String In {"cmdPrintL", "cmdPrintE"}
+                DirectCast(f.Controls.Find(button, True)(0), Button).PerformClick()
+                DraraFenScreenTests.Signed.Pump()
+                Assert.Equal("Jo O'Smith|1 Main St|Towson|MD|21204", d.Sql("C:\DraraFen\DraraFenM.mdb", "SELECT MailingName, Address, City, State, Zip FROM LetterTable"))
+            Next
+            Assert.Equal({"Unable to open link that was clicked.", "Unable to open link that was clicked."}, s.Messages.Select(Function(m) m.Trim()))
+        End Using
+    End Sub
+
 End Class
