@@ -129,20 +129,25 @@ Public Class DraraFenToDoTests
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, WhoAssigned, Judgment, Collection, DebtPool, OnlineID) VALUES ('A1', 'Jo Smith', 'TESTER', 1, 0, '', '" & C & "'), ('A2', 'Al Jones', 'TESTER', 0, 1, '', '" & C & "');" &
                 "INSERT INTO DefinedLabels (OnlineID, JMailMerge01, CMailMerge01) VALUES ('" & C & "', 'Court Notice', 'Dunning Notice');" &
-                "INSERT INTO PreferencesJudgments (OnlineID, MailMergePath01) VALUES ('" & C & "', 'C:\DraraFen\Forms\JMerge01.doc');" &
+                "INSERT INTO PreferencesJudgments (OnlineID, MailMergePath01, Path2_J, UnScheduledJ_2, OtherPaperJ_2, Letter2_J) VALUES ('" & C & "', 'C:\DraraFen\Forms\JMerge01.doc', 'C:\DraraFen\Forms\JLetter2.doc', 1, 1, 'Notice of Levy');" &
+                "INSERT INTO LetterTable (AccountNumber, IDNumber, Type, LetterNumber, PrintDate, MailingName, Address, City, State, Zip, OnlineID) VALUES ('A1', 'D1', 'J', '2', '" & Today.ToShortDateString() & "', 'Jo Smith', '1 Main St', 'Towson', 'MD', '21204', '" & C & "');" &
                 "INSERT INTO PreferencesCollections (OnlineID, MailMergePath01) VALUES ('" & C & "', 'C:\DraraFen\Forms\CMerge01.doc');" &
                 "INSERT INTO DebtorLetters (AccountNumber, IDNumber, PrintDateMerge01, OnlineID) VALUES ('A1', 'D1', '" & Today.ToShortDateString() & "', '" & C & "'), ('A2', 'D2', '" & Today.ToShortDateString() & "', '" & C & "');" &
-                "INSERT INTO Debtors (IDNumber, D_LAST_NAME, D_FIRST_NAME, OnlineID) VALUES ('D1', 'Smith', 'Jo', '" & C & "'), ('D2', 'Jones', 'Al', '" & C & "')")
-            Dim f = Print(s, "cmdPrintOtherPaper")
+                "INSERT INTO Debtors (IDNumber, D_LAST_NAME, D_FIRST_NAME, D_MAILNAME, D_ADDRESS, D_CITY, D_STATE, D_ZIP, OnlineID) VALUES ('D1', 'Smith', 'Jo', 'Jo Smith', '1 Main St', 'Towson', 'MD', '21204', '" & C & "'), ('D2', 'Jones', 'Al', 'Al Jones', '2 Main St', 'Towson', 'MD', '21204', '" & C & "')")
+            d.Sql(DraraFenFixture.Main, "INSERT INTO NeedEnvelopes (OnlineID, NeedEnvelope2JJD1) VALUES ('" & C & "', 1)")
+            Print(s, "cmdPrintOtherPaper")
             Dim w As String = "C:\DraraFen\DraraFenW.mdb"
             Assert.Equal("A1|D1|C:\DraraFen\Forms\JMerge01.doc", d.Sql(w, "SELECT AccountNumber, DebtorID, LetterPath FROM MailMergeLetterJ01"))
             Assert.Equal("A2|D2|C:\DraraFen\Forms\CMerge01.doc", d.Sql(w, "SELECT AccountNumber, DebtorID, LetterPath FROM MailMergeLetterC01"))
             Assert.Equal("D1|Smith" & vbLf & "D2|Jones", d.Sql("C:\DraraFen\DraraFenM.mdb", "SELECT IDNumber, D_LAST_NAME FROM Debtors ORDER BY 1"))
-            Assert.Contains("Unable to open mail merge document located at: C:\DraraFen\Forms\CMerge01.doc", s.Messages(1))
-            Assert.Contains("Unable to open mail merge document located at: C:\DraraFen\Forms\JMerge01.doc", s.Messages(2))
-            Assert.StartsWith("2 letter(s) sent to printer.", s.Messages(3))
-            Dim history As String = d.Sql(DraraFenFixture.OnlineDb, "SELECT AccountNumber, HistoryRemark FROM PrintHistory ORDER BY 1")
-            Assert.Matches("^A1\|.* TESTER:Document: Court Notice - Printed: Current Balance: \$0\.00\nA2\|.* TESTER:Document: Dunning Notice - Printed: Current Balance: \$0\.00$", history)
+            Assert.Equal("A1|D1|C:\DraraFen\Forms\JLetter2.doc", d.Sql(w, "SELECT AccountNumber, DebtorID, LetterPath FROM LetterJ02"))
+            Assert.Contains("Jo Smith|1 Main St|Towson|MD|21204", d.Sql(w, "SELECT MailName1, Address1, City, State, Zip FROM MailMergeEnvelopes"))
+            Dim opened As String() = s.Messages.Skip(1).Take(4).Select(Function(m) m.Trim()).ToArray()
+            Assert.Equal({"JLetter2.doc", "CMerge01.doc", "JMerge01.doc", "Envelope_MailMerge.doc"}.Select(Function(x) "Unable to open mail merge document located at: C:\DraraFen\Forms\" & x), opened)
+            Assert.StartsWith("3 letter(s) sent to printer.", s.Messages(5))
+            Dim history As String = d.Sql(DraraFenFixture.OnlineDb, "SELECT AccountNumber, HistoryRemark FROM PrintHistory ORDER BY AutoNumber")
+            Assert.Matches("^A1\|.* TESTER:Letter: Notice of Levy - Printed for Jo Smith, 1 Main St, Towson, MD  21204 : Current Balance: \$0\.00\n" &
+                           "A2\|.* TESTER:Document: Dunning Notice - Printed: Current Balance: \$0\.00\nA1\|.* TESTER:Document: Court Notice - Printed: Current Balance: \$0\.00$", history)
             Assert.Equal("2", d.Sql(DraraFenFixture.OnlineDb, "SELECT count(*) FROM DebtorLetters WHERE PrintDateMerge01 IS NULL"))
             Assert.DoesNotContain("PrintToPrinter", Printed())
         End Using
