@@ -21,7 +21,7 @@ Public Class DraraFenToDoTests
         d.Sql(DraraFenFixture.Main, "INSERT INTO PreferencesOther (OnlineID, ExpiringAgreement, ExpiringSOL, JCJudgmentFee, JCCollectionFee) VALUES ('" & C & "', '30', '30', '0', '0');" &
             j & "('A1', 'Contract Debtor', 'ACME', 'Contract Out-S', '" & Day(-5) & "', NULL, NULL" & e & ", ('A2', 'SOL Debtor', 'ACME', 'Working', NULL, '" & Day(10) & "', NULL" & e &
             ", ('A3', 'Garn Debtor', 'ACME', 'Working', NULL, '" & Day(90) & "', NULL" & e & ", ('A4', 'Review Debtor', 'ACME', 'Working', NULL, NULL, NULL" & e &
-            ", ('A5', 'Idle Debtor', 'ACME', 'Working', NULL, NULL, '" & Day(-40) & "'" & e & ";" &
+            ", ('A5', 'Idle Debtor', 'ACME', 'Working', NULL, NULL, '" & Day(-40) & "'" & e & ", ('A6', 'Not Mine', 'ACME', 'Contract Out-S', '" & Day(-5) & "', '" & Day(10) & "', NULL" & e.Replace("TESTER", "OTHER") & ";" &
             "UPDATE Judgment SET ReviewDate1 = '" & Today.AddDays(-1).ToShortDateString() & "', ReviewDescription1 = 'Call the bank', ReviewAssigned1 = 'TESTER', ReviewDate2 = '" & Today.AddDays(5).ToShortDateString() & "', ReviewDescription2 = 'Later', ReviewAssigned2 = 'TESTER' WHERE AccountNumber = 'A4';" &
             "UPDATE Judgment SET ReviewDate1 = '', ReviewDate2 = '', ReviewDate3 = '', ReviewDate4 = '', ReviewDate5 = '', ReviewDate6 = '', ReviewDate7 = '', ReviewDate8 = '', ReviewDate9 = '', ReviewDate10 = '' WHERE AccountNumber = 'A5';" &
             "INSERT INTO Garnishments (AccountNumber, ActiveGarnishment, DebtorName1, GarnisheeName, Type, ServeDate, OnlineID) VALUES ('A3', 1, 'Garn Debtor', 'Big Employer', 'Wage', '" & Day(-60) & "', '" & C & "');" &
@@ -154,12 +154,21 @@ Public Class DraraFenToDoTests
     End Sub
 
     <Fact>
-    Public Sub Printing_is_refused_without_permission_or_while_another_user_holds_the_lock()
+    Public Sub Printing_stops_while_locked_without_a_report_path_or_without_permission()
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO PrintLock (WhoOpened, OnlineID) VALUES ('OTHER', '" & C & "')")
             Dim f = Print(s, "cmdPrintRegularPaper")
             Assert.Equal("Printing has been locked by: OTHER", f.Label3.Text)
             Assert.StartsWith("You do not have any Regular Paper letters to print!", Assert.Single(s.Messages))
+        End Using
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO Judgment (AccountNumber, Judgment, DebtPool, OnlineID) VALUES ('A1', 1, '', '" & C & "');" &
+                "INSERT INTO DebtorLetters (AccountNumber, IDNumber, Letter1, OnlineID) VALUES ('A1', 'D1', 1, '" & C & "');" &
+                "INSERT INTO LetterTable (AccountNumber, IDNumber, Type, LetterNumber, PrintDate, OnlineID) VALUES ('A1', 'D1', 'J', '1', '" & Today.ToShortDateString() & "', '" & C & "')")
+            Print(s, "cmdPrintRegularPaper")
+            Assert.StartsWith("Error P2: You have an invalid path for letter: Judgment Letter # 1", s.Messages(1))
+            Assert.StartsWith("0 letters sent to printer.", s.Messages(2))
+            Assert.Equal("1|0", d.Sql(DraraFenFixture.OnlineDb, "SELECT Letter1, (SELECT count(*) FROM PrintHistory) FROM DebtorLetters"))
         End Using
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             Dim rights = DirectCast(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen.RecoveryModule").GetField("p_shoToDoPrintLetters").GetValue(Nothing), Short())
