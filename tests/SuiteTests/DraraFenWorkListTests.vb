@@ -1,0 +1,52 @@
+Imports System.Reflection
+
+''' <summary>
+''' DraraFen's work lists (issue 14): the needed-searches screen (FrmWIP), the maintenance screen
+''' (FrmMaintenance), the calling list (FrmCollection) and the admin screen's lists, each opened as the
+''' menu opens it in the signed-in session of DraraFenScreenTests.Signed.
+''' </summary>
+Public Class DraraFenWorkListTests
+
+    Private Const Co As String = DraraFenFixture.CompanyID
+
+    ''' <summary>A user's click on a list item (the screens' list handlers take MouseEventArgs).</summary>
+    Private Shared Sub Click(c As Control, Optional method As String = "OnClick")
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        DraraFenScreenTests.Signed.Pump()
+    End Sub
+
+    ''' <summary>Debtor <paramref name="id"/> owing on judgment account <paramref name="acc"/> assigned to TESTER.</summary>
+    Private Shared Function Debtor(id As String, name As String, acc As String, Optional cols As String = "", Optional vals As String = "") As String
+        Return "INSERT INTO Debtors (IDNumber, D_LAST_NAME, D_FIRST_NAME, Judgment, Collection, OnlineID" & cols & ") VALUES ('" & id & "', '" & name & "', 'Al', 1, 0, '" & Co & "'" & vals & ");" &
+            "INSERT INTO DebtorIndex (IDNumber, AccountNumber, OnlineID) VALUES ('" & id & "', '" & acc & "', '" & Co & "');" &
+            "INSERT INTO Judgment (AccountNumber, WhoAssigned, Judgment, OnlineID) VALUES ('" & acc & "', 'TESTER', 1, '" & Co & "');"
+    End Function
+
+    <Fact>
+    Public Sub WIP_lists_needed_searches_opens_the_account_and_fills_QuickCollect()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.Main, "INSERT INTO PreferencesSearches (OnlineID, judgment01, skiptrace_days) VALUES ('" & Co & "', 1, '30');" &
+                  Debtor("D1", "Never", "A1", ", Skiptrace_Needed", ", 1") &
+                  Debtor("D2", "Old", "A2", ", Skiptrace_Needed, Skiptrace_Date", ", 1, '" & Today.AddDays(-40).ToString("yyyy-MM-dd") & "'") &
+                  Debtor("D3", "Recent", "A3", ", Skiptrace_Needed, Skiptrace_Date", ", 1, '" & Today.AddDays(-10).ToString("yyyy-MM-dd") & "'") &
+                  Debtor("D4", "NotNeeded", "A4"))
+            Dim f = s.Open(New DraraFen.FrmWIP)
+            Assert.Equal("2 Due", f.lblNumberDue01.Text)
+            Assert.Equal({"Never, Al", "Old, Al"}, f.lstSearch_01.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 25).Trim()))
+            Assert.Matches("^Old, Al +TESTER +" & Today.AddDays(-40).ToShortDateString() & " +#D2####" & Co & "#####1$", f.lstSearch_01.Items(1))
+            f.lstSearch_01.SelectedIndex = 1
+            Click(f.lstSearch_01, "OnDoubleClick")
+            Assert.True(f.IsDisposed)
+            Assert.Equal("A2", DraraFen.My.MyProject.Forms.FrmAccount.lblAccountNumber.Text)
+            DraraFen.My.MyProject.Forms.FrmAccount.Dispose()
+            f = s.Open(New DraraFen.FrmWIP)
+            f.cmdEnlarge1.PerformClick()
+            f.cmdPopQuickCollect.PerformClick()
+            DraraFenScreenTests.Signed.Pump()
+            Assert.Equal("A1|1|" & Co & vbLf & "A2|1|" & Co, d.Sql("C:\DraraFen\Contact2.mdb", "SELECT ACCOUNTNO, strDatabase, OnlineID FROM Contact1 ORDER BY 1"))
+            Assert.Equal("collectionmenu", DraraFen.RecoveryModule.p_strFromScreen)
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
+End Class
