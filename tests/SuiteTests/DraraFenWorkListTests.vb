@@ -49,4 +49,36 @@ Public Class DraraFenWorkListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Maintenance_lists_what_needs_mending_opens_it_and_fills_QuickCollect()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.Main, Debtor("D1", "Jones", "A1", ", D_MAILNAME, Active_Debtor, D_DOB", ", 'Al Jones', 1, '1/2/1970'") &
+                  Debtor("D2", "Brown", "A2", ", D_MAILNAME, Active_Debtor", ", 'Bo Brown', 1") &
+                  "UPDATE Judgment SET JD_Agreement_Name = 'Jones Debt', JC_Agreement_Name = 'Court', Closed = 1 WHERE AccountNumber = 'A1';" &
+                  "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, WhoAssigned, Judgment, Closed, ReasonForClose, OnlineID) VALUES ('A3', 'Reason Given', 'TESTER', 1, 1, 'Paid', '" & Co & "')")
+            Dim f = s.Open(New DraraFen.FrmMaintenance)
+            Assert.Matches("^Bo Brown +#D2 +####" & Co & "#####1$", Assert.Single(f.lstSearch_06.Items.Cast(Of String)))
+            Assert.Matches("^Jones Debt +TESTER +#A1 +####" & Co & "#####1$", Assert.Single(f.lstSearch_09.Items.Cast(Of String)))
+            Assert.Equal({"Jones Debt", "Reason Given"}, f.lstSearch_10.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 24).Trim()))
+            Assert.Equal("2 Due", f.lblNumberDue10.Text)
+            f.lstSearch_09.SelectedIndex = 0
+            Click(f.lstSearch_09, "OnDoubleClick")
+            Assert.True(f.IsDisposed)
+            Assert.Equal("A1", DraraFen.My.MyProject.Forms.FrmAccount.lblAccountNumber.Text)
+            DraraFen.My.MyProject.Forms.FrmAccount.Dispose()
+            f = s.Open(New DraraFen.FrmMaintenance)
+            f.lstSearch_06.SelectedIndex = 0
+            Click(f.lstSearch_06, "OnDoubleClick")
+            Assert.Equal("Bo Brown", DraraFen.My.MyProject.Forms.FrmDebtor.txtD_MAILNAME.Text)
+            DraraFen.My.MyProject.Forms.FrmDebtor.Dispose()
+            f = s.Open(New DraraFen.FrmMaintenance)
+            f.cmdEnlarge10.PerformClick()
+            f.cmdPopQuickCollect.PerformClick()
+            DraraFenScreenTests.Signed.Pump()
+            Assert.Equal("A1|1|" & Co & vbLf & "A3|1|" & Co, d.Sql("C:\DraraFen\Contact2.mdb", "SELECT ACCOUNTNO, strDatabase, OnlineID FROM Contact1 ORDER BY 1"))
+            Assert.Equal("collectionmenu", DraraFen.RecoveryModule.p_strFromScreen)
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
