@@ -81,4 +81,50 @@ Public Class DraraFenWorkListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Collection_builds_a_calling_list_from_the_checked_accounts()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.Main, Debtor("D1", "Jones", "A1") & Debtor("D2", "Brown", "A2") & Debtor("D3", "Adams", "A3") &
+                  "UPDATE Judgment SET JC_Agreement_Name = 'Court ' || AccountNumber, Closed = (AccountNumber = 'A3');")
+            Dim f = s.Open(New DraraFen.FrmCollection)
+            Assert.Equal({"Brown, Al", "Jones, Al"}, f.CheckedListBox1.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 40).Trim()))
+            Assert.Matches("^Brown, Al +Court A2 +#A2$", f.CheckedListBox1.Items(0))
+            f.cmdPopSelectAccounts.PerformClick()
+            Assert.False(f.IsDisposed)
+            f.CheckedListBox1.SetItemChecked(1, True)
+            f.cmdPopSelectAccounts.PerformClick()
+            DraraFenScreenTests.Signed.Pump()
+            Assert.True(f.IsDisposed)
+            Assert.Equal("A1|1|" & Co, d.Sql("C:\DraraFen\Contact2.mdb", "SELECT ACCOUNTNO, strDatabase, OnlineID FROM Contact1"))
+            Assert.Equal("collectionmenu", DraraFen.RecoveryModule.p_strFromScreen)
+            Assert.Equal("There are no accounts selected!", Assert.Single(s.Messages).Trim())
+            Assert.Equal("A1", DraraFen.My.MyProject.Forms.FrmAccount.lblAccountNumber.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Collection_takes_the_calling_list_from_a_workbook()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d), picker As New Timer With {.Interval = 100, .Enabled = True}
+            d.Sql(DraraFenFixture.Main, Debtor("D7", "Seven", "A7") & Debtor("D3", "Three", "A3"))
+            Dim f = s.Open(New DraraFen.FrmCollection)
+            ' The folder the user last took a file from.
+            DraraFenScreenTests.Signed.SetGlobal("p_strInitialDirectoryLetters", d.Dir)
+            ' The user types the workbook's path into the file dialog's name box and presses Open.
+            AddHandler picker.Tick, Sub()
+                                        For Each x As Form In Application.OpenForms.Cast(Of Form).Where(Function(y) y.GetType().Name = "DialogForm").ToList()
+                                            x.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).Last().Text = Path.Combine(DataFolder.RepoRoot, "tests", "SuiteTests", "CallingList.xlsx")
+                                            x.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                        Next
+                                    End Sub
+            f.rdoSpread.Checked = True
+            f.CmdManualDialer.PerformClick()
+            DraraFenScreenTests.Signed.Pump()
+            ' The workbook's [Sheet1$] AccountNumber column, its blank cell left out.
+            Assert.Equal("A7|1|" & Co & vbLf & "A3|1|" & Co, d.Sql("C:\DraraFen\Contact2.mdb", "SELECT ACCOUNTNO, strDatabase, OnlineID FROM Contact1"))
+            Assert.True(f.IsDisposed)
+            Assert.Equal("A7", DraraFen.My.MyProject.Forms.FrmAccount.lblAccountNumber.Text)
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
