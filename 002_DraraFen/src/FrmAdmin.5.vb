@@ -73,8 +73,9 @@ Partial Public Class FrmAdmin
         strTemp += " OR PTPAmount10 > '')"
         strTemp += " AND (Judgment = True OR Collection = True)"
         strTemp += " ORDER BY LastWorked;"
-        m_recSelect1.Clear()
-        m_daDataAdapter.Fill(m_recSelect1)
+        m_strSQL = strTemp
+        m_strWhichRead = "1"
+        ReadData()
 
         If m_recSelect1.Rows.Count > 0 Then
             For lngRecCount = 0 To m_recSelect1.Rows.Count - 1

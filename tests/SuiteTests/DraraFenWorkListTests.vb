@@ -127,4 +127,34 @@ Public Class DraraFenWorkListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Admin_lists_promises_to_pay_payments_owed_and_close_requests()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Dim due As String = Today.AddDays(5).ToString("yyyy-MM-dd")
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, JC_Agreement_Name, WhoAssigned, Judgment, Collection, PTPAmount2, ReviewDate2, RequestClose, OnlineID) VALUES " &
+                  "('A1', 'Promiser', 'Court One', 'TESTER', 1, 0, '50', '" & due & "', 0, '" & Co & "'), ('A2', 'Owes Us', 'Court Two', 'Limbo', 0, 1, '', NULL, 1, '" & Co & "'), ('A3', 'Closer', '', 'TESTER', 1, 0, NULL, NULL, 1, '" & Co & "');" &
+                  "INSERT INTO Payment1 (AccountNumber, OweTotal, DateOwed, OnlineID) VALUES ('A1', 0, NULL, '" & Co & "'), ('A2', 75, '" & due & "', '" & Co & "')")
+            Dim f = s.Open(New DraraFen.FrmAdmin)
+            f.lstUsers.SelectedIndex = f.lstUsers.FindString(" Tester")
+            Click(f.lstUsers)
+            ' FrmAdmin_Load shows these two only when p_shoAdminAdmin is 2, which it never is (it sets 1 just before).
+            f.cmdPTP.Visible = True
+            f.cmdPayments.Visible = True
+            Dim lists As New List(Of String)
+            For Each b In {f.cmdPTP, f.cmdPayments, f.cmdRequest}
+                b.PerformClick()
+                DraraFenScreenTests.Signed.Pump()
+                lists.Add(f.lblWIPHeader.Text & ": " & String.Join(vbLf, f.lstAccess1.Items.Cast(Of String)))
+            Next
+            Dim shown As String = Today.AddDays(5).ToShortDateString()
+            Assert.Matches("^Promise To Pay:  Tester: " & shown & " +Promiser - J +TESTER +Court One +#A1$", lists(0))
+            Assert.Matches("^Payments Owed:  Tester: " & shown & " +Owes Us - C +Limbo +Court Two +#A2$", lists(1))
+            Assert.Matches("^Recent Date Worked:  Tester: +Owes Us - Collection +Limbo +Court Two +#A2\n +Closer - Judgment +TESTER +#A3$", lists(2))
+            f.lstAccess1.SelectedIndex = 1
+            Click(f.lstAccess1)
+            Assert.Equal("A3", f.lblAccountNumber.Text)
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
