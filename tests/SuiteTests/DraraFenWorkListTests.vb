@@ -50,6 +50,24 @@ Public Class DraraFenWorkListTests
     End Sub
 
     <Fact>
+    Public Sub WIP_search_list_drops_kinds_and_states_the_preferences_exclude_and_shows_others_work_to_admin()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Dim needed As String = ", Search02_Needed, Search02_Date"
+            d.Sql(DraraFenFixture.Main, "INSERT INTO PreferencesSearches (OnlineID, judgment02, collection02, PaymentsMade02, search02_days) VALUES ('" & Co & "', 1, 0, 1, '30');" &
+                  Debtor("D1", "Listed", "A1", needed, ", 1, NULL") & Debtor("D2", "Paying", "A2", needed & ", Active_Payment", ", 1, NULL, 1") &
+                  Debtor("D3", "Collect", "A3", needed, ", 1, NULL") & Debtor("D4", "Other", "A4", needed, ", 1, '" & Today.AddDays(-31).ToString("yyyy-MM-dd") & "'") &
+                  "UPDATE Debtors SET Judgment = 0, Collection = 1 WHERE IDNumber = 'D3'; UPDATE Judgment SET WhoAssigned = 'Limbo' WHERE AccountNumber = 'A4';")
+            Dim f = s.Open(New DraraFen.FrmWIP)
+            Assert.Equal({"Listed, Al"}, f.lstSearch_02.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 25).Trim()))
+            f.chkAdmin.Checked = True
+            f.cmdReset.PerformClick()
+            Assert.Equal({"Listed, Al", "Other, Al"}, f.lstSearch_02.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 25).Trim()).OrderBy(Function(x) x))
+            Assert.Equal("2 Due", f.lblNumberDue02.Text)
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Maintenance_lists_what_needs_mending_opens_it_and_fills_QuickCollect()
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             d.Sql(DraraFenFixture.Main, Debtor("D1", "Jones", "A1", ", D_MAILNAME, Active_Debtor, D_DOB", ", 'Al Jones', 1, '1/2/1970'") &
