@@ -100,6 +100,23 @@ Public Class DraraFenWorkListTests
     End Sub
 
     <Fact>
+    Public Sub Maintenance_lists_accounts_without_debtors_and_pre_assignment_payments_not_entered()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Dim c As String = "', 'TESTER', 1, 0, '" & Co & "')"
+            d.Sql(DraraFenFixture.Main, Debtor("D1", "Jones", "A1") & "UPDATE Judgment SET Purged = 0;" &
+                  "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, WhoAssigned, Judgment, Purged, OnlineID) VALUES ('A2', 'No Debtor" & c & ", ('A3', 'Entered" & c & ";" &
+                  "INSERT INTO Payment1 (AccountNumber, PaidPreAssignment, OnlineID) VALUES ('A1', 100, '" & Co & "'), ('A2', 0, '" & Co & "'), ('A3', 40, '" & Co & "');" &
+                  "INSERT INTO Payment2 (AccountNumber, AccountType, OnlineID) VALUES ('A3', 'P', '" & Co & "')")
+            Dim f = s.Open(New DraraFen.FrmMaintenance)
+            Assert.Equal({"No Debtor|A2", "Entered|A3"}, f.lstSearch_14.Items.Cast(Of String).Select(Function(x) x.Split("#"c)(0).Trim() & "|" & x.Split("#"c)(1).Trim()))
+            Assert.Equal("2 Due", f.lblNumberDue14.Text)
+            ' A1 paid before assignment and has no "P" payment entered; A3's is entered.
+            Assert.Matches("^ +#A1 +####" & Co & "#####1$", Assert.Single(f.lstSearch_16.Items.Cast(Of String)))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Collection_builds_a_calling_list_from_the_checked_accounts()
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             d.Sql(DraraFenFixture.Main, Debtor("D1", "Jones", "A1") & Debtor("D2", "Brown", "A2") & Debtor("D3", "Adams", "A3") &
