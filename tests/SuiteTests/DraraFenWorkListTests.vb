@@ -138,6 +138,26 @@ Public Class DraraFenWorkListTests
     End Sub
 
     <Fact>
+    Public Sub Collection_calls_my_workable_accounts_above_a_balance()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Dim c As String = ", 1, '" & Co & "')"
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, WhoAssigned, Active_Execution, Judgment, OnlineID) VALUES ('A1', 'TESTER', 0" & c & ", ('A2', 'TESTER', 0" & c & ", ('A3', 'TESTER', 1" & c & ", ('A4', 'Limbo', 0" & c & ";" &
+                  "INSERT INTO Payment1 (AccountNumber, CurrentBalance, OnlineID) SELECT AccountNumber, CASE AccountNumber WHEN 'A2' THEN 50 ELSE 500 END, OnlineID FROM Judgment")
+            Dim f = s.Open(New DraraFen.FrmCollection)
+            f.txtValue.Text = "1000"
+            f.rdoAmount.Checked = True
+            f.CmdManualDialer.PerformClick()
+            Assert.Equal("You do not have any accounts to review!", Assert.Single(s.Messages).Trim())
+            f.txtValue.Text = "100"
+            f.CmdManualDialer.PerformClick()
+            DraraFenScreenTests.Signed.Pump()
+            ' Not A2 (balance 50), A3 (active execution) nor A4 (another collector's).
+            Assert.Equal("A1|1|" & Co, d.Sql("C:\DraraFen\Contact2.mdb", "SELECT ACCOUNTNO, strDatabase, OnlineID FROM Contact1"))
+            Assert.True(f.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Collection_takes_the_calling_list_from_a_workbook()
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d), picker As New Timer With {.Interval = 100, .Enabled = True}
             d.Sql(DraraFenFixture.Main, Debtor("D7", "Seven", "A7") & Debtor("D3", "Three", "A3"))
