@@ -1,45 +1,185 @@
 Imports System.Reflection
 
 ''' <summary>
-''' FrmOwedCreditors, creditor remittance (issue 14): the creditors paid, the creditor statements and
-''' summary (report stand-in, Printed.txt), PDF statements and the summary e-mailed with its PDF to an
-''' SMTP listener on this machine; garnishee and debtor statements.
+''' FrmOwedCreditors, creditor remittance (issue 14), opened as the menu opens it (DraraFenScreenTests.Signed):
+''' the creditors paid; the creditor statements and summary and the debtor and garnishee statements, each
+''' printed through the report stand-in (Printed.txt) from the work tables of DraraFenW.mdb; the PDF
+''' statements; the summary e-mailed with its PDF to an SMTP listener on this machine (Debian's aiosmtpd).
 ''' </summary>
 Public Class DraraFenOwedCreditorsTests
+    Implements IDisposable
 
     Private Const Id As String = DraraFenFixture.CompanyID
+    Private Const Wdb As String = "C:\DraraFen\DraraFenW.mdb"
+    ''' <summary>Answers the print dialog with OK (the session's timer answers the message boxes).</summary>
+    Private WithEvents m_Printer As New Timer With {.Interval = 200, .Enabled = True}
 
-    ''' <summary>One judgment account A1 (debtor Dan Debtor) that owes its client ACME Credit (CR1) $150.</summary>
+    Private Sub ClosePrintDialog(sender As Object, e As EventArgs) Handles m_Printer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "System.Windows.Forms" AndAlso Not x.GetType().Name.Contains("MessageBox")).ToList()
+            f.DialogResult = DialogResult.OK
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_Printer.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Judgment account A1 (debtor Dan Debtor) owes its client ACME Credit (CR1, monthly statements) $150;
+    ''' each statement's report is set in Preferences as C:\DraraFen\Letters\column.rpt.
+    ''' </summary>
     Private Shared Sub Owing(d As DataFolder)
+        Dim cols As String = "JCMonthlyStatement, JCStatementOfAccount, JCPayments, JCStatusReport, JDMonthly, GarnisheeMonthly"
         d.Sql(DraraFenFixture.Main, "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, C_PrimaryEmail, Active_Creditor, MonthlyUpdates, OnlineID) VALUES ('CR1', 'ACME Credit', 'acme@localhost', 1, 1, '" & Id & "');" &
-              "INSERT INTO Judgment (AccountNumber, CreditorID, JC_Agreement_Name, JD_Agreement_Name, Casenumber, Judgment, OnlineID) VALUES ('A1', 'CR1', 'ACME Credit', 'Dan Debtor', 'C-1', 1, '" & Id & "');" &
-              "INSERT INTO Payment1 (AccountNumber, OweTotal, DateOwed, OnlineID) VALUES ('A1', 150, '2026-01-05', '" & Id & "')")
+              "INSERT INTO Judgment (AccountNumber, CreditorID, JC_Agreement_Name, JD_Agreement_Name, Casenumber, Judgment, AccountSubStatus, OnlineID) VALUES ('A1', 'CR1', 'ACME Credit', 'Dan Debtor', 'C-1', 1, '', '" & Id & "');" &
+              "INSERT INTO Payment1 (AccountNumber, OweTotal, DateOwed, CurrentPrincipal, CurrentInterest, CurrentRecoveryFees, CurrentOJCFees, CurrentCourtCosts, CurrentBalance, PerDiem, OnlineID) VALUES ('A1', 150, '2026-01-05', 500, 20, 0, 0, 30, 550, 0.1, '" & Id & "');" &
+              "INSERT INTO PreferencesOther (OnlineID, " & cols & ") VALUES ('" & Id & "', " & String.Join(", ", cols.Split(","c).Select(Function(c) "'C:\DraraFen\Letters\" & c.Trim() & ".rpt'")) & ")")
     End Sub
 
-    Private Shared Sub Click(c As Control, Optional method As String = "OnClick")
-        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
+    Private Shared Function Printed(d As DataFolder) As String()
+        Return File.ReadAllLines(Path.Combine(d.Dir, "Printed.txt")).Select(Function(x) x.Substring(x.IndexOf(" report=") + 1)).Where(Function(x) x.StartsWith("report=")).ToArray()
+    End Function
+
+    Private Shared Function Run(f As DraraFen.FrmOwedCreditors, b As Button) As DraraFen.FrmOwedCreditors
+        b.PerformClick()
         DraraFenScreenTests.Signed.Pump()
-    End Sub
+        Return f
+    End Function
 
     <Fact>
     Public Sub Creditor_paid_is_saved_and_lowers_what_is_owed()
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             Owing(d)
             Dim f = s.Open(New DraraFen.FrmOwedCreditors)
-            Assert.Empty(s.Messages)
             Dim line As String = Assert.Single(f.lstCreditorList.Items.Cast(Of String))
             Assert.Matches("^2026/01/05 +ACME Credit +Dan Debtor +\$150\.00 +#CR1##A11$", line)
             Assert.Equal("$150.00", f.lblOwed2Creditors.Text)
             f.lstCreditorList.SelectedIndex = 0
-            Click(f.lstCreditorList, "OnDoubleClick")
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorList, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
             f.txtOJCPayment.Text = "50"
             f.txtPaymentMemo.Text = "Check 101"
-            f.cmdSaveCreditorsPaid.PerformClick()
-            DraraFenScreenTests.Signed.Pump()
+            Run(f, f.cmdSaveCreditorsPaid)
             Assert.Empty(s.Messages)
-            Assert.Equal("A1|CR1|50|Check 101", d.Sql(DraraFenFixture.Main, "SELECT AccountNumber, CreditorID, PaymentAmount, PaymentMemo FROM CreditorsPaid"))
+            Assert.Equal("A1|CR1|" & Today.ToShortDateString() & "|50|Check 101", d.Sql(DraraFenFixture.Main, "SELECT AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo FROM CreditorsPaid"))
             Assert.Equal("100", d.Sql(DraraFenFixture.Main, "SELECT OweTotal FROM Payment1"))
             Assert.Equal("$100.00", f.lblOwed2Creditors.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Statement_prints_each_creditors_statement_then_the_paid_accounts_statement_and_payments()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            d.Sql(DraraFenFixture.Main, "UPDATE Judgment SET Satisfied = 1; INSERT INTO CreditorsPaid (AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo, OnlineID) VALUES ('A1', 'CR1', '2026-02-01', 40, 'Check 7', '" & Id & "')")
+            Dim f = s.Open(New DraraFen.FrmOwedCreditors)
+            f.chkNoJCpaymentsPrint.Checked = False
+            Run(f, f.cmdStatement)
+            Assert.Equal({"report=C:\DraraFen\Letters\JCMonthlyStatement.rpt", "report=C:\DraraFen\Letters\JCStatementOfAccount.rpt", "report=C:\DraraFen\Letters\JCPayments.rpt"},
+                         Printed(d).Select(Function(x) Strings.Left(x, x.IndexOf(" copies"))))
+            Assert.StartsWith("Make sure to turn on your printer", Assert.Single(s.Messages))
+            ' The statement's work tables: the creditor's accounts, the account, its balance and the last payments to the creditor.
+            Assert.Equal("A1|CR1|150", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print"))
+            Assert.Equal("A1|C-1|Dan Debtor", d.Sql(Wdb, "SELECT AccountNumber, Casenumber, JD_Agreement_Name FROM Judgment"))
+            Assert.Equal("$500.00|$20.00|$550.00", d.Sql(Wdb, "SELECT CurrentPrincipal, CurrentInterest, CurrentBalance FROM Payment1"))
+            Assert.Equal("A1|2/1/2026|$40.00|Check 7", d.Sql(Wdb, "SELECT AccountNumber, CreditorDate1, PaymentAmount1, AppMemo1 FROM LastCreditorPayments"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PDF_statements_are_saved_under_the_creditors_name()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            d.Sql(DraraFenFixture.Main, "UPDATE Creditors SET C_CreditorsIDName = 'ACME Credit & Co.'")
+            Dim f = s.Open(New DraraFen.FrmOwedCreditors)
+            Run(f, f.cmdPDFStatement)
+            Dim pdf As String = Path.Combine(d.Dir, "C:\DraraFen\PDF Statements\ACME Credit  Co " & Today.ToString("yyyy-MM-dd") & ".pdf")
+            Assert.StartsWith("Export report=C:\DraraFen\Letters\JCMonthlyStatement.rpt format=PortableDocFormat", File.ReadAllText(pdf))
+            Assert.False(File.Exists(Path.Combine(d.Dir, "Printed.txt")))
+            Assert.StartsWith("Your PDF statements will be saved at: C:\DraraFen\PDF Statements\", Assert.Single(s.Messages))
+            Assert.Equal("CR1|" & Id, d.Sql(Wdb, "SELECT CreditorID, OnlineID FROM MonthlyStatementsTable"))
+            Assert.Equal("A1|CR1|150", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Summary_prints_the_status_report_of_each_creditor_due_one()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            ' Beta Bank wants no monthly statement: it is left out unless picked by name.
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, Active_Creditor, OnlineID) VALUES ('CR2', 'Beta Bank', 1, '" & Id & "');" &
+                  "INSERT INTO Judgment (AccountNumber, CreditorID, Casenumber, Judgment, OnlineID) VALUES ('A2', 'CR2', 'C-2', 1, '" & Id & "');" &
+                  "INSERT INTO Payment1 (AccountNumber, OweTotal, OnlineID) VALUES ('A2', 80, '" & Id & "')")
+            Dim f = s.Open(New DraraFen.FrmOwedCreditors)
+            Run(f, f.cmdSummary)
+            Assert.Equal({"report=C:\DraraFen\Letters\JCStatusReport.rpt copies=1 collated=True pages=0-0"}, Printed(d))
+            Assert.Equal("A1|CR1|150", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print"))
+            f.lstCreditorNames.SelectedIndex = f.lstCreditorNames.FindString("Beta Bank")
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorNames, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+            Run(f, f.cmdSummary)
+            Assert.Equal(2, Printed(d).Length)
+            Assert.Equal("A1|CR1|150" & vbLf & "A2|CR2|80", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print ORDER BY 1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Summary_is_emailed_with_its_PDF_to_creditors_with_an_address()
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim box As String = Path.Combine(Path.GetTempPath(), "mail-" & Guid.NewGuid().ToString("N"))
+        Using smtp As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & box) With {.UseShellExecute = False})
+            Try
+                Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+                    Owing(d)
+                    d.Sql(DraraFenFixture.Main, "UPDATE PreferencesOther SET OutEmail = 'office@localhost', ReplyTo = 'office@localhost', OutMail = '127.0.0.1', SMPTPort = '" & port & "';" &
+                          "UPDATE Creditors SET QuarterlyUpdates = 1, BiAnnualUpdates = 1, AnnualUpdates = 1;" &
+                          "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, Active_Creditor, MonthlyUpdates, OnlineID) VALUES ('CR2', 'Beta Bank', 1, 1, '" & Id & "');" &
+                          "INSERT INTO Judgment (AccountNumber, CreditorID, Casenumber, Judgment, OnlineID) VALUES ('A2', 'CR2', 'C-2', 1, '" & Id & "');" &
+                          "INSERT INTO Payment1 (AccountNumber, OweTotal, OnlineID) VALUES ('A2', 80, '" & Id & "')")
+                    d.Sql(Wdb, "INSERT INTO CompanyInfo (CoNameLH) VALUES ('Fixture Recovery')")
+                    Dim f = s.Open(New DraraFen.FrmOwedCreditors)
+                    Run(f, f.cmdSummaryEmail)
+                    Run(f, f.cmdContinue)
+                    ' Beta Bank has no e-mail address: its summary is printed.
+                    Assert.Equal({"report=C:\DraraFen\Letters\JCStatusReport.rpt copies=1 collated=True pages=0-0"}, Printed(d))
+                    Assert.StartsWith("Export report=C:\DraraFen\Letters\JCStatusReport.rpt format=PortableDocFormat", File.ReadAllText(Path.Combine(d.Dir, "C:\DraraFen\Monthly\CR1.pdf")))
+                End Using
+                Dim mail As String = File.ReadAllText(Assert.Single(Directory.GetFiles(Path.Combine(box, "new"))))
+                Assert.Contains("X-RcptTo: acme@localhost", mail)
+                Assert.Contains("Subject: Statement From Fixture Recovery", mail)
+                ' Mono takes the whole literal name as the file name (no "\" separator here).
+                Assert.Matches("content-disposition: attachment; filename=""[^""]*CR1\.pdf""", mail)
+            Finally
+                smtp.Kill()
+                Directory.Delete(box, True)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Debtor_and_garnishee_statements_print_for_last_months_payers()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            Dim day As String = Today.AddDays(1 - Today.Day).AddMonths(-1).AddDays(9).ToString("yyyy-MM-dd")
+            d.Sql(DraraFenFixture.Main, "UPDATE Payment1 SET DebtorPay2 = 'D1', LastDate2 = '" & day & "', LastPayment2 = 25;" &
+                  "INSERT INTO Debtors (IdNumber, D_MAILNAME, D_ADDRESS, D_CITY, D_State, D_Zip, OnlineID) VALUES ('D1', 'Dan Debtor', '1 Main St', 'Towson', 'MD', '21204', '" & Id & "');" &
+                  "INSERT INTO DebtorIndex (IdNumber, AccountNumber, OnlineID) VALUES ('D1', 'A1', '" & Id & "');" &
+                  "INSERT INTO Garnishees (IdNumber, FullName, Address1, Address2, OnlineID) VALUES ('G1', 'Big Employer', '9 Work Rd', 'Towson MD', '" & Id & "');" &
+                  "INSERT INTO Garnishments (GarnisheeIdNumber, AccountNumber, Type, DebtorName1, OnlineID) VALUES ('G1', 'A1', 'Wage', 'Dan Debtor', '" & Id & "');" &
+                  "INSERT INTO Payment2 (IdNumber, AccountNumber, PaymentDate, Payment, Rebate, AppInterest, Recovery_Fees, OJC_Fees, Court_Costs, OnlineID) VALUES ('G1', 'A1', '" & day & "', 30, 0, 5, 0, 0, 0, '" & Id & "')")
+            ' What the work tables hold when each statement prints (the run empties them after).
+            d.Sql(Wdb, "CREATE TABLE Seen (Snap TEXT); CREATE TRIGGER Snap AFTER UPDATE ON MonthlyDetailTable WHEN NEW.AccountNumber <> '' AND OLD.AccountNumber = '' BEGIN " &
+                  "INSERT INTO Seen SELECT NEW.AccountNumber || ' ' || NEW.IDNumber || ' ' || IFNULL((SELECT group_concat(D_MAILNAME) FROM Debtors), '') || '/' || IFNULL((SELECT group_concat(FullName) FROM Garnishees), '') || ' ' || " &
+                  "(SELECT group_concat(Payment, ',') FROM Payment2) || ' ' || (SELECT CurrentBalance FROM Payment1); END;")
+            Dim f = s.Open(New DraraFen.FrmOwedCreditors)
+            Run(f, f.cmdDebtorStatements)
+            Run(f, f.cmdGarnisheeStatements)
+            Assert.Equal({"report=C:\DraraFen\Letters\JDMonthly.rpt copies=1 collated=True pages=0-0", "report=C:\DraraFen\Letters\GarnisheeMonthly.rpt copies=1 collated=True pages=0-0"}, Printed(d))
+            ' The account and payer, the debtor or garnishee (a debtor copied stays for the next run), the month's payments and the balance.
+            Assert.Equal("A1 D1 Dan Debtor/ $25.00,$30.00 $550.00" & vbLf & "A1 G1 Dan Debtor/Big Employer $25.00,$30.00 $550.00", d.Sql(Wdb, "SELECT * FROM Seen"))
+            Assert.Equal("0", d.Sql(Wdb, "SELECT count(*) FROM GarPrint"))
+            Assert.Equal(2, s.Messages.Count)
         End Using
     End Sub
 
