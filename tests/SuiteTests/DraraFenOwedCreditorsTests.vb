@@ -50,19 +50,25 @@ Public Class DraraFenOwedCreditorsTests
     Public Sub Creditor_paid_is_saved_and_lowers_what_is_owed()
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             Owing(d)
+            ' The account also owes another creditor, Beta Bank (CR2), $80.
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, OnlineID) VALUES ('CR2', 'Beta Bank', '" & Id & "');" &
+                  "INSERT INTO OtherCreditors (RecordID, AccountNumber, CreditorID, DateOwed, OweTotal, OnlineID) VALUES ('R2', 'A1', 'CR2', '2026-02-05', 80, '" & Id & "')")
             Dim f = s.Open(New DraraFen.FrmOwedCreditors)
-            Dim line As String = Assert.Single(f.lstCreditorList.Items.Cast(Of String))
-            Assert.Matches("^2026/01/05 +ACME Credit +Dan Debtor +\$150\.00 +#CR1##A11$", line)
+            Assert.Matches("^2026/01/05 +ACME Credit +Dan Debtor +\$150\.00 +#CR1##A11$", f.lstCreditorList.Items(0))
+            Assert.Matches("^2026/02/05 +Beta Bank +Dan Debtor +\$80\.00 +#CR2##A12$", f.lstCreditorList.Items(1))
+            Assert.Equal("$230.00", f.lblOwed2Creditors.Text)
+            For Each pay In {"0|50|Check 101", "1||", "1|30|Wire 9"}
+                f.lstCreditorList.SelectedIndex = CInt(pay.Split("|"c)(0))
+                GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorList, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
+                f.txtOJCPayment.Text = pay.Split("|"c)(1)
+                f.txtPaymentMemo.Text = pay.Split("|"c)(2)
+                Run(f, f.cmdSaveCreditorsPaid)
+            Next
+            Assert.StartsWith("You need a payment amount!", Assert.Single(s.Messages))
+            Assert.Equal("A1|CR1|" & Today.ToShortDateString() & "|50|Check 101" & vbLf & "A1|CR2|" & Today.ToShortDateString() & "|30|Wire 9",
+                         d.Sql(DraraFenFixture.Main, "SELECT AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo FROM CreditorsPaid ORDER BY AutoNumber"))
+            Assert.Equal("100 50", d.Sql(DraraFenFixture.Main, "SELECT OweTotal FROM Payment1") & " " & d.Sql(DraraFenFixture.Main, "SELECT OweTotal FROM OtherCreditors"))
             Assert.Equal("$150.00", f.lblOwed2Creditors.Text)
-            f.lstCreditorList.SelectedIndex = 0
-            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorList, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
-            f.txtOJCPayment.Text = "50"
-            f.txtPaymentMemo.Text = "Check 101"
-            Run(f, f.cmdSaveCreditorsPaid)
-            Assert.Empty(s.Messages)
-            Assert.Equal("A1|CR1|" & Today.ToShortDateString() & "|50|Check 101", d.Sql(DraraFenFixture.Main, "SELECT AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo FROM CreditorsPaid"))
-            Assert.Equal("100", d.Sql(DraraFenFixture.Main, "SELECT OweTotal FROM Payment1"))
-            Assert.Equal("$100.00", f.lblOwed2Creditors.Text)
         End Using
     End Sub
 
