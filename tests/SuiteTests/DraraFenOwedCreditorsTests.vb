@@ -136,13 +136,22 @@ Public Class DraraFenOwedCreditorsTests
         Dim box As String = Path.Combine(Path.GetTempPath(), "mail-" & Guid.NewGuid().ToString("N"))
         Using smtp As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & box) With {.UseShellExecute = False})
             Try
+                For i As Integer = 1 To 100 ' until the listener answers
+                    Try
+                        Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
+                        End Using
+                        Exit For
+                    Catch ex As Net.Sockets.SocketException
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Next
                 Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
                     Owing(d)
                     d.Sql(DraraFenFixture.Main, "UPDATE PreferencesOther SET OutEmail = 'office@localhost', ReplyTo = 'office@localhost', OutMail = '127.0.0.1', SMPTPort = '" & port & "';" &
-                          "UPDATE Creditors SET QuarterlyUpdates = 1, BiAnnualUpdates = 1, AnnualUpdates = 1;" &
                           "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, Active_Creditor, MonthlyUpdates, OnlineID) VALUES ('CR2', 'Beta Bank', 1, 1, '" & Id & "');" &
                           "INSERT INTO Judgment (AccountNumber, CreditorID, Casenumber, Judgment, OnlineID) VALUES ('A2', 'CR2', 'C-2', 1, '" & Id & "');" &
                           "INSERT INTO Payment1 (AccountNumber, OweTotal, OnlineID) VALUES ('A2', 80, '" & Id & "')")
+                    ' The letterhead name as a screen that re-reads the company info leaves it in W.
                     d.Sql(Wdb, "INSERT INTO CompanyInfo (CoNameLH) VALUES ('Fixture Recovery')")
                     Dim f = s.Open(New DraraFen.FrmOwedCreditors)
                     Run(f, f.cmdSummaryEmail)
