@@ -382,9 +382,9 @@ Partial Public Class FrmMenu
                 PopDebtorAccounts()
                 p_shoCameFromMain = 1
 
-                ' The rule matches the creditor branch. One entry opens the debtor screen, three
-                ' entries open the account in entry index 1, and any other count shows the chooser
-                ' panel.
+                ' The rule matches the creditor branch. One entry opens the debtor screen, two
+                ' entries (the heading and one account) open the account in entry index 1, and any
+                ' other count shows the chooser panel.
                 If lstDebtorMainList.Items.Count = 1 Then
                     p_strFromScreen = "main"
                     FrmDebtor.Show()
@@ -397,7 +397,7 @@ Partial Public Class FrmMenu
 
                 End If
 
-                If lstDebtorMainList.Items.Count = 3 Then
+                If lstDebtorMainList.Items.Count = 2 Then
 
                     CloseConnections()
                     strStatus = lstDebtorMainList.Items.Item(1)

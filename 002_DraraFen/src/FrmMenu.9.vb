@@ -82,7 +82,7 @@ Partial Public Class FrmMenu
                     ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Purged-S'"
                     ls_SQL = ls_SQL & " AND (DebtorIndex.NeedDelete = FALSE OR DebtorIndex.NeedDelete IS NULL)"
                     ls_SQL = ls_SQL & " AND (Debtors.NeedDelete = FALSE OR Debtors.NeedDelete IS NULL)"
-                    ls_SQL1 = "SELECT AccountNumber FROM Judgment WHERE AccountSubStatus = '" & Replace(p_strLastList, "'", "''") & "'"
+                    ls_SQL1 = "SELECT AccountNumber FROM Judgment WHERE " & p_strLastList & " = true AND AccountSubStatus NOT IN ('Closed-J', 'Purged-J', 'Satisfied-J', 'Closed-C', 'Purged-C', 'Satisfied-C', 'Purged-S')"
 
                 Else
                     ls_SQL = "SELECT Judgment.accountnumber, Debtors.D_LAST_NAME, Debtors.D_FIRST_NAME, Debtors.AKA, Debtors.IdNumber, Judgment.WhoAssigned,"

@@ -75,4 +75,163 @@ Public Class DraraFenMenuTests
         Assert.Contains(menu.lstHistory.Items.Cast(Of String), Function(x) x.StartsWith("A1" & Space(28) & "TESTER" & Space(10) & "Smith, Ann"))
         Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
     End Sub
+
+    ''' <summary>Runs SQL on the company's online database with its OnlineID put for @ID.</summary>
+    Private Function Online(statement As String) As String
+        Return Sql(DraraFenFixture.OnlineDb, statement.Replace("@ID", "'" & DraraFenFixture.CompanyID & "'"))
+    End Function
+
+    ''' <summary>Clicks a button as a user does: its tab pages are brought up first.</summary>
+    Private Shared Sub Press(b As Button)
+        Dim c As Control = b
+        Do Until c Is Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        Loop
+        b.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub TheCollectionsSolicitationsAndSubStatusListsShowTheirAccountsAndOpenOne()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        Online("INSERT INTO Debtors (IDNumber, D_last_NAME, D_First_Name, OnlineID) VALUES ('D4', 'Brown', 'Cal', @ID), ('D5', 'Green', 'Dee', @ID);" &
+               "INSERT INTO Judgment (AccountNumber, Collection, AccountSubStatus, OnlineID) VALUES ('A3', 1, 'New Account-C', @ID);" &
+               "INSERT INTO Judgment (AccountNumber, Solicitation, AccountSubStatus, OnlineID) VALUES ('A4', 1, 'Contract Out-S', @ID);" &
+               "INSERT INTO DebtorIndex (AccountNumber, IDNumber, OnlineID) VALUES ('A3', 'D4', @ID), ('A4', 'D5', @ID);")
+        menu.CmdSolicitations.PerformClick()
+        Assert.Equal("Green, Dee|1", Names(menu.LstMain) & "|" & menu.lblListCount.Text)
+        menu.CboSubStatusC.SelectedItem = "Closed-C"
+        Assert.Equal("Jones, Bob|1|Closed-C Accounts", Names(menu.LstMain) & "|" & menu.lblListCount.Text & "|" & menu.LabelHeader.Text)
+        ' A closed collection is left out of the collections list.
+        menu.cmdCollections.PerformClick()
+        Assert.Equal("Brown, Cal|1|Collection Accounts", Names(menu.LstMain) & "|" & menu.lblListCount.Text & "|" & menu.LabelHeader.Text)
+        DoubleClick(menu.LstMain, 0)
+        Assert.Equal("A3", WaitFor(Function() Shown(Of DraraFen.FrmAccount)()).lblAccountNumber.Text)
+        Assert.False(menu.Visible)
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
+
+    <Fact>
+    Public Sub ADebtorWithOneAccountOpensThatAccountFromTheMainList()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        menu.cmdMain.PerformClick()
+        DoubleClick(menu.LstMain, menu.LstMain.FindString("Smith"))
+        Assert.Equal("A1", WaitFor(Function() Shown(Of DraraFen.FrmAccount)()).lblAccountNumber.Text)
+        Assert.False(menu.Visible)
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
+
+    <Fact>
+    Public Sub ACreditorWithSeveralAccountsOffersThemByStatusAndOpensThePickedOne()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        menu.cmdMain.PerformClick()
+        DoubleClick(menu.LstMain, menu.LstMain.FindString("Acme"))
+        Assert.True(menu.Visible AndAlso menu.PnlWhichOne.Visible)
+        Dim lines = menu.lstCreditorMainList.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 40).Trim()).ToList()
+        Assert.Equal({"Creditor Screen", "", "*** New Account-J ***", "#A1", "", "*** Closed-C ***", "#A2"}, lines)
+        DoubleClick(menu.lstCreditorMainList, 6)
+        Assert.Equal("A2", WaitFor(Function() Shown(Of DraraFen.FrmAccount)()).lblAccountNumber.Text)
+        Assert.False(menu.Visible)
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
+
+    <Fact>
+    Public Sub ALeadOpensTheCreditorScreenAndAnOrphanTheDebtorScreen()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        menu.cmdLeads.PerformClick()
+        DoubleClick(menu.lstMain1, 0)
+        Assert.Equal("Lead Co", WaitFor(Function() Shown(Of DraraFen.FrmCreditor)()).txtC_CreditorsIDName.Text)
+        Assert.False(menu.Visible)
+        ' The creditor screen, left, shows the menu again.
+        Shown(Of DraraFen.FrmCreditor)().Close()
+        menu = WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+        menu.cmdOrphaned.PerformClick()
+        DoubleClick(menu.LstMain, 0)
+        Assert.Equal("Orphan", WaitFor(Function() Shown(Of DraraFen.FrmDebtor)()).txtD_LAST_NAME.Text)
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
+
+    <Fact>
+    Public Sub ChangingAnAccountNumberMovesItsRowsAndQueuesThemForSync()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        m_Answer = DialogResult.Yes
+        ' DranoRen, started by the login, would upload the sync rows and take them away.
+        For Each id In Companions()
+            Process.GetProcessById(id).Kill()
+        Next
+        Online("UPDATE DebtorIndex SET RecordID = 'R' || AccountNumber; INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A1', @ID);" &
+               "INSERT INTO ChecksIssued (AccountNumber, RecordID, OnlineID) VALUES ('A1', 'K1', @ID);" &
+               "INSERT INTO DBHistory (AccountNumber, UserName, OnlineID) VALUES ('A1', 'TESTER', @ID); DELETE FROM DranoRenRI; DELETE FROM DranoRenDeleteA;")
+        menu.txtOldNumber.Text = "a1"
+        menu.txtNewNumber.Text = "b1"
+        Press(menu.cmdChangeNumber)
+        Assert.Equal("B1,A2", Online("SELECT group_concat(AccountNumber) FROM Judgment"))
+        Assert.Equal("B1|B1|B1|B1", Online("SELECT (SELECT AccountNumber FROM DebtorIndex WHERE IDNumber = 'D1'), (SELECT AccountNumber FROM Payment1), (SELECT AccountNumber FROM ChecksIssued), (SELECT AccountNumber FROM DBHistory)"))
+        Assert.Equal("K1 ChecksIssued,RA1 DebtorIndex,B1 DefinedFields,B1 Expenses,B1 Judgment,B1 Payment1,B1 ReviewsRemarks",
+                     Online("SELECT group_concat(RecordID || ' ' || WhichTable) FROM (SELECT * FROM DranoRenRI WHERE WhoFor = @ID ORDER BY WhichTable)"))
+        Assert.Equal("A1", Online("SELECT group_concat(AccountNumber) FROM DranoRenDeleteA WHERE WhoFor = @ID"))
+        Assert.Equal(2, m_Messages.Count)
+        Assert.StartsWith("Change AccountNumber  'A1'  to  'B1' ?", m_Messages(0))
+        Assert.StartsWith("Account Number Changed.", m_Messages(1))
+        ' The delete-account button is a one-off purge kept switched off: it changes nothing.
+        Press(menu.cmdDeleteAccount)
+        Assert.Equal("B1,A2", Online("SELECT group_concat(AccountNumber) FROM Judgment"))
+    End Sub
+
+    <Fact>
+    Public Sub TheLicenseScreenShowsThePlanAndPaymentsAndUpdatesTheRegistration()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        Sql(DraraFenFixture.Rps, "UPDATE RPSUsers SET Credit = '2', SoftwareCredit = '3', BalanceSearch = '12.5';" &
+            "INSERT INTO Searches (CompanyID, Description, PaymentDate, Amount) VALUES ('" & DraraFenFixture.CompanyID & "', 'Skip trace', '2026-03-04', '25');" &
+            "INSERT INTO Payments (CompanyID, Description, PaymentDate, Amount) VALUES ('" & DraraFenFixture.CompanyID & "', 'Plan 25', '2026-02-01', '5');")
+        Press(menu.cmdLicensing)
+        Dim f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmLicense).FirstOrDefault(Function(x) x.Visible AndAlso x.cmdResetPlan.Enabled))
+        Dim plan As String = Sql(DraraFenFixture.Rps, "SELECT NumberOfAccounts || '|' || AmountDue FROM RPSUsers")
+        Assert.Equal(plan, f.lblCurrentAccounts.Text & "|" & f.lblAmountDue.Text)
+        Assert.Equal(Today.AddDays(60).ToShortDateString(), f.lblExpirationDate.Text)
+        Assert.Equal("2|3|$12.50", f.lblCredit.Text & "|" & f.lblSoftwareCredit.Text & "|" & f.lblBalanceSearch.Text)
+        Assert.Equal({"3/4/2026    $25.00  Skip trace"}, f.lstSearches.Items.Cast(Of String).Select(Function(x) Strings.Left(x, x.IndexOf("#")).Trim()))
+        Assert.Equal({"2/1/2026    $5.00   Plan 25"}, f.lstSoftware.Items.Cast(Of String).Select(Function(x) Strings.Left(x, x.IndexOf("#")).Trim()))
+        Assert.Equal("Fixture Recovery|Pat Tester", f.txtCompanyName.Text & "|" & f.txtCompanyContact.Text)
+        f.txtCompanyName.Text = "O'Neil Recovery"
+        f.txtCompanyAddress1.Text = "1 Main St"
+        f.txtCompanyAddress2.Text = "Towson, MD 21204"
+        f.txtCompanyPhone1.Text = "410-555-0199"
+        f.txtCompanyEmail.Text = "pat@example.com"
+        f.txtCompanyEmail1.Text = "pat@example.com"
+        f.cmdResetPlan.PerformClick()
+        Assert.Equal("O'Neil Recovery|1 Main St|Towson, MD 21204|410-555-0199|pat@example.com|True|O'Neil Recovery",
+                     Sql(DraraFenFixture.Rps, "SELECT CompanyName, CompanyAddress1, CompanyAddress2, CompanyPhone, CompanyEmail, InfoChanged, OnlineName1 FROM RPSUsers"))
+        Assert.Contains(m_Messages, Function(x) x.StartsWith("Your registration has been updated."))
+        ' Leaving the screen saves the company's details and shows the menu.
+        f.cmdExit.PerformClick()
+        Assert.Equal("O'Neil Recovery|1 Main St", Online("SELECT Company_Name || '|' || Company_Address1 FROM CompanyInfo"))
+        WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+    End Sub
+
+    <Fact>
+    Public Sub TheUpdatesScreenShowsTheVersionAndPointsToTheUpdatesPage()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        Press(menu.cmdUpdates)
+        Dim f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmUpdate).FirstOrDefault(Function(x) x.Visible))
+        Assert.Equal("Your software version is:  " & DraraFen.RecoveryModule.p_strVersion, f.lblVersion.Text)
+        f.cmdRPS.PerformClick()
+        Assert.StartsWith("Your last update 'version' was " & DraraFen.RecoveryModule.p_strVersion & ". You will be directed to the DraraFen update website.", m_Messages(0))
+        f.cmdClose.PerformClick()
+        WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+    End Sub
+
+    <Fact>
+    Public Sub AnotherAccountOfTheCreditorPickedOnTheAccountScreenReopensIt()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        menu.txtNewCaseNumber.Text = "A1"
+        menu.cmdFindCaseNumber.PerformClick()
+        Dim acc = WaitFor(Function() Shown(Of DraraFen.FrmAccount)())
+        Press(acc.cmdShowAllAccounts)
+        DoubleClick(acc.lstCreditorMainList, acc.lstCreditorMainList.Items.Cast(Of String).ToList().FindIndex(Function(x) x.EndsWith("#A2")))
+        ' FrmAccountRestart shows the account screen again, now on the account picked.
+        acc = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible AndAlso x.lblAccountNumber.Text = "A2"))
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
 End Class
