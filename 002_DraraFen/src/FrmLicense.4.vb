@@ -381,6 +381,9 @@ Partial Public Class FrmLicense
 			End Try
 		End Try
 		
+		' The company read keeps its adapter: the form's close writes the details back through it.
+		If UCase(m_strWhichRead) = UCase("_Company") Then m_daDataAdapter_Company = m_daDataAdapter
+
 		' Assigning Nothing to a Short gives 0, so the next call falls back to p_shoDataBase
 		' unless the caller sets m_shoUseDatabase again. Callers must set m_strSQL and
 		' m_strWhichRead before every call.

@@ -91,6 +91,13 @@ Public Class DraraFenMenuTests
         b.PerformClick()
     End Sub
 
+    ''' <summary>Stops DranoRen, started by the login: its sync would take rows away and lock the databases meanwhile.</summary>
+    Private Sub StopDranoRen()
+        For Each id In Companions()
+            Process.GetProcessById(id).Kill()
+        Next
+    End Sub
+
     <Fact>
     Public Sub TheCollectionsSolicitationsAndSubStatusListsShowTheirAccountsAndOpenOne()
         Dim menu As DraraFen.FrmMenu = Seeded()
@@ -155,10 +162,7 @@ Public Class DraraFenMenuTests
     Public Sub ChangingAnAccountNumberMovesItsRowsAndQueuesThemForSync()
         Dim menu As DraraFen.FrmMenu = Seeded()
         m_Answer = DialogResult.Yes
-        ' DranoRen, started by the login, would upload the sync rows and take them away.
-        For Each id In Companions()
-            Process.GetProcessById(id).Kill()
-        Next
+        StopDranoRen()
         Online("UPDATE DebtorIndex SET RecordID = 'R' || AccountNumber; INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A1', @ID);" &
                "INSERT INTO ChecksIssued (AccountNumber, RecordID, OnlineID) VALUES ('A1', 'K1', @ID);" &
                "INSERT INTO DBHistory (AccountNumber, UserName, OnlineID) VALUES ('A1', 'TESTER', @ID); DELETE FROM DranoRenRI; DELETE FROM DranoRenDeleteA;")
@@ -182,13 +186,14 @@ Public Class DraraFenMenuTests
     Public Sub TheLicenseScreenShowsThePlanAndPaymentsAndUpdatesTheRegistration()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Dim menu As DraraFen.FrmMenu = Seeded()
-        Sql(DraraFenFixture.Rps, "UPDATE RPSUsers SET Credit = '2', SoftwareCredit = '3', BalanceSearch = '12.5';" &
+        StopDranoRen()
+        Sql(DraraFenFixture.Rps, "UPDATE RPSUsers SET NumberOfAccounts = '150', AmountDue = 15, Credit = '2', SoftwareCredit = '3', BalanceSearch = '12.5';" &
             "INSERT INTO Searches (CompanyID, Description, PaymentDate, Amount) VALUES ('" & DraraFenFixture.CompanyID & "', 'Skip trace', '2026-03-04', '25');" &
             "INSERT INTO Payments (CompanyID, Description, PaymentDate, Amount) VALUES ('" & DraraFenFixture.CompanyID & "', 'Plan 25', '2026-02-01', '5');")
         Press(menu.cmdLicensing)
         Dim f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmLicense).FirstOrDefault(Function(x) x.Visible AndAlso x.cmdResetPlan.Enabled))
-        Dim plan As String = Sql(DraraFenFixture.Rps, "SELECT NumberOfAccounts || '|' || AmountDue FROM RPSUsers")
-        Assert.Equal(plan, f.lblCurrentAccounts.Text & "|" & f.lblAmountDue.Text)
+        ' Over 99 accounts the plan is also shown as a quarterly amount.
+        Assert.Equal("150|$15.00|$45.00", f.lblCurrentAccounts.Text & "|" & f.lblAmountDue.Text & "|" & f.lblQuarterlyPay.Text)
         Assert.Equal(Today.AddDays(60).ToShortDateString(), f.lblExpirationDate.Text)
         Assert.Equal("2|3|$12.50", f.lblCredit.Text & "|" & f.lblSoftwareCredit.Text & "|" & f.lblBalanceSearch.Text)
         Assert.Equal({"3/4/2026    $25.00  Skip trace"}, f.lstSearches.Items.Cast(Of String).Select(Function(x) Strings.Left(x, x.IndexOf("#")).Trim()))
