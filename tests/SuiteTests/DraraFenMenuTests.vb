@@ -81,14 +81,17 @@ Public Class DraraFenMenuTests
         Return Sql(DraraFenFixture.OnlineDb, statement.Replace("@ID", "'" & DraraFenFixture.CompanyID & "'"))
     End Function
 
-    ''' <summary>Clicks a button as a user does: its tab pages are brought up first.</summary>
+    ''' <summary>Clicks a button as the mouse does, on whichever tab page it stands.</summary>
     Private Shared Sub Press(b As Button)
-        Dim c As Control = b
-        Do Until c Is Nothing
-            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
-            c = c.Parent
-        Loop
-        b.PerformClick()
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Double-clicks a list line that opens an account: the account screen shows it and the menu closes.</summary>
+    Private Sub OpensAccount(menu As DraraFen.FrmMenu, list As ListBox, line As Integer, number As String)
+        DoubleClick(list, line)
+        Assert.Equal(number, WaitFor(Function() Shown(Of DraraFen.FrmAccount)()).lblAccountNumber.Text)
+        Assert.False(menu.Visible)
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
     End Sub
 
     ''' <summary>Stops DranoRen, started by the login: its sync would take rows away and lock the databases meanwhile.</summary>
@@ -112,20 +115,14 @@ Public Class DraraFenMenuTests
         ' A closed collection is left out of the collections list.
         menu.cmdCollections.PerformClick()
         Assert.Equal("Brown, Cal|1|Collection Accounts", Names(menu.LstMain) & "|" & menu.lblListCount.Text & "|" & menu.LabelHeader.Text)
-        DoubleClick(menu.LstMain, 0)
-        Assert.Equal("A3", WaitFor(Function() Shown(Of DraraFen.FrmAccount)()).lblAccountNumber.Text)
-        Assert.False(menu.Visible)
-        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        OpensAccount(menu, menu.LstMain, 0, "A3")
     End Sub
 
     <Fact>
     Public Sub ADebtorWithOneAccountOpensThatAccountFromTheMainList()
         Dim menu As DraraFen.FrmMenu = Seeded()
         menu.cmdMain.PerformClick()
-        DoubleClick(menu.LstMain, menu.LstMain.FindString("Smith"))
-        Assert.Equal("A1", WaitFor(Function() Shown(Of DraraFen.FrmAccount)()).lblAccountNumber.Text)
-        Assert.False(menu.Visible)
-        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        OpensAccount(menu, menu.LstMain, menu.LstMain.FindString("Smith"), "A1")
     End Sub
 
     <Fact>
@@ -136,10 +133,7 @@ Public Class DraraFenMenuTests
         Assert.True(menu.Visible AndAlso menu.PnlWhichOne.Visible)
         Dim lines = menu.lstCreditorMainList.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 40).Trim()).ToList()
         Assert.Equal({"Creditor Screen", "", "*** New Account-J ***", "#A1", "", "*** Closed-C ***", "#A2"}, lines)
-        DoubleClick(menu.lstCreditorMainList, 6)
-        Assert.Equal("A2", WaitFor(Function() Shown(Of DraraFen.FrmAccount)()).lblAccountNumber.Text)
-        Assert.False(menu.Visible)
-        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        OpensAccount(menu, menu.lstCreditorMainList, 6, "A2")
     End Sub
 
     <Fact>
