@@ -352,6 +352,168 @@ Public Class FrmAccountTests
         Assert.Equal("1000", m_Data.Sql(DraraFenFixture.Main, "SELECT Amount FROM Judgment WHERE AccountNumber = 'A930'"))
     End Sub
 
+    <Fact>
+    Public Sub J11_DebtorPhonesSwappedAndTheLocksToggled()
+        Dim f = NewAccount("A940")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim debtor As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_PHONE11.Text = "(555) 010-1111"
+        f.txtPhone1Date1.Text = "1/2/2020"
+        f.txtD_PHONE21.Text = "(555) 020-2222"
+        Click(f.CmdSwap1)
+        ' Locking the debtor pickers locks adding too; unlocking frees both again.
+        Dim debtorLock = Function() f.cboActiveDebtor.Enabled & " " & f.cboInActiveDebtor.Enabled & " " & f.CmdAddNew.Enabled
+        Dim was As Boolean = f.cboActiveDebtor.Enabled
+        Click(f.CmdLockUnlockDebtor)
+        Assert.Equal(String.Join(" ", Not was, Not was, Not was), debtorLock())
+        Click(f.CmdLockUnlockDebtor)
+        Assert.Equal(String.Join(" ", was, was, was), debtorLock())
+        ' Creditor 1's lock covers its pickers and its add and remove buttons.
+        was = f.cboActiveCreditor1.Enabled
+        Click(f.cmdLockUnlockCreditor1)
+        Assert.Equal(String.Join(" ", Not was, Not was, Not was), f.cboActiveCreditor1.Enabled & " " & f.cmdAddNewCreditor1.Enabled & " " & f.cmdRemoveCreditor1.Enabled)
+        f.CmdSave.PerformClick()
+        Assert.Equal("(555) 020-2222||(555) 010-1111|1/2/2020", Online("SELECT D_PHONE1, Phone1Date, D_PHONE2, Phone2Date FROM Debtors WHERE IdNumber = '" & debtor & "'"))
+        Assert.Empty(m_Messages)
+    End Sub
+
+    <Fact>
+    Public Sub LocksRefuseWithoutPermissionOrCreditorOne()
+        Dim f = NewAccount("A941")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' Creditor 2 needs a creditor 1: its pickers stay locked.
+        Click(f.cmdLockUnlockCreditor2)
+        Assert.Contains("You have to have a Creditor 1 before you can have a creditor 2!", m_Messages.Last())
+        Assert.False(f.cboActiveCreditor2.Enabled Or f.cboInActiveCreditor2.Enabled)
+        Dim state = Function() f.cboActiveDebtor.Enabled & " " & f.rdoJudgment.Enabled
+        Dim before As String = state()
+        DraraFen.RecoveryModule.p_shoMenuAddAcc(1) = 0
+        DraraFen.RecoveryModule.p_shoAccChangeStatus(1) = 0
+        Click(f.CmdLockUnlockDebtor)
+        Assert.Contains("You do not have permission to add debtors!", m_Messages.Last())
+        Click(f.CmdLockUnlock)
+        Assert.Contains("You do not have permission to change the account status!", m_Messages.Last())
+        Assert.Equal(before, state())
+        ' With the permission the status lock toggles the status buttons and sub statuses.
+        DraraFen.RecoveryModule.p_shoAccChangeStatus(1) = 1
+        Click(f.CmdLockUnlock)
+        Assert.Equal(Not f.rdoJudgment.Enabled, f.rdoSolicitation.Enabled = False AndAlso f.cboSubStatusS.Enabled = False)
+        Assert.Equal(3, m_Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J12_CheckIssuedSavedListedAndRemoved()
+        Dim f = NewAccount("A942")
+        WaitFor(Function() f.CmdSave.Enabled)
+        m_Messages.Clear()
+        Click(f.cmdChecksIssued)
+        Assert.True(f.Panel5.Visible)
+        f.txtCheckMemo.Text = "O'Neil refund"
+        Click(f.cmdSaveCheck)
+        Assert.Contains("You need to have a check date!", m_Messages.Last())
+        f.txtCheckDate.Text = "3/4/2020"
+        Click(f.cmdSaveCheck)
+        Dim id As String = Online("SELECT RecordID FROM ChecksIssued")
+        Assert.Equal("A942|2020-03-04 00:00:00|O'Neil refund 1", Online("SELECT AccountNumber, CheckDate, CheckMemo FROM ChecksIssued") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'ChecksIssued' AND RecordID = '" & id & "'"))
+        Assert.Equal(1, f.lstChecks.Items.Count)
+        Assert.StartsWith("3/4/2020      O'Neil refund", f.lstChecks.Items(0).ToString())
+        Assert.Equal("", f.txtCheckMemo.Text)
+        f.lstChecks.SelectedIndex = 0
+        Click(f.cmdDeleteCheck)
+        Assert.Contains("Do you want to remove 3/4/2020      O'Neil refund?", m_Messages.Last())
+        Assert.Equal("1 1 0", Online("SELECT NeedDelete FROM ChecksIssued") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'ChecksIssued'") & " " & f.lstChecks.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J13_MotionSavedListedReopenedAndRemoved()
+        Dim f = NewAccount("A943")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' With no motion type to pick, the motion is refused.
+        Click(f.cmdMotionNew)
+        f.txtMotionNotes.Text = "Filed"
+        Click(f.cmdMotionSave)
+        Assert.Contains("You need to have a Motion / Action Type selected", m_Messages.Last())
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_FIRST_NAME1.Text = "Jane"
+        f.CmdSave.PerformClick()
+        Online("INSERT INTO MotionTypes (OnlineID, RecordID, MotionName, MotionShortName, MotionDateName1) VALUES ('" & DraraFenFixture.CompanyID & "', 'MT1', 'Motion to Compel', 'Compel', 'Hearing')")
+        f = AddFromMenu("A943", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.cmdMotionNew)
+        f.cboMotionType.SelectedIndex = 0
+        Assert.Equal("Motion to Compel|Compel|MT1|Hearing", String.Join("|", f.lblMotionName.Text, f.txtMotionShortName.Text, f.txtMotionTypeRI.Text, f.lblMotionDate1.Text))
+        f.cboMotionJDNames.SelectedIndex = 0
+        Dim start As String = Today.AddDays(-10).ToShortDateString()
+        Leave(f.txtMotionStartDate, start)
+        Leave(f.txtMotionDate1, Today.AddDays(20).ToString("yyyy-MM-dd"))
+        f.txtMotionNotes.Text = "Filed"
+        f.chkMotionActive.Checked = True
+        Click(f.cmdMotionSave)
+        Dim id As String = Online("SELECT RecordID FROM Motions")
+        Assert.Equal("A943|Motion to Compel|Compel|Jane Doe|Filed|1|MT1|" & Today.AddDays(20).ToString("yyyy-MM-dd") & "|" & Today.ToString("yyyy-MM-dd") & " 1",
+                     Online("SELECT AccountNumber, MotionName, MotionShortName, JDName, MotionNotes, MotionActive, MotionTypeRI, date(MotionDate1), date(LastWorkedDate) FROM Motions") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'Motions' AND RecordID = '" & id & "'"))
+        Assert.Equal("Active " & start, f.lstMotions.Items(0).ToString().Substring(0, 7 + start.Length))
+        Assert.True(f.chkActiveMotion.Checked)
+        ' Opening the motion from the list brings its fields back.
+        f.lstMotions.SelectedIndex = 0
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstMotions, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        Assert.Equal("Filed|" & id & "|Hearing", String.Join("|", f.txtMotionNotes.Text, f.txtMotionRI.Text, f.lblMotionDate1.Text))
+        f.lstMotions.SelectedIndex = 0
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstMotions, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Click(f.cmdMotionRemove)
+        Assert.Equal("1 0 ", Online("SELECT NeedDelete FROM Motions") & " " & f.lstMotions.Items.Count & " " & f.txtMotionRI.Text)
+        Assert.Contains("Do you want to Remove Active " & start & "  Compel", m_Messages.Last())
+    End Sub
+
+    <Fact>
+    Public Sub J14_CreditorSplitSavedAndTheSecondCreditorPaid()
+        Dim f = NewAccount("A944")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.cmdAddNewCreditor1)
+        f.txtC_CreditorsIDName1.Text = "Acme Bank"
+        f.CmdSave.PerformClick()
+        Online("INSERT INTO Creditors (IdNumber, C_CreditorsIDName, Active_Creditor, OnlineID) VALUES ('C2', 'Beta Loans', 1, '" & DraraFenFixture.CompanyID & "')")
+        f = AddFromMenu("A944", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        m_Messages.Clear()
+        ' Creditor 1 can't be taken again as an other creditor.
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.StartsWith("Acme Bank"))
+        Assert.Contains("You already have this person as a creditor!", m_Messages.Last())
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.EndsWith("#C2"))
+        Assert.Equal("Beta Loans C2", f.lblCreditor2Name.Text & " " & f.txtCreditor2ID.Text)
+        ' A share over 100% is cut to 100%.
+        Leave(f.txtPrincipalPerC2, "150")
+        Assert.Equal("100", f.txtPrincipalPerC2.Text)
+        Leave(f.txtPrincipalPerC2, "25")
+        Leave(f.txtOJCFeesPerC2, "10")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Contains("You need a Court Costs Percentage!", m_Messages.Last())
+        Leave(f.txtCostsPerC2, "0")
+        Click(f.cmdSaveOtherCreditors)
+        Dim split As String = Online("SELECT RecordID FROM OtherCreditors")
+        Assert.Equal("A944|C2|25|10|0 1", Online("SELECT AccountNumber, CreditorID, PercentPrincipal, PercentCreditorFees, PercentCourtCosts FROM OtherCreditors") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'OtherCreditors' AND RecordID = '" & split & "'"))
+        Assert.StartsWith("Beta Loans" & Space(23) & "25%", f.lstOtherCreditors.Items(0).ToString())
+        ' The payment to the second creditor goes to CreditorsPaid under its ID.
+        f.cboCPPay.Text = "Beta Loans"
+        f.txtOJCPayment.Text = "40"
+        f.txtPaymentMemo.Text = "Share"
+        Click(f.cmdSaveCreditorsPaid)
+        Assert.Contains("You need a payment date!", m_Messages.Last())
+        f.txtOJCDate.Text = "3/4/2020"
+        Click(f.cmdSaveCreditorsPaid)
+        Assert.Equal("A944|C2|3/4/2020|40|Share 1", Online("SELECT AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo FROM CreditorsPaid") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'CreditorsPaid'"))
+        Assert.Equal(1, f.lstCreditorsPaid.Items.Count)
+        Assert.Equal(3, m_Messages.Count)
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
