@@ -514,6 +514,60 @@ Public Class FrmAccountTests
         Assert.Equal(3, m_Messages.Count)
     End Sub
 
+    <Fact>
+    Public Sub J15_ReviewsSavedToTheJudgmentAndNoted()
+        Dim f = NewAccount("A945")
+        WaitFor(Function() f.CmdSave.Enabled)
+        m_Messages.Clear()
+        ' A standard review fills the first free description.
+        f.cboStandardReviews.Items.Add("Call back") ' what the load reads from the standard reviews
+        f.cboStandardReviews.SelectedItem = "Call back"
+        Assert.Equal("Call back", f.txtReviewDescription1.Text)
+        Dim due As String = Today.AddDays(7).ToShortDateString()
+        Leave(f.txtReviewDate1, Today.AddDays(7).ToString("yyyy-MM-dd"))
+        Assert.Equal(due, f.txtReviewDate1.Text)
+        f.cboReviewAssigned1.SelectedItem = "TESTER"
+        f.txtPTPAmount1.Text = "50"
+        ' A dated review with no one assigned goes to whom the account is assigned.
+        f.lstWhoAssigned.SelectedItem = "Holding C"
+        f.txtReviewDescription2.Text = "Check employer"
+        Leave(f.txtReviewDate2, due)
+        f.CmdSave.PerformClick()
+        Assert.Equal(due & "|TESTER|Call back|50|" & due & "|Holding C|Check employer", Online("SELECT ReviewDate1, ReviewAssigned1, ReviewDescription1, PTPAmount1, ReviewDate2, ReviewAssigned2, ReviewDescription2 FROM Judgment WHERE AccountNumber = 'A945'"))
+        Dim remarks As String = Online("SELECT Remarks FROM Judgment WHERE AccountNumber = 'A945'")
+        Assert.Contains("Review:  " & due & "   TESTER   Call back   50", remarks)
+        Assert.Contains("Review:  " & due & "   Holding C   Check employer", remarks)
+        ' Deleting a review clears it and notes the deletion.
+        f = AddFromMenu("A945", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("Call back TESTER", f.txtReviewDescription1.Text & " " & f.lblReviewAssigned1.Text)
+        f.chkDeleteReview1.Checked = True
+        f.CmdSave.PerformClick()
+        Assert.Equal("||||Check employer", Online("SELECT ReviewDate1, ReviewAssigned1, ReviewDescription1, PTPAmount1, ReviewDescription2 FROM Judgment WHERE AccountNumber = 'A945'"))
+        Assert.Contains("Deleted: Review:  " & due & "   TESTER   Call back   50", Online("SELECT Remarks FROM Judgment WHERE AccountNumber = 'A945'"))
+        Assert.Empty(m_Messages)
+    End Sub
+
+    <Fact>
+    Public Sub J16_UserFieldsAndTheLastNonExpenseChargeSaved()
+        Dim f = NewAccount("A946")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        f.txtUserDefined1.Text = "Blue"
+        f.txtUserDefined30.Text = "Last"
+        f.cboNonExpenseMemo14.Items.Add("Copies $12.50")
+        f.cboNonExpenseMemo14.SelectedIndex = 0
+        Assert.Equal("$12.50 Copies $12.50", f.txtNonExpenseAmount14.Text & " " & f.txtNonExpenseMemo14.Text & " " & f.lblTotalNonExpenses.Text)
+        Leave(f.txtNonExpenseDate14, "2020-05-06")
+        Assert.Equal("5/6/2020", f.txtNonExpenseDate14.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("Blue|Last", Online("SELECT UserDefinedDF1, UserDefinedDF30 FROM DefinedFields WHERE AccountNumber = 'A946'"))
+        Assert.Equal("12.5|Copies", Online("SELECT NonExpenseAmount14, NonExpenseMemo14 FROM Expenses WHERE AccountNumber = 'A946'"))
+        f = AddFromMenu("A946", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("Blue Last $12.50 5/6/2020", String.Join(" ", f.txtUserDefined1.Text, f.txtUserDefined30.Text, f.txtNonExpenseAmount14.Text, f.txtNonExpenseDate14.Text))
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
