@@ -310,7 +310,7 @@ Partial Public Class FrmAccount
         If chkDeleteD2Review.Checked = True Then
             If txtLetterReviewDate2.Text > "" Then
                 txtLetterReviewDate2.Text = ""
-                m_shoDebtor1Changed = 2
+                m_shoDebtor2Changed = 1
             End If
         End If
 

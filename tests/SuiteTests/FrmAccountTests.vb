@@ -568,6 +568,31 @@ Public Class FrmAccountTests
         Assert.Equal("Blue Last $12.50 5/6/2020", String.Join(" ", f.txtUserDefined1.Text, f.txtUserDefined30.Text, f.txtNonExpenseAmount14.Text, f.txtNonExpenseDate14.Text))
     End Sub
 
+    <Fact>
+    Public Sub DeletingDebtorTwosLetterReviewKeepsDebtorOnesEdits()
+        Dim f = NewAccount("A947")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim first As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_FIRST_NAME1.Text = "Jane"
+        Click(f.CmdLockUnlockDebtor)
+        Click(f.CmdAddNew)
+        Dim second As String = f.txtIdNumber2.Text
+        f.txtD_LAST_NAME2.Text = "Roe"
+        f.txtLetterReviewDate2.Text = Today.AddDays(5).ToShortDateString()
+        f.CmdSave.PerformClick()
+        Assert.Equal(Today.AddDays(5).ToShortDateString(), Online("SELECT LetterReviewDate FROM DebtorLetters WHERE idnumber = '" & second & "'"))
+        f = AddFromMenu("A947", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("Jane Roe", f.txtD_FIRST_NAME1.Text & " " & f.txtD_LAST_NAME2.Text)
+        f.txtD_FIRST_NAME1.Text = "Janet"
+        f.chkDeleteD2Review.Checked = True
+        f.CmdSave.PerformClick()
+        Assert.Equal("Janet| ", Online("SELECT D_FIRST_NAME, WhoOpened FROM Debtors WHERE IdNumber = '" & first & "'") & " " &
+                     Online("SELECT LetterReviewDate FROM DebtorLetters WHERE idnumber = '" & second & "'"))
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
