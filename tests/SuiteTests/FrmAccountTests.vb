@@ -500,7 +500,13 @@ Public Class FrmAccountTests
         Assert.Equal("A944|C2|25|10|0 1", Online("SELECT AccountNumber, CreditorID, PercentPrincipal, PercentCreditorFees, PercentCourtCosts FROM OtherCreditors") & " " &
                      Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'OtherCreditors' AND RecordID = '" & split & "'"))
         Assert.StartsWith("Beta Loans" & Space(23) & "25%", f.lstOtherCreditors.Items(0).ToString())
-        ' The payment to the second creditor goes to CreditorsPaid under its ID.
+        ' A 200 payment on a 1,000 balance without interest owes Beta Loans its 25% share.
+        Leave(f.txtAmount, "1000")
+        Leave(f.txtDate1, "3/1/2020")
+        Leave(f.txtPayment1, "200")
+        f.CmdRecordPayment.PerformClick()
+        Assert.Equal("50 $50.00", Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        ' The payment to the second creditor goes to CreditorsPaid under its ID and comes off its share.
         f.cboCPPay.Text = "Beta Loans"
         f.txtOJCPayment.Text = "40"
         f.txtPaymentMemo.Text = "Share"
@@ -511,7 +517,19 @@ Public Class FrmAccountTests
         Assert.Equal("A944|C2|3/4/2020|40|Share 1", Online("SELECT AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo FROM CreditorsPaid") & " " &
                      Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'CreditorsPaid'"))
         Assert.Equal(1, f.lstCreditorsPaid.Items.Count)
-        Assert.Equal(3, m_Messages.Count)
+        Assert.Equal("10 $10.00", Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        ' The split edited to 30% owes 60 less the 40 paid; removed, it leaves the account.
+        f.lstOtherCreditors.SelectedIndex = 0
+        Click(f.cmdEditOtherCreditors)
+        Assert.StartsWith("25 10 0 Beta Loans", String.Join(" ", f.txtPrincipalPerC2.Text, f.txtOJCFeesPerC2.Text, f.txtCostsPerC2.Text, f.lblCreditor2Name.Text))
+        Leave(f.txtPrincipalPerC2, "30")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Equal("30|20 $20.00", Online("SELECT PercentPrincipal, OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        f.lstOtherCreditors.SelectedIndex = 0
+        Click(f.cmdRemoveOtherCreditors)
+        Assert.Contains("Are you sure you want to remove the following Creditor?Beta Loans", m_Messages.Last())
+        Assert.Equal("1 0 $0.00", Online("SELECT NeedDelete FROM OtherCreditors") & " " & f.lstOtherCreditors.Items.Count & " " & f.lblOwedCreditor2.Text)
+        Assert.Equal(4, m_Messages.Count)
     End Sub
 
     <Fact>
