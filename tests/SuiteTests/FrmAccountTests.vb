@@ -611,6 +611,34 @@ Public Class FrmAccountTests
                      Online("SELECT LetterReviewDate FROM DebtorLetters WHERE idnumber = '" & second & "'"))
     End Sub
 
+    <Fact>
+    Public Sub J17_ListedDebtorJoinedAndCreditorOneSwapped()
+        Dim f = NewAccount("A948")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim debtor As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        Click(f.cmdAddNewCreditor1)
+        f.txtC_CreditorsIDName1.Text = "Acme Bank"
+        f.CmdSave.PerformClick()
+        Dim acme As String = Online("SELECT IdNumber FROM Creditors")
+        Online("INSERT INTO Creditors (IdNumber, C_CreditorsIDName, Active_Creditor, OnlineID) VALUES ('C2', 'Beta Loans', 1, '" & DraraFenFixture.CompanyID & "')")
+        f = AddFromMenu("A949")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' A debtor on another account is picked from the list and linked to this one too.
+        If Not f.cboActiveDebtor.Enabled Then Click(f.CmdLockUnlockDebtor)
+        f.cboActiveDebtor.SelectedItem = f.cboActiveDebtor.Items.Cast(Of String).First(Function(x) x.EndsWith("#" & debtor))
+        Assert.Equal("A948 A949|0", Online("SELECT group_concat(AccountNumber, ' ') FROM DebtorIndex WHERE IdNumber = '" & debtor & "'") & "|" & Online("SELECT IsOrphan FROM Debtors"))
+        ' Swapped out, a creditor on no other account becomes a lead; Acme Bank stays creditor 1.
+        f.cboActiveCreditor1.SelectedItem = f.cboActiveCreditor1.Items.Cast(Of String).First(Function(x) x.EndsWith("#C2"))
+        Assert.Equal("Beta Loans", f.txtC_CreditorsIDName1.Text)
+        f.cboActiveCreditor1.SelectedItem = f.cboActiveCreditor1.Items.Cast(Of String).First(Function(x) x.StartsWith("Acme Bank"))
+        Assert.Equal("Acme Bank 1", f.txtC_CreditorsIDName1.Text & " " & Online("SELECT IsLead FROM Creditors WHERE IdNumber = 'C2'"))
+        f.CmdSave.PerformClick()
+        Assert.Equal(acme, Online("SELECT CreditorID FROM Judgment WHERE AccountNumber = 'A949'"))
+        Assert.Empty(m_Messages)
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
