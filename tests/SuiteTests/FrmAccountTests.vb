@@ -639,6 +639,25 @@ Public Class FrmAccountTests
         Assert.Empty(m_Messages)
     End Sub
 
+    <Fact>
+    Public Sub ADebtorOpenedByAnotherUserIsShownLockedAndNotWritten()
+        Dim f = NewAccount("A950")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim debtor As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.CmdSave.PerformClick()
+        Online("UPDATE Debtors SET WhoOpened = 'Other'")
+        f = AddFromMenu("A950", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("This debtor is locked by: OTHER", f.lblDebtor1.Text)
+        Assert.True(f.txtD_LAST_NAME1.ReadOnly And f.txtD_PHONE11.ReadOnly)
+        f.txtD_FIRST_NAME1.Text = "Jane"
+        f.CmdSave.PerformClick()
+        ' The holder keeps the lock and the debtor row is left as it was.
+        Assert.Equal("Doe||Other", Online("SELECT D_LAST_NAME, D_FIRST_NAME, WhoOpened FROM Debtors WHERE IdNumber = '" & debtor & "'"))
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
