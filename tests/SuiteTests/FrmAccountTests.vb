@@ -508,11 +508,11 @@ Public Class FrmAccountTests
         Assert.Equal("50 $50.00", Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
         ' The payment to the second creditor goes to CreditorsPaid under its ID and comes off its share.
         f.cboCPPay.Text = "Beta Loans"
-        f.txtOJCPayment.Text = "40"
+        Leave(f.txtOJCPayment, "40")
         f.txtPaymentMemo.Text = "Share"
         Click(f.cmdSaveCreditorsPaid)
         Assert.Contains("You need a payment date!", m_Messages.Last())
-        f.txtOJCDate.Text = "3/4/2020"
+        Leave(f.txtOJCDate, "2020-03-04")
         Click(f.cmdSaveCreditorsPaid)
         Assert.Equal("A944|C2|3/4/2020|40|Share 1", Online("SELECT AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo FROM CreditorsPaid") & " " &
                      Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'CreditorsPaid'"))
