@@ -658,6 +658,24 @@ Public Class FrmAccountTests
         Assert.Equal("Doe||Other", Online("SELECT D_LAST_NAME, D_FIRST_NAME, WhoOpened FROM Debtors WHERE IdNumber = '" & debtor & "'"))
     End Sub
 
+    <Fact>
+    Public Sub PreJudgmentInterestCombinedIntoTheAmountOnce()
+        Dim f = NewAccount("A951")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        f.txtPreJudgmentInterest.Text = "150"
+        f.txtCreditorFees.Text = "20"
+        f.txtAttorneyFees.Text = "30"
+        Dim combined = Function() String.Join(" ", f.txtAmount.Text, f.txtPreJudgmentInterest.Text, f.lblOriginalAmount.Text, f.lblOriginalPreInterest.Text, f.txtOJCFees.Text)
+        Click(f.cmdCombine)
+        Assert.Equal("$1,150.00 $0.00 $1,000.00 $150.00 $50.00", combined())
+        ' With the interest combined a second click keeps the originals.
+        Click(f.cmdCombine)
+        Assert.Equal("$1,150.00 $0.00 $1,000.00 $150.00 $50.00", combined())
+        f.CmdSave.PerformClick()
+        Assert.Equal("1150|0|1000|150|50", Online("SELECT Amount, PreJudgmentInterest, OriginalAmount, OriginalPreInterest, OJCFees FROM Judgment WHERE AccountNumber = 'A951'"))
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
