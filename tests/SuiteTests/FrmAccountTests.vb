@@ -518,18 +518,29 @@ Public Class FrmAccountTests
                      Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'CreditorsPaid'"))
         Assert.Equal(1, f.lstCreditorsPaid.Items.Count)
         Assert.Equal("10 $10.00", Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
-        ' The split edited to 30% owes 60 less the 40 paid; removed, it leaves the account.
+        ' The payment edited to 45 leaves 5 owed; removed, the whole share is owed again.
+        f.lstCreditorsPaid.SelectedIndex = 0
+        Click(f.cmdEditCreditorsPaid)
+        Assert.Equal("3/4/2020 40 Share Beta Loans", String.Join(" ", f.txtOJCDate.Text, f.txtOJCPayment.Text, f.txtPaymentMemo.Text, f.cboCPPay.Text))
+        Leave(f.txtOJCPayment, "45")
+        Click(f.cmdSaveCreditorsPaid)
+        Assert.Equal("45|0 5 $5.00", Online("SELECT PaymentAmount, count(*) - 1 FROM CreditorsPaid") & " " & Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        f.lstCreditorsPaid.SelectedIndex = 0
+        Click(f.cmdRemoveCreditorsPaid)
+        Assert.Contains("Are you sure you want to remove the following payment?", m_Messages.Last())
+        Assert.Equal("1 50 $50.00", Online("SELECT NeedDelete FROM CreditorsPaid") & " " & Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        ' The split edited to 30% owes 60; removed, it leaves the account.
         f.lstOtherCreditors.SelectedIndex = 0
         Click(f.cmdEditOtherCreditors)
         Assert.StartsWith("25 10 0 Beta Loans", String.Join(" ", f.txtPrincipalPerC2.Text, f.txtOJCFeesPerC2.Text, f.txtCostsPerC2.Text, f.lblCreditor2Name.Text))
         Leave(f.txtPrincipalPerC2, "30")
         Click(f.cmdSaveOtherCreditors)
-        Assert.Equal("30|20 $20.00", Online("SELECT PercentPrincipal, OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        Assert.Equal("30|60 $60.00", Online("SELECT PercentPrincipal, OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
         f.lstOtherCreditors.SelectedIndex = 0
         Click(f.cmdRemoveOtherCreditors)
         Assert.Contains("Are you sure you want to remove the following Creditor?Beta Loans", m_Messages.Last())
         Assert.Equal("1 0 $0.00", Online("SELECT NeedDelete FROM OtherCreditors") & " " & f.lstOtherCreditors.Items.Count & " " & f.lblOwedCreditor2.Text)
-        Assert.Equal(4, m_Messages.Count)
+        Assert.Equal(5, m_Messages.Count)
     End Sub
 
     <Fact>
