@@ -377,6 +377,7 @@ Partial Public Class FrmAccount
 			strSQL = "SELECT RecordID FROM OtherCreditors"
 			strSQL = strSQL & " WHERE AccountNumber = '" & m_strAccountNumber & "'"
 			strSQL = strSQL & " AND CreditorID = '" & strCreditorID & "'"
+			strSQL = strSQL & " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
 			strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDatabase) & "';"
 			m_strSQL = strSQL
 			m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber

@@ -540,7 +540,18 @@ Public Class FrmAccountTests
         Click(f.cmdRemoveOtherCreditors)
         Assert.Contains("Are you sure you want to remove the following Creditor?Beta Loans", m_Messages.Last())
         Assert.Equal("1 0 $0.00", Online("SELECT NeedDelete FROM OtherCreditors") & " " & f.lstOtherCreditors.Items.Count & " " & f.lblOwedCreditor2.Text)
-        Assert.Equal(5, m_Messages.Count)
+        ' Taken on again and removed again, the new split is the one removed.
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.StartsWith("Acme Bank"))
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.EndsWith("#C2"))
+        Leave(f.txtPrincipalPerC2, "20")
+        Leave(f.txtOJCFeesPerC2, "0")
+        Leave(f.txtCostsPerC2, "0")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Equal(1, f.lstOtherCreditors.Items.Count)
+        f.lstOtherCreditors.SelectedIndex = 0
+        Click(f.cmdRemoveOtherCreditors)
+        Assert.Equal("1 1 0", Online("SELECT group_concat(ifnull(NeedDelete, 0), ' ') FROM OtherCreditors") & " " & f.lstOtherCreditors.Items.Count)
+        Assert.Equal(7, m_Messages.Count)
     End Sub
 
     <Fact>
