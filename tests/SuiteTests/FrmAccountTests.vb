@@ -584,7 +584,10 @@ Public Class FrmAccountTests
         f.chkDeleteReview1.Checked = True
         f.CmdSave.PerformClick()
         Assert.Equal("||||Check employer", Online("SELECT ReviewDate1, ReviewAssigned1, ReviewDescription1, PTPAmount1, ReviewDescription2 FROM Judgment WHERE AccountNumber = 'A945'"))
-        Assert.Contains("Deleted: Review:  " & due & "   TESTER   Call back   50", Online("SELECT Remarks FROM Judgment WHERE AccountNumber = 'A945'"))
+        remarks = Online("SELECT Remarks FROM Judgment WHERE AccountNumber = 'A945'")
+        Assert.Contains("Deleted: Review:  " & due & "   TESTER   Call back   50", remarks)
+        ' The review left as it was is not noted again.
+        Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(remarks, "Check employer").Count)
         Assert.Empty(m_Messages)
     End Sub
 
