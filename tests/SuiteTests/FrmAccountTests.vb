@@ -352,6 +352,355 @@ Public Class FrmAccountTests
         Assert.Equal("1000", m_Data.Sql(DraraFenFixture.Main, "SELECT Amount FROM Judgment WHERE AccountNumber = 'A930'"))
     End Sub
 
+    <Fact>
+    Public Sub J11_DebtorPhonesSwappedAndTheLocksToggled()
+        Dim f = NewAccount("A940")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim debtor As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_PHONE11.Text = "(555) 010-1111"
+        f.txtPhone1Date1.Text = "1/2/2020"
+        f.txtD_PHONE21.Text = "(555) 020-2222"
+        Click(f.CmdSwap1)
+        ' Locking the debtor pickers locks adding too; unlocking frees both again.
+        Dim debtorLock = Function() f.cboActiveDebtor.Enabled & " " & f.cboInActiveDebtor.Enabled & " " & f.CmdAddNew.Enabled
+        Dim was As Boolean = f.cboActiveDebtor.Enabled
+        Click(f.CmdLockUnlockDebtor)
+        Assert.Equal(String.Join(" ", Not was, Not was, Not was), debtorLock())
+        Click(f.CmdLockUnlockDebtor)
+        Assert.Equal(String.Join(" ", was, was, was), debtorLock())
+        ' Creditor 1's lock covers its pickers and its add and remove buttons.
+        was = f.cboActiveCreditor1.Enabled
+        Click(f.cmdLockUnlockCreditor1)
+        Assert.Equal(String.Join(" ", Not was, Not was, Not was), f.cboActiveCreditor1.Enabled & " " & f.cmdAddNewCreditor1.Enabled & " " & f.cmdRemoveCreditor1.Enabled)
+        f.CmdSave.PerformClick()
+        Assert.Equal("(555) 020-2222||(555) 010-1111|1/2/2020", Online("SELECT D_PHONE1, Phone1Date, D_PHONE2, Phone2Date FROM Debtors WHERE IdNumber = '" & debtor & "'"))
+        Assert.Empty(m_Messages)
+    End Sub
+
+    <Fact>
+    Public Sub LocksRefuseWithoutPermissionOrCreditorOne()
+        Dim f = NewAccount("A941")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' Creditor 2 needs a creditor 1: its pickers stay locked.
+        Click(f.cmdLockUnlockCreditor2)
+        Assert.Contains("You have to have a Creditor 1 before you can have a creditor 2!", m_Messages.Last())
+        Assert.False(f.cboActiveCreditor2.Enabled Or f.cboInActiveCreditor2.Enabled)
+        Dim state = Function() f.cboActiveDebtor.Enabled & " " & f.rdoJudgment.Enabled
+        Dim before As String = state()
+        DraraFen.RecoveryModule.p_shoMenuAddAcc(1) = 0
+        DraraFen.RecoveryModule.p_shoAccChangeStatus(1) = 0
+        Click(f.CmdLockUnlockDebtor)
+        Assert.Contains("You do not have permission to add debtors!", m_Messages.Last())
+        Click(f.CmdLockUnlock)
+        Assert.Contains("You do not have permission to change the account status!", m_Messages.Last())
+        Assert.Equal(before, state())
+        ' With the permission the status lock toggles the status buttons and sub statuses.
+        DraraFen.RecoveryModule.p_shoAccChangeStatus(1) = 1
+        Click(f.CmdLockUnlock)
+        Assert.Equal(Not f.rdoJudgment.Enabled, f.rdoSolicitation.Enabled = False AndAlso f.cboSubStatusS.Enabled = False)
+        Assert.Equal(3, m_Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J12_CheckIssuedSavedListedAndRemoved()
+        Dim f = NewAccount("A942")
+        WaitFor(Function() f.CmdSave.Enabled)
+        m_Messages.Clear()
+        Click(f.cmdChecksIssued)
+        Assert.True(f.Panel5.Visible)
+        f.txtCheckMemo.Text = "O'Neil refund"
+        Click(f.cmdSaveCheck)
+        Assert.Contains("You need to have a check date!", m_Messages.Last())
+        f.txtCheckDate.Text = "3/4/2020"
+        Click(f.cmdSaveCheck)
+        Dim id As String = Online("SELECT RecordID FROM ChecksIssued")
+        Assert.Equal("A942|2020-03-04 00:00:00|O'Neil refund 1", Online("SELECT AccountNumber, CheckDate, CheckMemo FROM ChecksIssued") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'ChecksIssued' AND RecordID = '" & id & "'"))
+        Assert.Equal(1, f.lstChecks.Items.Count)
+        Assert.StartsWith("3/4/2020      O'Neil refund", f.lstChecks.Items(0).ToString())
+        Assert.Equal("", f.txtCheckMemo.Text)
+        f.lstChecks.SelectedIndex = 0
+        Click(f.cmdDeleteCheck)
+        Assert.Contains("Do you want to remove 3/4/2020      O'Neil refund?", m_Messages.Last())
+        Assert.Equal("1 1 0", Online("SELECT NeedDelete FROM ChecksIssued") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'ChecksIssued'") & " " & f.lstChecks.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J13_MotionSavedListedReopenedAndRemoved()
+        Dim f = NewAccount("A943")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' With no motion type to pick, the motion is refused.
+        Click(f.cmdMotionNew)
+        f.txtMotionNotes.Text = "Filed"
+        Click(f.cmdMotionSave)
+        Assert.Contains("You need to have a Motion / Action Type selected", m_Messages.Last())
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_FIRST_NAME1.Text = "Jane"
+        f.CmdSave.PerformClick()
+        Online("INSERT INTO MotionTypes (OnlineID, RecordID, MotionName, MotionShortName, MotionDateName1) VALUES ('" & DraraFenFixture.CompanyID & "', 'MT1', 'Motion to Compel', 'Compel', 'Hearing')")
+        f = AddFromMenu("A943", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.cmdMotionNew)
+        f.cboMotionType.SelectedIndex = 0
+        Assert.Equal("Motion to Compel|Compel|MT1|Hearing", String.Join("|", f.lblMotionName.Text, f.txtMotionShortName.Text, f.txtMotionTypeRI.Text, f.lblMotionDate1.Text))
+        f.cboMotionJDNames.SelectedIndex = 0
+        Dim start As String = Today.AddDays(-10).ToShortDateString()
+        Leave(f.txtMotionStartDate, start)
+        Leave(f.txtMotionDate1, Today.AddDays(20).ToString("yyyy-MM-dd"))
+        f.txtMotionNotes.Text = "Filed"
+        f.chkMotionActive.Checked = True
+        Click(f.cmdMotionSave)
+        Dim id As String = Online("SELECT RecordID FROM Motions")
+        Assert.Equal("A943|Motion to Compel|Compel|Jane Doe|Filed|1|MT1|" & Today.AddDays(20).ToString("yyyy-MM-dd") & "|" & Today.ToString("yyyy-MM-dd") & " 1",
+                     Online("SELECT AccountNumber, MotionName, MotionShortName, JDName, MotionNotes, MotionActive, MotionTypeRI, date(MotionDate1), date(LastWorkedDate) FROM Motions") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'Motions' AND RecordID = '" & id & "'"))
+        Assert.Equal("Active " & start, f.lstMotions.Items(0).ToString().Substring(0, 7 + start.Length))
+        Assert.True(f.chkActiveMotion.Checked)
+        ' Opening the motion from the list brings its fields back.
+        f.lstMotions.SelectedIndex = 0
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstMotions, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        Assert.Equal("Filed|" & id & "|Hearing", String.Join("|", f.txtMotionNotes.Text, f.txtMotionRI.Text, f.lblMotionDate1.Text))
+        f.lstMotions.SelectedIndex = 0
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstMotions, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Click(f.cmdMotionRemove)
+        Assert.Equal("1 0 ", Online("SELECT NeedDelete FROM Motions") & " " & f.lstMotions.Items.Count & " " & f.txtMotionRI.Text)
+        Assert.Contains("Do you want to Remove Active " & start & "  Compel", m_Messages.Last())
+    End Sub
+
+    <Fact>
+    Public Sub J14_CreditorSplitSavedAndTheSecondCreditorPaid()
+        Dim f = NewAccount("A944")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.cmdAddNewCreditor1)
+        f.txtC_CreditorsIDName1.Text = "Acme Bank"
+        f.CmdSave.PerformClick()
+        Online("INSERT INTO Creditors (IdNumber, C_CreditorsIDName, Active_Creditor, OnlineID) VALUES ('C2', 'Beta Loans', 1, '" & DraraFenFixture.CompanyID & "')")
+        f = AddFromMenu("A944", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        m_Messages.Clear()
+        ' Creditor 1 can't be taken again as an other creditor.
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.StartsWith("Acme Bank"))
+        Assert.Contains("You already have this person as a creditor!", m_Messages.Last())
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.EndsWith("#C2"))
+        Assert.Equal("Beta Loans C2", f.lblCreditor2Name.Text & " " & f.txtCreditor2ID.Text)
+        ' A share over 100% is cut to 100%.
+        Leave(f.txtPrincipalPerC2, "150")
+        Assert.Equal("100", f.txtPrincipalPerC2.Text)
+        Leave(f.txtPrincipalPerC2, "25")
+        Leave(f.txtOJCFeesPerC2, "10")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Contains("You need a Court Costs Percentage!", m_Messages.Last())
+        Leave(f.txtCostsPerC2, "0")
+        Click(f.cmdSaveOtherCreditors)
+        Dim split As String = Online("SELECT RecordID FROM OtherCreditors")
+        Assert.Equal("A944|C2|25|10|0 1", Online("SELECT AccountNumber, CreditorID, PercentPrincipal, PercentCreditorFees, PercentCourtCosts FROM OtherCreditors") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'OtherCreditors' AND RecordID = '" & split & "'"))
+        Assert.StartsWith("Beta Loans" & Space(23) & "25%", f.lstOtherCreditors.Items(0).ToString())
+        ' A 200 payment on a 1,000 balance without interest owes Beta Loans its 25% share.
+        Leave(f.txtAmount, "1000")
+        Leave(f.txtDate1, "3/1/2020")
+        Leave(f.txtPayment1, "200")
+        f.CmdRecordPayment.PerformClick()
+        Assert.Equal("50 $50.00", Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        ' The payment to the second creditor goes to CreditorsPaid under its ID and comes off its share.
+        f.cboCPPay.Text = "Beta Loans"
+        Leave(f.txtOJCPayment, "40")
+        f.txtPaymentMemo.Text = "Share"
+        Click(f.cmdSaveCreditorsPaid)
+        Assert.Contains("You need a payment date!", m_Messages.Last())
+        Leave(f.txtOJCDate, "2020-03-04")
+        Click(f.cmdSaveCreditorsPaid)
+        Assert.Equal("A944|C2|3/4/2020|40|Share 1", Online("SELECT AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo FROM CreditorsPaid") & " " &
+                     Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'CreditorsPaid'"))
+        Assert.Equal(1, f.lstCreditorsPaid.Items.Count)
+        Assert.Equal("10 $10.00", Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        ' The payment edited to 45 leaves 5 owed; removed, the whole share is owed again.
+        f.lstCreditorsPaid.SelectedIndex = 0
+        Click(f.cmdEditCreditorsPaid)
+        Assert.Equal("3/4/2020 40 Share Beta Loans", String.Join(" ", f.txtOJCDate.Text, f.txtOJCPayment.Text, f.txtPaymentMemo.Text, f.cboCPPay.Text))
+        Leave(f.txtOJCPayment, "45")
+        Click(f.cmdSaveCreditorsPaid)
+        Assert.Equal("45|0 5 $5.00", Online("SELECT PaymentAmount, count(*) - 1 FROM CreditorsPaid") & " " & Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        f.lstCreditorsPaid.SelectedIndex = 0
+        Click(f.cmdRemoveCreditorsPaid)
+        Assert.Contains("Are you sure you want to remove the following payment?", m_Messages.Last())
+        Assert.Equal("1 50 $50.00", Online("SELECT NeedDelete FROM CreditorsPaid") & " " & Online("SELECT OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        ' The split edited to 30% owes 60; removed, it leaves the account.
+        f.lstOtherCreditors.SelectedIndex = 0
+        Click(f.cmdEditOtherCreditors)
+        Assert.StartsWith("25 10 0 Beta Loans", String.Join(" ", f.txtPrincipalPerC2.Text, f.txtOJCFeesPerC2.Text, f.txtCostsPerC2.Text, f.lblCreditor2Name.Text))
+        Leave(f.txtPrincipalPerC2, "30")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Equal("30|60 $60.00", Online("SELECT PercentPrincipal, OweTotal FROM OtherCreditors") & " " & f.lblOwedCreditor2.Text)
+        f.lstOtherCreditors.SelectedIndex = 0
+        Click(f.cmdRemoveOtherCreditors)
+        Assert.Contains("Are you sure you want to remove the following Creditor?Beta Loans", m_Messages.Last())
+        Assert.Equal("1 0 $0.00", Online("SELECT NeedDelete FROM OtherCreditors") & " " & f.lstOtherCreditors.Items.Count & " " & f.lblOwedCreditor2.Text)
+        ' Taken on again and removed again, the new split is the one removed.
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.StartsWith("Acme Bank"))
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.EndsWith("#C2"))
+        Leave(f.txtPrincipalPerC2, "20")
+        Leave(f.txtOJCFeesPerC2, "0")
+        Leave(f.txtCostsPerC2, "0")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Equal(1, f.lstOtherCreditors.Items.Count)
+        f.lstOtherCreditors.SelectedIndex = 0
+        Click(f.cmdRemoveOtherCreditors)
+        Assert.Equal("1 1 0", Online("SELECT group_concat(ifnull(NeedDelete, 0), ' ') FROM OtherCreditors") & " " & f.lstOtherCreditors.Items.Count)
+        Assert.Equal(7, m_Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J15_ReviewsSavedToTheJudgmentAndNoted()
+        Dim f = NewAccount("A945")
+        WaitFor(Function() f.CmdSave.Enabled)
+        m_Messages.Clear()
+        ' A standard review fills the first free description.
+        f.cboStandardReviews.Items.Add("Call back") ' what the load reads from the standard reviews
+        f.cboStandardReviews.SelectedItem = "Call back"
+        Assert.Equal("Call back", f.txtReviewDescription1.Text)
+        Dim due As String = Today.AddDays(7).ToShortDateString()
+        Leave(f.txtReviewDate1, Today.AddDays(7).ToString("yyyy-MM-dd"))
+        Assert.Equal(due, f.txtReviewDate1.Text)
+        f.cboReviewAssigned1.SelectedItem = "TESTER"
+        f.txtPTPAmount1.Text = "50"
+        ' A dated review with no one assigned goes to whom the account is assigned.
+        f.lstWhoAssigned.SelectedItem = "Holding C"
+        f.txtReviewDescription2.Text = "Check employer"
+        Leave(f.txtReviewDate2, due)
+        f.CmdSave.PerformClick()
+        Assert.Equal(due & "|TESTER|Call back|50|" & due & "|Holding C|Check employer", Online("SELECT ReviewDate1, ReviewAssigned1, ReviewDescription1, PTPAmount1, ReviewDate2, ReviewAssigned2, ReviewDescription2 FROM Judgment WHERE AccountNumber = 'A945'"))
+        Dim remarks As String = Online("SELECT Remarks FROM Judgment WHERE AccountNumber = 'A945'")
+        Assert.Contains("Review:  " & due & "   TESTER   Call back   50", remarks)
+        Assert.Contains("Review:  " & due & "   Holding C   Check employer", remarks)
+        ' Deleting a review clears it and notes the deletion.
+        f = AddFromMenu("A945", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("Call back TESTER", f.txtReviewDescription1.Text & " " & f.lblReviewAssigned1.Text)
+        f.chkDeleteReview1.Checked = True
+        f.CmdSave.PerformClick()
+        Assert.Equal("||||Check employer", Online("SELECT ReviewDate1, ReviewAssigned1, ReviewDescription1, PTPAmount1, ReviewDescription2 FROM Judgment WHERE AccountNumber = 'A945'"))
+        remarks = Online("SELECT Remarks FROM Judgment WHERE AccountNumber = 'A945'")
+        Assert.Contains("Deleted: Review:  " & due & "   TESTER   Call back   50", remarks)
+        ' The review left as it was is not noted again.
+        Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(remarks, "Check employer").Count)
+        Assert.Empty(m_Messages)
+    End Sub
+
+    <Fact>
+    Public Sub J16_UserFieldsAndTheLastNonExpenseChargeSaved()
+        Dim f = NewAccount("A946")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        f.txtUserDefined1.Text = "Blue"
+        f.txtUserDefined30.Text = "Last"
+        f.cboNonExpenseMemo14.Items.Add("Copies $12.50")
+        f.cboNonExpenseMemo14.SelectedIndex = 0
+        Assert.Equal("$12.50 Copies $12.50", f.txtNonExpenseAmount14.Text & " " & f.txtNonExpenseMemo14.Text & " " & f.lblTotalNonExpenses.Text)
+        Leave(f.txtNonExpenseDate14, "2020-05-06")
+        Assert.Equal("5/6/2020", f.txtNonExpenseDate14.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("Blue|Last", Online("SELECT UserDefinedDF1, UserDefinedDF30 FROM DefinedFields WHERE AccountNumber = 'A946'"))
+        Assert.Equal("12.5|Copies", Online("SELECT NonExpenseAmount14, NonExpenseMemo14 FROM Expenses WHERE AccountNumber = 'A946'"))
+        f = AddFromMenu("A946", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("Blue Last $12.50 5/6/2020", String.Join(" ", f.txtUserDefined1.Text, f.txtUserDefined30.Text, f.txtNonExpenseAmount14.Text, f.txtNonExpenseDate14.Text))
+    End Sub
+
+    <Fact>
+    Public Sub DeletingDebtorTwosLetterReviewKeepsDebtorOnesEdits()
+        Dim f = NewAccount("A947")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim first As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_FIRST_NAME1.Text = "Jane"
+        Click(f.CmdLockUnlockDebtor)
+        Click(f.CmdAddNew)
+        Dim second As String = f.txtIdNumber2.Text
+        f.txtD_LAST_NAME2.Text = "Roe"
+        f.txtLetterReviewDate2.Text = Today.AddDays(5).ToShortDateString()
+        f.CmdSave.PerformClick()
+        Assert.Equal(Today.AddDays(5).ToShortDateString(), Online("SELECT LetterReviewDate FROM DebtorLetters WHERE idnumber = '" & second & "'"))
+        f = AddFromMenu("A947", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("Jane Roe", f.txtD_FIRST_NAME1.Text & " " & f.txtD_LAST_NAME2.Text)
+        f.txtD_FIRST_NAME1.Text = "Janet"
+        f.chkDeleteD2Review.Checked = True
+        f.CmdSave.PerformClick()
+        Assert.Equal("Janet| ", Online("SELECT D_FIRST_NAME, WhoOpened FROM Debtors WHERE IdNumber = '" & first & "'") & " " &
+                     Online("SELECT LetterReviewDate FROM DebtorLetters WHERE idnumber = '" & second & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub J17_ListedDebtorJoinedAndCreditorOneSwapped()
+        Dim f = NewAccount("A948")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim debtor As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        Click(f.cmdAddNewCreditor1)
+        f.txtC_CreditorsIDName1.Text = "Acme Bank"
+        f.CmdSave.PerformClick()
+        Dim acme As String = Online("SELECT IdNumber FROM Creditors")
+        Online("INSERT INTO Creditors (IdNumber, C_CreditorsIDName, Active_Creditor, OnlineID) VALUES ('C2', 'Beta Loans', 1, '" & DraraFenFixture.CompanyID & "')")
+        f = AddFromMenu("A949")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' A debtor on another account is picked from the list and linked to this one too.
+        If Not f.cboActiveDebtor.Enabled Then Click(f.CmdLockUnlockDebtor)
+        f.cboActiveDebtor.SelectedItem = f.cboActiveDebtor.Items.Cast(Of String).First(Function(x) x.EndsWith("#" & debtor))
+        Assert.Equal("A948 A949|0", Online("SELECT group_concat(AccountNumber, ' ') FROM DebtorIndex WHERE IdNumber = '" & debtor & "'") & "|" & Online("SELECT IsOrphan FROM Debtors"))
+        ' Swapped out, a creditor on no other account becomes a lead; Acme Bank stays creditor 1.
+        f.cboActiveCreditor1.SelectedItem = f.cboActiveCreditor1.Items.Cast(Of String).First(Function(x) x.EndsWith("#C2"))
+        Assert.Equal("Beta Loans", f.txtC_CreditorsIDName1.Text)
+        f.cboActiveCreditor1.SelectedItem = f.cboActiveCreditor1.Items.Cast(Of String).First(Function(x) x.StartsWith("Acme Bank"))
+        Assert.Equal("Acme Bank 1", f.txtC_CreditorsIDName1.Text & " " & Online("SELECT IsLead FROM Creditors WHERE IdNumber = 'C2'"))
+        f.CmdSave.PerformClick()
+        Assert.Equal(acme, Online("SELECT CreditorID FROM Judgment WHERE AccountNumber = 'A949'"))
+        Assert.Empty(m_Messages)
+    End Sub
+
+    <Fact>
+    Public Sub ADebtorOpenedByAnotherUserIsShownLockedAndNotWritten()
+        Dim f = NewAccount("A950")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        Dim debtor As String = f.txtIdNumber1.Text
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.CmdSave.PerformClick()
+        Online("UPDATE Debtors SET WhoOpened = 'Other'")
+        f = AddFromMenu("A950", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Assert.Equal("This debtor is locked by: OTHER", f.lblDebtor1.Text)
+        Assert.True(f.txtD_LAST_NAME1.ReadOnly And f.txtD_PHONE11.ReadOnly)
+        f.txtD_FIRST_NAME1.Text = "Jane"
+        f.CmdSave.PerformClick()
+        ' The holder keeps the lock and the debtor row is left as it was.
+        Assert.Equal("Doe||Other", Online("SELECT D_LAST_NAME, D_FIRST_NAME, WhoOpened FROM Debtors WHERE IdNumber = '" & debtor & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub PreJudgmentInterestCombinedIntoTheAmountOnce()
+        Dim f = NewAccount("A951")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        f.txtPreJudgmentInterest.Text = "150"
+        f.txtCreditorFees.Text = "20"
+        f.txtAttorneyFees.Text = "30"
+        Dim combined = Function() String.Join(" ", f.txtAmount.Text, f.txtPreJudgmentInterest.Text, f.lblOriginalAmount.Text, f.lblOriginalPreInterest.Text, f.txtOJCFees.Text)
+        Click(f.cmdCombine)
+        Assert.Equal("$1,150.00 $0.00 $1,000.00 $150.00 $50.00", combined())
+        ' With the interest combined a second click keeps the originals.
+        Click(f.cmdCombine)
+        Assert.Equal("$1,150.00 $0.00 $1,000.00 $150.00 $50.00", combined())
+        f.CmdSave.PerformClick()
+        Assert.Equal("1150|0|1000|150|50", Online("SELECT Amount, PreJudgmentInterest, OriginalAmount, OriginalPreInterest, OJCFees FROM Judgment WHERE AccountNumber = 'A951'"))
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
