@@ -2618,6 +2618,7 @@ INSERT INTO ToFromAppsPermissions2 (ToFrom) VALUES ('');
 INSERT INTO ToFromAppsPermissions3 (ToFrom) VALUES ('');
 INSERT INTO SyncIDTable (SyncID, CompanyID, ReLog, ShowSync) VALUES ('', '', 0, 0);
 INSERT INTO MonthlyDetailTable (AccountNumber, IDNumber, OnlineID) VALUES ('', '', '');
+INSERT INTO MonthlyStatementsTable (AccountNumber, CreditorID, OnlineID) VALUES ('', '', '');
 
 -- The sync lists (derived from the schema above).
 INSERT INTO RPTablesLocal (TableName, WhichFieldSync, DoesSync, HasNeedDelete) VALUES ('AttachedDocuments', 'RecordID', 1, 1);

@@ -1,0 +1,165 @@
+Imports System.Reflection
+
+''' <summary>
+''' FrmAccount's statements and letters (the report stand-in records each print in Printed.txt,
+''' after the printer picked in the print dialog), spell check through the Word stand-in, the
+''' phone copied to the clipboard, the court picked by county and the calling list.
+''' </summary>
+Partial Public Class FrmAccountTests
+
+    Private Const W As String = "C:\DraraFen\DraraFenW.mdb"
+
+    ''' <summary>What the report stand-in printed, without the times.</summary>
+    Private Function Printed() As String
+        Dim p As String = Path.Combine(m_Data.Dir, "Printed.txt")
+        If Not File.Exists(p) Then Return ""
+        Return String.Join(" / ", File.ReadAllLines(p).Select(Function(l) l.Substring(l.IndexOf(If(l.Contains(" PrintToPrinter "), " PrintToPrinter ", " SetDefaultPrinter")) + 1).Replace(" copies=1 collated=True pages=0-0", "")))
+    End Function
+
+    ''' <summary>Adds an account with a debtor, a creditor and an amount, saved.</summary>
+    Private Function AccountToPrint(number As String, preferences As String) As DraraFen.FrmAccount
+        Dim f = NewAccount(number, preferences)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_MAILNAME1.Text = "Jane Doe"
+        f.txtD_ADDRESS1.Text = "1 Elm St"
+        f.txtD_CITY1.Text = "Springfield"
+        Click(f.cmdAddNewCreditor1)
+        f.txtC_CreditorsIDName1.Text = "Acme Bank"
+        f.CmdSave.PerformClick()
+        m_Messages.Clear()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub J11_JDStatementPrintedForTheChosenDebtor()
+        Dim f = AccountToPrint("P100", "JDStatementOfAccount) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\JD.rpt")
+        Click(f.cmdJDStatementOfAccount)
+        Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\JD.rpt / SetDefaultPrinter ", Printed())
+        ' The debtor's mailing name and address go to the work tables the report reads; the
+        ' account's rows there are emptied again after printing.
+        Assert.Equal(f.txtIdNumber1.Text & "|Jane Doe|1 Elm St|Springfield P100", m_Data.Sql(W, "SELECT IDNumber, D_MAILNAME, D_ADDRESS, D_CITY FROM Debtors") & " " & m_Data.Sql(W, "SELECT AccountNumber FROM Name4Court"))
+        Assert.Equal("0 ||", m_Data.Sql(W, "SELECT count(*) FROM Payment2") & " " & m_Data.Sql(W, "SELECT * FROM MonthlyDetailTable"))
+        ' The print dialog and the question before printing.
+        Assert.Equal(2, m_Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J12_MonthlyAndPayAsYouGoStatementsPrintWhatTheCreditorIsOwed()
+        Dim f = AccountToPrint("P200", "JCMonthlyStatement, PayAsYouGo) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\Monthly.rpt', 'C:\DraraFen\Letters\PAYG.rpt")
+        ' The creditor takes half of what is collected on the principal.
+        f.txtPrincipalPerC1.Text = "50"
+        Leave(f.txtDate1, Today.ToShortDateString())
+        Leave(f.txtPayment1, "100")
+        f.CmdRecordPayment.PerformClick()
+        Dim owed As String = f.lblOwedCreditor1.Text
+        Click(f.cmdMonthlyStatement1)
+        Click(f.cmdPayAsYouGo1)
+        Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Monthly.rpt / SetDefaultPrinter  / SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\PAYG.rpt / SetDefaultPrinter ", Printed())
+        ' The creditor, the account and what is owed on it are copied to the work tables.
+        Assert.Equal("Acme Bank P200|$1,000.00 " & owed, m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors") & " " & m_Data.Sql(W, "SELECT AccountNumber, Amount FROM Judgment") & " " & m_Data.Sql(W, "SELECT OweTotal FROM Payment1"))
+        Assert.Equal(4, m_Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J13_LetterPrintedInTheCopiesAskedAndMarkedWhilePrinting()
+        Dim f = AccountToPrint("P300", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', ''); " &
+            "INSERT INTO NonScheduledLetters (Account, LetterName, LetterPath, OnlineID) VALUES (1, 'Demand', 'C:\DraraFen\Letters\Demand.rpt', '" & DraraFenFixture.CompanyID)
+        f.lstLetters.SelectedIndex = 0
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstLetters, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        f.txtCopies.Text = "2"
+        Click(f.cmdPrint)
+        Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Demand.rpt copies=2 collated=True pages=0-0 / SetDefaultPrinter ", Printed())
+        Assert.Equal("P300|$1,000.00|0 Acme Bank", m_Data.Sql(W, "SELECT AccountNumber, Amount, MarkLetter FROM Judgment") & " " & m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors"))
+    End Sub
+
+    <Fact>
+    Public Sub StatementsWithoutTheirTemplateDebtorOrBalanceStopWithTheCodesMessage()
+        Dim f = NewAccount("P400", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\Monthly.rpt")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        ' Nothing is owed the creditor.
+        Click(f.cmdMonthlyStatement1)
+        Assert.Contains("You do not owe this creditor any money", m_Messages.Last())
+        Click(f.cmdPayAsYouGo1)
+        Assert.Contains("You do not have a statement letter set up for the Monthly Statement", m_Messages.Last())
+        Click(f.cmdJDStatementOfAccount)
+        Assert.Contains("You need to populate a debtor tab and then select your debtor", m_Messages.Last())
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        Click(f.cmdJDStatementOfAccount)
+        Assert.Contains("You do not have a statement letter set up for the Statement of Account", m_Messages.Last())
+        Assert.DoesNotContain("PrintToPrinter", Printed())
+    End Sub
+
+    <Fact>
+    Public Sub J14_SpellCheckHandsTheNoteToWordAndBack()
+        Dim f = NewAccount("S100")
+        WaitFor(Function() f.CmdSave.Enabled)
+        m_Messages.Clear()
+        f.txtNewNotes.Text = "  Debtor promised to pay  "
+        Click(f.cmdSpellCheck)
+        Assert.Equal("Debtor promised to pay", f.txtNewNotes.Text)
+        Assert.True(f.cmdSubmit.Enabled And f.cmdSpellCheck.Enabled)
+        Assert.Empty(m_Messages)
+    End Sub
+
+    <Fact>
+    Public Sub CreditorNotesSpellCheckedThroughWord()
+        Using s As New DraraFenScreenTests.Signed(m_Data)
+            Dim f = s.Open(New DraraFen.FrmCreditor)
+            f.txtNotes.Text = " Pays on the 1st "
+            f.cmdSpellCheck.PerformClick()
+            Assert.Equal("Pays on the 1st", f.txtNotes.Text)
+            Assert.True(f.cmdSpellCheck.Enabled)
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J15_PhoneCopiedAndCourtFilledFromTheCounty()
+        Dim f = NewAccount("Q100", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', ''); " &
+            "INSERT INTO Courts_Sheriffs (ListName, County, CourtAddress1, CourtCity, State, CourtZip, Prefix, Postfix, CourtType1, CourtType2, OnlineID) " &
+            "VALUES ('Cook IL', 'Cook', '50 W Washington St', 'Chicago', 'IL', '60602', 'In the', 'County', 'Circuit Court', 'Small Claims', '" & DraraFenFixture.CompanyID)
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.cboCounty.SelectedItem = "Cook IL"
+        ' The state's full name comes from zipcodes.mdb.
+        Assert.Equal("Cook|50 W Washington St, Chicago, IL  60602|In the|County|Illinois|Circuit Court/Small Claims",
+                     String.Join("|", f.txtCounty.Text, f.txtCourtAddress.Text, f.txtCountyPrefix.Text, f.txtCountyPostfix.Text, f.txtState.Text, String.Join("/", f.cboCourt.Items.Cast(Of Object))))
+        Click(f.CmdAddNew)
+        f.txtD_PHONE11.Text = "555-0101"
+        Click(f.cmdDial11)
+        Assert.Equal("555-0101", Clipboard.GetText())
+    End Sub
+
+    <Fact>
+    Public Sub J16_CallingListSteppedThroughWithNextAndPrevious()
+        Dim f = NewAccount("C100")
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.CmdCancel.PerformClick()
+        f = AddFromMenu("C200")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "200")
+        f.CmdSave.PerformClick()
+        f.CmdCancel.PerformClick()
+        ' The list FrmCollection builds, and the screen it opens the account screen from.
+        m_Data.Sql("C:\DraraFen\Contact2.mdb", "INSERT INTO Contact1 (ACCOUNTNO, OnlineID, strDatabase) VALUES ('C100', '" & DraraFenFixture.CompanyID & "', '1'), ('C200', '" & DraraFenFixture.CompanyID & "', '1');")
+        DraraFen.RecoveryModule.p_strFromScreen = "collectionmenu"
+        DraraFen.My.MyProject.Forms.FrmAccount.Show()
+        f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible))
+        WaitFor(Function() f.cmdNext.Enabled)
+        Dim shown = Function() f.lblAccountNumber.Text & " " & f.lblDebtorCount.Text & " " & f.txtAmount.Text
+        Assert.Equal("C100 Record #: 1 of 2 $0.00", shown())
+        Assert.False(f.CmdSave.Visible)
+        Click(f.cmdNext)
+        Assert.Equal("C200 Record #: 2 of 2 $200.00", shown())
+        ' Next on the last row stays there.
+        Click(f.cmdNext)
+        Assert.Equal("C200 Record #: 2 of 2 $200.00", shown())
+        Click(f.cmdPrevious)
+        Assert.Equal("C100 Record #: 1 of 2 $0.00", shown())
+        Assert.Equal("2", Online("SELECT count(*) FROM DBHistory WHERE AccountNumber = 'C100' AND DateOut > ''"))
+    End Sub
+End Class
