@@ -16,7 +16,7 @@ Partial Public Class FrmAccountTests
         Return String.Join(" / ", File.ReadAllLines(p).Select(Function(l) l.Substring(l.IndexOf(If(l.Contains(" PrintToPrinter "), " PrintToPrinter ", " SetDefaultPrinter")) + 1).Replace(" copies=1 collated=True pages=0-0", "")))
     End Function
 
-    ''' <summary>Adds an account with a debtor, a creditor and an amount, saved.</summary>
+    ''' <summary>Adds an account with a debtor, a creditor and an amount (each print saves it first).</summary>
     Private Function AccountToPrint(number As String, preferences As String) As DraraFen.FrmAccount
         Dim f = NewAccount(number, preferences)
         WaitFor(Function() f.CmdSave.Enabled)
@@ -28,7 +28,6 @@ Partial Public Class FrmAccountTests
         f.txtD_CITY1.Text = "Springfield"
         Click(f.cmdAddNewCreditor1)
         f.txtC_CreditorsIDName1.Text = "Acme Bank"
-        f.CmdSave.PerformClick()
         m_Messages.Clear()
         Return f
     End Function
@@ -55,8 +54,12 @@ Partial Public Class FrmAccountTests
         Leave(f.txtPayment1, "100")
         f.CmdRecordPayment.PerformClick()
         Dim owed As String = f.lblOwedCreditor1.Text
+        ' Each statement pauses p_shoTimer ms (3.5 s) for the user to read the progress panel.
+        Dim pause As Short = DraraFen.RecoveryModule.p_shoTimer
+        DraraFen.RecoveryModule.p_shoTimer = 100
         Click(f.cmdMonthlyStatement1)
         Click(f.cmdPayAsYouGo1)
+        DraraFen.RecoveryModule.p_shoTimer = pause
         Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Monthly.rpt / SetDefaultPrinter  / SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\PAYG.rpt / SetDefaultPrinter ", Printed())
         ' The creditor, the account and what is owed on it are copied to the work tables.
         Assert.Equal("Acme Bank P200|$1,000.00 " & owed, m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors") & " " & m_Data.Sql(W, "SELECT AccountNumber, Amount FROM Judgment") & " " & m_Data.Sql(W, "SELECT OweTotal FROM Payment1"))
@@ -64,15 +67,37 @@ Partial Public Class FrmAccountTests
     End Sub
 
     <Fact>
-    Public Sub J13_LetterPrintedInTheCopiesAskedAndMarkedWhilePrinting()
+    Public Sub J13_LetterAndManualFormPrintedInTheCopiesAsked()
         Dim f = AccountToPrint("P300", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', ''); " &
-            "INSERT INTO NonScheduledLetters (Account, LetterName, LetterPath, OnlineID) VALUES (1, 'Demand', 'C:\DraraFen\Letters\Demand.rpt', '" & DraraFenFixture.CompanyID)
-        f.lstLetters.SelectedIndex = 0
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstLetters, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            "INSERT INTO NonScheduledLetters (Account, LetterName, LetterPath, OnlineID) VALUES (1, 'Demand', 'C:\DraraFen\Letters\Demand.rpt', '" & DraraFenFixture.CompanyID & "'), " &
+            "(1, 'Payroll deduction', 'C:\DraraFen\Forms\MrptPayrollDeduction.rpt', '" & DraraFenFixture.CompanyID & "'), " &
+            "(1, 'Receipt', 'C:\DraraFen\Forms\MrptDebtorStatus.rpt', '" & DraraFenFixture.CompanyID)
+        Dim pick = Sub(i As Integer)
+                       f.lstLetters.SelectedIndex = i
+                       GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstLetters, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                   End Sub
+        pick(0)
         f.txtCopies.Text = "2"
         Click(f.cmdPrint)
-        Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Demand.rpt copies=2 collated=True pages=0-0 / SetDefaultPrinter ", Printed())
+        ' The account is copied to the work tables and marked only while the letter prints.
         Assert.Equal("P300|$1,000.00|0 Acme Bank", m_Data.Sql(W, "SELECT AccountNumber, Amount, MarkLetter FROM Judgment") & " " & m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors"))
+        ' A manual judgment form prints the chosen debtor's address and the balance.
+        pick(1)
+        Click(f.cmdPrint)
+        Assert.Equal("P300|Jane Doe|1 Elm St|Springfield|$1,000.00", m_Data.Sql(W, "SELECT AccountNumber, MailName, Address, City, BalanceDue FROM ManualJD"))
+        ' The debtor status receipt is for the second debtor, and dates the company's judgments
+        ' 100 days back.
+        Click(f.CmdLockUnlockDebtor)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME2.Text = "Roe"
+        f.txtD_MAILNAME2.Text = "Rick Roe"
+        f.rdoDebtor2.Checked = True
+        pick(2)
+        Click(f.cmdPrint)
+        Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Demand.rpt copies=2 collated=True pages=0-0 / SetDefaultPrinter  / " &
+                     "SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Forms\MrptPayrollDeduction.rpt copies=2 collated=True pages=0-0 / SetDefaultPrinter  / " &
+                     "SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Forms\MrptDebtorStatus.rpt / SetDefaultPrinter ", Printed())
+        Assert.Equal(f.txtIdNumber2.Text & "|Rick Roe " & Today.AddDays(-100).ToString("yyyy-MM-dd"), m_Data.Sql(W, "SELECT IDNumber, D_MAILNAME FROM Debtors") & " " & Online("SELECT date(TodayDate) FROM Judgment"))
     End Sub
 
     <Fact>
