@@ -168,23 +168,26 @@ Partial Public Class FrmAccountTests
         WaitFor(Function() f.CmdSave.Enabled)
         Leave(f.txtAmount, "200")
         f.CmdSave.PerformClick()
-        f.CmdCancel.PerformClick()
         ' The list FrmCollection builds, and the screen it opens the account screen from.
-        m_Data.Sql("C:\DraraFen\Contact2.mdb", "INSERT INTO Contact1 (ACCOUNTNO, OnlineID, strDatabase) VALUES ('C100', '" & DraraFenFixture.CompanyID & "', '1'), ('C200', '" & DraraFenFixture.CompanyID & "', '1');")
+        m_Data.Sql("C:\DraraFen\Contact2.mdb", "INSERT INTO Contact1 (ACCOUNTNO, OnlineID, strDatabase) VALUES " & String.Join(", ", {"C100", "C200", "C100"}.Select(Function(a) "('" & a & "', '" & DraraFenFixture.CompanyID & "', '1')")))
         DraraFen.RecoveryModule.p_strFromScreen = "collectionmenu"
         DraraFen.My.MyProject.Forms.FrmAccount.Show()
         f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible))
         WaitFor(Function() f.cmdNext.Enabled)
         Dim shown = Function() f.lblAccountNumber.Text & " " & f.lblDebtorCount.Text & " " & f.txtAmount.Text
-        Assert.Equal("C100 Record #: 1 of 2 $0.00", shown())
+        Assert.Equal("C100 Record #: 1 of 3 $0.00", shown())
         Assert.False(f.CmdSave.Visible)
         Click(f.cmdNext)
-        Assert.Equal("C200 Record #: 2 of 2 $200.00", shown())
-        ' Next on the last row stays there.
-        Click(f.cmdNext)
-        Assert.Equal("C200 Record #: 2 of 2 $200.00", shown())
+        Assert.Equal("C200 Record #: 2 of 3 $200.00", shown())
         Click(f.cmdPrevious)
-        Assert.Equal("C100 Record #: 1 of 2 $0.00", shown())
-        Assert.Equal("2", Online("SELECT count(*) FROM DBHistory WHERE AccountNumber = 'C100' AND DateOut > ''"))
+        Assert.Equal("C100 Record #: 1 of 3 $0.00", shown())
+        ' A typed record number is gone to; Next on the last record stays there.
+        f.txtNextNumber.Text = "3"
+        Click(f.cmdNext)
+        Assert.Equal("C100 Record #: 3 of 3 $0.00", shown())
+        Click(f.cmdNext)
+        Assert.Equal("C100 Record #: 3 of 3 $0.00", shown())
+        ' Each account left has its exit time in the history; the one on screen has none yet.
+        Assert.Equal("C100 C200 C100 C200 C100 C100|5", Online("SELECT group_concat(AccountNumber, ' '), sum(DateOut > '') FROM DBHistory"))
     End Sub
 End Class
