@@ -53,7 +53,7 @@ Partial Public Class FrmAccountTests
         Leave(f.txtDate1, Today.ToShortDateString())
         Leave(f.txtPayment1, "100")
         f.CmdRecordPayment.PerformClick()
-        Dim owed As String = f.lblOwedCreditor1.Text
+        Assert.Equal("$50.00", f.lblOwedCreditor1.Text)
         ' Each statement pauses p_shoTimer ms (3.5 s) for the user to read the progress panel.
         Dim pause As Short = DraraFen.RecoveryModule.p_shoTimer
         DraraFen.RecoveryModule.p_shoTimer = 100
@@ -62,7 +62,7 @@ Partial Public Class FrmAccountTests
         DraraFen.RecoveryModule.p_shoTimer = pause
         Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Monthly.rpt / SetDefaultPrinter  / SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\PAYG.rpt / SetDefaultPrinter ", Printed())
         ' The creditor, the account and what is owed on it are copied to the work tables.
-        Assert.Equal("Acme Bank P200|$1,000.00 " & owed, m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors") & " " & m_Data.Sql(W, "SELECT AccountNumber, Amount FROM Judgment") & " " & m_Data.Sql(W, "SELECT OweTotal FROM Payment1"))
+        Assert.Equal("Acme Bank P200|$1,000.00 $50.00", m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors") & " " & m_Data.Sql(W, "SELECT AccountNumber, Amount FROM Judgment") & " " & m_Data.Sql(W, "SELECT OweTotal FROM Payment1"))
         Assert.Equal(4, m_Messages.Count)
     End Sub
 
