@@ -701,6 +701,25 @@ Public Class FrmAccountTests
         Assert.Equal("1150|0|1000|150|50", Online("SELECT Amount, PreJudgmentInterest, OriginalAmount, OriginalPreInterest, OJCFees FROM Judgment WHERE AccountNumber = 'A951'"))
     End Sub
 
+    <Fact>
+    Public Sub J18_UserFieldsRestoredFromHistory()
+        Dim f = NewAccount("A952", useLO:=1)
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.txtUserDefined1.Text = "Blue"
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A952", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.txtUserDefined1.Text = "Green"
+        Click(f.cmdPopRestore)
+        Assert.EndsWith(" - Current", f.lstDefinedFields.Items(0).ToString())
+        f.lstDefinedFields.SelectedIndex = 1
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstDefinedFields, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        Assert.Contains("Do you want to populate the User Defined fields with the backup data from", m_Messages.Last())
+        Assert.Equal("Blue", f.txtUserDefined1.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("Blue", m_Data.Sql(DraraFenFixture.Main, "SELECT UserDefinedDF1 FROM DefinedFields WHERE AccountNumber = 'A952'"))
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
