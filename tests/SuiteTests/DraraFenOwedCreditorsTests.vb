@@ -40,11 +40,11 @@ Public Class DraraFenOwedCreditorsTests
         Return File.ReadAllLines(Path.Combine(d.Dir, "Printed.txt")).Select(Function(x) x.Substring(x.IndexOf(" report=") + 1)).Where(Function(x) x.StartsWith("report=")).ToArray()
     End Function
 
-    Private Shared Function Run(f As DraraFen.FrmOwedCreditors, b As Button) As DraraFen.FrmOwedCreditors
+    ''' <summary>The user's click on one of the screen's buttons.</summary>
+    Private Shared Sub Run(b As Button)
         b.PerformClick()
         DraraFenScreenTests.Signed.Pump()
-        Return f
-    End Function
+    End Sub
 
     <Fact>
     Public Sub Creditor_paid_is_saved_and_lowers_what_is_owed()
@@ -62,7 +62,7 @@ Public Class DraraFenOwedCreditorsTests
                 GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorList, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
                 f.txtOJCPayment.Text = pay.Split("|"c)(1)
                 f.txtPaymentMemo.Text = pay.Split("|"c)(2)
-                Run(f, f.cmdSaveCreditorsPaid)
+                Run(f.cmdSaveCreditorsPaid)
             Next
             Assert.StartsWith("You need a payment amount!", Assert.Single(s.Messages))
             Assert.Equal("A1|CR1|" & Today.ToShortDateString() & "|50|Check 101" & vbLf & "A1|CR2|" & Today.ToShortDateString() & "|30|Wire 9",
@@ -79,7 +79,7 @@ Public Class DraraFenOwedCreditorsTests
             d.Sql(DraraFenFixture.Main, "UPDATE Judgment SET Satisfied = 1; INSERT INTO CreditorsPaid (AccountNumber, CreditorID, PaymentDate, PaymentAmount, PaymentMemo, OnlineID) VALUES ('A1', 'CR1', '2026-02-01', 40, 'Check 7', '" & Id & "')")
             Dim f = s.Open(New DraraFen.FrmOwedCreditors)
             f.chkNoJCpaymentsPrint.Checked = False
-            Run(f, f.cmdStatement)
+            Run(f.cmdStatement)
             Assert.Equal({"report=C:\DraraFen\Letters\JCMonthlyStatement.rpt", "report=C:\DraraFen\Letters\JCStatementOfAccount.rpt", "report=C:\DraraFen\Letters\JCPayments.rpt"},
                          Printed(d).Select(Function(x) Strings.Left(x, x.IndexOf(" copies"))))
             Assert.StartsWith("Make sure to turn on your printer", Assert.Single(s.Messages))
@@ -97,7 +97,7 @@ Public Class DraraFenOwedCreditorsTests
             Owing(d)
             d.Sql(DraraFenFixture.Main, "UPDATE Creditors SET C_CreditorsIDName = 'ACME Credit & Co.'")
             Dim f = s.Open(New DraraFen.FrmOwedCreditors)
-            Run(f, f.cmdPDFStatement)
+            Run(f.cmdPDFStatement)
             Dim pdf As String = Path.Combine(d.Dir, "C:\DraraFen\PDF Statements\ACME Credit  Co " & Today.ToString("yyyy-MM-dd") & ".pdf")
             Assert.StartsWith("Export report=C:\DraraFen\Letters\JCMonthlyStatement.rpt format=PortableDocFormat", File.ReadAllText(pdf))
             Assert.False(File.Exists(Path.Combine(d.Dir, "Printed.txt")))
@@ -116,12 +116,12 @@ Public Class DraraFenOwedCreditorsTests
                   "INSERT INTO Judgment (AccountNumber, CreditorID, Casenumber, Judgment, OnlineID) VALUES ('A2', 'CR2', 'C-2', 1, '" & Id & "');" &
                   "INSERT INTO Payment1 (AccountNumber, OweTotal, OnlineID) VALUES ('A2', 80, '" & Id & "')")
             Dim f = s.Open(New DraraFen.FrmOwedCreditors)
-            Run(f, f.cmdSummary)
+            Run(f.cmdSummary)
             Assert.Equal({"report=C:\DraraFen\Letters\JCStatusReport.rpt copies=1 collated=True pages=0-0"}, Printed(d))
             Assert.Equal("A1|CR1|150", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print"))
             f.lstCreditorNames.SelectedIndex = f.lstCreditorNames.FindString("Beta Bank")
             GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorNames, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
-            Run(f, f.cmdSummary)
+            Run(f.cmdSummary)
             Assert.Equal(2, Printed(d).Length)
             Assert.Equal("A1|CR1|150" & vbLf & "A2|CR2|80", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print ORDER BY 1"))
         End Using
@@ -154,8 +154,8 @@ Public Class DraraFenOwedCreditorsTests
                     ' The letterhead name as a screen that re-reads the company info leaves it in W.
                     d.Sql(Wdb, "INSERT INTO CompanyInfo (CoNameLH) VALUES ('Fixture Recovery')")
                     Dim f = s.Open(New DraraFen.FrmOwedCreditors)
-                    Run(f, f.cmdSummaryEmail)
-                    Run(f, f.cmdContinue)
+                    Run(f.cmdSummaryEmail)
+                    Run(f.cmdContinue)
                     ' Beta Bank has no e-mail address: its summary is printed.
                     Assert.Equal({"report=C:\DraraFen\Letters\JCStatusReport.rpt copies=1 collated=True pages=0-0"}, Printed(d))
                     Assert.StartsWith("Export report=C:\DraraFen\Letters\JCStatusReport.rpt format=PortableDocFormat", File.ReadAllText(Path.Combine(d.Dir, "C:\DraraFen\Monthly\CR1.pdf")))
@@ -181,18 +181,20 @@ Public Class DraraFenOwedCreditorsTests
                   "INSERT INTO Debtors (IdNumber, D_MAILNAME, D_ADDRESS, D_CITY, D_State, D_Zip, OnlineID) VALUES ('D1', 'Dan Debtor', '1 Main St', 'Towson', 'MD', '21204', '" & Id & "');" &
                   "INSERT INTO DebtorIndex (IdNumber, AccountNumber, OnlineID) VALUES ('D1', 'A1', '" & Id & "');" &
                   "INSERT INTO Garnishees (IdNumber, FullName, Address1, Address2, OnlineID) VALUES ('G1', 'Big Employer', '9 Work Rd', 'Towson MD', '" & Id & "');" &
-                  "INSERT INTO Garnishments (GarnisheeIdNumber, AccountNumber, Type, DebtorName1, OnlineID) VALUES ('G1', 'A1', 'Wage', 'Dan Debtor', '" & Id & "');" &
-                  "INSERT INTO Payment2 (IdNumber, AccountNumber, PaymentDate, Payment, Rebate, AppInterest, Recovery_Fees, OJC_Fees, Court_Costs, OnlineID) VALUES ('G1', 'A1', '" & day & "', 30, 0, 5, 0, 0, 0, '" & Id & "')")
+                  "INSERT INTO Garnishments (GarnisheeIdNumber, AccountNumber, Type, DebtorName1, OnlineID) VALUES ('G1', 'A1', 'Wage', 'Dan Debtor', '" & Id & "'), ('G2', 'A1', 'Bank', 'Dan Debtor', '" & Id & "');" &
+                  "INSERT INTO Garnishees (IdNumber, FullName, OnlineID) VALUES ('G2', 'First Bank', '" & Id & "');" &
+                  "INSERT INTO Payment2 (IdNumber, AccountNumber, PaymentDate, Payment, Rebate, AppInterest, Recovery_Fees, OJC_Fees, Court_Costs, OnlineID) VALUES ('G1', 'A1', '" & day & "', 30, 0, 5, 0, 0, 0, '" & Id & "'), ('G2', 'A1', '" & day & "', 10, 0, 0, 0, 0, 0, '" & Id & "')")
             ' What the work tables hold when each statement prints (the run empties them after).
             d.Sql(Wdb, "CREATE TABLE Seen (Snap TEXT); CREATE TRIGGER Snap AFTER UPDATE ON MonthlyDetailTable WHEN NEW.AccountNumber <> '' AND OLD.AccountNumber = '' BEGIN " &
                   "INSERT INTO Seen SELECT NEW.AccountNumber || ' ' || NEW.IDNumber || ' ' || IFNULL((SELECT group_concat(D_MAILNAME) FROM Debtors), '') || '/' || IFNULL((SELECT group_concat(FullName) FROM Garnishees), '') || ' ' || " &
                   "(SELECT group_concat(Payment, ',') FROM Payment2) || ' ' || (SELECT CurrentBalance FROM Payment1); END;")
             Dim f = s.Open(New DraraFen.FrmOwedCreditors)
-            Run(f, f.cmdDebtorStatements)
-            Run(f, f.cmdGarnisheeStatements)
+            Run(f.cmdDebtorStatements)
+            Run(f.cmdGarnisheeStatements)
             Assert.Equal({"report=C:\DraraFen\Letters\JDMonthly.rpt copies=1 collated=True pages=0-0", "report=C:\DraraFen\Letters\GarnisheeMonthly.rpt copies=1 collated=True pages=0-0"}, Printed(d))
-            ' The account and payer, the debtor or garnishee (a debtor copied stays for the next run), the month's payments and the balance.
-            Assert.Equal("A1 D1 Dan Debtor/ $25.00,$30.00 $550.00" & vbLf & "A1 G1 Dan Debtor/Big Employer $25.00,$30.00 $550.00", d.Sql(Wdb, "SELECT * FROM Seen"))
+            ' The account and payer, the debtor or garnishee (a debtor copied stays for the next run), the month's payments and the
+            ' balance; a bank garnishee (G2) gets no statement.
+            Assert.Equal("A1 D1 Dan Debtor/ $25.00,$30.00,$10.00 $550.00" & vbLf & "A1 G1 Dan Debtor/Big Employer $25.00,$30.00,$10.00 $550.00", d.Sql(Wdb, "SELECT * FROM Seen"))
             Assert.Equal("0", d.Sql(Wdb, "SELECT count(*) FROM GarPrint"))
             Assert.Equal(2, s.Messages.Count)
         End Using
