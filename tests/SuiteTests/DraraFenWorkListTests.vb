@@ -164,11 +164,13 @@ Public Class DraraFenWorkListTests
             Dim f = s.Open(New DraraFen.FrmCollection)
             ' The folder the user last took a file from.
             DraraFenScreenTests.Signed.SetGlobal("p_strInitialDirectoryLetters", d.Dir)
-            ' The user types the workbook's path into the file dialog's name box and presses Open.
+            ' The user picks the workbook in the file dialog and presses Open: what Mono's Open button does, less its
+            ' write to ~/.recently-used (shared by every run on the machine, and broken by parallel ones).
             AddHandler picker.Tick, Sub()
                                         For Each x As Form In Application.OpenForms.Cast(Of Form).Where(Function(y) y.GetType().Name = "DialogForm").ToList()
-                                            x.Controls.OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).Last().Text = Path.Combine(DataFolder.RepoRoot, "tests", "SuiteTests", "CallingList.xlsx")
-                                            x.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                            f.OpenFileDialog1.FileName = Path.Combine(DataFolder.RepoRoot, "tests", "SuiteTests", "CallingList.xlsx")
+                                            GetType(FileDialog).GetField("disable_form_closed_event", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f.OpenFileDialog1, True)
+                                            x.DialogResult = DialogResult.OK
                                         Next
                                     End Sub
             f.rdoSpread.Checked = True
