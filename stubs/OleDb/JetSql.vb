@@ -569,6 +569,10 @@ Namespace Global.System.Data.OleDb
             ElseIf kind = JetKind.Bool Then
                 Dim b As Boolean? = ParseBool(s)
                 If b.HasValue Then toks(k) = New JetTok(JetTokKind.Word, If(b.Value, "TRUE", "FALSE"))
+            ElseIf kind = JetKind.Decimal OrElse kind = JetKind.Double OrElse kind = JetKind.Single Then
+                ' Jet keeps text such as FormatCurrency's "$0.00" in a number column as its number.
+                Dim m As Decimal
+                If Decimal.TryParse(s, NumberStyles.Currency, CultureInfo.CurrentCulture, m) Then toks(k) = New JetTok(JetTokKind.Number, m.ToString(CultureInfo.InvariantCulture))
             End If
         End Sub
 

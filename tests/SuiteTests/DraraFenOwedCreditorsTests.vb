@@ -86,7 +86,7 @@ Public Class DraraFenOwedCreditorsTests
             ' The statement's work tables: the creditor's accounts, the account, its balance and the last payments to the creditor.
             Assert.Equal("A1|CR1|150", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print"))
             Assert.Equal("A1|C-1|Dan Debtor", d.Sql(Wdb, "SELECT AccountNumber, Casenumber, JD_Agreement_Name FROM Judgment"))
-            Assert.Equal("$500.00|$20.00|$550.00", d.Sql(Wdb, "SELECT CurrentPrincipal, CurrentInterest, CurrentBalance FROM Payment1"))
+            Assert.Equal("500|20|550", d.Sql(Wdb, "SELECT CurrentPrincipal, CurrentInterest, CurrentBalance FROM Payment1"))
             Assert.Equal("A1|2/1/2026|$40.00|Check 7", d.Sql(Wdb, "SELECT AccountNumber, CreditorDate1, PaymentAmount1, AppMemo1 FROM LastCreditorPayments"))
         End Using
     End Sub
@@ -194,7 +194,7 @@ Public Class DraraFenOwedCreditorsTests
             Assert.Equal({"report=C:\DraraFen\Letters\JDMonthly.rpt copies=1 collated=True pages=0-0", "report=C:\DraraFen\Letters\GarnisheeMonthly.rpt copies=1 collated=True pages=0-0"}, Printed(d))
             ' The account and payer, the debtor or garnishee (a debtor copied stays for the next run), the month's payments and the
             ' balance; a bank garnishee (G2) gets no statement.
-            Assert.Equal("A1 D1 Dan Debtor/ $25.00,$30.00,$10.00 $550.00" & vbLf & "A1 G1 Dan Debtor/Big Employer $25.00,$30.00,$10.00 $550.00", d.Sql(Wdb, "SELECT * FROM Seen"))
+            Assert.Equal("A1 D1 Dan Debtor/ 25,30,10 550" & vbLf & "A1 G1 Dan Debtor/Big Employer 25,30,10 550", d.Sql(Wdb, "SELECT * FROM Seen"))
             Assert.Equal("0", d.Sql(Wdb, "SELECT count(*) FROM GarPrint"))
             Assert.Equal(2, s.Messages.Count)
         End Using

@@ -62,7 +62,7 @@ Partial Public Class FrmAccountTests
         DraraFen.RecoveryModule.p_shoTimer = pause
         Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Monthly.rpt / SetDefaultPrinter  / SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\PAYG.rpt / SetDefaultPrinter ", Printed())
         ' The creditor, the account and what is owed on it are copied to the work tables.
-        Assert.Equal("Acme Bank P200|$1,000.00 $50.00", m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors") & " " & m_Data.Sql(W, "SELECT AccountNumber, Amount FROM Judgment") & " " & m_Data.Sql(W, "SELECT OweTotal FROM Payment1"))
+        Assert.Equal("Acme Bank P200|1000 50", m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors") & " " & m_Data.Sql(W, "SELECT AccountNumber, Amount FROM Judgment") & " " & m_Data.Sql(W, "SELECT OweTotal FROM Payment1"))
         Assert.Equal(4, m_Messages.Count)
     End Sub
 
@@ -80,7 +80,7 @@ Partial Public Class FrmAccountTests
         f.txtCopies.Text = "2"
         Click(f.cmdPrint)
         ' The account is copied to the work tables and marked only while the letter prints.
-        Assert.Equal("P300|$1,000.00|0 Acme Bank", m_Data.Sql(W, "SELECT AccountNumber, Amount, MarkLetter FROM Judgment") & " " & m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors"))
+        Assert.Equal("P300|1000|0 Acme Bank", m_Data.Sql(W, "SELECT AccountNumber, Amount, MarkLetter FROM Judgment") & " " & m_Data.Sql(W, "SELECT C_CreditorsIDName FROM Creditors"))
         ' A manual judgment form prints the chosen debtor's address and the balance.
         pick(1)
         Click(f.cmdPrint)
@@ -102,14 +102,15 @@ Partial Public Class FrmAccountTests
 
     <Fact>
     Public Sub StatementsWithoutTheirTemplateDebtorOrBalanceStopWithTheCodesMessage()
-        Dim f = NewAccount("P400", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\Monthly.rpt")
+        Dim f = NewAccount("P400", "JCMonthlyStatement, PayAsYouGo) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\Monthly.rpt', 'C:\DraraFen\Letters\PAYG.rpt")
         WaitFor(Function() f.CmdSave.Enabled)
         Leave(f.txtAmount, "1000")
-        ' Nothing is owed the creditor.
+        ' Nothing is owed the creditor, by either statement (pay-as-you-go writes the owed "$0.00" as text).
         Click(f.cmdMonthlyStatement1)
         Assert.Contains("You do not owe this creditor any money", m_Messages.Last())
+        m_Messages.Clear()
         Click(f.cmdPayAsYouGo1)
-        Assert.Contains("You do not have a statement letter set up for the Monthly Statement", m_Messages.Last())
+        Assert.Contains("You do not owe this creditor any money", m_Messages.Last())
         Click(f.cmdJDStatementOfAccount)
         Assert.Contains("You need to populate a debtor tab and then select your debtor", m_Messages.Last())
         Click(f.CmdAddNew)

@@ -172,7 +172,7 @@ Public Class FrmAccountTests
         ' The fifth payment pushes the oldest row off the five slots into Payment2, with the
         ' interest it paid, queued for the company's one user.
         Assert.Equal("100|8.49315068493151|100|100", Online("SELECT SavedPayments, SavedInterest, LastPayment2, LastPayment5 FROM Payment1 WHERE AccountNumber = 'A400'"))
-        Assert.Equal("A400|$100.00|8.49315068493151", Online("SELECT AccountNumber, Payment, AppInterest FROM Payment2"))
+        Assert.Equal("A400|100|8.49315068493151", Online("SELECT AccountNumber, Payment, AppInterest FROM Payment2"))
         Assert.Equal("1", Online("SELECT count(*) FROM DranoRenRI WHERE WhichTable = 'Payment2'"))
     End Sub
 
