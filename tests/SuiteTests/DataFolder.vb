@@ -24,6 +24,9 @@ Public Class DataFolder
         Run("bash", """" & Path.Combine(RepoRoot, "start.sh") & """ prepare """ & Dir & """")
         m_strOldDir = Environment.CurrentDirectory
         Environment.CurrentDirectory = Dir
+        ' Mono's file dialogs fall back to the desktop folder when the last folder used (an earlier
+        ' test's, deleted) is gone, and stop on a message box where the desktop folder is missing too.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
     End Sub
 
     ''' <summary>Runs SQL on one of the folder's databases with the sqlite3 command, and returns its output.</summary>
