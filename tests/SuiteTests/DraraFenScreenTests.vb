@@ -25,8 +25,10 @@ Public Class DraraFenScreenTests
             SetGlobal("p_strCompanyID", DraraFenFixture.CompanyID)
             SetGlobal("p_strDraraFenPath", DraraFenFixture.Main)
             SetGlobal("p_strFindIDNumber", "")
-            ' What an account screen left for the next one to open (FrmAccount takes it first).
+            ' What an account screen left for the next one to open (FrmAccount takes it first), and the
+            ' admin screen's flag that its close sets back.
             SetGlobal("p_strAccountNumber", "")
+            SetGlobal("p_shoAdminAdmin", "0")
             SetGlobal("p_strFromScreen", "main")
             SetGlobal("p_shoCameFromMain", 1S)
             SetGlobal("p_dblWhatHeight", CDbl(SystemInformation.PrimaryMonitorSize.Height))

@@ -21,6 +21,9 @@ Public MustInherit Class DraraFenSession
 
     Public Sub New()
         AddHandler Application.ThreadException, AddressOf KeepErrors
+        ' A new start has these as the module sets them, not as an earlier test's screens left them.
+        DraraFen.RecoveryModule.p_shoAdminAdmin = 0
+        DraraFen.RecoveryModule.p_strAccountNumber = ""
     End Sub
 
     Private Sub CloseMessageBoxes(sender As Object, e As EventArgs) Handles m_Closer.Tick
