@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' FrmOwedCreditors, creditor remittance (issue 14), opened as the menu opens it (DraraFenScreenTests.Signed):
 ''' the creditors paid; the creditor statements and summary and the debtor and garnishee statements, each
@@ -59,7 +57,7 @@ Public Class DraraFenOwedCreditorsTests
             Assert.Equal("$230.00", f.lblOwed2Creditors.Text)
             For Each pay In {"0|50|Check 101", "1||", "1|30|Wire 9"}
                 f.lstCreditorList.SelectedIndex = CInt(pay.Split("|"c)(0))
-                GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorList, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
+                DraraFenScreenTests.Click(f.lstCreditorList, "OnDoubleClick")
                 f.txtOJCPayment.Text = pay.Split("|"c)(1)
                 f.txtPaymentMemo.Text = pay.Split("|"c)(2)
                 Run(f.cmdSaveCreditorsPaid)
@@ -120,7 +118,7 @@ Public Class DraraFenOwedCreditorsTests
             Assert.Equal({"report=C:\DraraFen\Letters\JCStatusReport.rpt copies=1 collated=True pages=0-0"}, Printed(d))
             Assert.Equal("A1|CR1|150", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print"))
             f.lstCreditorNames.SelectedIndex = f.lstCreditorNames.FindString("Beta Bank")
-            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstCreditorNames, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+            DraraFenScreenTests.Click(f.lstCreditorNames)
             Run(f.cmdSummary)
             Assert.Equal(2, Printed(d).Length)
             Assert.Equal("A1|CR1|150" & vbLf & "A2|CR2|80", d.Sql(Wdb, "SELECT AccountNumber, CreditorID, OweTotal FROM Accounts2Print ORDER BY 1"))

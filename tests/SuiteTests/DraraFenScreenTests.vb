@@ -232,7 +232,7 @@ Public Class DraraFenScreenTests
     End Sub
 
     ''' <summary>A user's click on a list item (the screens' list handlers take MouseEventArgs).</summary>
-    Private Shared Sub Click(c As Control, Optional method As String = "OnClick")
+    Friend Shared Sub Click(c As Control, Optional method As String = "OnClick")
         GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
         Signed.Pump()
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' FrmToDoList (issue 14): the daily queues and the records they open, printing the scheduled
 ''' letters (report stand-in and mail-merge documents), labels and envelopes. The screen is the
@@ -74,8 +72,7 @@ Public Class DraraFenToDoTests
             Queue(f, button, list)
             Dim lst = DirectCast(f.Controls.Find(list, True)(0), ListBox)
             lst.SelectedIndex = 0
-            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lst, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
-            DraraFenScreenTests.Signed.Pump()
+            DraraFenScreenTests.Click(lst, "OnDoubleClick")
             Assert.False(f.Visible)
             Assert.Empty(s.Messages)
             If record.StartsWith("D") Then

@@ -10,11 +10,6 @@ Public Class DraraFenWorkListTests
     Private Const Co As String = DraraFenFixture.CompanyID
 
     ''' <summary>A user's click on a list item (the screens' list handlers take MouseEventArgs).</summary>
-    Private Shared Sub Click(c As Control, Optional method As String = "OnClick")
-        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
-        DraraFenScreenTests.Signed.Pump()
-    End Sub
-
     ''' <summary>Debtor <paramref name="id"/> owing on judgment account <paramref name="acc"/> assigned to TESTER.</summary>
     Private Shared Function Debtor(id As String, name As String, acc As String, Optional cols As String = "", Optional vals As String = "") As String
         Return "INSERT INTO Debtors (IDNumber, D_LAST_NAME, D_FIRST_NAME, Judgment, Collection, OnlineID" & cols & ") VALUES ('" & id & "', '" & name & "', 'Al', 1, 0, '" & Co & "'" & vals & ");" &
@@ -35,7 +30,7 @@ Public Class DraraFenWorkListTests
             Assert.Equal({"Never, Al", "Old, Al"}, f.lstSearch_01.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 25).Trim()))
             Assert.Matches("^Old, Al +TESTER +" & Today.AddDays(-40).ToShortDateString() & " +#D2####" & Co & "#####1$", f.lstSearch_01.Items(1))
             f.lstSearch_01.SelectedIndex = 1
-            Click(f.lstSearch_01, "OnDoubleClick")
+            DraraFenScreenTests.Click(f.lstSearch_01, "OnDoubleClick")
             Assert.True(f.IsDisposed)
             Assert.Equal("A2", DraraFen.My.MyProject.Forms.FrmAccount.lblAccountNumber.Text)
             DraraFen.My.MyProject.Forms.FrmAccount.Dispose()
@@ -80,13 +75,13 @@ Public Class DraraFenWorkListTests
             Assert.Equal({"Jones Debt", "Reason Given"}, f.lstSearch_10.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 24).Trim()))
             Assert.Equal("2 Due", f.lblNumberDue10.Text)
             f.lstSearch_09.SelectedIndex = 0
-            Click(f.lstSearch_09, "OnDoubleClick")
+            DraraFenScreenTests.Click(f.lstSearch_09, "OnDoubleClick")
             Assert.True(f.IsDisposed)
             Assert.Equal("A1", DraraFen.My.MyProject.Forms.FrmAccount.lblAccountNumber.Text)
             DraraFen.My.MyProject.Forms.FrmAccount.Dispose()
             f = s.Open(New DraraFen.FrmMaintenance)
             f.lstSearch_06.SelectedIndex = 0
-            Click(f.lstSearch_06, "OnDoubleClick")
+            DraraFenScreenTests.Click(f.lstSearch_06, "OnDoubleClick")
             Assert.Equal("Bo Brown", DraraFen.My.MyProject.Forms.FrmDebtor.txtD_MAILNAME.Text)
             DraraFen.My.MyProject.Forms.FrmDebtor.Dispose()
             f = s.Open(New DraraFen.FrmMaintenance)
@@ -193,7 +188,7 @@ Public Class DraraFenWorkListTests
                   "INSERT INTO Payment1 (AccountNumber, OweTotal, DateOwed, OnlineID) VALUES ('A1', 0, NULL, '" & Co & "'), ('A2', 75, '" & due & "', '" & Co & "')")
             Dim f = s.Open(New DraraFen.FrmAdmin)
             f.lstUsers.SelectedIndex = f.lstUsers.FindString(" Tester")
-            Click(f.lstUsers)
+            DraraFenScreenTests.Click(f.lstUsers)
             ' FrmAdmin_Load shows these two only when p_shoAdminAdmin is 2, which it never is (it sets 1 just before).
             f.cmdPTP.Visible = True
             f.cmdPayments.Visible = True
@@ -208,7 +203,7 @@ Public Class DraraFenWorkListTests
             Assert.Matches("^Payments Owed:  Tester: " & shown & " +Owes Us - C +Limbo +Court Two +#A2$", lists(1))
             Assert.Matches("^Recent Date Worked:  Tester: +Owes Us - Collection +Limbo +Court Two +#A2\n +Closer - Judgment +TESTER +#A3$", lists(2))
             f.lstAccess1.SelectedIndex = 1
-            Click(f.lstAccess1)
+            DraraFenScreenTests.Click(f.lstAccess1)
             Assert.Equal("A3", f.lblAccountNumber.Text)
             Assert.Empty(s.Messages)
         End Using
