@@ -128,7 +128,7 @@ Partial Public Class FrmLetters
     ''' <summary>
     ''' Add is enabled only when a row is actually selected.
     ''' </summary>
-    Private Sub lstMrpt_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstMrpt.Click
+    Private Sub lstMrpt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstMrpt.Click
 
         If lstMrpt.SelectedIndex > -1 Then cmdAdd.Enabled = True
 

@@ -194,7 +194,7 @@ ExitButton:
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub lstNameList_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstNameList.Click
+    Private Sub lstNameList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstNameList.Click
 
         If lstNameList.SelectedIndex <= -1 Then
 
@@ -206,7 +206,7 @@ ExitButton:
 ExitButton:
     End Sub
 
-    Private Sub lstNameList_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstNameList.DoubleClick
+    Private Sub lstNameList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstNameList.DoubleClick
 
         If lstNameList.SelectedIndex <= -1 Then
 

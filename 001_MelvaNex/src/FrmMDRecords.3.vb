@@ -119,7 +119,7 @@ Partial Public Class FrmMDRecords
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Hand
         Sender.backcolor = p_clrBackColorMove
     End Sub
-    Private Sub lstMain_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstMain.Click
+    Private Sub lstMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMain.Click
 
         ' A click on the main list enables the actions for a main-list record and turns off the
         ' corporation-list one; lstCorporation_Click does the reverse.
@@ -132,7 +132,7 @@ Partial Public Class FrmMDRecords
             cmdMain2.Enabled = False
         End If
     End Sub
-    Private Sub lstCorporation_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstCorporation.Click
+    Private Sub lstCorporation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstCorporation.Click
 
         If lstCorporation.SelectedIndex > -1 Then
             cmdMain2.Enabled = True
@@ -148,7 +148,7 @@ Partial Public Class FrmMDRecords
     ''' Shared by the four record lists; sender is late bound, so SelectedIndex, Text and Enabled
     ''' are read from whichever list was double-clicked.
     ''' </summary>
-    Private Sub lstMain_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstDelete.DoubleClick, lstCorporation.DoubleClick, lstSkip.DoubleClick, lstMain.DoubleClick
+    Private Sub lstMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDelete.DoubleClick, lstCorporation.DoubleClick, lstSkip.DoubleClick, lstMain.DoubleClick
 
         Dim strAutoNumber As String = ""
 

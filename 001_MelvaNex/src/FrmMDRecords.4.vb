@@ -350,7 +350,7 @@ DiaErr1:
 	''' With a skipped entry selected, only cmdMain, which moves it back, stays enabled among the
 	''' move buttons.
 	''' </summary>
-	Private Sub lstSkip_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstSkip.Click
+	Private Sub lstSkip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSkip.Click
 		If lstSkip.SelectedIndex > -1 Then
 			cmdMain.Enabled = True
 			cmdDelete.Enabled = False
@@ -360,7 +360,7 @@ DiaErr1:
 			cmdMain2.Enabled = False
 		End If
 	End Sub
-	Private Sub lstDelete_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstDelete.Click
+	Private Sub lstDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDelete.Click
 		If lstDelete.SelectedIndex > -1 Then
 			cmdMain1.Enabled = True
 			cmdDelete.Enabled = False

@@ -37,11 +37,11 @@ Err_Open:
 
     End Sub
 
-    Private Sub LstPOELocateList_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstPOELocateList.Click
+    Private Sub LstPOELocateList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstPOELocateList.Click
         cmdDeleteLocate.Enabled = True
     End Sub
 
-    Private Sub LstPOELocateList_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstPOELocateList.DoubleClick
+    Private Sub LstPOELocateList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstPOELocateList.DoubleClick
 
         Dim intIndexSelected As String
         Dim intAnswer As Short
@@ -290,7 +290,7 @@ Err_Open:
 
     End Sub
 
-    Private Sub LstAvailable_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lstAvailableName.DoubleClick
+    Private Sub LstAvailable_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstAvailableName.DoubleClick
 
         Dim shoIndex As Short
         Dim shoOpen As Short

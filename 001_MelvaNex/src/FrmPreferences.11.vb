@@ -662,21 +662,21 @@ Partial Public Class FrmPreferences
 	End Sub
 
 
-	Private Sub lstAssignDeleted_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstAssignDeleted.DoubleClick
+	Private Sub lstAssignDeleted_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstAssignDeleted.DoubleClick
 		If Me.lstAssignDeleted.SelectedIndex > -1 Then
 			Me.lblAssignDeleted.Text = Me.lstAssignDeleted.Text
 		End If
 	End Sub
 
 
-	Private Sub lstAssignDefault_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstAssignDefault.DoubleClick
+	Private Sub lstAssignDefault_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstAssignDefault.DoubleClick
 		If Me.lstAssignDefault.SelectedIndex > -1 Then
 			Me.lblAssignDefault.Text = Me.lstAssignDefault.Text
 		End If
 	End Sub
 
 
-	Private Sub lstUsers_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstUsers.Click
+	Private Sub lstUsers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstUsers.Click
 
 		If Me.lstUsers.SelectedIndex > -1 Then
 			Me.cmdDeleteUser.Enabled = True

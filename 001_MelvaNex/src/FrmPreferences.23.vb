@@ -66,7 +66,7 @@ Partial Public Class FrmPreferences
         CreditorsClick()
     End Sub
 
-    Private Sub lstAccess_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstAccess.Click
+    Private Sub lstAccess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstAccess.Click
         Dim strCreditorID As String
         Dim strUserName As String
         Dim strBothID As String

@@ -157,7 +157,7 @@ Partial Public Class FrmPreferences
 
 #Region "Form Level Events"
 
-    Private Sub lstRemote_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstRemote.Click
+    Private Sub lstRemote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstRemote.Click
 
         If lstRemote.SelectedIndex > -1 Then
             Dim strCompanyName, strNewID As String

@@ -230,7 +230,7 @@ Partial Public Class FrmPreferences
 
     End Sub
 
-    Private Sub lstStatus3_Click(sender As Object, e As MouseEventArgs) Handles lstStatus3.Click
+    Private Sub lstStatus3_Click(sender As Object, e As EventArgs) Handles lstStatus3.Click
         ' Delete is enabled only while a row is selected. Clicking empty space leaves it as it
         ' was.
         If lstStatus3.SelectedIndex > -1 Then
@@ -238,13 +238,13 @@ Partial Public Class FrmPreferences
         End If
     End Sub
 
-    Private Sub lstStatus4_Click(sender As Object, e As MouseEventArgs) Handles lstStatus4.Click
+    Private Sub lstStatus4_Click(sender As Object, e As EventArgs) Handles lstStatus4.Click
         If lstStatus4.SelectedIndex > -1 Then
             cmdStatusDelete4.Enabled = True
         End If
     End Sub
 
-    Private Sub lstLetterHeaders_Click(sender As Object, e As MouseEventArgs) Handles lstLetterHeaders.Click
+    Private Sub lstLetterHeaders_Click(sender As Object, e As EventArgs) Handles lstLetterHeaders.Click
         If lstLetterHeaders.SelectedIndex > -1 Then
             ' Only the exact text Main disables delete here. cmdDeleteHeader_Click checks again
             ' before deleting.
@@ -256,7 +256,7 @@ Partial Public Class FrmPreferences
         End If
     End Sub
 
-    Private Sub lstLetterHeaders_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstLetterHeaders.DoubleClick
+    Private Sub lstLetterHeaders_DoubleClick(sender As Object, e As EventArgs) Handles lstLetterHeaders.DoubleClick
 
         Dim l_stlHeaderName As String
 

@@ -487,7 +487,7 @@ Leave_Sub:
     ''' <summary>
     ''' Main can never be deleted, so the delete button is disabled whenever it is selected.
     ''' </summary>
-    Private Sub lstDebtPools_Click(sender As Object, e As MouseEventArgs) Handles lstDebtPools.Click
+    Private Sub lstDebtPools_Click(sender As Object, e As EventArgs) Handles lstDebtPools.Click
 
         If lstDebtPools.SelectedIndex <= -1 Then Exit Sub
 
@@ -499,7 +499,7 @@ Leave_Sub:
 
     End Sub
 
-    Private Sub lstDebtPools_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstDebtPools.DoubleClick
+    Private Sub lstDebtPools_DoubleClick(sender As Object, e As EventArgs) Handles lstDebtPools.DoubleClick
 
         ' find the selected record in the debts table and change it
         If lstDebtPools.SelectedIndex <= -1 Then GoTo Leave_Sub

@@ -213,7 +213,7 @@ Public Class FrmMDMenu
     ''' <summary>
     ''' Delete is offered only for a selected list item, not for the record shown in the fields.
     ''' </summary>
-    Private Sub lstMain_Click(sender As Object, e As MouseEventArgs) Handles lstMain.Click
+    Private Sub lstMain_Click(sender As Object, e As EventArgs) Handles lstMain.Click
 
         If lstMain.SelectedIndex > -1 Then
             cmdDelete.Enabled = True
@@ -223,7 +223,7 @@ Public Class FrmMDMenu
 
     End Sub
 
-    Private Sub lstMain_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstMain.DoubleClick
+    Private Sub lstMain_DoubleClick(sender As Object, e As EventArgs) Handles lstMain.DoubleClick
 
         Dim strListItem As String = ""
 

@@ -1,7 +1,7 @@
 Partial Class FrmPreferences
     Inherits System.Windows.Forms.Form
 
-    Private Sub lstUsers_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstUsers.DoubleClick
+    Private Sub lstUsers_DoubleClick(sender As Object, e As EventArgs) Handles lstUsers.DoubleClick
         Dim strText As String
         Dim strBuilder As String
         Dim strPart As String

@@ -42,7 +42,7 @@ Partial Public Class FrmAccount
     ''' changes to the current one first.
     ''' </summary>
     Private Sub LstDocList1_DoubleClick(sender As Object,
-                                        e As MouseEventArgs) _
+                                        e As EventArgs) _
                                         Handles lstDocList1.DoubleClick
 
         If lstDocList1.SelectedIndex > -1 Then

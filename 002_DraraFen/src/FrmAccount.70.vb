@@ -284,7 +284,7 @@ Handles chkGarnishmentMarked.CheckedChanged
         End If
         m_shoReviewsRemarksChanged = 1
     End Sub
-    Private Sub LstGarnishmentList_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
+    Private Sub LstGarnishmentList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) _
 Handles lstGarnishmentList.DoubleClick
         Dim strID As String
         Dim strAnswer As String

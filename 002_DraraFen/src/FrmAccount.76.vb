@@ -12,7 +12,7 @@ Partial Public Class FrmAccount
     ''' <summary>
     ''' Restores the expenses tab from the backup date chosen in the list, after the user confirms.
     ''' </summary>
-    Private Sub LstExpenses_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstExpenses.DoubleClick
+    Private Sub LstExpenses_DoubleClick(sender As Object, e As EventArgs) Handles lstExpenses.DoubleClick
         'populates the fields for the expenses with current information on the system
 
         Dim strHistoryDate As String
@@ -57,7 +57,7 @@ Partial Public Class FrmAccount
     ''' Restores the user-defined fields tab from the backup date chosen in the list, after the user
     ''' confirms.
     ''' </summary>
-    Private Sub LstDefinedFields_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstDefinedFields.DoubleClick
+    Private Sub LstDefinedFields_DoubleClick(sender As Object, e As EventArgs) Handles lstDefinedFields.DoubleClick
         'populates the fields for the defined fields tab with current information on the system
 
         Dim m_strHistoryDate As String
@@ -243,7 +243,7 @@ Partial Public Class FrmAccount
     ''' <summary>
     ''' Restores the judgment tab from the backup date chosen in the list, after the user confirms.
     ''' </summary>
-    Private Sub LstJudgment_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstJudgment.DoubleClick
+    Private Sub LstJudgment_DoubleClick(sender As Object, e As EventArgs) Handles lstJudgment.DoubleClick
         'populates the fields for the judgment tab with current information on the system
 
         Dim m_strHistoryDate As String
@@ -287,7 +287,7 @@ Partial Public Class FrmAccount
     ''' <summary>
     ''' Restores the payments tab from the backup date chosen in the list, after the user confirms.
     ''' </summary>
-    Private Sub LstPayment1_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstPayment1.DoubleClick
+    Private Sub LstPayment1_DoubleClick(sender As Object, e As EventArgs) Handles lstPayment1.DoubleClick
         'populates the fields for the payments tab with current information on the system
 
         Dim m_strHistoryDate As String

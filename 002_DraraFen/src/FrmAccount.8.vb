@@ -574,7 +574,7 @@ Partial Public Class FrmAccount
 
     End Sub
 
-    Private Sub LstDebtorList_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstDebtorList.DoubleClick
+    Private Sub LstDebtorList_DoubleClick(sender As Object, e As EventArgs) Handles lstDebtorList.DoubleClick
 
         If lstDebtorList.SelectedIndex > -1 Then
             Dim strPlaceHolder As String = lstDebtorList.Text
@@ -676,7 +676,7 @@ Partial Public Class FrmAccount
 
     End Sub
 
-    Private Sub LstLetters_Click(sender As Object, e As MouseEventArgs) Handles lstLetters.Click
+    Private Sub LstLetters_Click(sender As Object, e As EventArgs) Handles lstLetters.Click
 
         ClickLetterCombo()
 
@@ -685,7 +685,7 @@ Partial Public Class FrmAccount
     ''' <summary>
     ''' A double-click also raises Click first, so ClickLetterCombo runs twice for one double-click.
     ''' </summary>
-    Private Sub LstLetters_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstLetters.DoubleClick
+    Private Sub LstLetters_DoubleClick(sender As Object, e As EventArgs) Handles lstLetters.DoubleClick
 
         ClickLetterCombo()
 

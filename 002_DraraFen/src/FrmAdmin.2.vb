@@ -399,7 +399,7 @@ Partial Public Class FrmAdmin
         Close()
     End Sub
 
-    Private Sub LstUsers_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstUsers.Click
+    Private Sub LstUsers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstUsers.Click
         Dim strUser As String
         Dim shoWhere As Short
 

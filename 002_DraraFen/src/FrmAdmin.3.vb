@@ -381,7 +381,7 @@ ErrorHandler:
 
 #Region "        Event Handlers"
 
-    Private Sub ListBoxesClick_Click(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles lstAccess.Click, lstAccess1.Click
+    Private Sub ListBoxesClick_Click(sender As System.Object, e As System.EventArgs) Handles lstAccess.Click, lstAccess1.Click
 
         Dim m_strDebtor As String = ""
         If sender.SelectedIndex > -1 Then
@@ -545,7 +545,7 @@ Loop1:
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub LstDebtors_Click(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles lstDebtors.Click
+    Private Sub LstDebtors_Click(sender As System.Object, e As System.EventArgs) Handles lstDebtors.Click
         ShowDebtorNotes()
     End Sub
 

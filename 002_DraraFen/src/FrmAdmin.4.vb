@@ -77,7 +77,7 @@ Partial Public Class FrmAdmin
 
     End Sub
 
-    Private Sub LstTransfer_Click(sender As Object, e As MouseEventArgs) Handles lstTransfer.Click
+    Private Sub LstTransfer_Click(sender As Object, e As EventArgs) Handles lstTransfer.Click
         '***************************************************************************************************
         '   Routine:   LstTransfer_Click
         '

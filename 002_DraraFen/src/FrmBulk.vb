@@ -65,7 +65,7 @@ Public Class FrmBulk
     Private Sub CmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
         Me.Close()
     End Sub
-    Private Sub LstMain_Click(sender As Object, e As MouseEventArgs) Handles lstMain.Click
+    Private Sub LstMain_Click(sender As Object, e As EventArgs) Handles lstMain.Click
         Dim strUser As String
         Dim strTemp As String
         If lstMain.SelectedIndex > -1 Then
@@ -194,7 +194,7 @@ L1:
         Cursor.Current = Cursors.WaitCursor
         Resume
     End Sub
-    Private Sub LstTransfer_Click(sender As Object, e As MouseEventArgs) Handles lstTransfer.Click
+    Private Sub LstTransfer_Click(sender As Object, e As EventArgs) Handles lstTransfer.Click
         Dim strUser As String
         Dim strIDNumber As String
         Dim dblNumber As Long = Val(txtNumber.Text)

@@ -10,7 +10,7 @@ Partial Public Class FrmCollection
 	'             creditor id, and populates the label with the creditor name.
 	'---------------------------------------------------------------------------------------
 	'
-    Private Sub LstNameList_Click(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lstNameList.Click
+    Private Sub LstNameList_Click(sender As Object, e As System.EventArgs) Handles lstNameList.Click
         Dim strId As String
         Dim strCreditor As String
 
@@ -46,7 +46,7 @@ Partial Public Class FrmCollection
 	'             listbox.
 	'---------------------------------------------------------------------------------------
 	'
-    Private Sub LstStates_Click(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lstStates.Click
+    Private Sub LstStates_Click(sender As Object, e As System.EventArgs) Handles lstStates.Click
         Dim strState As String
 
         If lstStates.SelectedIndex > -1 Then

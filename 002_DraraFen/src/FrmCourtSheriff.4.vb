@@ -375,7 +375,7 @@ Partial Public Class FrmCourtSheriff
 
     End Sub
 
-    Private Sub LstCountyNames_Click(sender As Object, e As MouseEventArgs) Handles lstCountyNames.Click
+    Private Sub LstCountyNames_Click(sender As Object, e As EventArgs) Handles lstCountyNames.Click
 
         If lstCountyNames.SelectedIndex > -1 Then
             cmdDelete.Enabled = True
@@ -383,7 +383,7 @@ Partial Public Class FrmCourtSheriff
 
     End Sub
 
-    Private Sub LstCountyNames_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstCountyNames.DoubleClick
+    Private Sub LstCountyNames_DoubleClick(sender As Object, e As EventArgs) Handles lstCountyNames.DoubleClick
 
         If lstCountyNames.SelectedIndex > -1 Then
             'get id
@@ -443,12 +443,12 @@ Partial Public Class FrmCourtSheriff
 
     End Sub
 
-    Private Sub LstLetters_Click(sender As Object, e As MouseEventArgs) Handles lstLetters.Click
+    Private Sub LstLetters_Click(sender As Object, e As EventArgs) Handles lstLetters.Click
 
         ClickLetterCombo()
 
     End Sub
-    Private Sub LstLetters_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstLetters.DoubleClick
+    Private Sub LstLetters_DoubleClick(sender As Object, e As EventArgs) Handles lstLetters.DoubleClick
 
         ClickLetterCombo()
 

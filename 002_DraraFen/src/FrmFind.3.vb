@@ -116,7 +116,7 @@ Partial Public Class FrmFind
 
     End Sub
 
-    Private Sub LstResults_DoubleClick(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lstResults.DoubleClick
+    Private Sub LstResults_DoubleClick(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles lstResults.DoubleClick
 
         If lstResults.SelectedIndex > -1 Then
             p_strFindIDNumber = lstResults.Text

@@ -668,13 +668,13 @@ L0:
 
     End Sub
 
-    Private Sub LstLetters_Click(sender As Object, e As MouseEventArgs) Handles lstLetters.Click
+    Private Sub LstLetters_Click(sender As Object, e As EventArgs) Handles lstLetters.Click
 
         ClickLetterCombo()
 
     End Sub
 
-    Private Sub LstLetters_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstLetters.DoubleClick
+    Private Sub LstLetters_DoubleClick(sender As Object, e As EventArgs) Handles lstLetters.DoubleClick
 
         ClickLetterCombo()
 

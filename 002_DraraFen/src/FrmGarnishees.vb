@@ -466,7 +466,7 @@ Partial Public Class FrmGarnishees
 
     End Sub
 
-    Private Sub LstOtherNames_Click(sender As Object, e As MouseEventArgs) Handles lstOtherNames.Click
+    Private Sub LstOtherNames_Click(sender As Object, e As EventArgs) Handles lstOtherNames.Click
 
         If lstOtherNames.SelectedIndex > -1 Then
             cmdDelete.Enabled = True
@@ -474,7 +474,7 @@ Partial Public Class FrmGarnishees
 
     End Sub
 
-    Private Sub LstOtherNames_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstOtherNames.DoubleClick
+    Private Sub LstOtherNames_DoubleClick(sender As Object, e As EventArgs) Handles lstOtherNames.DoubleClick
 
         If lstOtherNames.SelectedIndex > -1 Then
 

@@ -45,7 +45,7 @@ Partial Public Class FrmLogin
 
     End Sub
 
-    Private Sub LstMain_DoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LstMain.DoubleClick
+    Private Sub LstMain_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LstMain.DoubleClick
 
         Dim strName As String
         Dim strOnlineID As String

@@ -107,7 +107,7 @@ Partial Public Class FrmMaintenance
 	End Sub
 
 
-    Private Sub ListBoxes_DoubleClick(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstSearch_02.DoubleClick, lstSearch_03.DoubleClick, lstSearch_04.DoubleClick, lstSearch_05.DoubleClick, lstSearch_06.DoubleClick, lstSearch_07.DoubleClick, lstSearch_08.DoubleClick, lstSearch_09.DoubleClick, lstSearch_10.DoubleClick, lstSearch_11.DoubleClick, lstSearch_12.DoubleClick, lstSearch_15.DoubleClick, lstSearch_14.DoubleClick, lstSearch_13.DoubleClick, lstSearch_01.DoubleClick, lstEnlarge.DoubleClick, lstSearch_16.DoubleClick
+    Private Sub ListBoxes_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles lstSearch_02.DoubleClick, lstSearch_03.DoubleClick, lstSearch_04.DoubleClick, lstSearch_05.DoubleClick, lstSearch_06.DoubleClick, lstSearch_07.DoubleClick, lstSearch_08.DoubleClick, lstSearch_09.DoubleClick, lstSearch_10.DoubleClick, lstSearch_11.DoubleClick, lstSearch_12.DoubleClick, lstSearch_15.DoubleClick, lstSearch_14.DoubleClick, lstSearch_13.DoubleClick, lstSearch_01.DoubleClick, lstEnlarge.DoubleClick, lstSearch_16.DoubleClick
         ' Ignores a double-click with nothing selected. Sender is late bound, so every handled
         ' control needs SelectedIndex and Text.
         If Sender.SelectedIndex > -1 Then

@@ -222,7 +222,7 @@ Partial Public Class FrmMenu
         m_shoExitPaySite = 1
     End Sub
 
-    Private Sub LstUsers_DoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lstUsers.DoubleClick
+    Private Sub LstUsers_DoubleClick(sender As Object, e As System.EventArgs) Handles lstUsers.DoubleClick
 
         ' The wait cursor covers the history load, which runs on this thread.
         Cursor.Current = Cursors.WaitCursor

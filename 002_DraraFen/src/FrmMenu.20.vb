@@ -397,7 +397,7 @@ Partial Public Class FrmMenu
         cmdReset.Enabled = True
     End Sub
 
-    Private Sub LstHistory_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstHistory.DoubleClick
+    Private Sub LstHistory_DoubleClick(sender As Object, e As EventArgs) Handles lstHistory.DoubleClick
         ' Index 0 is the header and the blank second row has empty text, so neither opens an
         ' account.
         If sender.text = "" Then Exit Sub

@@ -378,7 +378,7 @@ Partial Public Class FrmMenu
         Panel5.Visible = True
     End Sub
 
-    Private Sub LstDB_DoubleClick(sender As Object, e As MouseEventArgs) Handles LstDB.DoubleClick
+    Private Sub LstDB_DoubleClick(sender As Object, e As EventArgs) Handles LstDB.DoubleClick
         If sender.text > "" Then
             m_shoCheckDB = CShort(Val(Strings.Right(sender.text, 1)))
             CboDebtorNames.Items.Clear()

@@ -195,7 +195,7 @@ Partial Public Class FrmMenu
 
     Private Sub LstMain_DoubleClick(
             sender As Object,
-            e As System.Windows.Forms.MouseEventArgs) Handles LstMain.DoubleClick,
+            e As System.EventArgs) Handles LstMain.DoubleClick,
                                                               lstMain1.DoubleClick
 
         Dim strStatus As String
@@ -441,7 +441,7 @@ Partial Public Class FrmMenu
 
     Private Sub LstSearch_DoubleClick(
             sender As Object,
-            e As System.Windows.Forms.MouseEventArgs) Handles lstSearch.DoubleClick
+            e As System.EventArgs) Handles lstSearch.DoubleClick
 
         Cursor.Current = Cursors.WaitCursor
 

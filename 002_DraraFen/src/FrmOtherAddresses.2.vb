@@ -430,14 +430,14 @@ Partial Public Class FrmOtherAddresses
         End If
     End Sub
 
-    Private Sub LstOtherNames_Click(sender As Object, e As MouseEventArgs) Handles lstOtherNames.Click
+    Private Sub LstOtherNames_Click(sender As Object, e As EventArgs) Handles lstOtherNames.Click
         '********************************************************************************
         '*  LstOtherNames_Click - Enables cmdDelete                                     *
         '********************************************************************************
         If lstOtherNames.SelectedIndex > -1 Then cmdDelete.Enabled = True
     End Sub
 
-    Private Sub LstOtherNames_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstOtherNames.DoubleClick
+    Private Sub LstOtherNames_DoubleClick(sender As Object, e As EventArgs) Handles lstOtherNames.DoubleClick
         '********************************************************************************
         '*  LstOtherNames_DoubleClick() - Asks if user wants to save any changes before * 
         '*      populating fields with selected name from list.                          *

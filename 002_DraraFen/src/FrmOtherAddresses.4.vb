@@ -361,10 +361,10 @@ Partial Public Class FrmOtherAddresses
             End If
         Loop While lngX <> 0
     End Sub
-    Private Sub LstLetters_Click(sender As Object, e As MouseEventArgs) Handles lstLetters.Click
+    Private Sub LstLetters_Click(sender As Object, e As EventArgs) Handles lstLetters.Click
         ClickLetterCombo()
     End Sub
-    Private Sub LstLetters_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstLetters.DoubleClick
+    Private Sub LstLetters_DoubleClick(sender As Object, e As EventArgs) Handles lstLetters.DoubleClick
         ClickLetterCombo()
     End Sub
     ''' <summary>

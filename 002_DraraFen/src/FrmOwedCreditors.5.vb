@@ -284,7 +284,7 @@ Partial Public Class FrmOwedCreditors
     ''' owed in 100-114, then "##", the account number, and a one-character creditor number at the
     ''' very end.
     ''' </summary>
-    Private Sub LstCreditorList_DoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles lstCreditorList.DoubleClick
+    Private Sub LstCreditorList_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles lstCreditorList.DoubleClick
 
         Dim strSelectId As String
         Dim strCreditorName As String

@@ -498,7 +498,7 @@ end_of_sub:
 
     End Sub
 
-    Private Sub LstCreditorNames_Click(sender As Object, e As MouseEventArgs) Handles lstCreditorNames.Click
+    Private Sub LstCreditorNames_Click(sender As Object, e As EventArgs) Handles lstCreditorNames.Click
         If lstCreditorNames.SelectedIndex > -1 Then
             Dim strNumber As String
             Dim strName As String

@@ -377,7 +377,7 @@ Partial Public Class FrmToDoList
         cmdAccountBalance.Enabled = True
     End Sub
 
-    Private Sub LstHistory_DoubleClick(sender As Object, e As MouseEventArgs) Handles lstHistory.DoubleClick
+    Private Sub LstHistory_DoubleClick(sender As Object, e As EventArgs) Handles lstHistory.DoubleClick
         Dim strHistory As String
         ' sender is late-bound here, so Text and SelectedIndex are resolved at run time.
         If sender.text = "" Then Exit Sub

@@ -44,7 +44,7 @@ Partial Public Class FrmToDoList
     ''' Opens the account for the chosen expiring agreement. The entry text is cut apart on "#"
     ''' separators and fixed-width tails in the steps below.
     ''' </summary>
-    Private Sub LstExpiringAgreements_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstExpiringAgreements.DoubleClick
+    Private Sub LstExpiringAgreements_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstExpiringAgreements.DoubleClick
 
         If lstExpiringAgreements.SelectedIndex > -1 Then
             Dim strLine As String
@@ -108,7 +108,7 @@ Partial Public Class FrmToDoList
     ''' <summary>
     ''' Same parse as the expiring agreements list; only the screen tags differ.
     ''' </summary>
-    Private Sub LstExpiringSOL_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstExpiringSOL.DoubleClick
+    Private Sub LstExpiringSOL_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstExpiringSOL.DoubleClick
 
         If lstExpiringSOL.SelectedIndex > -1 Then
             Dim strLine As String
@@ -151,7 +151,7 @@ Partial Public Class FrmToDoList
     ''' Opens the account form for a garnishment entry; the tail of the entry is cut as in the
     ''' expiring agreements list.
     ''' </summary>
-    Private Sub LstGarnishment_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstGarnishment.DoubleClick
+    Private Sub LstGarnishment_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstGarnishment.DoubleClick
         If lstGarnishment.SelectedIndex > -1 Then
             Dim strLine As String
             Dim intNumber As Short
@@ -188,7 +188,7 @@ Partial Public Class FrmToDoList
     ''' sender is late-bound under Option Strict Off. SelectedIndex and Text resolve at run time,
     ''' which works only while every control this handles is a ListBox.
     ''' </summary>
-    Private Sub LstContractsOut_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstContractsOut.DoubleClick
+    Private Sub LstContractsOut_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstContractsOut.DoubleClick
 
         If sender.SelectedIndex > -1 Then
             Dim strLine As String
@@ -222,7 +222,7 @@ Partial Public Class FrmToDoList
         End If
     End Sub
 
-    Private Sub LstLatePayments_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstLatePayments.DoubleClick
+    Private Sub LstLatePayments_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstLatePayments.DoubleClick
         If lstLatePayments.SelectedIndex > -1 Then
             Dim strLine As String
             Dim intNumber As Short
@@ -254,7 +254,7 @@ Partial Public Class FrmToDoList
         End If
     End Sub
 
-    Private Sub LstAllPayments_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstAllPayments.DoubleClick
+    Private Sub LstAllPayments_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstAllPayments.DoubleClick
         If lstAllPayments.SelectedIndex > -1 Then
             Dim strLine As String
             Dim intNumber As Short
@@ -290,7 +290,7 @@ Partial Public Class FrmToDoList
     ''' Same parse as the expiring agreements list, but the debtor form opens instead of the account
     ''' form.
     ''' </summary>
-    Private Sub LstPossGarnishments_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstPossGarnishments.DoubleClick
+    Private Sub LstPossGarnishments_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstPossGarnishments.DoubleClick
         If lstPossGarnishments.SelectedIndex > -1 Then
             Dim strLine As String
             Dim intNumber As Short
@@ -330,7 +330,7 @@ Partial Public Class FrmToDoList
     End Sub
 
 
-    Private Sub LstReview_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstReview.DoubleClick
+    Private Sub LstReview_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstReview.DoubleClick
         If lstReview.SelectedIndex > -1 Then
             Dim strLine As String
             Dim intNumber As Short
@@ -363,7 +363,7 @@ Partial Public Class FrmToDoList
     End Sub
 
 
-    Private Sub LstVerifyAddresses_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstVerifyAddresses.DoubleClick
+    Private Sub LstVerifyAddresses_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstVerifyAddresses.DoubleClick
 
         If lstVerifyAddresses.SelectedIndex > -1 Then
             Dim strLine As String
@@ -409,7 +409,7 @@ Partial Public Class FrmToDoList
     ''' <summary>
     ''' Late-bound like the contracts-out handler: it relies on Sender being a ListBox.
     ''' </summary>
-    Private Sub LstWIP_DoubleClick(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstWIP.DoubleClick
+    Private Sub LstWIP_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles lstWIP.DoubleClick
 
         If Sender.SelectedIndex > -1 Then
             Dim strLine As String

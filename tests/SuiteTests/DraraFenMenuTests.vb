@@ -49,7 +49,7 @@ Public Class DraraFenMenuTests
     ''' <summary>Double-clicks the selected line of a list, as the mouse does.</summary>
     Private Shared Sub DoubleClick(list As ListBox, line As Integer)
         list.SelectedIndex = line
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        MelvaNexStart.MouseClick(list, True)
     End Sub
 
     <Fact>

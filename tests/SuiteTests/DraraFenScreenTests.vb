@@ -231,9 +231,9 @@ Public Class DraraFenScreenTests
         End Using
     End Sub
 
-    ''' <summary>A user's click on a list item (the screens' list handlers take MouseEventArgs).</summary>
+    ''' <summary>A user's click on a list item, as Mono's ListBox raises it.</summary>
     Friend Shared Sub Click(c As Control, Optional method As String = "OnClick")
-        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        MelvaNexStart.MouseClick(c, method = "OnDoubleClick")
         Signed.Pump()
     End Sub
 

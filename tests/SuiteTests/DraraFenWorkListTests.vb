@@ -9,7 +9,6 @@ Public Class DraraFenWorkListTests
 
     Private Const Co As String = DraraFenFixture.CompanyID
 
-    ''' <summary>A user's click on a list item (the screens' list handlers take MouseEventArgs).</summary>
     ''' <summary>Debtor <paramref name="id"/> owing on judgment account <paramref name="acc"/> assigned to TESTER.</summary>
     Private Shared Function Debtor(id As String, name As String, acc As String, Optional cols As String = "", Optional vals As String = "") As String
         Return "INSERT INTO Debtors (IDNumber, D_LAST_NAME, D_FIRST_NAME, Judgment, Collection, OnlineID" & cols & ") VALUES ('" & id & "', '" & name & "', 'Al', 1, 0, '" & Co & "'" & vals & ");" &

@@ -74,7 +74,7 @@ Partial Public Class FrmAccountTests
             "(1, 'Receipt', 'C:\DraraFen\Forms\MrptDebtorStatus.rpt', '" & DraraFenFixture.CompanyID)
         Dim pick = Sub(i As Integer)
                        f.lstLetters.SelectedIndex = i
-                       GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstLetters, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                       MelvaNexStart.MouseClick(f.lstLetters)
                    End Sub
         pick(0)
         f.txtCopies.Text = "2"

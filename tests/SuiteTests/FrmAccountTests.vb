@@ -262,7 +262,7 @@ Public Class FrmAccountTests
         Assert.Equal("lease", File.ReadAllText(copy))
         Assert.Equal(1, f.lstDocList1.Items.Count)
         f.lstDocList1.SelectedIndex = 0
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstDocList1, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        MelvaNexStart.MouseClick(f.lstDocList1)
         Click(f.cmdDelete1)
         Assert.False(File.Exists(copy))
         Assert.Equal("C:\DraraFen\AttDocs\" & stored & "|" & Today.AddDays(3).ToString("yyyy-MM-dd") & " 1", m_Data.Sql(DraraFenFixture.Main, "SELECT DocName, date(DeleteDate) FROM DocDelete") & " " &
@@ -346,7 +346,7 @@ Public Class FrmAccountTests
         ' Newest first: the 2,000 just saved is current, then the 1,000 saved before.
         Assert.EndsWith(" - Current", f.lstJudgment.Items(0).ToString())
         f.lstJudgment.SelectedIndex = 1
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstJudgment, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        MelvaNexStart.MouseClick(f.lstJudgment, True)
         Assert.Equal("$1,000.00", f.txtAmount.Text)
         f.CmdSave.PerformClick()
         Assert.Equal("1000", m_Data.Sql(DraraFenFixture.Main, "SELECT Amount FROM Judgment WHERE AccountNumber = 'A930'"))
@@ -462,10 +462,10 @@ Public Class FrmAccountTests
         Assert.True(f.chkActiveMotion.Checked)
         ' Opening the motion from the list brings its fields back.
         f.lstMotions.SelectedIndex = 0
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstMotions, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        MelvaNexStart.MouseClick(f.lstMotions, True)
         Assert.Equal("Filed|" & id & "|Hearing", String.Join("|", f.txtMotionNotes.Text, f.txtMotionRI.Text, f.lblMotionDate1.Text))
         f.lstMotions.SelectedIndex = 0
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstMotions, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        MelvaNexStart.MouseClick(f.lstMotions)
         Click(f.cmdMotionRemove)
         Assert.Equal("1 0 ", Online("SELECT NeedDelete FROM Motions") & " " & f.lstMotions.Items.Count & " " & f.txtMotionRI.Text)
         Assert.Contains("Do you want to Remove Active " & start & "  Compel", m_Messages.Last())
@@ -713,7 +713,7 @@ Public Class FrmAccountTests
         Click(f.cmdPopRestore)
         Assert.EndsWith(" - Current", f.lstDefinedFields.Items(0).ToString())
         f.lstDefinedFields.SelectedIndex = 1
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstDefinedFields, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        MelvaNexStart.MouseClick(f.lstDefinedFields, True)
         Assert.Contains("Do you want to populate the User Defined fields with the backup data from", m_Messages.Last())
         Assert.Equal("Blue", f.txtUserDefined1.Text)
         f.CmdSave.PerformClick()

@@ -111,10 +111,10 @@ Friend Class MelvaNexStart
         c.Text = s
     End Sub
 
-    ''' <summary>A mouse click (or double-click) on c, as Windows Forms raises it after selecting.</summary>
+    ''' <summary>A mouse click (or double-click) on c, raised with a plain EventArgs as Mono's ListBox raises it after selecting.</summary>
     Public Shared Sub MouseClick(c As Control, Optional dbl As Boolean = False)
         GetType(Control).GetMethod(If(dbl, "OnDoubleClick", "OnClick"), BindingFlags.Instance Or BindingFlags.NonPublic).
-            Invoke(c, {New MouseEventArgs(MouseButtons.Left, If(dbl, 2, 1), 1, 1, 0)})
+            Invoke(c, {EventArgs.Empty})
         Application.DoEvents()
     End Sub
 
