@@ -974,6 +974,7 @@ Partial Public Class FrmImport
             strAccountDate = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(4)).ToString)
             strAccountDate = CStr(CDate(strAccountDate))
 
+            strInterestDate = ""
             If m_strFieldName(5) > "" Then
                 strInterestDate = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(5)).ToString)
             End If
@@ -981,6 +982,7 @@ Partial Public Class FrmImport
                 strInterestDate = strAccountDate
             End If
 
+            strSOLStartDate = ""
             If m_strFieldName(6) > "" Then
                 strSOLStartDate = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(6)).ToString)
             End If
