@@ -1073,6 +1073,15 @@ L0:
                 strOriginalCosts = CStr(decTotalCosts)
             End If
 
+            ' Cleared for each account so that an account with no Payment1 row (one just imported
+            ' has none) gets blank figures, not the previous account's.
+            strCurrentPrincipal = ""
+            strCurrentCosts = ""
+            strCurrentBalance = ""
+            strTotalPaid = ""
+            strLastPaymentDate = ""
+            strLastPayment = ""
+
             ' m_recSelectA is reused for this read and overwrites the Judgment row. All Judgment
             ' fields must therefore be copied out before this point.
             strSQL = "SELECT Payment1.* FROM Payment1"
