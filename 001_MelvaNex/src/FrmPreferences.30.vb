@@ -532,7 +532,7 @@ Partial Public Class FrmPreferences
     End Sub
 
     Private Sub DebtPool_TextChanged(sender As Object, e As EventArgs) Handles txtDebtPool.TextChanged,
-        cboHeaderName.TextChanged
+        cboHeaderName.TextChanged, cboHeaderName.SelectedIndexChanged
 
         ' m_shoFirstThrough = 0 marks the initial load, when filling the boxes must not count as
         ' an edit.

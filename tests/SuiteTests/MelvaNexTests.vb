@@ -42,7 +42,7 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
-    Public Sub Preferences_add_user_then_delete_reassigns_his_accounts()
+    Public Sub Preferences_add_edit_then_delete_user_reassigns_his_accounts()
         Using d As New DataFolder()
             d.Sql(MelvaNexStart.Main, "INSERT INTO Users (UserName, OnlineID) VALUES ('admin', 'ONLINE1'); " &
                   "INSERT INTO Judgment (AccountNumber, WhoAssigned, OnlineID) VALUES ('C1', 'bob', 'ONLINE1')")
@@ -54,6 +54,11 @@ Public Class MelvaNexTests
                 f.chkStatsGen.Checked = True
                 MelvaNexStart.Click(f.cmdSaveUser)
                 Assert.Equal("pw|1|0|No", d.Sql(MelvaNexStart.Main, "SELECT UserPassword, StatsGen, AdminGen, LoggedIn FROM Users WHERE UserName = 'bob'"))
+                f.lstUsers.SelectedIndex = f.lstUsers.FindString("bob")
+                MelvaNexStart.MouseClick(f.lstUsers, True)
+                MelvaNexStart.Type(f.txtUserPassword, "pw2")
+                MelvaNexStart.Click(f.cmdSaveUser)
+                Assert.Equal("pw2|1", d.Sql(MelvaNexStart.Main, "SELECT UserPassword, StatsGen FROM Users WHERE UserName = 'bob'"))
                 f.lblAssignDeleted.Text = "admin"
                 f.lstUsers.SelectedIndex = f.lstUsers.FindString("bob")
                 MelvaNexStart.MouseClick(f.lstUsers)
@@ -214,7 +219,7 @@ Public Class MelvaNexTests
     <Fact>
     Public Sub Preferences_status_lists_take_new_entries_and_lose_deleted_ones()
         Using d As New DataFolder()
-            d.Sql(MelvaNexStart.Main, "INSERT INTO Status (StatusName, StatusType, OnlineID) VALUES ('Old', '1', 'ONLINE1')")
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Status (StatusName, StatusType, OnlineID) VALUES ('Old', '1', 'ONLINE1'), ('Medical', '4', 'ONLINE1')")
             Using m As New MelvaNexStart(d, "Preferences")
                 Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
                 MelvaNexStart.Click(f.cmdStatusNew3)
@@ -225,6 +230,9 @@ Public Class MelvaNexTests
                 MelvaNexStart.MouseClick(f.lstStatus1)
                 m.Answer = DialogResult.Yes
                 MelvaNexStart.Click(f.cmdStatusDelete1)
+                f.lstStatus4.SelectedIndex = 0
+                MelvaNexStart.MouseClick(f.lstStatus4)
+                MelvaNexStart.Click(f.cmdStatusDelete4)
                 Assert.Equal("On Hold|3", d.Sql(MelvaNexStart.Main, "SELECT StatusName, StatusType FROM Status"))
             End Using
         End Using
@@ -520,7 +528,7 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
-    Public Sub Preferences_deleting_a_header_or_pool_hands_its_users_to_the_default_and_spares_Main_and_the_default()
+    Public Sub Preferences_a_pool_takes_another_header_and_deleting_a_header_or_pool_hands_its_users_to_the_default_and_spares_Main_and_the_default()
         Using d As New DataFolder()
             d.Sql(MelvaNexStart.Main, "INSERT INTO LetterHeaders (HeaderName, OnlineID) VALUES ('Main', 'ONLINE1'), ('Branch', 'ONLINE1'), ('Old', 'ONLINE1'); " &
                   "INSERT INTO DebtPools (DebtPool, HeaderName, OnlineID) VALUES ('Main', 'Old', 'ONLINE1'), ('Pool B', 'Main', 'ONLINE1'); " &
@@ -531,6 +539,11 @@ Public Class MelvaNexTests
                                l.SelectedIndex = l.FindStringExact(name)
                                MelvaNexStart.MouseClick(l)
                            End Sub
+                f.lstDebtPools.SelectedIndex = f.lstDebtPools.FindStringExact("Pool B")
+                MelvaNexStart.MouseClick(f.lstDebtPools, True)
+                f.cboHeaderName.SelectedItem = "Branch" ' a pick from the list raises no TextChanged under Mono
+                MelvaNexStart.Click(f.cmdSavePool)
+                Assert.Equal("Branch", d.Sql(MelvaNexStart.Main, "SELECT HeaderName FROM DebtPools WHERE DebtPool = 'Pool B'"))
                 pick(f.lstLetterHeaders, "Main")
                 Assert.False(f.cmdDeleteHeader.Enabled)
                 pick(f.lstDebtPools, "Main")
