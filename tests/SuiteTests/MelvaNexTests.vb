@@ -76,7 +76,9 @@ Public Class MelvaNexTests
             d.Sql(MelvaNexStart.Main, "INSERT INTO Creditors (idnumber, C_CreditorsIDName, C_PrimaryCity, active_creditor, OnlineID) VALUES ('CR1', 'Acme', 'Towson', 1, 'ONLINE1'); " &
                   "INSERT INTO Judgment (AccountNumber, CreditorID, JD_Agreement_Name, CaseNumber, AccountSubStatus, OnlineID) VALUES ('A1', 'CR1', 'Doe, John', 'CV-1', 'Open', 'ONLINE1'), ('A2', 'CR1', 'Roe, Ann', 'CV-2', 'Open', 'ONLINE1'), ('A3', 'CR9', 'Other', 'CV-3', 'Open', 'ONLINE1'); " &
                   "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A1', 'D1', 'ONLINE1'); " &
-                  "INSERT INTO Debtors (IdNumber, D_First_Name, D_Last_Name, OnlineID) VALUES ('D1', 'John', 'Doe', 'ONLINE1')")
+                  "INSERT INTO Debtors (IdNumber, D_First_Name, D_Last_Name, OnlineID) VALUES ('D1', 'John', 'Doe', 'ONLINE1'); " &
+                  "INSERT INTO Payment1 (AccountNumber, CurrentPrincipal, CurrentBalance, LastDate2, LastPayment2, LastPayment3, LastPayment4, SavedPayments, OnlineID) " &
+                  "VALUES ('A1', 1400, 1720.25, '2024-05-10 00:00:00', 50, 50, 25, 300, 'ONLINE1')")
             Using m As New MelvaNexStart(d, "Export")
                 Dim f = DirectCast(m.Screen, MelvaNex.FrmExport)
                 f.cboActiveCreditor1.SelectedIndex = 0
@@ -84,6 +86,9 @@ Public Class MelvaNexTests
                 Assert.Equal({"A1", "A2"}, f.lstAccountNumbers.Items.Cast(Of String))
                 MelvaNexStart.Click(f.cmdCreateMailMerge)
                 Assert.Equal("A1|CV-1|Acme|Towson|John|Doe" & vbLf & "A2|CV-2|Acme|Towson||", d.Sql(MelvaNexStart.W, "SELECT AccountNumber, CaseNumber, CreditorName, CreditorCity, Debtor1FirstName, Debtor1LastName FROM GetExport ORDER BY AccountNumber"))
+                ' A2 has no Payment1 row: its figures stay blank, not A1's.
+                Assert.Equal("A1|1400|1720.25|425|5/10/2024|50" & vbLf & "A2|||||",
+                             d.Sql(MelvaNexStart.W, "SELECT AccountNumber, CurrentPrincipalOwed, TotalBalanceOwed, TotalPaymentsMade, LastPaymentDate, LastPaymentAmount FROM GetExport ORDER BY AccountNumber"))
                 Assert.Contains(m.Messages, Function(x) x.Contains("Processing is now done"))
             End Using
         End Using
@@ -93,7 +98,7 @@ Public Class MelvaNexTests
     Public Sub Import_maps_the_sheet_columns_and_imports_the_accounts()
         Using d As New DataFolder()
             d.Sql("C:\DraraFen\XMLImport.mdb", "ALTER TABLE XMLImport ADD Acct TEXT; ALTER TABLE XMLImport ADD Balance TEXT; ALTER TABLE XMLImport ADD Opened TEXT; ALTER TABLE XMLImport ADD LastName TEXT; " &
-                  "INSERT INTO XMLImport (Acct, Balance, Opened, LastName) VALUES ('X-1', '125.50', '3/4/2021', 'Doe')")
+                  "INSERT INTO XMLImport (Acct, Balance, Opened, LastName) VALUES ('X-1', '125.50', '3/4/2021', 'Doe'), ('X-2', '200', '2/9/2024', 'Byrd')")
             d.Sql(MelvaNexStart.Main, "INSERT INTO Creditors (idnumber, C_CreditorsIDName, active_creditor, OnlineID) VALUES ('CR1', 'Acme', 1, 'ONLINE1'); " &
                   "INSERT INTO Users (UserName, OnlineID) VALUES ('admin', 'ONLINE1'); INSERT INTO DebtPools (DebtPool, OnlineID) VALUES ('Pool A', 'ONLINE1'); " &
                   "INSERT INTO Status (StatusName, StatusType, OnlineID) VALUES ('Open', '4', 'ONLINE1')")
@@ -116,9 +121,11 @@ Public Class MelvaNexTests
                 f.txtPrincipalPerC1.Text = "30"
                 f.txtOJCFeesPerC1.Text = "30"
                 MelvaNexStart.Click(f.cmdDoImport)
-                Assert.Contains(m.Messages, Function(x) x.Contains("There are 1 accounts to upload"))
-                Assert.Equal("X-1|125.5|CR1|admin|Pool A|1", d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, Amount, CreditorID, WhoAssigned, DebtPool, Collection FROM Judgment"))
-                Assert.Equal("Doe", d.Sql(MelvaNexStart.Main, "SELECT D_Last_Name FROM Debtors INNER JOIN DebtorIndex ON Debtors.IdNumber = DebtorIndex.IdNumber"))
+                Assert.Contains(m.Messages, Function(x) x.Contains("There are 2 accounts to upload"))
+                ' Interest and SOL start dates left unmapped default to each row's own account date.
+                Assert.Equal("X-1|125.5|CR1|admin|Pool A|1|3/4/2021|3/4/2021" & vbLf & "X-2|200|CR1|admin|Pool A|1|2/9/2024|2/9/2024",
+                             d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, Amount, CreditorID, WhoAssigned, DebtPool, Collection, InterestDate, SOLStartDate FROM Judgment ORDER BY AccountNumber"))
+                Assert.Equal("Byrd" & vbLf & "Doe", d.Sql(MelvaNexStart.Main, "SELECT D_Last_Name FROM Debtors INNER JOIN DebtorIndex ON Debtors.IdNumber = DebtorIndex.IdNumber ORDER BY D_Last_Name"))
             End Using
         End Using
     End Sub
