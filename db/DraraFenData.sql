@@ -2612,6 +2612,12 @@ CREATE TABLE DranoRenA (
     WhoFor TEXT
 );
 
+-- UpdateMainData10 keeps a DranoRenPaidSearches that has its AutoNumber and drops one that has not (its
+-- probe fails just as well when the table is missing, and the DROP then stops the sign-in with a message).
+CREATE TABLE DranoRenPaidSearches (
+    AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT
+);
+
 CREATE TABLE JudgmentH (
     AutoNumber INTEGER PRIMARY KEY AUTOINCREMENT,
     AccountNumber TEXT,
@@ -3244,9 +3250,35 @@ CREATE TABLE CreditorsH (
 );
 
 -- Marker table of FrmLogin.UpdateMainData*: each finished upgrade step adds a column named after it
--- (ALTER TABLE DBChanges1 ADD COLUMN <step> char(1)); a fresh database has none, so every step runs once.
+-- (ALTER TABLE DBChanges1 ADD COLUMN <step> char(1)) and runs only while its column is missing. The tables
+-- above hold the result of these steps, so they are marked done, as this version leaves a database it has
+-- upgraded (DraraFenH.mdb gets the same columns; the code probes CourtLen*, CourtSLen*, LetterCourtLen* and
+-- SearchDates* there too). Not marked, so they run at the first sign-in of a registered company: the steps
+-- that write that company's rows (UpdateDone20150219A/B, which run UpdateMainData10 at the first two
+-- sign-ins; its RowsDone20181017 and POLocate02172016) and DownRI2-5 (sync rows of a linked company).
 CREATE TABLE DBChanges1 (
-    ID INTEGER PRIMARY KEY AUTOINCREMENT
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    AnswerReceived02172016 TEXT,
+    ChargeOJC02172016 TEXT,
+    CheckDups12172015 TEXT,
+    CheckDupsM11272016 TEXT,
+    CourtLen20161210 TEXT,
+    CourtLen20161210H TEXT,
+    CourtSLen20161210 TEXT,
+    DranoRenRI20200410 TEXT,
+    LetterCourtLen20161214 TEXT,
+    MainStructure20110607 TEXT,
+    Name4Court20170526 TEXT,
+    NonSchedLter20180408 TEXT,
+    NonSchedLter20180512 TEXT,
+    Payment120200210 TEXT,
+    RecordStamp20200216 TEXT,
+    SearchDates20170105 TEXT,
+    UpdateDone20120813A TEXT,
+    UpdateDone20120813B TEXT,
+    UpdateDone20190214A TEXT,
+    UpdateDone20190214B TEXT,
+    Users20200312 TEXT
 );
 
 -- SEED ROWS (layout.sh leaves these out where it builds a schema-only copy)

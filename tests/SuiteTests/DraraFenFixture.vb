@@ -4,8 +4,8 @@
 ''' (ProgramSettings.CompanyID/AcceptedAgreement, CompanyInfo, an RPSUsers row with OnlineID and RPdb1
 ''' '1'), the company's online database (online/company1.db, reached through sqloledb.map and
 ''' OnlineDBInfo '1') one user in its Users table with a password and every permission, and
-''' the sign-in's one-time upgrades marked done (DBChanges1) and the screen size stored (Path), as on a
-''' company that has signed in on this machine before.
+''' the screen size stored (Path) as FrmSetResize stores it on this machine. The sign-in's one-time upgrades
+''' are left to the sign-in, as on a fresh install.
 ''' </summary>
 Public Module DraraFenFixture
     Public Const CompanyID As String = "TFIXTUREAAAAAAAAAAAAAA0001"
@@ -14,12 +14,6 @@ Public Module DraraFenFixture
     Public Const OnlineDb As String = "online/company1.db"
     Public Const Main As String = "C:\DraraFen\DraraFenData.mdb"
     Public Const Rps As String = "C:\DraraFen\Application\Application Files\RPDB\rpssystem.mdb"
-
-    ''' <summary>The DBChanges1 marker columns FrmLogin.UpdateMainData* probes (main and history).</summary>
-    Public Const Markers As String = "AnswerReceived02172016 ChargeOJC02172016 CheckDups12172015 CheckDupsM11272016 CourtLen20161210 CourtLen20161210H CourtSLen20161210 " &
-        "CourtSLen20161210H DranoRenRI20200410 LetterCourtLen20161214 LetterCourtLen20161214H MainStructure20110607 Name4Court20170526 NonSchedLter20180408 " &
-        "NonSchedLter20180512 POLocate02172016 Payment120200210 RecordStamp20200216 RowsDone20181017 SearchDates20170105 SearchDates20170105H " &
-        "UpdateDone20120813A UpdateDone20120813B UpdateDone20150219A UpdateDone20150219B UpdateDone20190214A UpdateDone20190214B Users20200312"
 
     ''' <summary>Registers the company in d; the licence runs out <paramref name="days"/> days from today.</summary>
     Public Sub Register(d As DataFolder, Optional days As Integer = 60)
@@ -32,10 +26,6 @@ Public Module DraraFenFixture
         d.Sql(Rps, "INSERT INTO RPSUsers (CompanyID, CompanyName, CompanyContact, OnlineID, OnlineName1, RPdb1, ActiveCustomer, ResetLogin, NewCustomer, StartDate, ExpirationDate) VALUES ('" &
               CompanyID & "', 'Fixture Recovery', 'Pat Tester', '" & CompanyID & "', 'Fixture Recovery', '1', 'True', 'N', 1, '" & Today.ToShortDateString() & "', '" & expires & "');" &
               "INSERT INTO OnlineDBInfo (OnlineDBName, DBConnection, DBConnectionH) VALUES ('1', 'Provider=sqloledb; Data Source=server.example; Initial Catalog=company1; User ID=u; Password=p;', 'Provider=sqloledb; Data Source=server.example; Initial Catalog=company1h; User ID=u; Password=p;');")
-        ' The company has signed in on this version before: every one-time upgrade of the sign-in is marked done.
-        For Each db In {Main, "C:\DraraFen\DraraFenH.mdb"}
-            d.Sql(db, String.Concat(Markers.Split(" "c).Select(Function(m) "ALTER TABLE DBChanges1 ADD COLUMN " & m & " TEXT;")))
-        Next
         ' This screen's size is stored, as FrmSetResize stores it, so the menu opens at once.
         Dim screen As Size = SystemInformation.PrimaryMonitorSize
         d.Sql("C:\DraraFen\Path.mdb", "ALTER TABLE Path ADD COLUMN WhatHeight CHAR(10); ALTER TABLE Path ADD COLUMN WhatWidth CHAR(10); ALTER TABLE Path ADD COLUMN HeightPer CHAR(10); " &

@@ -124,6 +124,17 @@ Public Class DraraFenStartTests
     End Sub
 
     <Fact>
+    Public Sub TheFirstSignInAfterRegistrationRunsOnlyTheUpgradesThatMakeTheCompanysRowsAndReachesTheMenuWithoutAMessage()
+        ToMenu()
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        ' The shipped DBChanges1 leaves these steps unmarked: they made the company's own rows.
+        Assert.Equal("POLocate02172016 RowsDone20181017 UpdateDone20150219B", Sql(DraraFenFixture.Main, "SELECT group_concat(name, ' ') FROM (SELECT name FROM pragma_table_info('DBChanges1') " &
+            "WHERE name IN ('POLocate02172016', 'RowsDone20181017', 'UpdateDone20150219A', 'UpdateDone20150219B') ORDER BY name)"))
+        Dim company As String = " WHERE OnlineID = '" & DraraFenFixture.CompanyID & "'"
+        Assert.Equal("1|4", Sql(DraraFenFixture.Main, "SELECT (SELECT COUNT(*) FROM NeedEnvelopes" & company & ") || '|' || (SELECT COUNT(*) FROM POELocates" & company & ")"))
+    End Sub
+
+    <Fact>
     Public Sub J1_FirstStartSetsUpTheTrialAndAsksForRegistrationWhichFailsWithoutLicenceCodes()
         Call New DraraFen.FrmSplashScreen().Show()
         Dim agreement As DraraFen.FrmAgreement = WaitFor(Function() Shown(Of DraraFen.FrmAgreement)())
@@ -233,7 +244,7 @@ Public Class DraraFenStartTests
         Const other As String = "TOTHERCOAAAAAAAAAAAAAA0002"
         DraraFenFixture.Register(m_Data)
         Sql(DraraFenFixture.Rps, "UPDATE RPSUsers SET OnlineID2 = '" & other & "', OnlineName2 = 'Other Co', RPdb2 = '1';" &
-            "INSERT INTO RPSUsers (CompanyID, OnlineID, ActiveCustomer) VALUES ('" & other & "', '" & other & "', '" & active & "');")
+            "INSERT INTO RPSUsers (CompanyID, OnlineID, ActiveCustomer, creditorsnewstructure) VALUES ('" & other & "', '" & other & "', '" & active & "', 'True');")
         Sql(DraraFenFixture.OnlineDb, "INSERT INTO Users (UserName, UserPassword, OnlineID, LoggedIn) VALUES ('Helper', 'Secret2', '" & other & "', 'No');")
         Call New DraraFen.FrmSplashScreen().Show()
         Dim f As DraraFen.FrmLogin = LoginReady()
