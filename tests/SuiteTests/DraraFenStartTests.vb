@@ -243,6 +243,7 @@ Public Class DraraFenStartTests
     Public Sub AnotherCompanySlotSignsInOnlyWhileItsRPSUsersRowIsActive(active As String)
         Const other As String = "TOTHERCOAAAAAAAAAAAAAA0002"
         DraraFenFixture.Register(m_Data)
+        ' The other company signs in with this version too, whose sign-in marks its RPSUsers row creditorsnewstructure.
         Sql(DraraFenFixture.Rps, "UPDATE RPSUsers SET OnlineID2 = '" & other & "', OnlineName2 = 'Other Co', RPdb2 = '1';" &
             "INSERT INTO RPSUsers (CompanyID, OnlineID, ActiveCustomer, creditorsnewstructure) VALUES ('" & other & "', '" & other & "', '" & active & "', 'True');")
         Sql(DraraFenFixture.OnlineDb, "INSERT INTO Users (UserName, UserPassword, OnlineID, LoggedIn) VALUES ('Helper', 'Secret2', '" & other & "', 'No');")
