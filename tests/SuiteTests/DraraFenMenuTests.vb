@@ -23,7 +23,7 @@ Public Class DraraFenMenuTests
     End Function
 
     <Fact>
-    Public Sub TheListsAndTheSearchShowTheirOwnAccounts()
+    Public Sub TheListsAndTheSearchShowTheirOwnAccountsAndAFoundOneOpens()
         Dim menu As DraraFen.FrmMenu = Seeded()
         menu.cmdMain.PerformClick()
         Assert.Equal("Acme Bank,Smith, Ann", Names(menu.LstMain))
@@ -43,7 +43,7 @@ Public Class DraraFenMenuTests
         menu.txtSearch.Text = "smi"
         menu.cmdSearch.PerformClick()
         Assert.Equal("Smith, Ann", Names(menu.lstSearch))
-        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        OpensAccount(menu, menu.lstSearch, 0, "A1")
     End Sub
 
     ''' <summary>Double-clicks the selected line of a list, as the mouse does.</summary>

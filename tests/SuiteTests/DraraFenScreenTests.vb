@@ -241,16 +241,23 @@ Public Class DraraFenScreenTests
     <InlineData("FrmCourtSheriff", "txtListName", "Courts_Sheriffs", "lstCountyNames")>
     <InlineData("FrmGarnishees", "txtListName", "Garnishees", "lstOtherNames")>
     <InlineData("FrmOtherAddresses", "txtLastName", "OtherAddresses", "lstOtherNames")>
-    Public Sub Address_book_new_save_delete_close(form As String, nameBox As String, table As String, list As String)
+    Public Sub Address_book_new_save_reopen_delete_close(form As String, nameBox As String, table As String, list As String)
         Using d As New DataFolder(), s As New Signed(d)
-            Dim f = s.Open(DirectCast(Activator.CreateInstance(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen." & form)), Form))
-            Dim lst = DirectCast(Ctl(f, list), ListBox)
+            Dim screen = Function() s.Open(DirectCast(Activator.CreateInstance(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen." & form)), Form))
+            Dim f = screen()
             DirectCast(Ctl(f, "cmdNew"), Button).PerformClick()
             Ctl(f, nameBox).Text = "Harford"
             DirectCast(Ctl(f, "cmdSave"), Button).PerformClick()
             Signed.Pump()
-            Assert.StartsWith("Harford ", lst.Items(0).ToString())
+            Assert.StartsWith("Harford ", DirectCast(Ctl(f, list), ListBox).Items(0).ToString())
             Assert.Equal("1", d.Sql(DraraFenFixture.Main, "SELECT count(*) FROM " & table & " WHERE IFNULL(NeedDelete, 0) = 0 AND OnlineID = '" & DraraFenFixture.CompanyID & "'"))
+            ' The saved entry, double-clicked in the list of the screen opened again, fills the screen.
+            DirectCast(Ctl(f, "cmdClose"), Button).PerformClick()
+            f = screen()
+            Dim lst = DirectCast(Ctl(f, list), ListBox)
+            lst.SelectedIndex = 0
+            Click(lst, "OnDoubleClick")
+            Assert.Equal("Harford", Ctl(f, nameBox).Text)
             lst.SelectedIndex = 0
             Click(lst)
             DirectCast(Ctl(f, "cmdDelete"), Button).PerformClick()
