@@ -19,7 +19,8 @@ Partial Public Class FrmMenu
         If shoheight <> p_dblWhatHeight Or showidth <> p_dblWhatWidth Or p_dblHeightPer = 0 Or p_dblWidthPer = 0 Then
             FrmSetResize.Show()
             m_shoWhereToGo = 1
-            Me.Close()
+            ' Closed once Load has returned: Mono's Show throws on a form closed inside its Load.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         Else
             SetResolution()
             Application.DoEvents()

@@ -125,8 +125,15 @@ Public Class DraraFenStartTests
 
     <Fact>
     Public Sub TheFirstSignInAfterRegistrationRunsOnlyTheUpgradesThatMakeTheCompanysRowsAndReachesTheMenuWithoutAMessage()
-        ToMenu()
-        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        DraraFenFixture.Register(m_Data)
+        ' A new machine has no screen size stored: the first menu hands over to FrmSetResize, whose close shows it again.
+        Sql("C:\DraraFen\Path.mdb", "ALTER TABLE Path DROP COLUMN WhatHeight; ALTER TABLE Path DROP COLUMN WhatWidth; ALTER TABLE Path DROP COLUMN HeightPer; ALTER TABLE Path DROP COLUMN WidthPer;")
+        LogIn("tester", "secret1")
+        Dim resize As DraraFen.FrmSetResize = WaitFor(Function() Shown(Of DraraFen.FrmSetResize)())
+        resize.cmdApply.PerformClick()
+        resize.cmdClose.PerformClick()
+        WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+        Assert.StartsWith("Your Settings have been updated", Assert.Single(m_Messages))
         ' The shipped DBChanges1 leaves these steps unmarked: they made the company's own rows.
         Assert.Equal("POLocate02172016 RowsDone20181017 UpdateDone20150219B", Sql(DraraFenFixture.Main, "SELECT group_concat(name, ' ') FROM (SELECT name FROM pragma_table_info('DBChanges1') " &
             "WHERE name IN ('POLocate02172016', 'RowsDone20181017', 'UpdateDone20150219A', 'UpdateDone20150219B') ORDER BY name)"))
