@@ -1780,7 +1780,8 @@ INSERT INTO DranoRenWipe (TableName) VALUES ('LetterHeaders');
 INSERT INTO DranoRenWipe (TableName) VALUES ('StateAPRHistory');
 INSERT INTO DranoRenWipe (TableName) VALUES ('Status');
 INSERT INTO DranoRenWipe (TableName) VALUES ('UserDebtPools');
-INSERT INTO DranoRenWipe (TableName) VALUES ('Users');
+-- Not Users: the code writes users online only (MelvaNex FrmPreferences.19.vb WriteOnline) and each sign-in
+-- refills the local Users with names only (FrmLogin.5.vb:97/205), which a wipe up to online would put there.
 
 -- The field lists (every column of the company table except its AutoNumber/ID and WipeRow).
 INSERT INTO RPAttachedDocuments (FieldName, FieldType, FieldDesign) VALUES ('AccountNumber', 'text', 'varchar(255)');

@@ -77,6 +77,17 @@ Public MustInherit Class DranoRenRun
         Return cond()
     End Function
 
+    ''' <summary>Two heartbeats: the first count pass (between them) found no delete or wipe rows waiting, so
+    ''' rows queued after it are taken up at once, as DraraFen queues them while DranoRen runs.</summary>
+    Protected Sub WaitForCountPass()
+        Dim strLast As String = Q(W, "SELECT SyncTime FROM SyncIDTable;"), intBeats As Integer = 0
+        WaitFor(Function()
+                    Dim s As String = Q(W, "SELECT SyncTime FROM SyncIDTable;")
+                    If s <> strLast Then intBeats += 1 : strLast = s
+                    Return intBeats >= 2
+                End Function, 30)
+    End Sub
+
     ''' <summary>Waits for DranoRen to end, then looks for an RPShutDown.exe started in this folder and ends it.</summary>
     Protected Sub WaitForEnd()
         Ended = Proc.WaitForExit(20000)
@@ -121,13 +132,7 @@ Public Class SyncRun
               "INSERT INTO DranoRenRI (RecordID, WhichTable, OnlineID, WhoFor) VALUES ('D2', 'Debtors', 'TEST1', 'TEST1');")
             Start()
 
-            ' Two heartbeats: the first count pass (between them) found no delete or wipe rows waiting.
-            Dim strLast As String = Q(W, "SELECT SyncTime FROM SyncIDTable;"), intBeats As Integer = 0
-            WaitFor(Function()
-                        Dim s As String = Q(W, "SELECT SyncTime FROM SyncIDTable;")
-                        If s <> strLast Then intBeats += 1 : strLast = s
-                        Return intBeats >= 2
-                    End Function, 30)
+            WaitForCountPass()
             For Each strDb As String In {Main, Online}
                 Q(strDb, "INSERT INTO DranoRenA (AccountNumber, OnlineID) VALUES ('A1', 'TEST1'), ('A2', 'TEST1'), ('A4', 'TEST1');" &
                   "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('A1', 'TEST1'), ('A2', 'TEST1'), ('A4', 'TEST1');")
@@ -279,5 +284,51 @@ Public Class DranoRenCheckTests
         Assert.True(r.Ended, "DranoRen did not close within 20 s of ReLog")
         Assert.Equal("0|0", r.Q(DranoRenRun.W, "SELECT ShowSync + 0, ReLog + 0 FROM SyncIDTable;"))
         Assert.False(r.RPShutDownStarted)
+    End Sub
+End Class
+
+''' <summary>
+''' Issue 22: a wipe queued in the local database (as DraraFen's sign-in queues one when it re-adds the
+''' company's 'Main' debt pool) goes up to the online database while the local Users holds only the
+''' names the sign-in writes there (FrmLogin.AfterLogin), and the online Users keeps the user as entered.
+''' </summary>
+Public Class WipeUpRun
+    Inherits DranoRenRun
+    Public Done As Boolean
+
+    Public Sub New()
+        Try
+            Configure(Iso(Today), 0)
+            Q(Online, "INSERT INTO Users (UserName, UserPassword, OnlineID, LoggedIn, AdminGen, PrefGen) VALUES ('Bars', 'Secret9', 'TEST1', 'Yes', 1, 1);")
+            Start()
+            WaitForCountPass()
+            Q(Main, "INSERT INTO Users (UserName, OnlineID, LoggedIn) VALUES ('Bars', 'TEST1', 'No');" &
+              "INSERT INTO DebtPools (DebtPool, HeaderName, OnlineID) VALUES ('Main', 'Main', 'TEST1');" &
+              "INSERT INTO DranoRenWipe (OnlineID, WhoFor) VALUES ('TEST1', 'TEST1');")
+            Done = WaitFor(Function() Q(Main, "SELECT COUNT(*) FROM DranoRenWipe;") = "0", 60)
+            Q(W, "UPDATE SyncIDTable SET SyncID = '';")
+            WaitForEnd()
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+End Class
+
+<Collection("DranoRen, RPShutDown")>
+Public Class DranoRenWipeUpTests
+    Implements IClassFixture(Of WipeUpRun)
+    Private ReadOnly r As WipeUpRun
+
+    Public Sub New(run As WipeUpRun)
+        r = run
+    End Sub
+
+    ''' <summary>The local debt pool goes up; the online user keeps its row, password and permissions.</summary>
+    <Fact>
+    Public Sub WipeUpCarriesPreferencesButLeavesOnlineUsers()
+        Assert.True(r.Done, "the local wipe was not done within 60 s")
+        Assert.Equal("Main", r.Q(DranoRenRun.Online, "SELECT DebtPool FROM DebtPools;"))
+        Assert.Equal("1|Bars|Secret9|Yes|1|1", r.Q(DranoRenRun.Online, "SELECT AutoNumber, UserName, UserPassword, LoggedIn, AdminGen + 0, PrefGen + 0 FROM Users;"))
     End Sub
 End Class
