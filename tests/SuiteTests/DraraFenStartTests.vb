@@ -24,6 +24,7 @@ Public MustInherit Class DraraFenSession
         ' A new start has these as the module sets them, not as an earlier test's screens left them.
         DraraFen.RecoveryModule.p_shoAdminAdmin = 0
         DraraFen.RecoveryModule.p_strAccountNumber = ""
+        DraraFen.RecoveryModule.p_dblWhatHeight = 0 : DraraFen.RecoveryModule.p_dblWhatWidth = 0 : DraraFen.RecoveryModule.p_dblHeightPer = 0 : DraraFen.RecoveryModule.p_dblWidthPer = 0
     End Sub
 
     Private Sub CloseMessageBoxes(sender As Object, e As EventArgs) Handles m_Closer.Tick
