@@ -54,6 +54,7 @@ Partial Public Class FrmAccount
                     strSQL = strSQL & ");"
                     m_strErrorLine = CStr(New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber())
                     m_strSQL = strSQL
+                    WriteLocalHistory()
 
                 Case 3
                     For shoWho = 1 To p_shoOnlineUsers(p_shoDataBase)

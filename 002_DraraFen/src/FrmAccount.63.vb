@@ -336,12 +336,12 @@ Partial Public Class FrmAccount
         ' opened it.
         p_shoScoreFrom = 1
         CloseConnections()
-        FrmScore.Show()
-        ' The labels are filled after Show, so they replace anything FrmScore sets during Load.
+        ' The labels are filled before Show, as FrmScore's Shown reads the debtor's cases by them.
         FrmScore.lblIDNumber.Text = m_strDebtor1ID
         FrmScore.lblOnlineID.Text = p_strOnlineID(p_shoDataBase)
         FrmScore.lblName.Text = "Name:  " & txtD_MAILNAME1.Text
         FrmScore.lblDOB.Text = "DOB:  " & txtD_DOB1.Text
+        FrmScore.Show()
         ' The form is hidden rather than closed, so its fields survive until it is shown again.
         Me.Hide()
 
@@ -355,11 +355,11 @@ Partial Public Class FrmAccount
 
         p_shoScoreFrom = 2
         CloseConnections()
-        FrmScore.Show()
         FrmScore.lblIDNumber.Text = m_strDebtor2ID
         FrmScore.lblOnlineID.Text = p_strOnlineID(p_shoDataBase)
         FrmScore.lblName.Text = "Name:  " & txtD_MAILNAME2.Text
         FrmScore.lblDOB.Text = "DOB:  " & txtD_DOB2.Text
+        FrmScore.Show()
         Me.Hide()
 
     End Sub

@@ -16,11 +16,11 @@ Partial Public Class FrmDebtor
         ' rather than closed.
         p_shoScoreFrom = 0
         CloseConnections()
-        FrmScore.Show()
         FrmScore.lblIDNumber.Text = Me.txtIdNumber.Text
         FrmScore.lblOnlineID.Text = p_strOnlineID(p_shoDatabase)
         FrmScore.lblName.Text = "Name:  " & Me.txtD_MAILNAME.Text
         FrmScore.lblDOB.Text = "DOB:  " & Me.txtD_DOB.Text
+        FrmScore.Show()
         Me.Hide()
     End Sub
 
