@@ -720,6 +720,66 @@ Public Class FrmAccountTests
         Assert.Equal("Blue", m_Data.Sql(DraraFenFixture.Main, "SELECT UserDefinedDF1 FROM DefinedFields WHERE AccountNumber = 'A952'"))
     End Sub
 
+    <Fact>
+    Public Sub FormButtonsTakeTheClickAboveTheTabs()
+        Dim f = NewAccount("A953")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' What a mouse click at each control's middle reaches: the control (or, while it is hidden,
+        ' nothing), never the tab control.
+        For Each c As Control In {f.cmdPrint, f.cmdNext, f.cmdPrevious, f.cmdDeleteAccount, f.cmdCourtsSheriffs, f.cmdOtherAddresses, f.CboAccountStatus,
+                                  f.rdoClosed, f.rdoPendingBK, f.cboSubStatusJ, f.cmdReset, f.cmdViewUsers, f.cmdPaths, f.cmdCombine}
+            Dim hit = f.GetChildAtPoint(New Point(c.Left + c.Width \ 2, c.Top + c.Height \ 2), GetChildAtPointSkip.Invisible)
+            Assert.True(hit Is If(c.Visible, c, Nothing), c.Name & " is under " & hit?.Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TenSavesWriteNoMotion()
+        Dim f = NewAccount("A954")
+        WaitFor(Function() f.CmdSave.Enabled)
+        For i = 1 To 10
+            f.CmdSave.PerformClick()
+        Next
+        Assert.Equal("0 0", Online("SELECT count(*) FROM Motions") & " " & m_Data.Sql(DraraFenFixture.Main, "SELECT count(*) FROM Motions"))
+    End Sub
+
+    <Fact>
+    Public Sub J19_PaymentsWrittenToHistoryAndRestored()
+        Dim f = NewAccount("A955", useLO:=1)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        Leave(f.txtDate1, "2/1/2020")
+        Leave(f.txtPayment1, "100")
+        f.CmdRecordPayment.PerformClick()
+        f.CmdSave.PerformClick()
+        Assert.Equal("100", m_Data.Sql("C:\DraraFen\DraraFenH.mdb", "SELECT LastPayment2 FROM Payment1 WHERE AccountNumber = 'A955'"))
+        f = AddFromMenu("A955", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtDate1, "3/1/2020")
+        Leave(f.txtPayment1, "50")
+        f.CmdRecordPayment.PerformClick()
+        Click(f.cmdPopRestore)
+        Assert.EndsWith(" - Current", f.lstPayment1.Items(0).ToString())
+        f.lstPayment1.SelectedIndex = 1
+        MelvaNexStart.MouseClick(f.lstPayment1, True)
+        Assert.Equal("$100.00 2/1/2020", f.txtPayment2.Text & " " & f.txtDate2.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("100", m_Data.Sql(DraraFenFixture.Main, "SELECT LastPayment2 FROM Payment1 WHERE AccountNumber = 'A955'"))
+    End Sub
+
+    <Fact>
+    Public Sub J20_ScoreScreenShowsTheDebtorsCases()
+        Dim f = NewAccount("A956")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.CmdSave.PerformClick()
+        Online("INSERT INTO Score (IDNumber, OnlineID, CaseNumber, CaseDate, CaseType) VALUES ('" & f.txtIdNumber1.Text & "', '" & DraraFenFixture.CompanyID & "', 'CV-77', '1/2/2019', 'Civil')")
+        Click(f.cmdScore1)
+        Dim score = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmScore).FirstOrDefault(Function(x) x.Visible))
+        Assert.Equal("CV-77 1/2/2019", score.txtCaseNumber1.Text & " " & score.txtDate1.Text)
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
