@@ -94,6 +94,14 @@ Public Class FrmAccountTests
         b.PerformClick()
     End Sub
 
+    ''' <summary>Saves and lists the history as the restore button does, then double-clicks the version before the current one.</summary>
+    Private Shared Sub RestoreTheOlder(f As DraraFen.FrmAccount, list As ListBox)
+        Click(f.cmdPopRestore)
+        Assert.EndsWith(" - Current", list.Items(0).ToString())
+        list.SelectedIndex = 1
+        MelvaNexStart.MouseClick(list, True)
+    End Sub
+
     Private Function Online(sql As String) As String
         Return m_Data.Sql(DraraFenFixture.OnlineDb, sql)
     End Function
@@ -342,11 +350,8 @@ Public Class FrmAccountTests
         f = AddFromMenu("A930", True)
         WaitFor(Function() f.CmdSave.Enabled)
         Leave(f.txtAmount, "2000")
-        Click(f.cmdPopRestore)
         ' Newest first: the 2,000 just saved is current, then the 1,000 saved before.
-        Assert.EndsWith(" - Current", f.lstJudgment.Items(0).ToString())
-        f.lstJudgment.SelectedIndex = 1
-        MelvaNexStart.MouseClick(f.lstJudgment, True)
+        RestoreTheOlder(f, f.lstJudgment)
         Assert.Equal("$1,000.00", f.txtAmount.Text)
         f.CmdSave.PerformClick()
         Assert.Equal("1000", m_Data.Sql(DraraFenFixture.Main, "SELECT Amount FROM Judgment WHERE AccountNumber = 'A930'"))
@@ -710,10 +715,7 @@ Public Class FrmAccountTests
         f = AddFromMenu("A952", True)
         WaitFor(Function() f.CmdSave.Enabled)
         f.txtUserDefined1.Text = "Green"
-        Click(f.cmdPopRestore)
-        Assert.EndsWith(" - Current", f.lstDefinedFields.Items(0).ToString())
-        f.lstDefinedFields.SelectedIndex = 1
-        MelvaNexStart.MouseClick(f.lstDefinedFields, True)
+        RestoreTheOlder(f, f.lstDefinedFields)
         Assert.Contains("Do you want to populate the User Defined fields with the backup data from", m_Messages.Last())
         Assert.Equal("Blue", f.txtUserDefined1.Text)
         f.CmdSave.PerformClick()
@@ -758,10 +760,7 @@ Public Class FrmAccountTests
         Leave(f.txtDate1, "3/1/2020")
         Leave(f.txtPayment1, "50")
         f.CmdRecordPayment.PerformClick()
-        Click(f.cmdPopRestore)
-        Assert.EndsWith(" - Current", f.lstPayment1.Items(0).ToString())
-        f.lstPayment1.SelectedIndex = 1
-        MelvaNexStart.MouseClick(f.lstPayment1, True)
+        RestoreTheOlder(f, f.lstPayment1)
         Assert.Equal("$100.00 2/1/2020", f.txtPayment2.Text & " " & f.txtDate2.Text)
         f.CmdSave.PerformClick()
         Assert.Equal("100", m_Data.Sql(DraraFenFixture.Main, "SELECT LastPayment2 FROM Payment1 WHERE AccountNumber = 'A955'"))
