@@ -94,8 +94,57 @@ Public Class FrmAccountTests
         b.PerformClick()
     End Sub
 
+    <Fact>
+    Public Sub DebtorListDoubleClickBringsTheListedDebtorsTab()
+        Dim f = NewAccount("A957")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        Click(f.CmdLockUnlockDebtor)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME2.Text = "Roe"
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A957", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.lstDebtorList.SelectedIndex = f.lstDebtorList.FindString("Roe")
+        MelvaNexStart.MouseClick(f.lstDebtorList, True)
+        Assert.Same(f.TabDebtor2, f.TbcMain.SelectedTab)
+    End Sub
+
+    <Fact>
+    Public Sub GarnishmentListDoubleClickOpensTheListedGarnishment()
+        Dim f = NewAccount("A958")
+        WaitFor(Function() f.CmdSave.Enabled)
+        For Each d In {"Wages", "Bank"}
+            Click(f.CmdAddGarnishment)
+            f.txtGarnishmentDescription.Text = d
+            Click(f.cmdSaveGarnishment)
+        Next
+        ' The garnishment listed that is not open now: the first one saved.
+        f.lstGarnishmentList.SelectedIndex = If(f.lstGarnishmentList.Items(0).ToString().EndsWith("#" & f.txtGarnishmentID.Text), 1, 0)
+        MelvaNexStart.MouseClick(f.lstGarnishmentList, True)
+        Assert.Equal("Wages", f.txtGarnishmentDescription.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J21_ExpensesRestoredFromHistory()
+        Dim f = NewAccount("A959", useLO:=1)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtExpenseAmount1, "50")
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A959", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtExpenseAmount1, "80")
+        RestoreTheOlder(f, f.lstExpenses)
+        Assert.Equal("$50.00", f.txtExpenseAmount1.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("50", m_Data.Sql(DraraFenFixture.Main, "SELECT ExpenseAmount1 FROM Expenses WHERE AccountNumber = 'A959'"))
+    End Sub
+
     ''' <summary>Saves and lists the history as the restore button does, then double-clicks the version before the current one.</summary>
     Private Shared Sub RestoreTheOlder(f As DraraFen.FrmAccount, list As ListBox)
+        ' History rows are told apart by their save time, kept to the second.
+        Threading.Thread.Sleep(1100)
         Click(f.cmdPopRestore)
         Assert.EndsWith(" - Current", list.Items(0).ToString())
         list.SelectedIndex = 1
