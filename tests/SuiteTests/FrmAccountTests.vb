@@ -94,6 +94,63 @@ Public Class FrmAccountTests
         b.PerformClick()
     End Sub
 
+    <Fact>
+    Public Sub DebtorListDoubleClickBringsTheListedDebtorsTab()
+        Dim f = NewAccount("A957")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        Click(f.CmdLockUnlockDebtor)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME2.Text = "Roe"
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A957", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.lstDebtorList.SelectedIndex = f.lstDebtorList.FindString("Roe")
+        MelvaNexStart.MouseClick(f.lstDebtorList, True)
+        Assert.Same(f.TabDebtor2, f.TbcMain.SelectedTab)
+    End Sub
+
+    <Fact>
+    Public Sub GarnishmentListDoubleClickOpensTheListedGarnishment()
+        Dim f = NewAccount("A958")
+        WaitFor(Function() f.CmdSave.Enabled)
+        For Each d In {"Wages", "Bank"}
+            Click(f.CmdAddGarnishment)
+            f.txtGarnishmentDescription.Text = d
+            Click(f.cmdSaveGarnishment)
+        Next
+        ' The garnishment listed that is not open now: the first one saved.
+        f.lstGarnishmentList.SelectedIndex = If(f.lstGarnishmentList.Items(0).ToString().EndsWith("#" & f.txtGarnishmentID.Text), 1, 0)
+        MelvaNexStart.MouseClick(f.lstGarnishmentList, True)
+        Assert.Equal("Wages", f.txtGarnishmentDescription.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J21_ExpensesRestoredFromHistory()
+        Dim f = NewAccount("A959", useLO:=1)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtExpenseAmount1, "50")
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A959", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtExpenseAmount1, "80")
+        RestoreTheOlder(f, f.lstExpenses)
+        Assert.Equal("$50.00", f.txtExpenseAmount1.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("50", m_Data.Sql(DraraFenFixture.Main, "SELECT ExpenseAmount1 FROM Expenses WHERE AccountNumber = 'A959'"))
+    End Sub
+
+    ''' <summary>Saves and lists the history as the restore button does, then double-clicks the version before the current one.</summary>
+    Private Shared Sub RestoreTheOlder(f As DraraFen.FrmAccount, list As ListBox)
+        ' History rows are told apart by their save time, kept to the second.
+        Threading.Thread.Sleep(1100)
+        Click(f.cmdPopRestore)
+        Assert.EndsWith(" - Current", list.Items(0).ToString())
+        list.SelectedIndex = 1
+        MelvaNexStart.MouseClick(list, True)
+    End Sub
+
     Private Function Online(sql As String) As String
         Return m_Data.Sql(DraraFenFixture.OnlineDb, sql)
     End Function
@@ -342,11 +399,8 @@ Public Class FrmAccountTests
         f = AddFromMenu("A930", True)
         WaitFor(Function() f.CmdSave.Enabled)
         Leave(f.txtAmount, "2000")
-        Click(f.cmdPopRestore)
         ' Newest first: the 2,000 just saved is current, then the 1,000 saved before.
-        Assert.EndsWith(" - Current", f.lstJudgment.Items(0).ToString())
-        f.lstJudgment.SelectedIndex = 1
-        MelvaNexStart.MouseClick(f.lstJudgment, True)
+        RestoreTheOlder(f, f.lstJudgment)
         Assert.Equal("$1,000.00", f.txtAmount.Text)
         f.CmdSave.PerformClick()
         Assert.Equal("1000", m_Data.Sql(DraraFenFixture.Main, "SELECT Amount FROM Judgment WHERE AccountNumber = 'A930'"))
@@ -710,14 +764,68 @@ Public Class FrmAccountTests
         f = AddFromMenu("A952", True)
         WaitFor(Function() f.CmdSave.Enabled)
         f.txtUserDefined1.Text = "Green"
-        Click(f.cmdPopRestore)
-        Assert.EndsWith(" - Current", f.lstDefinedFields.Items(0).ToString())
-        f.lstDefinedFields.SelectedIndex = 1
-        MelvaNexStart.MouseClick(f.lstDefinedFields, True)
+        RestoreTheOlder(f, f.lstDefinedFields)
         Assert.Contains("Do you want to populate the User Defined fields with the backup data from", m_Messages.Last())
         Assert.Equal("Blue", f.txtUserDefined1.Text)
         f.CmdSave.PerformClick()
         Assert.Equal("Blue", m_Data.Sql(DraraFenFixture.Main, "SELECT UserDefinedDF1 FROM DefinedFields WHERE AccountNumber = 'A952'"))
+    End Sub
+
+    <Fact>
+    Public Sub FormButtonsTakeTheClickAboveTheTabs()
+        Dim f = NewAccount("A953")
+        WaitFor(Function() f.CmdSave.Enabled)
+        ' What a mouse click at each control's middle reaches: the control (or, while it is hidden,
+        ' nothing), never the tab control.
+        For Each c As Control In {f.cmdPrint, f.cmdNext, f.cmdPrevious, f.cmdDeleteAccount, f.cmdCourtsSheriffs, f.cmdOtherAddresses, f.CboAccountStatus,
+                                  f.rdoClosed, f.rdoPendingBK, f.cboSubStatusJ, f.cmdReset, f.cmdViewUsers, f.cmdPaths, f.cmdCombine}
+            Dim hit = f.GetChildAtPoint(New Point(c.Left + c.Width \ 2, c.Top + c.Height \ 2), GetChildAtPointSkip.Invisible)
+            Assert.True(hit Is If(c.Visible, c, Nothing), c.Name & " is under " & hit?.Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TenSavesWriteNoMotion()
+        Dim f = NewAccount("A954")
+        WaitFor(Function() f.CmdSave.Enabled)
+        For i = 1 To 10
+            f.CmdSave.PerformClick()
+        Next
+        Assert.Equal("0 0", Online("SELECT count(*) FROM Motions") & " " & m_Data.Sql(DraraFenFixture.Main, "SELECT count(*) FROM Motions"))
+    End Sub
+
+    <Fact>
+    Public Sub J19_PaymentsWrittenToHistoryAndRestored()
+        Dim f = NewAccount("A955", useLO:=1)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        Leave(f.txtDate1, "2/1/2020")
+        Leave(f.txtPayment1, "100")
+        f.CmdRecordPayment.PerformClick()
+        f.CmdSave.PerformClick()
+        Assert.Equal("100", m_Data.Sql("C:\DraraFen\DraraFenH.mdb", "SELECT LastPayment2 FROM Payment1 WHERE AccountNumber = 'A955'"))
+        f = AddFromMenu("A955", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtDate1, "3/1/2020")
+        Leave(f.txtPayment1, "50")
+        f.CmdRecordPayment.PerformClick()
+        RestoreTheOlder(f, f.lstPayment1)
+        Assert.Equal("$100.00 2/1/2020", f.txtPayment2.Text & " " & f.txtDate2.Text)
+        f.CmdSave.PerformClick()
+        Assert.Equal("100", m_Data.Sql(DraraFenFixture.Main, "SELECT LastPayment2 FROM Payment1 WHERE AccountNumber = 'A955'"))
+    End Sub
+
+    <Fact>
+    Public Sub J20_ScoreScreenShowsTheDebtorsCases()
+        Dim f = NewAccount("A956")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.CmdSave.PerformClick()
+        Online("INSERT INTO Score (IDNumber, OnlineID, CaseNumber, CaseDate, CaseType) VALUES ('" & f.txtIdNumber1.Text & "', '" & DraraFenFixture.CompanyID & "', 'CV-77', '1/2/2019', 'Civil')")
+        Click(f.cmdScore1)
+        Dim score = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmScore).FirstOrDefault(Function(x) x.Visible))
+        Assert.Equal("CV-77 1/2/2019", score.txtCaseNumber1.Text & " " & score.txtDate1.Text)
     End Sub
 
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
