@@ -8718,6 +8718,7 @@ Partial Class FrmAccount
         Me.cmdNext.Name = "cmdNext"
         Me.cmdNext.Size = New System.Drawing.Size(150, 23)
         Me.cmdNext.Text = "Next"
+        Me.cmdNext.Visible = False
         Me.cmdPrevious.Location = New System.Drawing.Point(472, 150)
         Me.cmdPrevious.Name = "cmdPrevious"
         Me.cmdPrevious.Size = New System.Drawing.Size(150, 23)

@@ -3,12 +3,13 @@ Imports System.Reflection
 ''' <summary>
 ''' DraraFen's account workspace (issue 12): FrmAccount opened as the menu opens it, behind the
 ''' licence gate set up by DraraFenFixture. Message boxes and dialogs (the print dialog) are answered
-''' Yes/OK and their texts kept.
+''' OK, or m_Answer where the box has that button, and their texts kept.
 ''' </summary>
 Public Class FrmAccountTests
     Implements IDisposable
 
     Private ReadOnly m_Messages As New List(Of String)
+    Private m_Answer As DialogResult = DialogResult.OK
     Private WithEvents m_Closer As New Timer With {.Interval = 200, .Enabled = True}
     Private ReadOnly m_Data As New DataFolder()
     Private ReadOnly m_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
@@ -17,7 +18,7 @@ Public Class FrmAccountTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "System.Windows.Forms").ToList()
             m_Messages.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
                 Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
-            f.DialogResult = If(f.Controls.OfType(Of Button).Any(Function(b) b.DialogResult = DialogResult.Yes), DialogResult.Yes, DialogResult.OK)
+            f.DialogResult = If(f.Controls.OfType(Of Button).Any(Function(b) b.Text = m_Answer.ToString()), m_Answer, DialogResult.OK)
         Next
     End Sub
 
@@ -237,8 +238,17 @@ Public Class FrmAccountTests
     Public Sub J4_CancelClosesToTheMenuAndDeleteRemovesTheAccount()
         Dim f = NewAccount("A500")
         WaitFor(Function() f.CmdSave.Enabled)
+        ' A change left unsaved: No keeps the screen open, Yes closes it, neither saves.
+        Leave(f.txtAmount, "500")
+        m_Answer = DialogResult.No
+        f.CmdCancel.PerformClick()
+        Assert.False(f.IsDisposed Or f.cmdNext.Visible)
+        Assert.True(f.CmdSave.Enabled)
+        Assert.Contains("Are you sure you want to exit without saving", String.Join(" ", m_Messages))
+        m_Answer = DialogResult.Yes
         f.CmdCancel.PerformClick()
         Assert.True(f.IsDisposed)
+        Assert.Equal("", Online("SELECT Amount FROM Judgment WHERE AccountNumber = 'A500'"))
         Assert.Equal("1", Online("SELECT count(*) FROM DBHistory WHERE AccountNumber = 'A500' AND DateOut > ''"))
         f = AddFromMenu("A501")
         WaitFor(Function() f.CmdSave.Enabled)
@@ -263,7 +273,8 @@ Public Class FrmAccountTests
         f.txtC_CreditorsIDName1.Text = "Acme Bank"
         f.CmdSave.PerformClick()
         Dim creditor As String = Online("SELECT IdNumber FROM Creditors WHERE C_CreditorsIDName = 'Acme Bank'")
-        Assert.Equal("Doe|Jane A600|" & debtor & " " & creditor, Online("SELECT D_LAST_NAME, D_FIRST_NAME FROM Debtors WHERE IdNumber = '" & debtor & "'") & " " &
+        ' The calling list's LastDate and RecNum are left alone by a save from the menu.
+        Assert.Equal("Doe|Jane|| A600|" & debtor & " " & creditor, Online("SELECT D_LAST_NAME, D_FIRST_NAME, LastDate, RecNum FROM Debtors WHERE IdNumber = '" & debtor & "'") & " " &
                      Online("SELECT AccountNumber, IdNumber FROM DebtorIndex") & " " & Online("SELECT CreditorID FROM Judgment"))
         f = AddFromMenu("A600", True)
         WaitFor(Function() f.CmdSave.Enabled)
