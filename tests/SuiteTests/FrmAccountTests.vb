@@ -3,7 +3,7 @@ Imports System.Reflection
 ''' <summary>
 ''' DraraFen's account workspace (issue 12): FrmAccount opened as the menu opens it, behind the
 ''' licence gate set up by DraraFenFixture. Message boxes and dialogs (the print dialog) are answered
-''' OK, or m_Answer where the box has that button, and their texts kept.
+''' with m_Answer (OK unless a test sets it) and their texts kept.
 ''' </summary>
 Public Class FrmAccountTests
     Implements IDisposable
@@ -18,7 +18,7 @@ Public Class FrmAccountTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "System.Windows.Forms").ToList()
             m_Messages.Add(String.Join(" ", f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
                 Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
-            f.DialogResult = If(f.Controls.OfType(Of Button).Any(Function(b) b.Text = m_Answer.ToString()), m_Answer, DialogResult.OK)
+            f.DialogResult = m_Answer
         Next
     End Sub
 
