@@ -10601,6 +10601,7 @@ Partial Class FrmAccount
         Me.chkSaveOnNext.Name = "chkSaveOnNext"
         Me.chkSaveOnNext.Size = New System.Drawing.Size(150, 20)
         Me.chkSaveOnNext.Text = "Save On Next"
+        Me.chkSaveOnNext.Checked = True
         Me.chkSaveOnNext.Visible = False
         Me.cboReviewAssigned1.Location = New System.Drawing.Point(160, 254)
         Me.cboReviewAssigned1.Name = "cboReviewAssigned1"

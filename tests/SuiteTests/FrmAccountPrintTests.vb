@@ -169,12 +169,7 @@ Partial Public Class FrmAccountTests
         WaitFor(Function() f.CmdSave.Enabled)
         Leave(f.txtAmount, "200")
         f.CmdSave.PerformClick()
-        ' The list FrmCollection builds, and the screen it opens the account screen from.
-        m_Data.Sql("C:\DraraFen\Contact2.mdb", "INSERT INTO Contact1 (ACCOUNTNO, OnlineID, strDatabase) VALUES " & String.Join(", ", {"C100", "C200", "C100"}.Select(Function(a) "('" & a & "', '" & DraraFenFixture.CompanyID & "', '1')")))
-        DraraFen.RecoveryModule.p_strFromScreen = "collectionmenu"
-        DraraFen.My.MyProject.Forms.FrmAccount.Show()
-        f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible))
-        WaitFor(Function() f.cmdNext.Enabled)
+        f = OpenCallingList("C100", "C200", "C100")
         Dim shown = Function() f.lblAccountNumber.Text & " " & f.lblDebtorCount.Text & " " & f.txtAmount.Text
         Assert.Equal("C100 Record #: 1 of 3 $0.00", shown())
         Assert.False(f.CmdSave.Visible)
@@ -190,5 +185,27 @@ Partial Public Class FrmAccountTests
         Assert.Equal("C100 Record #: 3 of 3 $0.00", shown())
         ' Each account left has its exit time in the history; the one on screen has none yet.
         Assert.Equal("C100 C200 C100 C200 C100 C100|5", Online("SELECT group_concat(AccountNumber, ' '), sum(DateOut > '') FROM DBHistory"))
+    End Sub
+
+    ''' <summary>Opens the account screen on the calling list FrmCollection's Quick Collection builds.</summary>
+    Private Function OpenCallingList(ParamArray accounts As String()) As DraraFen.FrmAccount
+        m_Data.Sql("C:\DraraFen\Contact2.mdb", "INSERT INTO Contact1 (ACCOUNTNO, OnlineID, strDatabase) VALUES " & String.Join(", ", accounts.Select(Function(a) "('" & a & "', '" & DraraFenFixture.CompanyID & "', '1')")))
+        DraraFen.RecoveryModule.p_strFromScreen = "collectionmenu"
+        DraraFen.My.MyProject.Forms.FrmAccount.Show()
+        Dim f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible))
+        WaitFor(Function() f.cmdNext.Enabled)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub J22_CallingListSavesTheFirstAccountOnNext()
+        Dim f = NewAccount("C300")
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.CmdCancel.PerformClick()
+        f = OpenCallingList("C300", "C300")
+        Leave(f.txtAmount, "300")
+        Click(f.cmdNext)
+        Assert.Equal("Record #: 2 of 2 $300.00", f.lblDebtorCount.Text & " " & f.txtAmount.Text)
+        Assert.Equal("300", Online("SELECT Amount FROM Judgment WHERE AccountNumber = 'C300'"))
     End Sub
 End Class
