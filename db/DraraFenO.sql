@@ -2679,11 +2679,8 @@ INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('OriginalPreI
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('OtherStatus', 'text', 'varchar(255)');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('PendingBK', 'bit', 'bit');
 INSERT INTO RPJudgment (FieldName, FieldType, FieldDesign) VALUES ('PercentCourtCosts', 'text', 'varchar(255)');
-INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentCourtCosts2', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentCreditorFees', 'text', 'varchar(255)');
-INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentCreditorFees2', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentPrincipal', 'text', 'varchar(255)');
-INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('PercentPrincipal2', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('Plain1Address', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('Plain2Address', 'text', 'varchar(255)');
 INSERT INTO RPJudgment1 (FieldName, FieldType, FieldDesign) VALUES ('Plain3Address', 'text', 'varchar(255)');

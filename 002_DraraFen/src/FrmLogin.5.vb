@@ -771,6 +771,7 @@ Partial Public Class FrmLogin
             End If
             p_shoDataBase += 1
         Loop
+        p_shoDataBase = 1
 
         strDB = "UPDATE RPSUsers SET AppVersion = '" & p_strVersion & "'"
         strDB = strDB & ", InfoChanged = 'True'"

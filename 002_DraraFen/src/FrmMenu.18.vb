@@ -420,6 +420,7 @@ Partial Public Class FrmMenu
     Private Sub CmdUsers_Click(sender As Object, e As EventArgs) Handles cmdUsers.Click
 
         Dim FirstTime As Short
+        Dim shoDataBaseBefore As Short = p_shoDataBase
         lstUsers.Items.Clear()
         p_shoDataBase = 1
         While p_shoDataBase <= 5
@@ -469,10 +470,11 @@ Partial Public Class FrmMenu
                     FirstTime = 1
                 End If
             End If
-            ' The loop leaves p_shoDataBase at 6, not at the database that was in use before the
-            ' click, and any later code reading it sees 6.
+            ' The loop walks p_shoDataBase through the slots; the database that was in use before
+            ' the click is put back once it ends.
             p_shoDataBase = p_shoDataBase + 1
         End While
+        p_shoDataBase = shoDataBaseBefore
 
         ' Shows the user list in the shared panel and hides the other lists that use the same
         ' space.

@@ -130,6 +130,14 @@ Public Class SyncRun
               "INSERT INTO DranoRenRI2 (RecordID, WhichTable, OnlineID, WhoFor, Tagged, TagTime) VALUES ('Z1', 'Payment2', 'TEST1', 'TEST1', 'OTHER', '" & strUtcNow & "');")
             Q(Main, "INSERT INTO Debtors (IDNumber, OnlineID, D_Mailname, RecordStamp) VALUES ('D1', 'TEST1', 'Old name', '" & Iso(Now.AddDays(-1)) & "'), ('D2', 'TEST1', 'Up Jones', '" & Iso(Now) & "');" &
               "INSERT INTO DranoRenRI (RecordID, WhichTable, OnlineID, WhoFor) VALUES ('D2', 'Debtors', 'TEST1', 'TEST1');")
+            ' A Judgment row changed on each side, the local Judgment as the sign-in's upgrade leaves it (FrmLogin.11.vb).
+            Q(Main, "ALTER TABLE Judgment DROP COLUMN PercentPrincipal2; ALTER TABLE Judgment DROP COLUMN PercentCreditorFees2; ALTER TABLE Judgment DROP COLUMN PercentCourtCosts2;" &
+              "INSERT INTO Judgment (AccountNumber, OnlineID, Amount) VALUES ('J1', 'TEST1', 2500);" &
+              "INSERT INTO Judgment (AccountNumber, OnlineID, Amount, Remarks) VALUES ('J2', 'TEST1', 1650, 'changed here');" &
+              "INSERT INTO DranoRenRI (RecordID, WhichTable, OnlineID, WhoFor) VALUES ('J2', 'Judgment', 'TEST1', 'TEST1');")
+            Q(Online, "INSERT INTO Judgment (AccountNumber, OnlineID, Amount, Remarks) VALUES ('J1', 'TEST1', 2750, 'changed online');" &
+              "INSERT INTO Judgment (AccountNumber, OnlineID, Amount) VALUES ('J2', 'TEST1', 1500);" &
+              "INSERT INTO DranoRenRI (RecordID, WhichTable, OnlineID, WhoFor) VALUES ('J1', 'Judgment', 'TEST1', 'TEST1');")
             Start()
 
             WaitForCountPass()
@@ -174,7 +182,7 @@ Public Class DranoRenSyncTests
     Public Sub StartUpTakesCompanyOnlineDatabaseAndOtherUsersFromRegistration()
         Assert.True(r.Done, "the queued work was not done within 60 s")
         Assert.Equal("", r.Q(DranoRenRun.Online, "SELECT RecordID FROM DranoRenRI WHERE WhoFor = 'TEST1';"))
-        Assert.Equal("D2|TEST2", r.Q(DranoRenRun.Online, "SELECT RecordID, WhoFor FROM DranoRenRI;"))
+        Assert.Equal("D2|TEST2", r.Q(DranoRenRun.Online, "SELECT RecordID, WhoFor FROM DranoRenRI WHERE WhichTable = 'Debtors';"))
     End Sub
 
     ''' <summary>J2 and the stop command: each heartbeat writes SyncTime and the counts; a blank SyncID ends the program.</summary>
@@ -220,7 +228,16 @@ Public Class DranoRenSyncTests
         Assert.Equal("Down O'Smith|", r.Q(DranoRenRun.Main, "SELECT D_Mailname, IFNULL(WhoOpened, '') FROM Debtors WHERE IDNumber = 'D1';"))
         Assert.Equal("Up Jones", r.Q(DranoRenRun.Online, "SELECT D_Mailname FROM Debtors WHERE IDNumber = 'D2';"))
         Assert.Equal("0", r.Q(DranoRenRun.Main, "SELECT COUNT(*) FROM DranoRenRI;"))
-        Assert.Equal("D2|TEST2", r.Q(DranoRenRun.Online, "SELECT RecordID, WhoFor FROM DranoRenRI;"))
+        Assert.Equal("D2|TEST2", r.Q(DranoRenRun.Online, "SELECT RecordID, WhoFor FROM DranoRenRI WHERE WhichTable = 'Debtors';"))
+    End Sub
+
+    ''' <summary>J6 for Judgment after a sign-in (issue 32): the whole row travels each way, Amount through
+    ''' RPJudgment and Remarks through RPJudgment1, and the one going up is queued for the other user.</summary>
+    <Fact>
+    Public Sub JudgmentTravelsWholeBothWaysAfterTheSignInUpgrade()
+        Assert.Equal("2750|changed online", r.Q(DranoRenRun.Main, "SELECT CAST(Amount AS INTEGER), Remarks FROM Judgment WHERE AccountNumber = 'J1';"))
+        Assert.Equal("1650|changed here", r.Q(DranoRenRun.Online, "SELECT CAST(Amount AS INTEGER), Remarks FROM Judgment WHERE AccountNumber = 'J2';"))
+        Assert.Equal("J2|TEST2", r.Q(DranoRenRun.Online, "SELECT RecordID, WhoFor FROM DranoRenRI WHERE WhichTable = 'Judgment';"))
     End Sub
 
     ''' <summary>J8: the normal close (blank SyncID) starts RPShutDown.exe in the data folder.</summary>

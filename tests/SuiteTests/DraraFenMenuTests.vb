@@ -76,6 +76,22 @@ Public Class DraraFenMenuTests
         Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
     End Sub
 
+    ''' <summary>Issue 33: right after the sign-in, and again after the users list, ticking "Use Next Collection
+    ''' AccountNumber" offers the prefix and next number the sign-in seeds in PreferencesOther (COLL, 1).</summary>
+    <Fact>
+    Public Sub UseNextCollectionAccountNumberOffersTheNextNumberAfterTheSignInAndAfterTheUsersList()
+        Dim menu As DraraFen.FrmMenu = ToMenu()
+        menu.rdoCollection.Checked = True
+        menu.ChkUseNextCol.Checked = True
+        Assert.Equal("COLL1", menu.txtNewCaseNumber.Text)
+        menu.ChkUseNextCol.Checked = False
+        menu.TabControl1.SelectedTab = menu.TabUtilities
+        menu.cmdUsers.PerformClick()
+        menu.ChkUseNextCol.Checked = True
+        Assert.Equal("COLL1", menu.txtNewCaseNumber.Text)
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
+
     ''' <summary>Runs SQL on the company's online database with its OnlineID put for @ID.</summary>
     Private Function Online(statement As String) As String
         Return Sql(DraraFenFixture.OnlineDb, statement.Replace("@ID", "'" & DraraFenFixture.CompanyID & "'"))
