@@ -317,10 +317,12 @@ Partial Public Class FrmImport
                 strDebtorFullName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(19)).ToString)
             End If
 
+            strDebtor1LastName = ""
             If m_strFieldName(20) > "" Then
                 strDebtor1LastName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(20)).ToString)
             End If
 
+            strDebtor1FirstName = ""
             If m_strFieldName(21) > "" Then
                 strDebtor1FirstName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(21)).ToString)
             End If
@@ -524,14 +526,17 @@ Partial Public Class FrmImport
                 strDebtorName1Ex = Replace(Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(18)).ToString), "'", "''")
             End If
 
+            strDebtorFullName = ""
             If m_strFieldName(19) > "" Then
                 strDebtorFullName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(19)).ToString)
             End If
 
+            strDebtor1LastName = ""
             If m_strFieldName(20) > "" Then
                 strDebtor1LastName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(20)).ToString)
             End If
 
+            strDebtor1FirstName = ""
             If m_strFieldName(21) > "" Then
                 strDebtor1FirstName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(21)).ToString)
             End If
@@ -621,10 +626,12 @@ Partial Public Class FrmImport
                 strDebtor1SSN = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(27)).ToString)
             End If
 
+            strDebtor1HomePhone = ""
             If m_strFieldName(28) > "" Then
                 strDebtor1HomePhone = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(28)).ToString)
             End If
 
+            strDebtor1OfficePhone = ""
             If m_strFieldName(29) > "" Then
                 strDebtor1OfficePhone = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(29)).ToString)
             End If
@@ -711,10 +718,12 @@ Partial Public Class FrmImport
                 strDebtorFullName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(38)).ToString)
             End If
 
+            strDebtor2LastName = ""
             If m_strFieldName(39) > "" Then
                 strDebtor2LastName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(39)).ToString)
             End If
 
+            strDebtor2FirstName = ""
             If m_strFieldName(40) > "" Then
                 strDebtor2FirstName = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(40)).ToString)
             End If
@@ -736,6 +745,7 @@ Partial Public Class FrmImport
                 End If
             End If
 
+            strDebtor2Name = ""
             If strDebtor2LastName > "" Or strDebtorFullName > "" Then
                 If strDebtor2LastName = "" Then
                     strDebtor2LastName = Trim(strDebtorFullName)
@@ -808,10 +818,12 @@ Partial Public Class FrmImport
                 strDebtor2SSN = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(46)).ToString)
             End If
 
+            strDebtor2HomePhone = ""
             If m_strFieldName(47) > "" Then
                 strDebtor2HomePhone = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(47)).ToString)
             End If
 
+            strDebtor2OfficePhone = ""
             If m_strFieldName(48) > "" Then
                 strDebtor2OfficePhone = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(48)).ToString)
             End If

@@ -94,38 +94,72 @@ Public Class MelvaNexTests
         End Using
     End Sub
 
+    ''' <summary>The creditor, user, debt pool and collection type that Import picks.</summary>
+    Private Const ImportChoices As String = "INSERT INTO Creditors (idnumber, C_CreditorsIDName, active_creditor, OnlineID) VALUES ('CR1', 'Acme', 1, 'ONLINE1'); " &
+        "INSERT INTO Users (UserName, OnlineID) VALUES ('admin', 'ONLINE1'); INSERT INTO DebtPools (DebtPool, OnlineID) VALUES ('Pool A', 'ONLINE1'); " &
+        "INSERT INTO Status (StatusName, StatusType, OnlineID) VALUES ('Open', '4', 'ONLINE1')"
+
+    ''' <summary>Maps the sheet's Acct, Balance and Opened columns, picks ImportChoices and the account settings, and imports.</summary>
+    Private Shared Sub Import(f As MelvaNex.FrmImport)
+        f.cboField01.SelectedItem = "Acct"
+        f.cboField03.SelectedItem = "Balance"
+        f.cboField04.SelectedItem = "Opened"
+        f.rdoCollections.Checked = True
+        f.cboActiveCreditor.SelectedIndex = f.cboActiveCreditor.FindString("Acme")
+        f.cboWhoAssigned.SelectedItem = " admin"
+        f.cboDebtPool.SelectedItem = "Pool A"
+        f.cboCollectionType.SelectedItem = "Open"
+        f.txtSOL.Text = "3"
+        f.txtSettlement.Text = "50"
+        f.txtPrincipalPerC1.Text = "30"
+        f.txtOJCFeesPerC1.Text = "30"
+        MelvaNexStart.Click(f.cmdDoImport)
+    End Sub
+
     <Fact>
     Public Sub Import_maps_the_sheet_columns_and_imports_the_accounts()
         Using d As New DataFolder()
             d.Sql("C:\DraraFen\XMLImport.mdb", "ALTER TABLE XMLImport ADD Acct TEXT; ALTER TABLE XMLImport ADD Balance TEXT; ALTER TABLE XMLImport ADD Opened TEXT; ALTER TABLE XMLImport ADD LastName TEXT; " &
                   "INSERT INTO XMLImport (Acct, Balance, Opened, LastName) VALUES ('X-1', '125.50', '3/4/2021', 'Doe'), ('X-2', '200', '2/9/2024', 'Byrd')")
-            d.Sql(MelvaNexStart.Main, "INSERT INTO Creditors (idnumber, C_CreditorsIDName, active_creditor, OnlineID) VALUES ('CR1', 'Acme', 1, 'ONLINE1'); " &
-                  "INSERT INTO Users (UserName, OnlineID) VALUES ('admin', 'ONLINE1'); INSERT INTO DebtPools (DebtPool, OnlineID) VALUES ('Pool A', 'ONLINE1'); " &
-                  "INSERT INTO Status (StatusName, StatusType, OnlineID) VALUES ('Open', '4', 'ONLINE1')")
+            d.Sql(MelvaNexStart.Main, ImportChoices)
             Using m As New MelvaNexStart(d, "Import")
                 Dim f = DirectCast(m.Screen, MelvaNex.FrmImport)
                 m.Answer = DialogResult.Yes
                 MelvaNexStart.Click(f.cmdStart)
                 Assert.Equal({"Acct", "Balance", "ID", "LastName", "Opened"}, f.cboField01.Items.Cast(Of String).Where(Function(x) x > ""))
-                f.cboField01.SelectedItem = "Acct"
-                f.cboField03.SelectedItem = "Balance"
-                f.cboField04.SelectedItem = "Opened"
                 f.cboField20.SelectedItem = "LastName"
-                f.rdoCollections.Checked = True
-                f.cboActiveCreditor.SelectedIndex = f.cboActiveCreditor.FindString("Acme")
-                f.cboWhoAssigned.SelectedItem = " admin"
-                f.cboDebtPool.SelectedItem = "Pool A"
-                f.cboCollectionType.SelectedItem = "Open"
-                f.txtSOL.Text = "3"
-                f.txtSettlement.Text = "50"
-                f.txtPrincipalPerC1.Text = "30"
-                f.txtOJCFeesPerC1.Text = "30"
-                MelvaNexStart.Click(f.cmdDoImport)
+                Import(f)
                 Assert.Contains(m.Messages, Function(x) x.Contains("There are 2 accounts to upload"))
                 ' Interest and SOL start dates left unmapped default to each row's own account date.
                 Assert.Equal("X-1|125.5|CR1|admin|Pool A|1|3/4/2021|3/4/2021" & vbLf & "X-2|200|CR1|admin|Pool A|1|2/9/2024|2/9/2024",
                              d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, Amount, CreditorID, WhoAssigned, DebtPool, Collection, InterestDate, SOLStartDate FROM Judgment ORDER BY AccountNumber"))
                 Assert.Equal("Byrd" & vbLf & "Doe", d.Sql(MelvaNexStart.Main, "SELECT D_Last_Name FROM Debtors INNER JOIN DebtorIndex ON Debtors.IdNumber = DebtorIndex.IdNumber ORDER BY D_Last_Name"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Import_each_row_names_its_debtor_from_the_Last_First_column_and_files_its_own_cell_phone()
+        Using d As New DataFolder()
+            d.Sql("C:\DraraFen\XMLImport.mdb", "ALTER TABLE XMLImport ADD Acct TEXT; ALTER TABLE XMLImport ADD Balance TEXT; ALTER TABLE XMLImport ADD Opened TEXT; ALTER TABLE XMLImport ADD Who TEXT; ALTER TABLE XMLImport ADD Cell TEXT; " &
+                  "INSERT INTO XMLImport (Acct, Balance, Opened, Who, Cell) VALUES ('X100', '10', '3/4/2021', 'Baker, Cara', '4105550101'), ('X101', '20', '3/4/2021', '', '4105550202'), ('X102', '30', '3/4/2021', 'Ford, Gia', '4105550303')")
+            d.Sql(MelvaNexStart.Main, ImportChoices)
+            Using m As New MelvaNexStart(d, "Import")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmImport)
+                m.Answer = DialogResult.Yes
+                Dim checkAndImport = Sub()
+                                         MelvaNexStart.Click(f.cmdStart)
+                                         f.cboField19.SelectedItem = "Who"
+                                         f.cboField30.SelectedItem = "Cell"
+                                         Import(f)
+                                     End Sub
+                checkAndImport()
+                Assert.Contains(m.Messages, Function(x) x.Contains("You are missing a debtor 1 name in line 3"))
+                Assert.Equal("0", d.Sql(MelvaNexStart.Main, "SELECT COUNT(*) FROM Judgment"))
+                d.Sql("C:\DraraFen\XMLImport.mdb", "UPDATE XMLImport SET Who = 'Diaz, Eli' WHERE Acct = 'X101'")
+                checkAndImport()
+                Assert.Equal("X100|Baker|Cara|4105550101|" & vbLf & "X101|Diaz|Eli|4105550202|" & vbLf & "X102|Ford|Gia|4105550303|",
+                             d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, D_Last_Name, D_First_Name, D_Phone1, D_Phone2 FROM Debtors INNER JOIN DebtorIndex ON Debtors.IdNumber = DebtorIndex.IdNumber ORDER BY AccountNumber"))
             End Using
         End Using
     End Sub
