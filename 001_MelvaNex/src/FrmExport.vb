@@ -692,16 +692,22 @@ L0:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("C")
+                        m_recSelectC.Clear()
                         m_daDataAdapter.Fill(m_recSelectC)
                     Case UCase("A")
+                        m_recSelectA.Clear()
                         m_daDataAdapter.Fill(m_recSelectA)
                     Case UCase("D")
+                        m_recSelectD.Clear()
                         m_daDataAdapter.Fill(m_recSelectD)
                     Case UCase("I")
+                        m_recSelectI.Clear()
                         m_daDataAdapter.Fill(m_recSelectI)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch excpError5 As Exception
@@ -725,16 +731,22 @@ L0:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("C")
+                            m_recSelectC.Clear()
                             m_daDataAdapter.Fill(m_recSelectC)
                         Case UCase("A")
+                            m_recSelectA.Clear()
                             m_daDataAdapter.Fill(m_recSelectA)
                         Case UCase("D")
+                            m_recSelectD.Clear()
                             m_daDataAdapter.Fill(m_recSelectD)
                         Case UCase("I")
+                            m_recSelectI.Clear()
                             m_daDataAdapter.Fill(m_recSelectI)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch excpError2 As Exception
@@ -1147,7 +1159,7 @@ L0:
             If m_recSelectI.Rows.Count > 0 Then
                 ' Row n of the index fills slot n + 1. Only the first Debtors row for each
                 ' IdNumber is used.
-                For lngCount1 = 0 To m_recSelectI.Rows.Count - 1
+                For lngCount1 = 0 To Math.Min(m_recSelectI.Rows.Count, 4) - 1
                     strIdNumber = Trim(m_recSelectI.Rows(CInt(lngCount1)).Item("IdNumber").ToString)
                     strSQL = "SELECT Debtors.* FROM Debtors"
                     strSQL &= " WHERE IdNumber = '" & QuoteText(strIdNumber) & "'"
