@@ -35,6 +35,10 @@ Partial Public Class FrmImport
 
     ' All lists are cleared first so that pressing Start again does not add duplicate entries.
     lstBadFields.Items.Clear()
+    cboActiveCreditor.Items.Clear()
+    cboInActiveCreditor.Items.Clear()
+    cboCollectionType.Items.Clear()
+    cboWhoAssigned.Items.Clear()
     cboField01.Items.Clear()
     cboField02.Items.Clear()
     cboField03.Items.Clear()
