@@ -746,6 +746,7 @@ Partial Public Class FrmImport
             End If
 
             strDebtor2Name = ""
+            strDebtor2MailName = ""
             If strDebtor2LastName > "" Or strDebtorFullName > "" Then
                 If strDebtor2LastName = "" Then
                     strDebtor2LastName = Trim(strDebtorFullName)
@@ -990,7 +991,7 @@ Partial Public Class FrmImport
             If m_strFieldName(5) > "" Then
                 strInterestDate = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(5)).ToString)
             End If
-            If strInterestDate = "" Then
+            If strInterestDate = "" Or IsDate(strInterestDate) = False Then
                 strInterestDate = strAccountDate
             End If
 
@@ -998,7 +999,7 @@ Partial Public Class FrmImport
             If m_strFieldName(6) > "" Then
                 strSOLStartDate = Trim(m_recSelect1.Rows(intRecord).Item(m_strFieldName(6)).ToString)
             End If
-            If strSOLStartDate = "" Then
+            If strSOLStartDate = "" Or IsDate(strSOLStartDate) = False Then
                 strSOLStartDate = strAccountDate
             End If
 
@@ -1794,7 +1795,7 @@ Partial Public Class FrmImport
                         strSQL = strSQL & ", '" & strDebtor2SSN & "'"
                         strSQL = strSQL & ", '" & strDebtor2DOB & "'"
                         strSQL = strSQL & ", '" & strDebtor2SpouseName & "'"
-                        strSQL = strSQL & ", '" & strDebtor1Email & "'"
+                        strSQL = strSQL & ", '" & strDebtor2Email & "'"
                         strSQL = strSQL & ", False"
                         strSQL = strSQL & ", False"
                         strSQL = strSQL & ", True"
