@@ -215,10 +215,10 @@ Partial Public Class FrmLetters
     ''' box, so the handler re-enters once before finishing.
     ''' </summary>
     Private Sub chkCreditor_CheckedChanged(sender As Object, e As EventArgs) Handles chkDebtor.CheckedChanged, chkCreditor.CheckedChanged
-        ' Creditor is tested before Debtor, so whenever Creditor is checked, Debtor ends up
-        ' cleared; both boxes may end unchecked.
-        If chkCreditor.Checked Then chkDebtor.Checked = False
-        If chkDebtor.Checked Then chkCreditor.Checked = False
+        ' The box that raised the event clears the other when it is checked; both boxes may
+        ' end unchecked.
+        If sender Is chkCreditor AndAlso chkCreditor.Checked Then chkDebtor.Checked = False
+        If sender Is chkDebtor AndAlso chkDebtor.Checked Then chkCreditor.Checked = False
         ' m_strNeedEnvelope picks the array pair and m_shoLetterNumber picks the slot. The array
         ' must already be sized to include that index, or the write throws. Any code other than
         ' those tested here stores nothing.
