@@ -165,30 +165,40 @@ Partial Public Class FrmLetters
                         End If
                 End Select
             End If
-            ' Second attempt, with the same adapter and statement. The table is not cleared again
+            ' Second attempt, with the same adapter and statement. The table is cleared again
             ' before this Fill.
             Try
 
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
                     Case UCase("_Company")
+                        m_recSelect_Company.Clear()
                         m_daDataAdapter.Fill(m_recSelect_Company)
                     Case UCase("_Other")
+                        m_recSelect_Other.Clear()
                         m_daDataAdapter.Fill(m_recSelect_Other)
                     Case UCase("C")
+                        m_recSelectC.Clear()
                         m_daDataAdapter.Fill(m_recSelectC)
                     Case UCase("Acc")
+                        m_recSelectAcc.Clear()
                         m_daDataAdapter.Fill(m_recSelectAcc)
                     Case UCase("Del")
+                        m_recSelectDel.Clear()
                         m_daDataAdapter.Fill(m_recSelectDel)
                     Case UCase("P1")
+                        m_recSelectP1.Clear()
                         m_daDataAdapter.Fill(m_recSelectP1)
                     Case UCase("RI")
+                        m_recSelectRI.Clear()
                         m_daDataAdapter.Fill(m_recSelectRI)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
 
@@ -227,24 +237,34 @@ Partial Public Class FrmLetters
 
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
                         Case UCase("_Company")
+                            m_recSelect_Company.Clear()
                             m_daDataAdapter.Fill(m_recSelect_Company)
                         Case UCase("_Other")
+                            m_recSelect_Other.Clear()
                             m_daDataAdapter.Fill(m_recSelect_Other)
                         Case UCase("C")
+                            m_recSelectC.Clear()
                             m_daDataAdapter.Fill(m_recSelectC)
                         Case UCase("Acc")
+                            m_recSelectAcc.Clear()
                             m_daDataAdapter.Fill(m_recSelectAcc)
                         Case UCase("Del")
+                            m_recSelectDel.Clear()
                             m_daDataAdapter.Fill(m_recSelectDel)
                         Case UCase("P1")
+                            m_recSelectP1.Clear()
                             m_daDataAdapter.Fill(m_recSelectP1)
                         Case UCase("RI")
+                            m_recSelectRI.Clear()
                             m_daDataAdapter.Fill(m_recSelectRI)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
 
