@@ -213,8 +213,6 @@ ExitButton:
             GoTo ExitButton
         End If
 
-        cmdLetterSave.Enabled = False
-
         Dim l_FieldName As String
         Dim l_ExtensionID As String
         Dim l_DisplayName As String
@@ -249,6 +247,8 @@ ExitButton:
         If txtLetterRI.Text = l_ExtensionID Then
             Exit Sub
         End If
+
+        cmdLetterSave.Enabled = False
 
         If m_shoLetterChanged = 1 Then
             ' The flag is cleared before the prompt, so answering No drops the edits.
