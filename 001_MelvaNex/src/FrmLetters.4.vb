@@ -64,7 +64,7 @@ Partial Public Class FrmLetters
             FrmPreferences.Show()
         Else
             ' update ToApps
-            If p_shoCloseOut = 0 Then
+            If p_shoCloseOut <> 0 Then
                 strSQL = "UPDATE ToApps SET WhichScreen = '';"
                 If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
                 m_commandW.CommandText = strSQL
