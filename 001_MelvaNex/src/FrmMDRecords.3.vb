@@ -89,6 +89,7 @@ Partial Public Class FrmMDRecords
         cmdProcessCorporation.ForeColor = p_clrFontColorDefault
     End Sub
     Private Sub frmRPMDRecords_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        CloseConnections()
         ' With p_shoCloseOut = 1 the start-up form is closed instead of returning to the Maryland
         ' menu.
         If p_shoCloseOut = 1 Then
@@ -171,7 +172,7 @@ Partial Public Class FrmMDRecords
                 ' the edits; the fields are cleared below either way.
                 m_shoFieldsChanged = 0
                 cmdSave.Enabled = False
-                Dim strFirmName As String = Trim(sender.text)
+                Dim strFirmName As String = Trim(txtJCName.Text)
                 Dim strMessage As String = "Do you want to save changes to " & strFirmName & "?"
                 Dim strTitle As String = "Save Changes First?"
                 Dim response As Microsoft.VisualBasic.MsgBoxResult = MsgBox(strMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, strTitle)
@@ -426,6 +427,7 @@ Partial Public Class FrmMDRecords
         strSQL = strSQL + " WHERE AutoNumber = ?;"
 
         If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then GetConnectionMD()
+        If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
 
         m_daDataAdapter = New OleDbDataAdapter(strSQL, m_ConnectionMD)
         ' OLE DB binds "?" placeholders by position, so the parameter name is ignored and the
@@ -457,9 +459,9 @@ Partial Public Class FrmMDRecords
             txtJDZip.Text = Trim(m_recSelect2.Rows(0).Item("JDZip").ToString) 'JDZip
             txtJDPhone.Text = Trim(m_recSelect2.Rows(0).Item("JDPhone").ToString) 'JDPhone
             txtAwardDate.Text = Trim(m_recSelect2.Rows(0).Item("AwardDate").ToString) 'AwardDate
-            ' Redisplays the stored value in the current culture's date format; the column must
-            ' hold a date for CDate to succeed.
-            txtAwardDate.Text = CStr(CDate(txtAwardDate.Text))
+            ' Redisplays the stored value in the current culture's date format; an empty column is
+            ' left empty, otherwise it must hold a date for CDate to succeed.
+            If txtAwardDate.Text <> "" Then txtAwardDate.Text = CStr(CDate(txtAwardDate.Text))
             txtAwardAmount.Text = Trim(m_recSelect2.Rows(0).Item("AwardAmount").ToString) 'AwardAmount
             ' An empty amount is shown as zero, so FormatCurrency gives e.g. "$0.00"; "1250"
             ' becomes "$1,250.00" in a US culture.
