@@ -160,6 +160,10 @@ DiaErr1:
 		strSearch = strSearch & ";"
 		If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then
 			GetConnectionMD()
+			If m_ConnectionMD.State <> ConnectionState.Open Then
+				System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+				Exit Sub
+			End If
 		End If
 		m_daDataAdapter = New OleDb.OleDbDataAdapter(strSearch, m_ConnectionMD)
 		m_recSelect2.Clear()
@@ -298,6 +302,11 @@ DiaErr1:
 		If m_ConnectionW.State = ConnectionState.Open Or m_ConnectionW.State = ConnectionState.Broken Then
 			m_ConnectionW.Close()
 		End If
+		m_ConnectionDB1.Close()
+		m_ConnectionDB2.Close()
+		m_ConnectionDB3.Close()
+		m_ConnectionDB4.Close()
+		m_ConnectionDB5.Close()
 	End Sub
 	''' <summary>
 	''' Save runs only with a record loaded. The lists are disabled while saving so the selection
@@ -461,12 +470,17 @@ DiaErr1:
 		ProcessDelete()
 		ProcessSkip()
 		ProcessCorporation()
+		If p_shoCloseOut = 1 Then Exit Sub 'A declined reconnect above has closed the form.
 		If lstMain.Items.Count > 0 Then
 			' The merge table is emptied only when there is something to merge. With an empty
 			' lstMain it is left as it was.
 			strSQL = "DELETE FROM MarylandData WHERE Autonumber > 0;"
 			If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
 				GetConnectionW()
+				If m_ConnectionW.State <> ConnectionState.Open Then
+					cmdExit.Enabled = True
+					Exit Sub
+				End If
 			End If
 			m_commandW.CommandText = strSQL
 			m_commandW.ExecuteNonQuery()
@@ -484,6 +498,7 @@ DiaErr1:
 				strSQL = strSQL & " WHERE AutoNumber = " & strAutoNumber & ";"
 				If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then
 					GetConnectionMD()
+					If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
 				End If
 				m_daDataAdapter = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionMD)
 				m_recSelect2.Clear()
@@ -539,10 +554,9 @@ DiaErr1:
 					strSQL = strSQL & strJCCity & "', '"
 					strSQL = strSQL & strJCState & "', '"
 					strSQL = strSQL & strJCZip & "', '"
-					strSQL = strSQL & strJDName & "', '"
-					' AwardDate must parse as a date. An empty or unparseable value makes CDate
-					' throw.
-					strSQL = strSQL & CDate(strAwardDate) & "', '"
+					strSQL = strSQL & strJDName & "', "
+					' An empty AwardDate is written as NULL; any other value must parse as a date.
+					strSQL = strSQL & If(strAwardDate = "", "NULL", "'" & CDate(strAwardDate) & "'") & ", '"
 					strSQL = strSQL & strAwardAmount & "', '"
 					strSQL = strSQL & Replace(strCarrierRoute, "'", "''") & "', '"
 					strSQL = strSQL & Replace(strBarcode, "'", "''")
