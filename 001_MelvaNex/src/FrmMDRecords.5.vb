@@ -60,8 +60,10 @@ Partial Public Class FrmMDRecords
 			For X = 0 To lstDelete.Items.Count - 1
 				Label8.Text = "Delete " & X + 1 & " OF " & lstDelete.Items.Count
 				' DoEvents repaints the progress label, and it also processes pending clicks, so
-				' other handlers on this form can run mid-loop.
+				' other handlers on this form can run mid-loop and shrink the list; the loop then
+				' stops at its new end.
 				System.Windows.Forms.Application.DoEvents()
+				If X >= lstDelete.Items.Count Then Exit For
 				strKey = lstDelete.Items.Item(X)
 				' Strips everything up to and including each '#', so only the text after the last
 				' '#' is used as the AutoNumber key. For example, "Smith#12#345" becomes "12#345"
@@ -75,6 +77,7 @@ Partial Public Class FrmMDRecords
 				' Reopens the shared connection before each row, so a connection that drops
 				' partway through the list is reopened for the next command.
 				If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then GetConnectionMD()
+				If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
 				m_commandMD.CommandText = strSQL
 				' m_commandMD is shared by every processing loop. Parameters are cleared before
 				' and after so each statement binds only its own single key.
@@ -100,6 +103,7 @@ Partial Public Class FrmMDRecords
 			For X = 0 To lstSkip.Items.Count - 1
                 Label8.Text = "Skipping " & X + 1 & " OF " & lstSkip.Items.Count
 				System.Windows.Forms.Application.DoEvents()
+				If X >= lstSkip.Items.Count Then Exit For
 				strKey = lstSkip.Items.Item(X)
 				Do 
 					strKey = Strings.Right(strKey, Len(strKey) - InStr(strKey, "#"))
@@ -111,6 +115,7 @@ Partial Public Class FrmMDRecords
                 strSQL += ", CorporationRecord = 'False'"
                 strSQL += " WHERE AutoNumber = ?;"
 				If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then GetConnectionMD()
+				If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
 				m_commandMD.CommandText = strSQL
 				m_commandMD.Parameters.Clear()
 				m_commandMD.Parameters.AddWithValue("?", strKey)
@@ -132,6 +137,7 @@ Partial Public Class FrmMDRecords
 			For X = 0 To lstCorporation.Items.Count - 1
                 Label8.Text = "Skipping Corporation " & X + 1 & " OF " & lstCorporation.Items.Count
                 System.Windows.Forms.Application.DoEvents()
+				If X >= lstCorporation.Items.Count Then Exit For
 				strKey = lstCorporation.Items.Item(X)
 				Do 
 					strKey = Strings.Right(strKey, Len(strKey) - InStr(strKey, "#"))
@@ -142,6 +148,7 @@ Partial Public Class FrmMDRecords
                 strSQL += ", SkipRecord = 'False'"
                 strSQL += " WHERE AutoNumber = ?;"
 				If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then GetConnectionMD()
+				If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
 				m_commandMD.CommandText = strSQL
 				m_commandMD.Parameters.Clear()
 				m_commandMD.Parameters.AddWithValue("?", strKey)
@@ -180,6 +187,7 @@ Partial Public Class FrmMDRecords
 			For X = 0 To lstMain.Items.Count - 1
                 Label8.Text = "Skipping " & X + 1 & " OF " & lstMain.Items.Count
 				System.Windows.Forms.Application.DoEvents()
+				If X >= lstMain.Items.Count Then Exit For
 				strKey = lstMain.Items.Item(X)
 				Do 
 					strKey = Strings.Right(strKey, Len(strKey) - InStr(strKey, "#"))
@@ -191,6 +199,7 @@ Partial Public Class FrmMDRecords
                 strSQL += ", CorporationRecord = 'False'"
                 strSQL += " WHERE AutoNumber = ?;"
 				If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then GetConnectionMD()
+				If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
 				m_commandMD.CommandText = strSQL
 				m_commandMD.Parameters.Clear()
 				m_commandMD.Parameters.AddWithValue("?", strKey)
@@ -243,7 +252,7 @@ Partial Public Class FrmMDRecords
         Panel4.Visible = False
     End Sub
     Private Sub cmdFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFind.Click
-        Dim i As Short
+        Dim i As Double
         Dim strSQL As String
         Dim intOut As Short
         Dim intSkip As Short
@@ -267,7 +276,7 @@ Partial Public Class FrmMDRecords
         strScrub(4) = 0
         strScrub(7) = 1000
 
-        txtBatchNumber.Text = Trim(txtBatchNumber.Text)
+        txtBatchSearch.Text = Trim(txtBatchSearch.Text)
 
         If txtBatchSearch.Text = "" Then Exit Sub
 
@@ -275,6 +284,7 @@ Partial Public Class FrmMDRecords
         ' Empties the Dana work table so creditors from an earlier search are not counted again.
         strSQL = "DELETE FROM Dana WHERE Autonumber > 0;"
         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
+        If m_ConnectionW.State <> ConnectionState.Open Then Exit Sub
         m_commandW.CommandText = strSQL
         m_commandW.ExecuteNonQuery()
 
@@ -282,6 +292,7 @@ Partial Public Class FrmMDRecords
             strSQL = "SELECT CaseNumber FROM " & m_strDatabase
             strSQL += " WHERE ContractSent = 'True';"
             If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then GetConnectionMD()
+            If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
             m_daDataAdapter = New OleDbDataAdapter(strSQL, m_ConnectionMD)
             m_recSelectStats.Clear()
             Call m_daDataAdapter.Fill(m_recSelectStats)
@@ -362,6 +373,7 @@ Partial Public Class FrmMDRecords
         strSQL += " WHERE ContractSent = 'True' AND BatchNumber = ?;"
 
         If m_ConnectionMD.State = ConnectionState.Closed Or m_ConnectionMD.State = ConnectionState.Broken Then GetConnectionMD()
+        If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
         m_daDataAdapter = New OleDbDataAdapter(strSQL, m_ConnectionMD)
         m_daDataAdapter.SelectCommand.Parameters.AddWithValue("?", txtBatchSearch.Text)
         m_recSelectStats.Clear()
@@ -418,8 +430,8 @@ Partial Public Class FrmMDRecords
             lblBad.Text = "The Number Of 'Scrub in Future' (Bad Addresses):  " & intNumber & "  -  The Percent is:  " & FormatPercent(intNumber / i, 2)
         End If
         If m_shoDone = 0 Then
-            lblPercent.Text = "The Number Of Contracts Returned:  " & intTotal & " out of " & intLetters & "  -  Contracts Still Out: " & intPaulCont & "  -  Return Rate:  " & FormatPercent(intTotal / intLetters, 2)
-            lblPercent1.Text = "Contracts Mailed Per " & intReturned & " Solicitations: " & FormatPercent(intLetters / intReturned, 2) & "  -  Contracts Returned Based On Letters Mailed:  " & FormatPercent(intTotal / intReturned, 2)
+            lblPercent.Text = "The Number Of Contracts Returned:  " & intTotal & " out of " & intLetters & "  -  Contracts Still Out: " & intPaulCont & "  -  Return Rate:  " & If(intLetters > 0, FormatPercent(intTotal / intLetters, 2), "0%")
+            lblPercent1.Text = "Contracts Mailed Per " & intReturned & " Solicitations: " & If(intReturned > 0, FormatPercent(intLetters / intReturned, 2), "0%") & "  -  Contracts Returned Based On Letters Mailed:  " & If(intReturned > 0, FormatPercent(intTotal / intReturned, 2), "0%")
         End If
 
         m_shoDone = 1
@@ -485,6 +497,8 @@ Err_Connect:
 	Private Sub GetConnectionDB1()
 		
 		On Error GoTo Err_Connect
+		' Static keeps the count across Resume; it is reset once Open succeeds.
+		Static intCycle As Short
 		
 		If m_ConnectionDB1.State = ConnectionState.Broken Then
 			m_ConnectionDB1.Close()
@@ -493,6 +507,7 @@ Err_Connect:
 		If m_ConnectionDB1.State = ConnectionState.Closed Then
 			m_ConnectionDB1.Open()
 		End If
+		intCycle = 0
 		
 		Exit Sub
 		
@@ -502,10 +517,6 @@ Err_Connect:
 			Exit Sub
 		End If
 		
-		' Static, so the count carries over between calls and is never reset here. After ten
-		' failed attempts over the form's life, every later failure goes straight to the retry
-		' prompt.
-		Static intCycle As Short
 		intCycle = intCycle + 1
 		
 		If intCycle < 10 Then
@@ -532,6 +543,7 @@ Err_Connect:
 	Private Sub GetConnectionDB2()
 		
 		On Error GoTo Err_Connect
+		Static intCycle As Short
 		
 		If m_ConnectionDB2.State = ConnectionState.Broken Then
 			m_ConnectionDB2.Close()
@@ -540,6 +552,7 @@ Err_Connect:
 		If m_ConnectionDB2.State = ConnectionState.Closed Then
 			m_ConnectionDB2.Open()
 		End If
+		intCycle = 0
 		
 		Exit Sub
 		
@@ -549,7 +562,6 @@ Err_Connect:
 			Exit Sub
 		End If
 		
-		Static intCycle As Short
 		intCycle = intCycle + 1
 		
 		If intCycle < 10 Then
@@ -574,6 +586,7 @@ Err_Connect:
 	Private Sub GetConnectionDB3()
 		
 		On Error GoTo Err_Connect
+		Static intCycle As Short
 		
 		If m_ConnectionDB3.State = ConnectionState.Broken Then
 			m_ConnectionDB3.Close()
@@ -582,6 +595,7 @@ Err_Connect:
 		If m_ConnectionDB3.State = ConnectionState.Closed Then
 			m_ConnectionDB3.Open()
 		End If
+		intCycle = 0
 		
 		Exit Sub
 		
@@ -591,7 +605,6 @@ Err_Connect:
 			Exit Sub
 		End If
 		
-		Static intCycle As Short
 		intCycle = intCycle + 1
 		
 		If intCycle < 10 Then
@@ -616,6 +629,7 @@ Err_Connect:
 	Private Sub GetConnectionDB4()
 		
 		On Error GoTo Err_Connect
+		Static intCycle As Short
 		
 		If m_ConnectionDB4.State = ConnectionState.Broken Then
 			m_ConnectionDB4.Close()
@@ -624,6 +638,7 @@ Err_Connect:
 		If m_ConnectionDB4.State = ConnectionState.Closed Then
 			m_ConnectionDB4.Open()
 		End If
+		intCycle = 0
 		
 		Exit Sub
 		
@@ -633,7 +648,6 @@ Err_Connect:
 			Exit Sub
 		End If
 		
-		Static intCycle As Short
 		intCycle = intCycle + 1
 		
 		If intCycle < 10 Then
@@ -658,6 +672,7 @@ Err_Connect:
 	Private Sub GetConnectionDB5()
 		
 		On Error GoTo Err_Connect
+		Static intCycle As Short
 		
 		If m_ConnectionDB5.State = ConnectionState.Broken Then
 			m_ConnectionDB5.Close()
@@ -666,6 +681,7 @@ Err_Connect:
 		If m_ConnectionDB5.State = ConnectionState.Closed Then
 			m_ConnectionDB5.Open()
 		End If
+		intCycle = 0
 		
 		Exit Sub
 		
@@ -675,7 +691,6 @@ Err_Connect:
 			Exit Sub
 		End If
 		
-		Static intCycle As Short
 		intCycle = intCycle + 1
 		
 		If intCycle < 10 Then
