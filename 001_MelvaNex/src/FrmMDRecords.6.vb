@@ -164,7 +164,7 @@ Partial Public Class FrmMDRecords
             End Select
         Catch ex As Exception
             ' Same retry pattern as WriteDataMD. The retries reuse this adapter, and the table is
-            ' not cleared again between attempts.
+            ' cleared again before each retry.
             Threading.Thread.Sleep(p_shoTimer * 2)
             Select Case m_shoDatabase
                 Case 1
@@ -191,12 +191,16 @@ Partial Public Class FrmMDRecords
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("J")
+                        m_recSelectJ.Clear()
                         m_daDataAdapter.Fill(m_recSelectJ)
                     Case UCase("J1")
+                        m_recSelectJ1.Clear()
                         m_daDataAdapter.Fill(m_recSelectJ1)
                     Case UCase("J2")
+                        m_recSelectJ2.Clear()
                         m_daDataAdapter.Fill(m_recSelectJ2)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
 
                 End Select
@@ -227,12 +231,16 @@ Partial Public Class FrmMDRecords
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("J")
+                            m_recSelectJ.Clear()
                             m_daDataAdapter.Fill(m_recSelectJ)
                         Case UCase("J1")
+                            m_recSelectJ1.Clear()
                             m_daDataAdapter.Fill(m_recSelectJ1)
                         Case UCase("J2")
+                            m_recSelectJ2.Clear()
                             m_daDataAdapter.Fill(m_recSelectJ2)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception
