@@ -373,18 +373,23 @@ Partial Public Class FrmPaidSearches
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
 
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
 
                     Case UCase("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapter.Fill(m_recSelect3)
 
                     Case UCase("4")
+                        m_recSelect4.Clear()
                         m_daDataAdapter.Fill(m_recSelect4)
 
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
 
                 End Select
@@ -424,18 +429,23 @@ Partial Public Class FrmPaidSearches
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
 
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
 
                         Case UCase("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapter.Fill(m_recSelect3)
 
                         Case UCase("4")
+                            m_recSelect4.Clear()
                             m_daDataAdapter.Fill(m_recSelect4)
 
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
 
                     End Select
