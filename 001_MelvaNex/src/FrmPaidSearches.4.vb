@@ -5,6 +5,8 @@ Partial Public Class FrmPaidSearches
 
         '       Connect to database
         On Error GoTo Err_Open
+        ' Static keeps the count across Resume; it is reset once Open succeeds.
+        Static shoAttempts As Short
         ' OleDbConnection.Open only works from Closed, so a Broken connection has to be closed
         ' first for the next check to reopen it.
         If m_ConnectionX.State = ConnectionState.Broken Then
@@ -13,14 +15,12 @@ Partial Public Class FrmPaidSearches
         If m_ConnectionX.State = ConnectionState.Closed Then m_ConnectionX.Open()
 
         Cursor.Current = Cursors.Default
+        shoAttempts = 0
         Exit Sub
 
 Err_Open:
         ' Once shutdown has been flagged, give up without retrying or prompting again.
         If p_shoCloseOut = 1 Then Exit Sub
-        ' Static keeps the count for the life of the form and nothing resets it, so once eight
-        ' failures have built up, every later error goes straight to the prompt.
-        Static shoAttempts As Short
         shoAttempts = shoAttempts + 1
         ' Resume re-runs the statement that failed, giving up to seven silent retries before
         ' asking the user.
@@ -283,12 +283,27 @@ Err_Open:
     Private Sub LstAvailable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstAvailableName.Click
 
         txtRename.Text = CStr(lstAvailableName.Text)
-        ' Stored 1-based to match the arrays; it matches the array slot only while no earlier slot
-        ' was blank and skipped from the list.
-        m_shoAvailableIndex = lstAvailableName.SelectedIndex + 1
+        ' Stored 1-based to match the arrays.
+        m_shoAvailableIndex = AvailableSlot()
         cmdRename.Enabled = True
 
     End Sub
+
+    Private Function AvailableSlot() As Short
+
+        ' Blank slots are skipped in the list, so the selected list position is counted against
+        ' the non-blank slots to find the 1-based array slot; 0 when nothing is selected.
+        Dim shoSlot As Short
+        Dim shoSeen As Short = -1
+        For shoSlot = 1 To 20
+            If m_strAvailableName(shoSlot) > "" Then
+                shoSeen = shoSeen + 1
+                If shoSeen = lstAvailableName.SelectedIndex Then Return shoSlot
+            End If
+        Next shoSlot
+        Return 0
+
+    End Function
 
     Private Sub LstAvailable_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstAvailableName.DoubleClick
 
@@ -309,11 +324,11 @@ Err_Open:
             End If
             If shoOpen = 1 Then
                 ' New mappings fill the next slot after the existing ones, e.g. with two mapped
-                ' fields, double-clicking City (list position 5) writes slot 3 with MyOrder "6".
+                ' fields, double-clicking City (available slot 6) writes slot 3 with MyOrder "6".
                 shoIndex = lstMyFieldName.Items.Count + 1
                 lstMyFieldName.Items.Add(strHold)
                 m_strMyFieldName(shoIndex) = strHold
-                m_strMyOrder(shoIndex) = CStr(lstAvailableName.SelectedIndex + 1)
+                m_strMyOrder(shoIndex) = CStr(AvailableSlot())
             End If
             cmdSaveLocate.Enabled = True
             m_shoLocateChanged = 1
