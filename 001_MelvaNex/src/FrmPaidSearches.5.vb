@@ -1,8 +1,10 @@
 Partial Public Class FrmPaidSearches
     Inherits System.Windows.Forms.Form
+    Private m_blnWriteFailed As Boolean
 
     Private Sub WriteData()
 
+        m_blnWriteFailed = True
         If m_shoUseDatabase = 0 Then m_shoUseDatabase = p_shoDataBase
         If m_shoUseLO(m_shoUseDatabase) = 1 Then
             If m_Connection.State = ConnectionState.Closed _
@@ -256,6 +258,7 @@ Partial Public Class FrmPaidSearches
             End Select
         End If
         m_shoUseDatabase = 0
+        m_blnWriteFailed = False
 
     End Sub
 
@@ -353,7 +356,7 @@ Partial Public Class FrmPaidSearches
         Dim lngTempReal As Long
 
         dteTemp = Now.ToUniversalTime
-        strTempReal = Trim(dteTemp)
+        strTempReal = dteTemp.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         lngTempReal = Len(strTempReal)
         For lngCount = 1 To lngTempReal
             strUSE = Mid(strTempReal, lngCount, 1)
@@ -368,6 +371,7 @@ Partial Public Class FrmPaidSearches
 
     Private Sub CmdSaveLocate_Click(sender As Object, e As EventArgs) Handles cmdSaveLocate.Click
         SaveLocate()
+        If m_blnWriteFailed Then Exit Sub
         cmdSaveLocate.Enabled = False
         cmdPopulateLocate.Enabled = True
         MsgBox("Save is Done")
@@ -464,6 +468,7 @@ Partial Public Class FrmPaidSearches
             m_strErrorLine = Trim(Str(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()))
             m_strSQL = strTemp
             Call WriteData()
+            If m_blnWriteFailed Then Cursor.Current = Cursors.Default : Exit Sub
             m_strRecordID = m_strNewIDNumber
         Else
             strTemp = "UPDATE POELocates SET RecordStamp = '" & Now.ToUniversalTime & "'"
@@ -497,6 +502,7 @@ Partial Public Class FrmPaidSearches
             m_strErrorLine = Trim(Str(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()))
             m_strSQL = strTemp
             Call WriteData()
+            If m_blnWriteFailed Then Cursor.Current = Cursors.Default : Exit Sub
         End If
         strWhichTable = "POELocates"
         strTemp = "DELETE FROM DranoRenRI"
@@ -507,6 +513,7 @@ Partial Public Class FrmPaidSearches
         m_strErrorLine = Trim(Str(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()))
         m_strSQL = strTemp
         Call WriteData()
+        If m_blnWriteFailed Then Cursor.Current = Cursors.Default : Exit Sub
 
         For shoCount = 1 To p_shoOnlineUsers(p_shoDataBase)
             strTemp = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable"
@@ -519,6 +526,7 @@ Partial Public Class FrmPaidSearches
             m_strErrorLine = Trim(Str(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()))
             m_strSQL = strTemp
             Call WriteData()
+            If m_blnWriteFailed Then Cursor.Current = Cursors.Default : Exit Sub
         Next shoCount
         If m_shoNoRePop = 0 Then Call PopulatePOELocateList()
         Cursor.Current = Cursors.Default
