@@ -259,9 +259,9 @@ Partial Public Class FrmPaidSearches
 	Private Sub TxtFields0_Leave(sender As Object, e As EventArgs) Handles txtNumberofdays.Leave, txtExtraNumber.Leave, txtDaysOnList.Leave
 		Dim shoTestVal As Short       'test value making sure number is greater than 0
 
-		' Val reads leading digits, so "12abc" gives 12. CShort throws OverflowException outside
-		' -32768 to 32767 and rounds fractions.
-		shoTestVal = CShort(Val(Trim(sender.text)))
+		' Val reads leading digits, so "12abc" gives 12. Values outside -32767 to 32767 become -1
+		' so they fail the check. CShort rounds fractions.
+		shoTestVal = CShort(If(Math.Abs(Val(Trim(sender.text))) > 32767, -1, Val(Trim(sender.text))))
 
 		' Blank input becomes "0" and is accepted.
 		If sender.text = "" Then sender.text = "0"
@@ -277,10 +277,10 @@ Partial Public Class FrmPaidSearches
 	Private Sub TxtFields1_Leave(sender As Object, e As EventArgs) Handles txtNumberOnList.Leave, txtMinNumber.Leave
 		Dim shoTestVal As Short   'test value making sure number is greater than 0
 
-		shoTestVal = CShort(Val(Trim(sender.text)))
-
 		' Blank input becomes "1" and is accepted.
 		If sender.text = "" Then sender.text = "1"
+
+		shoTestVal = CShort(If(Math.Abs(Val(Trim(sender.text))) > 32767, -1, Val(Trim(sender.text))))
 		If IsNumeric(sender.Text) Then
 			' Only values above zero pass.
 			If shoTestVal > 0 Then Return
