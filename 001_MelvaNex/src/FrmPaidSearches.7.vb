@@ -32,9 +32,9 @@ Partial Public Class FrmPaidSearches
         Dim shoDaysOnList As Short = Val(Trim(txtDaysOnList.Text))
         Dim shoNumberOnList As Short = Val(Trim(txtNumberOnList.Text))
         Dim shoMinNumber As Short = Val(Trim(txtMinNumber.Text))
-        ' CDec throws on blank or non-numeric text before any table is touched. The value is then
-        ' rounded to a whole Short, so 150.75 becomes 151 in the balance filter.
-        Dim shoMinDollars As Short = CDec(Trim(txtBalanceDue.Text))
+        ' A blank field counts as 0. CDec throws on other non-numeric text before any table is
+        ' touched. Cents are kept, so 150.75 stays 150.75 in the balance filter.
+        Dim shoMinDollars As Decimal = If(Trim(txtBalanceDue.Text) = "", 0D, CDec(Trim(txtBalanceDue.Text)))
 
         ' Both dates default to today and move forward only for a positive day count. For example,
         ' 30 days on list gives an expiry of today + 30.
@@ -86,8 +86,8 @@ Partial Public Class FrmPaidSearches
         m_strSQL = strSQL
         WriteData()
 
-        ' Failures here are swallowed, including the case where the table does not yet exist. The
-        ' drop is tried up to three times, sleeping p_shoTimer * 2 milliseconds between tries.
+        ' Failures here are swallowed when the table does not yet exist; if it still exists after
+        ' three tries the handler stops. Tries sleep p_shoTimer * 2 milliseconds between them.
         Try
             strSQL = "DROP TABLE ExportLocate;"
             m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -110,7 +110,15 @@ Partial Public Class FrmPaidSearches
                     Try
                         m_lngReturn = m_commandX.ExecuteNonQuery
                     Catch ex3 As Exception
-
+                        ' The read throws when the table does not exist, and the outer Catch
+                        ' carries on; it succeeds when the table is there but could not be dropped.
+                        m_commandX.CommandText = "SELECT COUNT(*) FROM ExportLocate;"
+                        m_commandX.ExecuteScalar()
+                        Panel3.Visible = False
+                        System.Windows.Forms.Cursor.Current = Cursors.Default
+                        cmdFinalizeLocate.Enabled = False
+                        MsgBox("The ExportLocate table could not be replaced. Close any program that has it open and try again.", MsgBoxStyle.Critical)
+                        Exit Sub
                     End Try
                 End Try
             End Try
@@ -168,7 +176,7 @@ Partial Public Class FrmPaidSearches
         strSQL += " AND (DebtorIndex.NeedDelete = FALSE OR DebtorIndex.NeedDelete IS NULL)"
         strSQL += " AND Debtors.D_FIRST_NAME > ''"
         ' The balance must be strictly greater than the minimum.
-        strSQL += " AND Payment1.CurrentBalance > " & shoMinDollars
+        strSQL += " AND Payment1.CurrentBalance > " & shoMinDollars.ToString(System.Globalization.CultureInfo.InvariantCulture)
         ' Each opt-out flag applies only to its own search type.
         If rdoTypePOE.Checked = True Then strSQL += " AND (Debtors.NoDoPOESearches = False OR Debtors.NoDoPOESearches IS NULL)"
         If rdoTypeBank.Checked = True Then strSQL += " AND (Debtors.NoDoBankSearches = False OR Debtors.NoDoBankSearches IS NULL)"
@@ -483,23 +491,23 @@ Partial Public Class FrmPaidSearches
                         m_strSQL = strSQL
                         WriteDataX()
 
-                        ' Set only once an export row has been written. Debtors missing from the
+                        ' Counts each export row written. Debtors missing from the
                         ' Debtors query add nothing.
-                        shoRecordAdded = 1
+                        shoRecordAdded += 1
                     End If '# of records selected
                 Next lngE
             End If
             Panel3.Visible = False
             System.Windows.Forms.Cursor.Current = Cursors.Default
             cmdFinalizeLocate.Enabled = True
-            ' The minimum is checked against the capped count. For example, a minimum of 25 with
-            ' 20 available keeps Finalize disabled.
-            If shoRecordAdded = 1 Then
-                If shoNumberOnList < shoMinNumber Then
+            ' The minimum is checked against the rows actually written. For example, a minimum of 25
+            ' with 20 written keeps Finalize disabled.
+            If shoRecordAdded > 0 Then
+                If shoRecordAdded < shoMinNumber Then
                     cmdFinalizeLocate.Enabled = False
-                    MsgBox("You have less than the " & CStr(shoMinNumber) & " required records for this locate. You have " & CStr(shoNumberOnList) & " records!", MsgBoxStyle.Critical)
+                    MsgBox("You have less than the " & CStr(shoMinNumber) & " required records for this locate. You have " & CStr(shoRecordAdded) & " records!", MsgBoxStyle.Critical)
                 Else
-                    MsgBox(CStr(shoNumberOnList) & " records have been populated into the ExportLocate table in the ExportLocate database located at C:\DraraFen\ExportLocate.mdb - you can data merge your spreadsheet to that table now. " &
+                    MsgBox(CStr(shoRecordAdded) & " records have been populated into the ExportLocate table in the ExportLocate database located at C:\DraraFen\ExportLocate.mdb - you can data merge your spreadsheet to that table now. " &
                            "If happy with results, make sure to finalize your locate in order to mark your debtors as having this locate done and to prevent debtors from duplicating onto other lists.", MsgBoxStyle.Information)
                 End If
             End If
