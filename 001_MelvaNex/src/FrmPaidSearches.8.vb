@@ -4,6 +4,8 @@ Imports System.Math
 Partial Public Class FrmPaidSearches
     Inherits System.Windows.Forms.Form
 
+    Private m_booFinalizing As Boolean
+
     'This sub increments the id number
     Private Sub GetCounter()
 
@@ -57,6 +59,8 @@ Partial Public Class FrmPaidSearches
         Dim l_strSQLDates As String
         Dim l_strRecordStamp As DateTime
 
+        If m_booFinalizing Then Exit Sub
+        m_booFinalizing = True
         Cursor.Current = Cursors.WaitCursor
         Panel3.BringToFront()
         Panel3.Visible = True
@@ -82,7 +86,8 @@ Partial Public Class FrmPaidSearches
                 ProgressBar1.Value = l_lonCounter + 1
                 lblPanelLabel.Text = "Processing Data. Record: " & l_lonCounter + 1 & " of " & m_recSelect2.Rows.Count()
                 ' Lets the progress panel repaint. Other form events can also run between rows,
-                ' because the buttons are disabled only after the loop.
+                ' because the buttons are disabled only after the loop; Finalize and Remove
+                ' Waterfall return at once while m_booFinalizing is set.
                 Application.DoEvents()
                 GetCounter()
                 l_strRecordID = m_strNewIDNumber & m_strCounter
@@ -187,6 +192,7 @@ Partial Public Class FrmPaidSearches
         cmdPopulateLocate.Enabled = False
         Panel3.Visible = False
         Cursor.Current = Cursors.Default
+        m_booFinalizing = False
 
     End Sub
     ''' <summary>
@@ -340,6 +346,7 @@ Partial Public Class FrmPaidSearches
         Dim l_strWhichTable As String
         Dim l_shoCounter As Short
 
+        If m_booFinalizing Then Exit Sub
         Cursor.Current = Cursors.WaitCursor
 
         If lstWaterfallNames.SelectedIndex > -1 Then
