@@ -680,7 +680,7 @@ Partial Public Class FrmPreferences
 
 		If Me.lstUsers.SelectedIndex > -1 Then
 			Me.cmdDeleteUser.Enabled = True
-			Me.cmdLogOut.Enabled = True
+			Me.cmdLogOut.Enabled = False
 
 			If InStr(Me.lstUsers.Text, "LoggedIn: Yes") > 0 Then
 				Me.cmdLogOut.Enabled = True
