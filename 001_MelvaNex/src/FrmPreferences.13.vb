@@ -60,7 +60,7 @@ Partial Public Class FrmPreferences
                 If Not txtState4.Text = "" Then cboStateName.Items.Add(txtState4.Text)
 
                 'if the State1 value has changed
-                If Not txtState1.Text = m_strState1 And Not m_strState1 = "" Then
+                If Not txtState1.Text = m_strState1 And Not m_strState1 = "" And Not txtState1.Text = "" Then
 
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
@@ -300,7 +300,7 @@ Partial Public Class FrmPreferences
                 If Not txtState4.Text = "" Then cboStateName.Items.Add(txtState4.Text)
 
                 'if the State2 value has changed
-                If Not txtState2.Text = m_strState2 And Not m_strState2 = "" Then
+                If Not txtState2.Text = m_strState2 And Not m_strState2 = "" And Not txtState2.Text = "" Then
 
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
