@@ -371,9 +371,9 @@ Partial Public Class FrmPreferences
         m_strWhichRead = "1"
         ReadData()
 
-        If m_recSelect1.Rows.Count > 0 Then
+        lstHistory.Items.Clear()
 
-            lstHistory.Items.Clear()
+        If m_recSelect1.Rows.Count > 0 Then
 
             For lngIndex = 0 To m_recSelect1.Rows.Count - 1
 
