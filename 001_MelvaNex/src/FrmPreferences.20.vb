@@ -293,6 +293,15 @@ Partial Public Class FrmPreferences
 
             End If
 
+            '--- Put the input fields back to their entered text
+            Me.txtCoNameLH.Text = Replace(Me.txtCoNameLH.Text, "''", "'")
+            Me.txtContactLH.Text = Replace(Me.txtContactLH.Text, "''", "'")
+            Me.txtAddress1LH.Text = Replace(Me.txtAddress1LH.Text, "''", "'")
+            Me.txtAddress2LH.Text = Replace(Me.txtAddress2LH.Text, "''", "'")
+            Me.txtPhoneLH.Text = Replace(Me.txtPhoneLH.Text, "''", "'")
+            Me.txtWebsiteLH.Text = Replace(Me.txtWebsiteLH.Text, "''", "'")
+            Me.txtEnvelopeReturnName.Text = Replace(Me.txtEnvelopeReturnName.Text, "''", "'")
+
             If Me.txtHeaderName.Text = "Main" Then
                 m_strEnvelopeReturnName = Trim(Me.txtEnvelopeReturnName.Text)
                 '--- Letter Head components
