@@ -37,8 +37,8 @@ Partial Public Class FrmPreferences
             strCSQL = strCSQL & " AND UserName > '' AND CPassword > '';"
         End If
         If m_shoCreditorsClick = 0 Then
-            strCSQL = strCSQL & " AND ((UserName = '' AND CPassword = '')"
-            strCSQL = strCSQL & " OR (UserName IS NULL AND CPassword IS NULL));"
+            strCSQL = strCSQL & " AND (UserName = '' OR UserName IS NULL"
+            strCSQL = strCSQL & " OR CPassword = '' OR CPassword IS NULL);"
         End If
         m_strSQL = strCSQL
         m_strErrorLine = CStr(New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber())
@@ -111,6 +111,19 @@ Partial Public Class FrmPreferences
                 If shoResult = vbYes Then
                     lstAccess.Enabled = False
                     SaveAccess()
+                    If txtCNumber.Text <> "" Then
+                        m_shoAccessChanged = 1
+                        lstAccess.Enabled = True
+                        cmdCreditorsWith.Enabled = True
+                        cmdCreditorsWithOut.Enabled = True
+                        cmdCloseIndy.Enabled = True
+                        CmdSave.Enabled = True
+                        cmdEnter.Enabled = True
+                        CmdCancel.Enabled = True
+                        cmdGoLetters.Enabled = True
+                        cmdSaveGoLetters.Enabled = True
+                        Exit Sub
+                    End If
                     m_shoAccessChanged = 0
                     CreditorsClick()
                 End If
@@ -238,7 +251,7 @@ Partial Public Class FrmPreferences
             m_daDataAdapter = New OleDbDataAdapter(strCSQL, m_Connection4)
             m_recSelect1.Clear()
             m_daDataAdapter.Fill(m_recSelect1)
-            If m_recSelect1.Rows.Count > 0 Then
+            If m_recSelect1.Rows.Count > 0 And Trim$(txtCompanyUser.Text) > "" Then
                 strID = Trim$(m_recSelect1.Rows(0).Item("CompanyID").ToString)
                 If Not strID = p_strOnlineID(p_shoDataBase) Then
                     MsgBox(Trim$(txtCompanyUser.Text) & " has already been taken. You will have to select something else!", MsgBoxStyle.Critical)
@@ -302,7 +315,7 @@ Partial Public Class FrmPreferences
         m_strErrorLine = CStr(New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber())
         m_strWhichRead = "Acc"
         ReadData()
-        If m_recSelectAcc.Rows.Count > 0 Then
+        If m_recSelectAcc.Rows.Count > 0 And Trim$(txtClientUser.Text) > "" Then
             strClientPass = Trim$(m_recSelectAcc.Rows(0).Item("IdNumber").ToString)
             If strClientPass <> txtCNumber.Text Then
                 MsgBox("You have already assigned '" & Trim(txtClientUser.Text) & "' to another client!", MsgBoxStyle.Critical)
@@ -358,6 +371,7 @@ Partial Public Class FrmPreferences
 
     Private Sub GetConnection()
         On Error GoTo L0
+        Static shoTry As Short
         If m_Connection.State = ConnectionState.Broken Then
             m_Connection.Close()
         End If
@@ -365,10 +379,10 @@ Partial Public Class FrmPreferences
             m_Connection.Open()
         End If
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        shoTry = 0
         Exit Sub
 L0:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static shoTry As Short
         shoTry += 1
         If shoTry < 10 Then Resume
         System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -391,6 +405,7 @@ L0:
 
     Private Sub GetConnection4()
         On Error GoTo L0
+        Static shoTry As Short
         If m_Connection4.State = ConnectionState.Broken Then
             m_Connection4.Close()
         End If
@@ -398,10 +413,10 @@ L0:
             m_Connection4.Open()
         End If
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        shoTry = 0
         Exit Sub
 L0:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static shoTry As Short
         shoTry += 1
         If shoTry < 10 Then Resume
         System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -424,6 +439,7 @@ L0:
 
     Private Sub GetConnection4A()
         On Error GoTo L0
+        Static shoTry As Short
         If m_Connection4.State = ConnectionState.Broken Then
             m_Connection4.Close()
         End If
@@ -431,10 +447,10 @@ L0:
             m_Connection4.Open()
         End If
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        shoTry = 0
         Exit Sub
 L0:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static shoTry As Short
         shoTry += 1
         If shoTry < 8 Then Resume
         System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -456,6 +472,7 @@ L0:
 
     Private Sub GetConnectionDB1()
         On Error GoTo L0
+        Static shoTry As Short
         If m_ConnectionDB1.State = ConnectionState.Broken Then
             m_ConnectionDB1.Close()
         End If
@@ -463,10 +480,10 @@ L0:
             m_ConnectionDB1.ConnectionString = p_strOnlinePathDB1
             m_ConnectionDB1.Open()
         End If
+        shoTry = 0
         Exit Sub
 L0:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static shoTry As Short
         shoTry += 1
         If shoTry < 10 Then Resume
         System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -489,16 +506,17 @@ L0:
 
     Private Sub GetConnectionDB2()
         On Error GoTo L0
+        Static shoTry As Short
         If m_ConnectionDB2.State = ConnectionState.Broken Then
             m_ConnectionDB2.Close()
         End If
         If m_ConnectionDB2.State = ConnectionState.Closed Then
             m_ConnectionDB2.Open()
         End If
+        shoTry = 0
         Exit Sub
 L0:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static shoTry As Short
         shoTry += 1
         If shoTry < 10 Then Resume
         System.Windows.Forms.Cursor.Current = Cursors.Default
