@@ -15,6 +15,7 @@ Partial Public Class FrmPreferences
             m_ConnectionDB3.Open()
         End If
 
+        intTries = 0
         Exit Sub
 get_connection_err:
         If p_shoCloseOut = 1 Then Exit Sub
@@ -51,6 +52,7 @@ get_connection_err:
             m_ConnectionDB4.Open()
         End If
 
+        intTries = 0
         Exit Sub
 get_connection_err:
         If p_shoCloseOut = 1 Then Exit Sub
@@ -87,6 +89,7 @@ get_connection_err:
             m_ConnectionDB5.Open()
         End If
 
+        intTries = 0
         Exit Sub
 get_connection_err:
         If p_shoCloseOut = 1 Then Exit Sub
@@ -124,6 +127,7 @@ get_connection_err:
         End If
 
         Cursor.Current = Cursors.Default
+        intTries = 0
         Exit Sub
 get_connection_err:
         If p_shoCloseOut = 1 Then Exit Sub
