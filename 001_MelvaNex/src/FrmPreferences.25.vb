@@ -76,6 +76,17 @@ Partial Public Class FrmPreferences
         m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@CompanyID", p_strOnlineID(p_shoDataBase))
         m_daDataAdapter.Fill(m_recSelect1)
 
+        strSQL = "SELECT CompanyName, CompanyContact, ComputerName, Companyid FROM RPSUsers"
+        strSQL = strSQL & " WHERE OnlineID5 = ?"
+        strSQL = strSQL & " AND CompanyID <> ?;"
+
+        CheckInternet4()
+        If m_Connection4.State = ConnectionState.Closed Or m_Connection4.State = ConnectionState.Broken Then GetConnection4A()
+        m_daDataAdapter = New OleDb.OleDbDataAdapter(strSQL, m_Connection4)
+        m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@OnlineID", p_strOnlineID(p_shoDataBase))
+        m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@CompanyID", p_strOnlineID(p_shoDataBase))
+        m_daDataAdapter.Fill(m_recSelect1)
+
         If m_recSelect1.Rows.Count > 0 Then
             Dim strComputerName As String
             Dim strCompany As String
@@ -202,7 +213,7 @@ Partial Public Class FrmPreferences
         Dim shoCount As Long
         If lstRemote.Items.Count > 0 Then
             For shoCount = 0 To lstRemote.Items.Count - 1
-                If InStr(CStr(lstRemote.Items.Item(shoCount)), Trim(txtNewID.Text)) > 0 Then
+                If CStr(lstRemote.Items.Item(shoCount)).EndsWith("#" & Trim(txtNewID.Text)) Then
                     MsgBox("You already have this remote user in your system!", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
