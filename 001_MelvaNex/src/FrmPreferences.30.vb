@@ -262,7 +262,6 @@ Partial Public Class FrmPreferences
 
         If lstLetterHeaders.SelectedIndex > -1 Then
 
-            cmdSaveHeader.Enabled = False
             l_stlHeaderName = lstLetterHeaders.Text
             ' The selection is cleared once its text is read, so cmdDeleteHeader_Click does
             ' nothing until a row is clicked again.
@@ -271,6 +270,7 @@ Partial Public Class FrmPreferences
             If txtHeaderName.Text = l_stlHeaderName Then
                 Exit Sub
             End If
+            cmdSaveHeader.Enabled = False
             DisableHeaderFields()
             Dim l_stlMessage As String
             Dim l_stlTitle As String
@@ -553,6 +553,7 @@ Partial Public Class FrmPreferences
         Dim l_intCounter As Int16
         Dim l_stlHeaderName As String
         Dim l_shoNewHeader As Int16
+        Dim l_booFieldsOn As Boolean
 
         Cursor.Current = Cursors.WaitCursor
 
@@ -578,6 +579,7 @@ Partial Public Class FrmPreferences
             End If
             ' Every action button is disabled during the delete. They are all re-enabled at the
             ' end, even when no row was selected.
+            l_booFieldsOn = txtCoNameLH.Enabled
             DisableHeaderFields()
             cmdEnter.Enabled = False
             cmdCloseIndy.Enabled = False
@@ -668,6 +670,8 @@ Partial Public Class FrmPreferences
             'SET CHANGE TO FALSE 
             If l_shoNewHeader = 1 Then
                 m_shoHeaderChanged = 0
+            ElseIf l_booFieldsOn Then
+                EnableHeaderFields()
             End If
         End If
 
