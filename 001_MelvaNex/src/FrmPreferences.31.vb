@@ -160,6 +160,8 @@ Leave_Sub:
 
         If intResponse = MsgBoxResult.No Then Exit Sub
 
+        Dim blnPoolEnabled As Boolean = txtDebtPool.Enabled
+        Dim blnHeaderEnabled As Boolean = cboHeaderName.Enabled
 
         txtDebtPool.Enabled = False
         cboHeaderName.Enabled = False
@@ -331,6 +333,12 @@ Leave_Sub:
                 Next intSyncUser
 
             Next
+        End If
+
+        ' A different pool was deleted, so the editor goes back to the state it had before.
+        If shoDebt <> 1 Then
+            txtDebtPool.Enabled = blnPoolEnabled
+            cboHeaderName.Enabled = blnHeaderEnabled
         End If
 
 ' Also reached when nothing is selected, so the list is still refreshed and the buttons are still
