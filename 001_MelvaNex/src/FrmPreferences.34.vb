@@ -32,8 +32,8 @@ Partial Public Class FrmPreferences
             ' 1000 ms before the error box appears. Thread.Sleep blocks the calling thread, so a
             ' form calling this on its own thread stops responding for that time.
             Try
-                ' ExecuteNonQuery returns the number of rows affected. m_lngReturn is only updated
-                ' when an attempt succeeds.
+                ' ExecuteNonQuery returns the number of rows affected. m_lngReturn is set to 0 when
+                ' all three attempts fail.
                 m_lngReturn = m_command.ExecuteNonQuery()
             Catch ex As Exception
                 'Attempt to re-connect to database, 1nd attempt
@@ -58,8 +58,9 @@ Partial Public Class FrmPreferences
                         ' message, stack trace and source, and the full statement. This lets the
                         ' failing statement be read off the screen.
                         MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2Attempts.Message & "    " & ex2Attempts.StackTrace & "    " & ex2Attempts.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
-                        ' The failure ends here without rethrowing, so callers cannot detect it.
-                        ' m_lngReturn keeps whatever value an earlier successful write left in it.
+                        ' The failure ends here without rethrowing. m_lngReturn is set to 0, so callers
+                        ' that test it for rows written do not act on an earlier write's count.
+                        m_lngReturn = 0
                         Exit Sub
                     End Try
                 End Try
@@ -99,6 +100,7 @@ Partial Public Class FrmPreferences
                                 m_lngReturn = m_commandDB1.ExecuteNonQuery()
                             Catch ex2Attempts As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2Attempts.Message & "    " & ex2Attempts.StackTrace & "    " & ex2Attempts.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_lngReturn = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -132,6 +134,7 @@ Partial Public Class FrmPreferences
                                 m_lngReturn = m_commandDB2.ExecuteNonQuery()
                             Catch ex2Attempts As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2Attempts.Message & "    " & ex2Attempts.StackTrace & "    " & ex2Attempts.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_lngReturn = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -162,6 +165,7 @@ Partial Public Class FrmPreferences
                                 m_lngReturn = m_commandDB3.ExecuteNonQuery()
                             Catch ex2Attempts As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2Attempts.Message & "    " & ex2Attempts.StackTrace & "    " & ex2Attempts.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_lngReturn = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -192,6 +196,7 @@ Partial Public Class FrmPreferences
                                 m_lngReturn = m_commandDB4.ExecuteNonQuery()
                             Catch ex2Attempts As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2Attempts.Message & "    " & ex2Attempts.StackTrace & "    " & ex2Attempts.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_lngReturn = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -222,6 +227,7 @@ Partial Public Class FrmPreferences
                                 m_lngReturn = m_commandDB5.ExecuteNonQuery()
                             Catch ex2Attempts As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2Attempts.Message & "    " & ex2Attempts.StackTrace & "    " & ex2Attempts.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_lngReturn = 0
                                 Exit Sub
                             End Try
                         End Try
