@@ -188,13 +188,13 @@ Partial Public Class FrmPreferences
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
-                        m_daDataAdapterOnline.Fill(m_recSelect1)
+                        m_recSelect1.Clear() : m_daDataAdapterOnline.Fill(m_recSelect1)
                     Case UCase("D")
-                        m_daDataAdapterOnline.Fill(m_recSelectD)
+                        m_recSelectD.Clear() : m_daDataAdapterOnline.Fill(m_recSelectD)
                     Case UCase("A")
-                        m_daDataAdapterOnline.Fill(m_recSelectA)
+                        m_recSelectA.Clear() : m_daDataAdapterOnline.Fill(m_recSelectA)
                     Case Else
-                        m_daDataAdapterOnline.Fill(m_recSelect)
+                        m_recSelect.Clear() : m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch ex6 As Exception
                 'System.Data.OleDb.OleDbException -2147467259 (80004005) ODBC--connection to 'DraraFen1' failed.
@@ -224,13 +224,13 @@ Partial Public Class FrmPreferences
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
-                            m_daDataAdapterOnline.Fill(m_recSelect1)
+                            m_recSelect1.Clear() : m_daDataAdapterOnline.Fill(m_recSelect1)
                         Case UCase("D")
-                            m_daDataAdapterOnline.Fill(m_recSelectD)
+                            m_recSelectD.Clear() : m_daDataAdapterOnline.Fill(m_recSelectD)
                         Case UCase("A")
-                            m_daDataAdapterOnline.Fill(m_recSelectA)
+                            m_recSelectA.Clear() : m_daDataAdapterOnline.Fill(m_recSelectA)
                         Case Else
-                            m_daDataAdapterOnline.Fill(m_recSelect)
+                            m_recSelect.Clear() : m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
 
                 Catch ex7 As Exception
@@ -250,9 +250,8 @@ Partial Public Class FrmPreferences
 
     End Sub
     ''' <summary>
-    ''' Builds an ID from the current UTC time with spaces, colons and slashes removed, then adds
-    ''' p_strComputerNumber. For example, a time part "5:06:07 PM" becomes "50607PM". Other
-    ''' separators the current culture uses are kept.
+    ''' Builds an ID from the current UTC time as yyyyMMddHHmmss digits, then adds
+    ''' p_strComputerNumber. For example, a time part "5:06:07 PM" becomes "170607".
     ''' </summary>
     Private Sub NewIDNumber()
         Dim lngCtr As Long
@@ -261,7 +260,7 @@ Partial Public Class FrmPreferences
         Dim strTempText As String
 
         strID = ""
-        strTempText = Trim(Now.ToUniversalTime)
+        strTempText = Now.ToUniversalTime.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
 
         For lngCtr = 1 To Len(strTempText)
             strTemp = Mid(strTempText, lngCtr, 1)
@@ -330,8 +329,8 @@ Partial Public Class FrmPreferences
             End If
 
             ' Clears the edit boxes only when they hold the entry being deleted. It compares
-            ' against name, four spaces and amount.
-            If txtStatusName6.Text & "    " & txtStatusAmount6.Text = strFrom Then
+            ' against name, three spaces and amount.
+            If txtStatusName6.Text & "   " & txtStatusAmount6.Text = strFrom Then
                 txtStatusName6.Text = ""
                 txtStatusAmount6.Text = ""
 
