@@ -34,6 +34,7 @@ Partial Public Class FrmPreferences
         ReadMain()
         ' One DocPaths row per OnlineID: update it if found, otherwise insert a row with only this
         ' path set, leaving the other path columns at their defaults.
+        If m_blnReadFailed Then Exit Sub
         If m_recSelectU.Rows.Count > 0 Then
             strSQL = "UPDATE DocPaths SET AttDocsPath = '" & Replace(p_strAttDocsPath(p_shoDataBase), "'", "''") & "'"
             strSQL = strSQL & " WHERE OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
@@ -77,6 +78,7 @@ Partial Public Class FrmPreferences
         m_strErrorLine = Trim(Str(New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()))
         m_strWhichRead = "U"
         ReadMain()
+        If m_blnReadFailed Then Exit Sub
         If m_recSelectU.Rows.Count > 0 Then
             strSQL = "UPDATE DocPaths SET MergeDocsPath = '" & Replace(p_strMergeDocsPath(p_shoDataBase), "'", "''") & "'"
             strSQL = strSQL & " WHERE OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
@@ -120,6 +122,7 @@ Partial Public Class FrmPreferences
         m_strErrorLine = Trim(Str(New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()))
         m_strWhichRead = "U"
         ReadMain()
+        If m_blnReadFailed Then Exit Sub
         If m_recSelectU.Rows.Count > 0 Then
             strSQL = "UPDATE DocPaths SET NonSchDocsPath = '" & Replace(p_strNonSchDocsPath(p_shoDataBase), "'", "''") & "'"
             strSQL = strSQL & " WHERE OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
@@ -147,7 +150,11 @@ Partial Public Class FrmPreferences
         End Try
     End Sub
 
+    Private m_blnReadFailed As Boolean
+
     Private Sub ReadMain()
+
+        m_blnReadFailed = False
 
         ' Fill appends to existing rows, so the target table is emptied first. "1", "C" and "U"
         ' pick their own tables; any other value, including an empty one, reads into m_recSelect.
@@ -187,10 +194,10 @@ Partial Public Class FrmPreferences
             Try
 
                 Select Case UCase(m_strWhichRead)
-                    Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                    Case UCase("C") : m_daDataAdapter.Fill(m_recSelectC)
-                    Case UCase("U") : m_daDataAdapter.Fill(m_recSelectU)
-                    Case Else : m_daDataAdapter.Fill(m_recSelect)
+                    Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                    Case UCase("C") : m_recSelectC.Clear() : m_daDataAdapter.Fill(m_recSelectC)
+                    Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapter.Fill(m_recSelectU)
+                    Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                 End Select
 
             Catch ex1 As Exception
@@ -203,13 +210,14 @@ Partial Public Class FrmPreferences
                 Try
 
                     Select Case UCase(m_strWhichRead)
-                        Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                        Case UCase("C") : m_daDataAdapter.Fill(m_recSelectC)
-                        Case UCase("U") : m_daDataAdapter.Fill(m_recSelectU)
-                        Case Else : m_daDataAdapter.Fill(m_recSelect)
+                        Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                        Case UCase("C") : m_recSelectC.Clear() : m_daDataAdapter.Fill(m_recSelectC)
+                        Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapter.Fill(m_recSelectU)
+                        Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                     End Select
 
                 Catch ex2 As Exception
+                    m_blnReadFailed = True
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
                 End Try
 
@@ -395,9 +403,11 @@ Partial Public Class FrmPreferences
 
             strDeleteItem = lstMotionTypes.Text
             strMotionRecordID = strDeleteItem
-            ' Everything after the first "#" is taken as the RecordID; with no "#" the whole entry
+            ' Everything after the last "#" is taken as the RecordID; with no "#" the whole entry
             ' is kept.
-            strMotionRecordID = Strings.Right(strMotionRecordID, Len(strMotionRecordID) - InStr(strMotionRecordID, "#"))
+            Do
+                strMotionRecordID = Strings.Right(strMotionRecordID, Len(strMotionRecordID) - InStr(strMotionRecordID, "#"))
+            Loop Until InStr(strMotionRecordID, "#") = 0
             strMotionType = lstMotionTypes.Text
             ' The name is what remains after dropping the RecordID plus 10 more characters, then
             ' trimming. For a 25-character entry with RecordID "57", Left keeps 13 characters.
