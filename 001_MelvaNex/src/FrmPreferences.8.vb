@@ -12,6 +12,14 @@ Partial Public Class FrmPreferences
         Dim strValue As String
         Cursor.Current = Cursors.WaitCursor
 
+        ' Every changed name is first moved to a short unique holding name, so a swapped or reused
+        ' name cannot be matched by a later block. The blocks below then rename from that name.
+        Dim strPark As String = "~" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        If m_strStateStart1 <> m_strState1 Then m_strState1 = ParkState(m_strState1, strPark & "1")
+        If m_strStateStart2 <> m_strState2 Then m_strState2 = ParkState(m_strState2, strPark & "2")
+        If m_strStateStart3 <> m_strState3 Then m_strState3 = ParkState(m_strState3, strPark & "3")
+        If m_strStateStart4 <> m_strState4 Then m_strState4 = ParkState(m_strState4, strPark & "4")
+
         ' The start value is the name to return to, and the current value is the one now stored in
         ' the tables. That is why the WHERE clauses match on m_strState1 and the SET clauses write
         ' the escaped m_strStateStart1.
@@ -408,6 +416,23 @@ Partial Public Class FrmPreferences
     ''' </summary>
     Private Function SqlText(ByVal strText As String) As String
         Return Replace(strText, "'", "''")
+    End Function
+
+    ''' <summary>
+    ''' Moves the history and payment rows stored under strState to strPark and returns strPark.
+    ''' </summary>
+    Private Function ParkState(ByVal strState As String, ByVal strPark As String) As String
+        m_strSQL = "UPDATE StateAPRHistory SET StateName = '" & strPark & "'"
+        m_strSQL = m_strSQL & " WHERE StateName = '" & SqlText(strState) & "'"
+        m_strSQL = m_strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
+        m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
+        WriteData()
+        m_strSQL = "UPDATE Payment1 SET StateName = '" & strPark & "'"
+        m_strSQL = m_strSQL & " WHERE StateName = '" & SqlText(strState) & "'"
+        m_strSQL = m_strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
+        m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
+        WriteData()
+        Return strPark
     End Function
 
 End Class
