@@ -254,7 +254,7 @@ Partial Public Class FrmPreferences
 		' DO THE OTHER DATABASE TOO ST 6/30/2021
 		'********************************************************************
 		m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber.ToString
-		WriteData()
+		WriteDataW()
 
 		'**********************************************
 		'ALWAYS VERIFIED WITH SQL SERVER TABLES, BOTH ST AND ONLINE
@@ -358,6 +358,7 @@ Partial Public Class FrmPreferences
 		' loop below.
 		m_strSQL = "SELECT DISTINCT AccountNumber FROM Payment1"
 		m_strSQL = m_strSQL & " WHERE TagState = TRUE"
+		m_strSQL = m_strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
 		m_strSQL = m_strSQL & " UNION SELECT DISTINCT AccountNumber FROM Payment2"
 		m_strSQL = m_strSQL & " WHERE TagState = TRUE"
 		m_strSQL = m_strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
