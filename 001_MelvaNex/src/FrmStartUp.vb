@@ -252,6 +252,7 @@ Err_Renamed:
         lngReturn = MsgBox(strMessage, buttons, strTitle)
         If lngReturn = MsgBoxResult.No Then
             MsgBox("You have failed to connect to your local database (local W). DraraFen will now close.", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
             ShutDown()
         Else
             Cursor.Current = Cursors.WaitCursor
@@ -316,6 +317,7 @@ Err_Renamed:
         TimerToFrom.Enabled = True
 
         Do
+            Application.DoEvents()
             'Get TempString
 
             strR = "SELECT ToApps.* FROM ToApps;"
@@ -500,6 +502,7 @@ Err_Renamed:
         TimerToFrom.Enabled = True
 
         Do
+            Application.DoEvents()
             strR = "SELECT ToFromAppsPermissions1.* FROM ToFromAppsPermissions1;"
 
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
@@ -597,6 +600,7 @@ Err_Renamed:
 
         Do
 
+            Application.DoEvents()
             strR = "SELECT ToFromAppsPermissions2.* FROM ToFromAppsPermissions2;"
 
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
@@ -690,6 +694,7 @@ Err_Renamed:
         strTempFromTo = ""
         TimerToFrom.Enabled = True
         Do
+            Application.DoEvents()
             strR = "SELECT ToFromAppsPermissions3.* FROM ToFromAppsPermissions3;"
 
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
