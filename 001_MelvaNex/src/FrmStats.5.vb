@@ -86,8 +86,8 @@ Partial Public Class FrmStats
     ''' </summary>
     Private Sub GetConnection()
         Dim intAnswer As Short
-        ' Static and never reset, so all calls share the nine silent retries for the life of the
-        ' form. Once they are used up, every later failure goes straight to the prompt.
+        ' Static, and reset after each successful open, so each run of failures gets nine silent
+        ' retries before the prompt.
         Static shoCounter As Short
 
         On Error GoTo ErrorLine
@@ -101,6 +101,7 @@ Partial Public Class FrmStats
             m_Connection.Open()
         End If
         Cursor.Current = Cursors.Default
+        shoCounter = 0
         Exit Sub
 
 ErrorLine:
@@ -145,6 +146,7 @@ ErrorLine:
         If m_ConnectionDB1.State = ConnectionState.Closed Then
             m_ConnectionDB1.Open()
         End If
+        shoCounter = 0
         Exit Sub
 
 ErrorLine:
@@ -181,6 +183,7 @@ ErrorLine:
         If m_ConnectionDB2.State = ConnectionState.Closed Then
             m_ConnectionDB2.Open()
         End If
+        shoCounter = 0
         Exit Sub
 
 ErrorLine:
@@ -217,6 +220,7 @@ ErrorLine:
         If m_ConnectionDB3.State = ConnectionState.Closed Then
             m_ConnectionDB3.Open()
         End If
+        shoCounter = 0
         Exit Sub
 
 ErrorLine:
@@ -253,6 +257,7 @@ ErrorLine:
         If m_ConnectionDB4.State = ConnectionState.Closed Then
             m_ConnectionDB4.Open()
         End If
+        shoCounter = 0
         Exit Sub
 
 ErrorLine:
@@ -289,6 +294,7 @@ ErrorLine:
         If m_ConnectionDB5.State = ConnectionState.Closed Then
             m_ConnectionDB5.Open()
         End If
+        shoCounter = 0
         Exit Sub
 
 ErrorLine:
@@ -330,6 +336,7 @@ ErrorLine:
             m_ConnectionW.Open()
         End If
         Cursor.Current = Cursors.Default
+        shoCounter = 0
         Exit Sub
 
 ErrorLine:
@@ -437,8 +444,12 @@ ErrorLine:
                     If UCase(MyControl.GetType().ToString) = "SYSTEM.WINDOWS.FORMS.LISTBOX" Then
                         dblHeight = (MyControl.Size.Height * dblHeightPer) + 1
                     End If
-                    shoFontSize = MyControl.Font.Size * dblHeightPer
-                    MyControl.Font = New Font(MyControl.Font.FontFamily, shoFontSize, MyControl.Font.Style)
+                    ' A font inherited from the tab control is already scaled, so only a font set
+                    ' on the control itself is scaled here.
+                    If Not MyControl.Font.Equals(MyTabPage.Font) Then
+                        shoFontSize = MyControl.Font.Size * dblHeightPer
+                        MyControl.Font = New Font(MyControl.Font.FontFamily, shoFontSize, MyControl.Font.Style)
+                    End If
                 End If
 
                 MyControl.Location = New Point(MyControl.Location.X * dblWidthPer, _
