@@ -39,7 +39,7 @@ Partial Public Class FrmStatsMenu
 
         If lstDB.Items.Count = 0 Then
             MsgBox("You do not have permission to enter this screen!", MsgBoxStyle.Exclamation)
-            m_shoWhereToGo = 1
+            m_shoWhereToGo = 0
             Me.Close()
         End If
     End Sub
