@@ -16,7 +16,7 @@ Module MelvaNexModule
     Public p_shoNameLengthMain As Short
     Public p_strPathPath As String
     Public p_strMainPassword As String
-    Dim strPassword1 As String = "<main-password>" 'Your Password
+    Dim strPassword1 As String = String.Empty 'Your Password
     Public p_strInitialDirectoryLetters As String
     Public p_strDraraFenPath As String
     Public p_strCheckInternet4 As String = "www.hostedresource.com"
