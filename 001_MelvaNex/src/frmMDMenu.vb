@@ -63,6 +63,10 @@ Public Class FrmMDMenu
     ''' </summary>
     Dim m_strWhichRead As String
     ''' <summary>
+    ''' Set to 1 by ReadDataDB when all its attempts fail; reset to 0 at the start of each read.
+    ''' </summary>
+    Dim m_shoReadFailed As Short
+    ''' <summary>
     ''' Copied from m_shoDatabase before OnlineSQL, which indexes p_shoUseLocalOnline with it.
     ''' </summary>
     Dim m_shoUseDatabase As Short 'Which database do we use online?
@@ -140,11 +144,13 @@ Public Class FrmMDMenu
     Private Sub frmRPMDMenu_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         If m_shoWhereToGo = 2 Then
+            CloseConnections()
             Exit Sub
         End If
 
         If m_shoWhereToGo = 1 Then
 
+            CloseConnections()
             FrmStartUp.Close()
 
         Else
@@ -188,6 +194,7 @@ Public Class FrmMDMenu
             m_strSQL = strSQL
             WriteDataW()
 
+            CloseConnections()
             FrmStartUp.Close()
 
         End If
@@ -608,6 +615,7 @@ Public Class FrmMDMenu
         If m_ConnectionMD.State = ConnectionState.Closed Or
                  m_ConnectionMD.State = ConnectionState.Broken Then
             GetConnectionMD()
+            If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
         End If
         m_daDataAdapter = New OleDbDataAdapter(strSQL, m_ConnectionMD)
         m_recSelect1.Clear()
@@ -638,9 +646,9 @@ Public Class FrmMDMenu
             txtJDPhone.Text = Trim(m_recSelect1.Rows(0).Item("JDPhone").ToString)
 
             txtAwardDate.Text = Trim(m_recSelect1.Rows(0).Item("AwardDate").ToString)
-            ' CDate throws on an empty or non-date AwardDate, so that column must hold a date. A
-            ' midnight value is shown as the date alone.
-            txtAwardDate.Text = CDate(txtAwardDate.Text)
+            ' An empty AwardDate is left empty; otherwise CDate throws on a non-date, so that
+            ' column must hold a date. A midnight value is shown as the date alone.
+            If txtAwardDate.Text <> "" Then txtAwardDate.Text = CDate(txtAwardDate.Text)
             txtAwardAmount.Text = Trim(m_recSelect1.Rows(0).Item("AwardAmount").ToString)
             ' A blank amount is shown as zero, for example $0.00 under en-US, because
             ' FormatCurrency needs a number.
@@ -861,6 +869,7 @@ MyErrorHandler:
         If m_ConnectionMD.State = ConnectionState.Closed Or
                  m_ConnectionMD.State = ConnectionState.Broken Then
             GetConnectionMD()
+            If m_ConnectionMD.State <> ConnectionState.Open Then Exit Sub
         End If
         m_daDataAdapter = New OleDbDataAdapter(strSQL, m_ConnectionMD)
         m_recSelect1.Clear()
@@ -1007,8 +1016,8 @@ MyErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' Closes the Maryland and W connections when open or broken; the online DB connections are
-    ''' left as they are.
+    ''' Closes the Maryland and W connections when open or broken, then the local and online DB
+    ''' connections.
     ''' </summary>
     Private Sub CloseConnections()
 
@@ -1021,6 +1030,13 @@ MyErrorHandler:
                       m_ConnectionW.State = ConnectionState.Broken Then
             m_ConnectionW.Close()
         End If
+
+        m_Connection.Close()
+        m_ConnectionDB1.Close()
+        m_ConnectionDB2.Close()
+        m_ConnectionDB3.Close()
+        m_ConnectionDB4.Close()
+        m_ConnectionDB5.Close()
 
     End Sub
 
@@ -1201,7 +1217,9 @@ MyErrorHandler:
 
             ' A duplicate is the same case number under the same company ID in Judgment. On a
             ' duplicate the fields stay loaded and enabled.
-            If m_recSelect1.Rows.Count > 0 Then
+            If m_shoReadFailed = 1 Then
+                ' The check could not be read, so nothing is created and the fields stay loaded.
+            ElseIf m_recSelect1.Rows.Count > 0 Then
                 MsgBox("Account = " & txtCaseNumber.Text & " Already Exists!", vbCritical)
             Else
 
@@ -1790,7 +1808,7 @@ MyErrorHandler:
 
         Do
             'Look for ( , TRUE ) statement
-            lngStart = InStr(UCase(m_strSQL), ", TRUE")
+            lngStart = FindOutsideQuotes(m_strSQL, ", TRUE")
             'Is it in there?
             If lngStart > 0 Then
                 'Stick it together
@@ -1835,6 +1853,23 @@ MyErrorHandler:
         Loop While lngStart <> 0
 
     End Sub
+
+    Private Function FindOutsideQuotes(ByVal strText As String, ByVal strFind As String) As Long
+
+        ' Returns the first match with an even number of apostrophes before it, that is, one
+        ' outside any quoted literal; 0 when there is none.
+        Dim lngStart As Long = InStr(UCase(strText), strFind)
+        Dim strBefore As String
+        Do While lngStart > 0
+            strBefore = Microsoft.VisualBasic.Left(strText, CInt(lngStart - 1))
+            If (Len(strBefore) - Len(Replace(strBefore, "'", ""))) Mod 2 = 0 Then
+                Return lngStart
+            End If
+            lngStart = InStr(CInt(lngStart + 1), UCase(strText), strFind)
+        Loop
+        Return 0
+
+    End Function
     ''' <summary>
     ''' Reads m_strSQL from online database m_shoDatabase (1 to 5). The result goes into
     ''' m_recSelect1 when m_strWhichRead is "1", otherwise into m_recSelect, and that target is
@@ -1845,6 +1880,7 @@ MyErrorHandler:
 
         'This sub routine reads the database
         'Set recordset if being cleared out
+        m_shoReadFailed = 0
 
         Select Case UCase(m_strWhichRead)
             Case UCase("1")
@@ -1988,9 +2024,15 @@ MyErrorHandler:
                 End Select
 
                 Try
-                    m_daDataAdapter.Fill(m_recSelect)
+                    Select Case UCase(m_strWhichRead)
+                        Case UCase("1")
+                            m_daDataAdapter.Fill(m_recSelect1)
+                        Case Else
+                            m_daDataAdapter.Fill(m_recSelect)
+                    End Select
 
                 Catch ex2 As Exception
+                    m_shoReadFailed = 1
 
                     MsgBox("DraraFen - " & Me.Name &
                     " - Error Line Number: " & m_strErrorLine &
