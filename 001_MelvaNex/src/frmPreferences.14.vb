@@ -52,7 +52,7 @@ Partial Public Class FrmPreferences
         If txtState3.Text > "" Then cboStateName.Items.Add(txtState3.Text)
         If txtState4.Text > "" Then cboStateName.Items.Add(txtState4.Text)
 
-        If Not txtState3.Text = m_strState3 And (m_strState3) > "" Then
+        If Not txtState3.Text = m_strState3 And (m_strState3) > "" And txtState3.Text > "" Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
             'UPDATE HISTORY
@@ -254,7 +254,7 @@ Partial Public Class FrmPreferences
         If txtState3.Text > "" Then cboStateName.Items.Add(txtState3.Text)
         If txtState4.Text > "" Then cboStateName.Items.Add(txtState4.Text)
 
-        If Not txtState4.Text = m_strState4 And (m_strState4) > "" Then
+        If Not txtState4.Text = m_strState4 And (m_strState4) > "" And txtState4.Text > "" Then
 
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             'UPDATE HISTORY
