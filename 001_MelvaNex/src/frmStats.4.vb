@@ -434,8 +434,10 @@ Partial Public Class FrmStats
                 strValue = Trim(m_recSelect1.Rows(longX1)("TotalChargeExpensesPaid").ToString)
                 If strValue > "" Then curRecoveryFeesForAdd = CDec(strValue)
 
-                ' An amount slot is written only when its column holds text. Dates are rewritten
-                ' for every row, and a slot counts only if its date is non-empty.
+                ' Amount slots are cleared for each row and written only when their column holds
+                ' text. Dates are rewritten for every row, and a slot counts only if its date is
+                ' non-empty.
+                Array.Clear(ArrayExpenseAmount, 0, ArrayExpenseAmount.Length)
                 strValue = Trim(m_recSelect1.Rows(longX1)("ExpenseAmount1").ToString)
                 If strValue > "" Then ArrayExpenseAmount(1) = CDec(strValue)
                 strValue = Trim(m_recSelect1.Rows(longX1)("ExpenseAmount2").ToString)
@@ -978,17 +980,17 @@ Partial Public Class FrmStats
             ' category has no active years.
             lblAvgJudgmentValue.Text = FormatCurrency((Alastjudgment2(0) / longJudgmentYears), -1)
             lblAvgJudgment.Text = FormatCurrency((Alastjudgment(0) / longJudgmentYears), -1)
-            If lblAvgJudgmentPer.Text = "100.00" Then lblAvgJudgmentPer.Text = "100"
             ' Both parts divide by the same year count, so this equals the total recovery
             ' percentage.
             If (Alastjudgment2(0) / longJudgmentYears) > 0 Then lblAvgJudgmentPer.Text = FormatNumber((((Alastjudgment(0) / longJudgmentYears) / (Alastjudgment2(0) / longJudgmentYears) * 100)), 2)
+            If lblAvgJudgmentPer.Text = "100.00" Then lblAvgJudgmentPer.Text = "100"
             If Val(lblAvgJudgmentPer.Text) > 100 Then lblAvgJudgmentPer.Text = "100 +"
         End If
         If longCollectionYears > 0 Then
             lblAvgCollectionsValue.Text = FormatCurrency((Alastcollection2(0) / longCollectionYears), -1)
             lblAvgCollection.Text = FormatCurrency((Alastcollection(0) / longCollectionYears), -1)
-            If lblAvgCollectionsPer.Text = "100.00" Then lblAvgCollectionsPer.Text = "100"
             If (Alastcollection2(0) / longCollectionYears) > 0 Then lblAvgCollectionsPer.Text = FormatNumber(((Alastcollection(0) / longCollectionYears) / (Alastcollection2(0) / longCollectionYears) * 100), 2)
+            If lblAvgCollectionsPer.Text = "100.00" Then lblAvgCollectionsPer.Text = "100"
             If Val(lblAvgCollectionsPer.Text) > 100 Then lblAvgCollectionsPer.Text = "100 +"
         End If
         ' Average net expenses divide the ten-year difference of expenses and fees by the number
