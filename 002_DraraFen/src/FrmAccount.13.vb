@@ -72,10 +72,10 @@ Partial Public Class FrmAccount
         Dim strDebtorRemarksStuff As String = ""
         Dim i As Long
 
-        ' A string compared with "" is greater whenever it has any characters at all. A note of
-        ' only spaces therefore also passes, and it adds a stamp and a separator around an empty
-        ' note body.
-        If txtNewNotes1.Text > "" Then
+        ' A string compared with "" is greater whenever it has any characters at all. The note is
+        ' stripped of all white space first, so a note of only spaces or blank lines adds no
+        ' stamp.
+        If txtNewNotes1.Text.Trim() > "" Then
             ' Builds the sixty-hyphen separator placed under each new note. The same Long i is
             ' reused by every quote-doubling loop below.
             For i = 1 To 60
