@@ -584,8 +584,8 @@ Partial Public Class FrmAccount
         txtD_State2.Enabled = True
         txtD_Zip2.Enabled = True
         CmdSwap2.Enabled = True
-        cmdDial11.Enabled = True
-        cmdDial21.Enabled = True
+        cmdDial12.Enabled = True
+        cmdDial22.Enabled = True
         cmdSend2.Enabled = True
         cmdCopy2.Enabled = True
 
