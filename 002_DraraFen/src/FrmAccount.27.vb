@@ -45,11 +45,13 @@ Partial Public Class FrmAccount
             ' between # delimiters as a date literal. Other text values have single quotes doubled
             ' so they stay inside their SQL string literals.
             strSQL = "SELECT Payment1.* FROM Payment1 WHERE HistoryDate = #" & m_strHistoryDate & "#"
+            strSQL = strSQL & " AND AccountNumber = ?"
             strSQL = strSQL & " AND OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
             ' Reopens the history connection when it is closed or broken, so Fill always gets a
             ' usable connection.
             If m_ConnectionH.State = ConnectionState.Closed Or m_ConnectionH.State = ConnectionState.Broken Then GetConnectionH()
             m_daDataAdapter = New System.Data.OleDb.OleDbDataAdapter(strSQL, m_ConnectionH)
+            m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@AccountNumber", m_strAccountNumber)
             ' A DataAdapter Fill adds to the rows already in the table. Clearing first keeps rows
             ' from the previous read from mixing with this result.
             m_recSelect1.Clear()
@@ -160,9 +162,9 @@ Partial Public Class FrmAccount
             ' default. Slot 5 is read only after this step, so it never receives a default.
             txtAccountType1.Text = "J"
             p_strAccountType = "J"
-            If txtAccountType2.Text = "" Then txtAccountType2.Text = "J"
-            If txtAccountType3.Text = "" Then txtAccountType3.Text = "J"
-            If txtAccountType4.Text = "" Then txtAccountType4.Text = "J"
+            If txtAccountType2.Text = "" And RdoCollection.Checked = False Then txtAccountType2.Text = "J"
+            If txtAccountType3.Text = "" And RdoCollection.Checked = False Then txtAccountType3.Text = "J"
+            If txtAccountType4.Text = "" And RdoCollection.Checked = False Then txtAccountType4.Text = "J"
             If RdoCollection.Checked = True Then
                 txtAccountType1.Text = "C"
                 p_strAccountType = "C"
