@@ -127,7 +127,7 @@ Partial Public Class FrmAccount
         ' both take the current-data branch.
         If m_strHistoryDate > "" Then
             strSQL = "SELECT Expenses.* FROM Expenses WHERE HistoryDate = ?"
-            strSQL = strSQL & " AND OnlineID = ?;"
+            strSQL = strSQL & " AND OnlineID = ? AND AccountNumber = ?;"
             ' The history connection is reopened only when it is closed or broken. Other states
             ' are used as they are.
             If m_ConnectionH.State = ConnectionState.Closed Or m_ConnectionH.State = ConnectionState.Broken Then
@@ -142,9 +142,10 @@ Partial Public Class FrmAccount
             ' this method is then skipped.
             m_daDataAdapter.SelectCommand.Parameters.Add("@HistoryDate", OleDbType.Date).Value = Date.Parse(m_strHistoryDate, System.Globalization.CultureInfo.InvariantCulture)
             ' OleDb fills "?" placeholders by position and ignores the parameter names, so
-            ' HistoryDate must be added before OnlineID to match the order of the two placeholders
-            ' in the SQL.
+            ' HistoryDate, OnlineID and AccountNumber must be added in the order of the
+            ' placeholders in the SQL.
             m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@OnlineID", p_strOnlineID(p_shoDataBase))
+            m_daDataAdapter.SelectCommand.Parameters.AddWithValue("@AccountNumber", m_strAccountNumber)
             ' Fill adds rows to whatever the table already holds. Without this Clear, rows from an
             ' earlier load would remain, and Rows(0) below could belong to another account.
             m_recSelect1.Clear()
