@@ -362,14 +362,15 @@ Partial Public Class FrmAccount
                 End If
             Next
         End If
-        shoCount = CShort(Val(txtPrincipalPerC1.Text))
+        Dim decPercent As Decimal
+        decPercent = CDec(Val(txtPrincipalPerC1.Text))
         If m_shoCPCount > 0 Then
             For shoCounter = 1 To m_shoCPCount
-                shoCount = shoCount + m_decPercentPrincipal(shoCounter)
+                decPercent = decPercent + CDec(m_decPercentPrincipal(shoCounter)) * 100
             Next shoCounter
         End If
-        shoCount = 100 - shoCount
-        lblYourPercent1.Text = "Your Percentage: " & Trim(CStr(shoCount)) & _
+        decPercent = 100 - decPercent
+        lblYourPercent1.Text = "Your Percentage: " & Trim(CStr(decPercent)) & _
             "%"
         If m_strAccountType = "S" Then
             TabLetters1.Hide()
