@@ -105,10 +105,9 @@ Partial Public Class FrmAccount
             WriteData()
 
             ' make sure debtordindex is on the right computers to sync
-            strNewName4Court = m_strNewIDNumber
             strWhichTable = "Debtorindex"
             strSQL = "DELETE FROM DranoRenRI"
-            strSQL = strSQL & " WHERE RecordID = '" & strNewName4Court & "'"
+            strSQL = strSQL & " WHERE RecordID = '" & m_strNewIDNumber & "'"
             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
             strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
             strSQL = strSQL & " AND (Tagged = '' OR Tagged IS NULL);"
@@ -119,7 +118,7 @@ Partial Public Class FrmAccount
             For shoP = 1 To p_shoOnlineUsers(p_shoDataBase)
                 strSQL = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable"
                 strSQL = strSQL & ") VALUES ("
-                strSQL = strSQL & "'" & strNewName4Court & "'"
+                strSQL = strSQL & "'" & m_strNewIDNumber & "'"
                 strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "'"
                 strSQL = strSQL & ", '" & p_strOnlineUsers(p_shoDataBase, shoP) & "'"
                 strSQL = strSQL & ", '" & strWhichTable & "'"
