@@ -92,11 +92,10 @@ Partial Public Class FrmAccount
             m_strSQL = strSql
             WriteData()
 
-            strRecordID = m_strNewIDNumber
             strWhichTable = "Debtorindex"
 
             strSql = "DELETE FROM DranoRenRI"
-            strSql = strSql & " WHERE RecordID = '" & strRecordID & "'"
+            strSql = strSql & " WHERE RecordID = '" & m_strNewIDNumber & "'"
             strSql = strSql & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
             strSql = strSql & " AND WhichTable = '" & strWhichTable & "'"
             strSql = strSql & " AND (Tagged = '' OR Tagged IS NULL);"
@@ -108,7 +107,7 @@ Partial Public Class FrmAccount
             For k = 1 To intOnlineUsers
                 strSql = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable"
                 strSql = strSql & ") VALUES ("
-                strSql = strSql & "'" & strRecordID & "'"
+                strSql = strSql & "'" & m_strNewIDNumber & "'"
                 strSql = strSql & ", '" & p_strOnlineID(p_shoDataBase) & "'"
                 strSql = strSql & ", '" & p_strOnlineUsers(p_shoDataBase, k) & "'"
                 strSql = strSql & ", '" & strWhichTable & "'"
