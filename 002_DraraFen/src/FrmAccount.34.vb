@@ -309,7 +309,7 @@ Partial Public Class FrmAccount
                 strSQL = strSQL & ", Notes = '" & m_strTxtNotes1 & "'"
                 strSQL = strSQL & ", PaymentStartDate = '" & txtPaymentStartDate1.Text & "'"
                 strSQL = strSQL & ", LetterReviewDate = '" & txtLetterReviewDate1.Text & "'"
-                strSQL = strSQL & ", WhoAssigned = '" & lblWhoAssigned.Text & "'"
+                strSQL = strSQL & ", WhoAssigned = '" & Replace(lblWhoAssigned.Text, "'", "''") & "'"
                 strSQL = strSQL & ", RecordStamp = '" & Now.ToUniversalTime & "'"
                 strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
                 strSQL = strSQL & " AND OnlineID = '" & RecoveryModule.p_strOnlineID(RecoveryModule.p_shoDataBase) & "';"
