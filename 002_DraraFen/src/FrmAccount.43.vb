@@ -64,7 +64,18 @@ Partial Public Class FrmAccount
         objWshNetwork = CreateObject("WScript.Network")
 
         '‘ Run the Printer Dialog to select printer and get the current printer
-        PrintDialog1.ShowDialog()
+        If (PrintDialog1.ShowDialog() <> DialogResult.OK) Then
+            Panel2.Visible = False
+
+            '‘ Disable The Timer
+            Timer4.Enabled = False
+
+            EnableButtons()
+
+            '‘ Set Cursor To Normal
+            Cursor.Current = Cursors.Default
+            Exit Sub
+        End If
 
         '‘ Set the Printer to Print the Document
         objWshNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
@@ -553,7 +564,7 @@ Partial Public Class FrmAccount
         '‘ Check For Debtor Payment
         '‘ Checks If The Payment Is The Same Then Automatically Recorded
         '‘ Updates The Current Payments If The Debtor Payment Changed.
-        If strPayment(6) = "$0.00" And shoChangeRate(1) = 0 Then
+        If strPayment(6) = "$0.00" And shoChangeRate(6) = 0 Then
             UpdatePayments()
         Else
             '‘ Compute the Savings
