@@ -503,7 +503,7 @@ Partial Public Class FrmAccount
         lblOwedCreditorFees1.Text = FormatCurrency(decCreditorFees)
         lblOwedCreditorFees2.Text = FormatCurrency(decCreditorFees)
         decOwedTotals = decCreditorFees
-        strCreditorFees = Val(txtOJCFeesPerC1.Text) + decCPPercentCreditorFees
+        strCreditorFees = Val(txtOJCFeesPerC1.Text) + (decCPPercentCreditorFees * 100)
         decCreditorFees = decCreditorFees * strCreditorFees / 100
         lblCreditorTotals2.Text = FormatCurrency(decCreditorFees)
         decCreditorTotals += decCreditorFees
@@ -523,7 +523,7 @@ Partial Public Class FrmAccount
         lblOwedCourtCosts1.Text = FormatCurrency(decCreditorFees)
         lblOwedCourtCosts2.Text = lblOwedCourtCosts1.Text
         decOwedTotals += decCreditorFees
-        strCreditorFees = Val(txtCostsPerC1.Text) + decCPPercentCourtCosts
+        strCreditorFees = Val(txtCostsPerC1.Text) + (decCPPercentCourtCosts * 100)
         decCreditorFees = decCreditorFees * strCreditorFees / 100
         lblCreditorTotals3.Text = FormatCurrency(decCreditorFees)
         decCreditorTotals += decCreditorFees
@@ -695,7 +695,7 @@ Partial Public Class FrmAccount
         ' plus interest.
         m_decBalance(0) += decOwedTotals
 
-        strCreditorFees = Val(txtPrincipalPerC1.Text) + decCPPercentPrincipal
+        strCreditorFees = Val(txtPrincipalPerC1.Text) + (decCPPercentPrincipal * 100)
         decPrincipal = m_decInterestOwed(0) + m_decPrincipalOwed(0)
         decPrincipal = decPrincipal * strCreditorFees / 100
         decCreditorTotals += decPrincipal
@@ -861,7 +861,7 @@ Partial Public Class FrmAccount
         If lblOwedCreditor2.Text = "($0.01)" Then lblOwedCreditor2.Text = "$0.00"
         If lblOwedCreditor3.Text = "($0.01)" Then lblOwedCreditor3.Text = "$0.00"
         ' DateOwed is reset to today whenever nothing is owed.
-        If lblOwedCreditor1.Text = "$0.00" Then txtDateOwed.Text = Today
+        If lblOwedCreditor1.Text = "$0.00" And lblOwedCreditor2.Text = "$0.00" Then txtDateOwed.Text = Today
         ' The combined total is recomputed from the two labels after the "($0.01)" clean-up, so it
         ' matches what is displayed.
         lblOwedCreditor3.Text = FormatCurrency(Str(CDec(lblOwedCreditor1.Text) + CDec(lblOwedCreditor2.Text)))
