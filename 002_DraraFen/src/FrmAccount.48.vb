@@ -269,8 +269,7 @@ DoubleClickExit:
         l_strWork = Trim(txtLetterName1.Text)
 
         ' Doubles each single quote so the name can sit inside the SQL literal below, e.g. O'Neil
-        ' becomes O''Neil. Writing it back to the text box fires TextChanged and sets the changed
-        ' flag, which the reset near the end of this method clears again.
+        ' becomes O''Neil. The text box keeps the name as typed.
         If InStr(l_strWork, "'") > 0 Then
             l_strNewText = ""
             For l_lngCount = 1 To Len(l_strWork)
@@ -280,7 +279,7 @@ DoubleClickExit:
                 End If
                 l_strNewText = l_strNewText & l_strOldText
             Next l_lngCount
-            txtLetterName1.Text = l_strNewText
+            l_strWork = l_strNewText
         End If
 
         Dim l_strNewPath As String
@@ -292,8 +291,9 @@ DoubleClickExit:
         NewIDNumber()
         ' Position of the last dot minus one, so Right keeps the dot and the extension. For
         ' C:\a\Lease.pdf (length 14, last dot at 11), the place is 10 and the ending is ".pdf".
-        ' With no dot, InStrRev gives 0 and the whole path becomes the ending.
+        ' With no dot in the file name itself, the ending is empty.
         Dim l_intPlace As Short = InStrRev(lblLetterPath1.Text, ".") - 1
+        If l_intPlace < InStrRev(Replace(lblLetterPath1.Text, "/", "\"), "\") Then l_intPlace = Len(lblLetterPath1.Text)
         Dim l_strNewEnd As String
         l_strNewEnd = Microsoft.VisualBasic.Strings.Right(lblLetterPath1.Text,
                                              Len(lblLetterPath1.Text) - l_intPlace)
@@ -312,8 +312,12 @@ DoubleClickExit:
             ' Copies only to a name not already taken. File.Copy without overwrite would throw if
             ' the target existed.
             If Not (System.IO.File.Exists(l_strNewPath)) Then
-                System.IO.File.Copy(l_strOldPath, l_strNewPath)
-                l_shoCopyOK = 1
+                Try
+                    System.IO.File.Copy(l_strOldPath, l_strNewPath)
+                    l_shoCopyOK = 1
+                Catch ex As System.IO.IOException
+                    l_shoCopyOK = 0
+                End Try
             End If
         End If
 
@@ -323,7 +327,7 @@ DoubleClickExit:
             l_strSQL = l_strSQL & " (DocName, OnlineDocName, AddedOn, OnlineID,"
             l_strSQL = l_strSQL & " AccountNumber, RecordStamp, RecordID, RestrictedDoc"
             l_strSQL = l_strSQL & ") VALUES ("
-            l_strSQL = l_strSQL & "'" & Trim(txtLetterName1.Text) & "'"
+            l_strSQL = l_strSQL & "'" & l_strWork & "'"
             l_strSQL = l_strSQL & ", '" & m_strNewIDNumber & l_strNewEnd & "'"
             ' The local time is converted to text in the current culture's format. RecordStamp
             ' below is UTC.
@@ -375,14 +379,13 @@ DoubleClickExit:
 
         End If
 
-        ' Shown when the source file is missing or the target name is already taken.
+        ' Shown when the source file is missing, the target name is already taken, or the copy fails.
         If l_shoCopyOK = 0 Then
             MsgBox("Unable to save document: " & l_strOldPath & ". Make sure the document is not open and try again.")
         End If
 
 
-        ' Runs whether or not the copy happened. It also clears the flag set by the quote doubling
-        ' above.
+        ' Runs whether or not the copy happened.
         m_shoLetterChanged1 = 0
         cmdLetterSave1.Enabled = False
 
@@ -423,6 +426,7 @@ DoubleClickExit:
     Handles txtGarnishDays.Leave
 
         If txtStartDate.Text > "" And txtGarnishDays.Text > "" Then
+            Try
             Dim l_shoGarnishDays As Short
             ' Val reads only the leading number: "45abc" gives 45 and "abc" gives 0, so the end
             ' date equals the start date. Values outside the Short range throw.
@@ -434,6 +438,11 @@ DoubleClickExit:
             ' earlier date. A date-only start has no time part, so only the date is shown.
             l_datEndGarnish = DateAdd(DateInterval.Day, l_shoGarnishDays, l_datStartGarnish)
             txtEndDate.Text = l_datEndGarnish
+            Catch ex As InvalidCastException
+                ' Text that is not a date leaves the end date as it is.
+            Catch ex As OverflowException
+                ' A day count out of range leaves the end date as it is.
+            End Try
         End If
 
     End Sub
