@@ -21,7 +21,7 @@ Partial Public Class FrmAccount
         End If
         Dim objWSHNetwork As Object
         objWSHNetwork = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         objWSHNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
         'remove all records from payment2 file
         strSQL = "DELETE Payment2.* FROM Payment2;"
@@ -106,12 +106,12 @@ Partial Public Class FrmAccount
                 strSQL = strSQL & " Court_Costs, AppInterest, Tagged, OnlineID"
                 strSQL = strSQL & ") VALUES ("
                 strSQL = strSQL & "'" & strAccountNumber & "'" '1
-                strSQL = strSQL & ", '" & strPaymentDate(lngCount) & "'" '2
-                strSQL = strSQL & ", '" & strPayment(lngCount) & "'" '3
-                strSQL = strSQL & ", '" & strRebate(lngCount) & "'" '4
-                strSQL = strSQL & ", '" & strRecoveryFees(lngCount) & "'" '5
-                strSQL = strSQL & ", '" & strOJCFees(lngCount) & "'" '6
-                strSQL = strSQL & ", '" & strCourtCosts(lngCount) & "'" '7
+                strSQL = strSQL & ", '" & Replace(strPaymentDate(lngCount), "'", "''") & "'" '2
+                strSQL = strSQL & ", '" & Replace(strPayment(lngCount), "'", "''") & "'" '3
+                strSQL = strSQL & ", '" & Replace(strRebate(lngCount), "'", "''") & "'" '4
+                strSQL = strSQL & ", '" & Replace(strRecoveryFees(lngCount), "'", "''") & "'" '5
+                strSQL = strSQL & ", '" & Replace(strOJCFees(lngCount), "'", "''") & "'" '6
+                strSQL = strSQL & ", '" & Replace(strCourtCosts(lngCount), "'", "''") & "'" '7
                 strSQL = strSQL & ", '" & m_decAppInterest(lngCount) & "', '1'" '8
                 strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "');"
                 With m_ConnectionW 'In case connection gets locked
@@ -257,7 +257,7 @@ Err_print:
 
         Dim objWSHNetwork As Object
         objWSHNetwork = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         objWSHNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
         'remove all records from LF file
         strSQL = "DELETE DebtorIndex.* FROM DebtorIndex;"
