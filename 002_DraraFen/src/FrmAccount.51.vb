@@ -197,6 +197,9 @@ Partial Public Class FrmAccount
                 strPercentPrincipal = Trim(m_recSelectPrint.Rows(lngRowCtr).Item("PercentPrincipal").ToString)
                 strPercentCreditorFees = Trim(m_recSelectPrint.Rows(lngRowCtr).Item("PercentCreditorFees").ToString)
                 strPercentCourtCosts = Trim(m_recSelectPrint.Rows(lngRowCtr).Item("PercentCourtCosts").ToString)
+                If strAmount = "" Then strAmount = "$0.00"
+                If strCourtCost = "" Then strCourtCost = "$0.00"
+                If strOJCFees = "" Then strOJCFees = "$0.00"
                 CheckAccount()
                 strSQL = "DELETE FROM Judgment WHERE AccountNumber = '" & strAccountNumber & "'"
                 strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
@@ -494,22 +497,22 @@ Partial Public Class FrmAccount
                         strSQL = strSQL & ", '" & CStr(CDec(strOweTotal)) & "'"
                         strSQL = strSQL & ", '" & CStr(CDec(strPaidTotal)) & "'"
                         strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblTotalInterest.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblInterestPaid2Date.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblPrincipalPaid2Date.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblTotalPayments.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblCostsFeesExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjCostsFeesExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblCostsExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjCostsExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblOwedCostsFeesExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjOwedCostsFeesExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblOwedCostsExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjOwedCostsExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblPaidCostsFeesExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjPaidCostsFeesExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblPaidCostsExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjPaidCostsExpenses.Text), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "GrossInterest", lblTotalInterest.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "InterestPaid2Date", lblInterestPaid2Date.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "PrincipalPaid2Date", lblPrincipalPaid2Date.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "TotalPayments", lblTotalPayments.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "CostsFeesExpenses", lblCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "AdjCostsFeesExpenses", lblAdjCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "CostsExpenses", lblCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "AdjCostsExpenses", lblAdjCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "OwedCostsFeesExpenses", lblOwedCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "AdjOwedCostsFeesExpenses", lblAdjOwedCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "OwedCostsExpenses", lblOwedCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "AdjOwedCostsExpenses", lblAdjOwedCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "PaidCostsFeesExpenses", lblPaidCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "AdjPaidCostsFeesExpenses", lblAdjPaidCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "PaidCostsExpenses", lblPaidCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngRowCtr1, "AdjPaidCostsExpenses", lblAdjPaidCostsExpenses.Text, strAccountNumber)
                         strSQL = strSQL & ");"
                         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                             GetConnectionW()
