@@ -185,12 +185,12 @@ Partial Public Class FrmAccount
             strSQL = strSQL & ", '" & UCase(m_strCOUNTY) & "'"
             strSQL = strSQL & ", '" & m_strSTATE & "'"
             strSQL = strSQL & ", '" & UCase(m_strSTATE) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strAmount)) & "'"
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strAmount)
             strSQL = strSQL & ", '" & strAwardDate & "'"
             strSQL = strSQL & ", '" & strInterestDate & "'"
             strSQL = strSQL & ", '" & strAPR & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCourtCost)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strOJCFees)) & "'"
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCourtCost)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strOJCFees)
             strSQL = strSQL & ", '" & strJC_Fee & "'"
             strSQL = strSQL & ", '" & strMY_FEE & "'"
             strSQL = strSQL & ", '" & strCreditorID & "'"
@@ -216,8 +216,8 @@ Partial Public Class FrmAccount
                 strSQL = strSQL & ", False"
             End If
             strSQL = strSQL & ", '" & strAccountStatus & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCollected)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCourtOrderedPayment)) & "'"
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCollected)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCourtOrderedPayment)
             strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "');"
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -316,12 +316,12 @@ Partial Public Class FrmAccount
             strSQL = strSQL & " PaidCostsExpenses, AdjPaidCostsExpenses"
             strSQL = strSQL & ") VALUES ("
             strSQL = strSQL & "'" & m_strAccountNumber & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentPrincipal)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentInterest)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentRecoveryFees)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentOJCFees)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentCourtCosts)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentBalance)) & "'"
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentPrincipal)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentInterest)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentRecoveryFees)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentOJCFees)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentCourtCosts)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentBalance)
             strSQL = strSQL & ", '" & strPerDiem & "'"
             strSQL = strSQL & ", '" & strInterestStartDate & "'"
             If strLastDate1 > "" Then
@@ -349,42 +349,42 @@ Partial Public Class FrmAccount
             Else
                 strSQL = strSQL & ", NULL"
             End If
-            strSQL = strSQL & ", '" & CDec(strLastPayment1) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastPayment2) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastPayment3) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastPayment4) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastPayment5) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRebate1) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRebate2) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRebate3) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRebate4) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRebate5) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRecoveryFees1) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRecoveryFees2) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRecoveryFees3) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRecoveryFees4) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastRecoveryFees5) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCreditorFees1) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCreditorFees2) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCreditorFees3) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCreditorFees4) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCreditorFees5) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCourtCosts1) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCourtCosts2) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCourtCosts3) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCourtCosts4) & "'"
-            strSQL = strSQL & ", '" & CDec(strLastCourtCosts5) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strLastInterestOwed)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strLastPrincipalOwed)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strLastCourtOwed)) & "'"
-            strSQL = strSQL & ", '" & CDec(strSavedPayments) & "'"
-            strSQL = strSQL & ", '" & CDec(strSavedRebates) & "'"
-            strSQL = strSQL & ", '" & CDec(strSavedRecoveryFees) & "'"
-            strSQL = strSQL & ", '" & CDec(strSavedCreditorFees) & "'"
-            strSQL = strSQL & ", '" & CDec(strSavedCourtCosts) & "'"
-            strSQL = strSQL & ", '" & CDec(strSavedInterest) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strOweTotal)) & "'"
-            strSQL = strSQL & ", '" & FormatCurrency(CDec(strPaidTotal)) & "'"
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastPayment1)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastPayment2)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastPayment3)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastPayment4)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastPayment5)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRebate1)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRebate2)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRebate3)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRebate4)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRebate5)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRecoveryFees1)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRecoveryFees2)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRecoveryFees3)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRecoveryFees4)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastRecoveryFees5)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCreditorFees1)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCreditorFees2)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCreditorFees3)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCreditorFees4)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCreditorFees5)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCourtCosts1)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCourtCosts2)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCourtCosts3)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCourtCosts4)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strLastCourtCosts5)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strLastInterestOwed)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strLastPrincipalOwed)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strLastCourtOwed)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strSavedPayments)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strSavedRebates)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strSavedRecoveryFees)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strSavedCreditorFees)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strSavedCourtCosts)
+            strSQL = strSQL & ", " & SqlDecimalOrNull(strSavedInterest)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strOweTotal)
+            strSQL = strSQL & ", " & SqlCurrencyOrNull(strPaidTotal)
             strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "'"
             strSQL = strSQL & ", '" & FormatCurrency(CDec(lblTotalInterest.Text)) & "'"
             strSQL = strSQL & ", '" & FormatCurrency(CDec(lblInterestPaid2Date.Text)) & "'"
@@ -473,6 +473,16 @@ Partial Public Class FrmAccount
             Next
         End If
     End Sub
+
+    Private Function SqlCurrencyOrNull(ByVal strValue As String) As String
+        If strValue > "" Then Return "'" & FormatCurrency(CDec(strValue)) & "'"
+        Return "NULL"
+    End Function
+
+    Private Function SqlDecimalOrNull(ByVal strValue As String) As String
+        If strValue > "" Then Return "'" & CDec(strValue) & "'"
+        Return "NULL"
+    End Function
 #End Region
 
 End Class
