@@ -163,6 +163,9 @@ Partial Public Class FrmAccount
                 strPercentPrincipal = Trim(m_recSelectPrint.Rows(lngCount1)("PercentPrincipal").ToString)
                 strPercentCreditorFees = Trim(m_recSelectPrint.Rows(lngCount1)("PercentCreditorFees").ToString)
                 strPercentCourtCosts = Trim(m_recSelectPrint.Rows(lngCount1)("PercentCourtCosts").ToString)
+                If recLengthA = "" Then recLengthA = "$0.00"
+                If recLengthC = "" Then recLengthC = "$0.00"
+                If recLengthAFees = "" Then recLengthAFees = "$0.00"
                 ' CheckAccount runs between loading the judgment fields into the m_str members and
                 ' building the insert from them. Values it leaves in those members are the ones
                 ' stored.
@@ -222,7 +225,7 @@ Partial Public Class FrmAccount
                 strSQL = strSQL & ", '" & Replace(UCase(m_strCOUNTY), "'", "''") & "'"
                 strSQL = strSQL & ", '" & Replace(m_strSTATE, "'", "''") & "'"
                 strSQL = strSQL & ", '" & Replace(UCase(m_strSTATE), "'", "''") & "'"
-                ' Amount, CourtCost and OJCFees get no empty fallback. An empty or non-numeric
+                ' An empty Amount, CourtCost or OJCFees was set to "$0.00" above. A non-numeric
                 ' value makes CDec throw, and by then the delete for this account has already run.
                 ' FormatCurrency follows the current culture: 1234.5 becomes "$1,234.50" under a
                 ' US culture.
@@ -415,7 +418,7 @@ Partial Public Class FrmAccount
                         strSQL = strSQL & " PaidCostsExpenses, AdjPaidCostsExpenses"
                         strSQL = strSQL & ") VALUES ("
                         ' There are 67 columns and 67 values, matched by position. The sixteen
-                        ' label values follow OnlineID in the order their columns are listed.
+                        ' total values follow OnlineID in the order their columns are listed.
                         strSQL = strSQL & "'" & Replace(strAccountNumber, "'", "''") & "'"
                         strSQL = strSQL & ", '" & FormatCurrency(CDec(recLengthCP)) & "'"
                         strSQL = strSQL & ", '" & FormatCurrency(CDec(recLengthCI)) & "'"
@@ -502,22 +505,22 @@ Partial Public Class FrmAccount
                         strSQL = strSQL & ", '" & FormatCurrency(CDec(recLengthSaPt2)) & "'"
                         strSQL = strSQL & ", '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "'"
                         'Add Additional New Fields To Update
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblTotalInterest.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblInterestPaid2Date.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblPrincipalPaid2Date.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblTotalPayments.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblCostsFeesExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjCostsFeesExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblCostsExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjCostsExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblOwedCostsFeesExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjOwedCostsFeesExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblOwedCostsExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjOwedCostsExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblPaidCostsFeesExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjPaidCostsFeesExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblPaidCostsExpenses.Text)) & "'"
-                        strSQL = strSQL & ", '" & FormatCurrency(CDec(lblAdjPaidCostsExpenses.Text)) & "'"
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "GrossInterest", lblTotalInterest.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "InterestPaid2Date", lblInterestPaid2Date.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "PrincipalPaid2Date", lblPrincipalPaid2Date.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "TotalPayments", lblTotalPayments.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "CostsFeesExpenses", lblCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "AdjCostsFeesExpenses", lblAdjCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "CostsExpenses", lblCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "AdjCostsExpenses", lblAdjCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "OwedCostsFeesExpenses", lblOwedCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "AdjOwedCostsFeesExpenses", lblAdjOwedCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "OwedCostsExpenses", lblOwedCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "AdjOwedCostsExpenses", lblAdjOwedCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "PaidCostsFeesExpenses", lblPaidCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "AdjPaidCostsFeesExpenses", lblAdjPaidCostsFeesExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "PaidCostsExpenses", lblPaidCostsExpenses.Text, strAccountNumber)
+                        strSQL = strSQL & ", " & Payment1Total(lngCount2, "AdjPaidCostsExpenses", lblAdjPaidCostsExpenses.Text, strAccountNumber)
                         strSQL = strSQL & ");"
                         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
                         m_strErrorLine = CStr(New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber)
@@ -601,4 +604,17 @@ Partial Public Class FrmAccount
             Next lngCount2
         End If
     End Sub
+
+    ' The open account takes its totals from the form; any other account keeps the totals
+    ' stored in its own Payment1 row.
+    Private Function Payment1Total(ByVal lngRow As Long, ByVal strColumn As String, ByVal strLabel As String, ByVal strAccountNumber As String) As String
+        Dim strValue As String
+        If strAccountNumber = m_strAccountNumber Then
+            strValue = strLabel
+        Else
+            strValue = Trim(m_recSelectP.Rows(lngRow)(strColumn).ToString)
+            If strValue = "" Then strValue = "$0.00"
+        End If
+        Return "'" & FormatCurrency(CDec(strValue)) & "'"
+    End Function
 End Class
