@@ -244,6 +244,11 @@ Partial Public Class FrmAccount
                     strAccountStatus = Trim(m_recSelectPrint.Rows(RS)("AccountStatus").ToString)
                     strCollected = Trim(m_recSelectPrint.Rows(RS)("Collected").ToString)
                     strCourtOrderedPayment = Trim(m_recSelectPrint.Rows(RS)("CourtOrderedPayment").ToString)
+                    If strJudgmentAmount = "" Then strJudgmentAmount = "0"
+                    If strCourtCost = "" Then strCourtCost = "0"
+                    If strOJCFees = "" Then strOJCFees = "0"
+                    If strCollected = "" Then strCollected = "0"
+                    If strCourtOrderedPayment = "" Then strCourtOrderedPayment = "0"
 
                     CheckAccount()
 
@@ -594,22 +599,22 @@ Partial Public Class FrmAccount
                     strSQL = strSQL & ", '" & strOweTotal & "'"
                     strSQL = strSQL & ", '" & strPaidTotal & "'"
                     strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblTotalInterest.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblInterestPaid2Date.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblPrincipalPaid2Date.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblTotalPayments.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblCostsFeesExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblAdjCostsFeesExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblCostsExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblAdjCostsExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblOwedCostsFeesExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblAdjOwedCostsFeesExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblOwedCostsExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblAdjOwedCostsExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblPaidCostsFeesExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblAdjPaidCostsFeesExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblPaidCostsExpenses.Text) & "'"
-                    strSQL = strSQL & ", '" & FormatCurrency(lblAdjPaidCostsExpenses.Text) & "'"
+                    strSQL = strSQL & ", " & Payment1Total(I2, "GrossInterest", lblTotalInterest.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "InterestPaid2Date", lblInterestPaid2Date.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "PrincipalPaid2Date", lblPrincipalPaid2Date.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "TotalPayments", lblTotalPayments.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "CostsFeesExpenses", lblCostsFeesExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "AdjCostsFeesExpenses", lblAdjCostsFeesExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "CostsExpenses", lblCostsExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "AdjCostsExpenses", lblAdjCostsExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "OwedCostsFeesExpenses", lblOwedCostsFeesExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "AdjOwedCostsFeesExpenses", lblAdjOwedCostsFeesExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "OwedCostsExpenses", lblOwedCostsExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "AdjOwedCostsExpenses", lblAdjOwedCostsExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "PaidCostsFeesExpenses", lblPaidCostsFeesExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "AdjPaidCostsFeesExpenses", lblAdjPaidCostsFeesExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "PaidCostsExpenses", lblPaidCostsExpenses.Text, strAccountNumber)
+                    strSQL = strSQL & ", " & Payment1Total(I2, "AdjPaidCostsExpenses", lblAdjPaidCostsExpenses.Text, strAccountNumber)
                     strSQL = strSQL & ");"
 
                     If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
