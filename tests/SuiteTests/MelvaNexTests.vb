@@ -94,6 +94,23 @@ Public Class MelvaNexTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Export_fills_the_four_debtor_slots_of_an_account_with_five_debtors()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Creditors (idnumber, C_CreditorsIDName, active_creditor, OnlineID) VALUES ('CR1', 'Acme', 1, 'ONLINE1'); " &
+                  "INSERT INTO Judgment (AccountNumber, CreditorID, CaseNumber, AccountSubStatus, OnlineID) VALUES ('A1', 'CR1', 'CV-1', 'Open', 'ONLINE1'); " &
+                  "INSERT INTO DebtorIndex (AccountNumber, IdNumber, OnlineID) VALUES ('A1', 'D1', 'ONLINE1'), ('A1', 'D2', 'ONLINE1'), ('A1', 'D3', 'ONLINE1'), ('A1', 'D4', 'ONLINE1'), ('A1', 'D5', 'ONLINE1'); " &
+                  "INSERT INTO Debtors (IdNumber, D_Last_Name, OnlineID) VALUES ('D1', 'Doe', 'ONLINE1'), ('D4', 'Roe', 'ONLINE1'), ('D5', 'Poe', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "Export")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmExport)
+                f.cboActiveCreditor1.SelectedIndex = 0
+                MelvaNexStart.Click(f.cmdPopList)
+                MelvaNexStart.Click(f.cmdCreateMailMerge)
+                Assert.Equal("A1|Doe|Roe", d.Sql(MelvaNexStart.W, "SELECT AccountNumber, Debtor1LastName, Debtor4LastName FROM GetExport"))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>The creditor, user, debt pool and collection type that Import picks.</summary>
     Private Const ImportChoices As String = "INSERT INTO Creditors (idnumber, C_CreditorsIDName, active_creditor, OnlineID) VALUES ('CR1', 'Acme', 1, 'ONLINE1'); " &
         "INSERT INTO Users (UserName, OnlineID) VALUES ('admin', 'ONLINE1'); INSERT INTO DebtPools (DebtPool, OnlineID) VALUES ('Pool A', 'ONLINE1'); " &
@@ -160,6 +177,29 @@ Public Class MelvaNexTests
                 checkAndImport()
                 Assert.Equal("X100|Baker|Cara|4105550101|" & vbLf & "X101|Diaz|Eli|4105550202|" & vbLf & "X102|Ford|Gia|4105550303|",
                              d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, D_Last_Name, D_First_Name, D_Phone1, D_Phone2 FROM Debtors INNER JOIN DebtorIndex ON Debtors.IdNumber = DebtorIndex.IdNumber ORDER BY AccountNumber"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Import_files_debtor_2_with_his_own_e_mail_and_a_non_date_interest_date_as_the_account_date()
+        Using d As New DataFolder()
+            d.Sql("C:\DraraFen\XMLImport.mdb", "ALTER TABLE XMLImport ADD Acct TEXT; ALTER TABLE XMLImport ADD Balance TEXT; ALTER TABLE XMLImport ADD Opened TEXT; ALTER TABLE XMLImport ADD Since TEXT; " &
+                  "ALTER TABLE XMLImport ADD Who TEXT; ALTER TABLE XMLImport ADD Mail TEXT; ALTER TABLE XMLImport ADD Who2 TEXT; ALTER TABLE XMLImport ADD Mail2 TEXT; " &
+                  "INSERT INTO XMLImport (Acct, Balance, Opened, Since, Who, Mail, Who2, Mail2) VALUES ('X1', '10', '3/4/2021', 'n/a', 'Baker, Cara', 'cara@example.com', 'Baker, Dan', 'dan@example.com')")
+            d.Sql(MelvaNexStart.Main, ImportChoices)
+            Using m As New MelvaNexStart(d, "Import")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmImport)
+                m.Answer = DialogResult.Yes
+                MelvaNexStart.Click(f.cmdStart)
+                f.cboField05.SelectedItem = "Since"
+                f.cboField19.SelectedItem = "Who"
+                f.cboField31.SelectedItem = "Mail"
+                f.cboField38.SelectedItem = "Who2"
+                f.cboField50.SelectedItem = "Mail2"
+                Import(f)
+                Assert.Equal("X1|3/4/2021", d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, InterestDate FROM Judgment"))
+                Assert.Equal("Cara|cara@example.com" & vbLf & "Dan|dan@example.com", d.Sql(MelvaNexStart.Main, "SELECT D_First_Name, D_EMAIL FROM Debtors ORDER BY D_First_Name"))
             End Using
         End Using
     End Sub
@@ -302,6 +342,22 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
+    Public Sub Preferences_a_motion_type_named_with_a_hash_is_deleted()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO MotionTypes (MotionName, RecordID, OnlineID) VALUES ('Motion #2', 'M1', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                f.lstMotionTypes.SelectedIndex = 0
+                MelvaNexStart.MouseClick(f.lstMotionTypes)
+                m.Answer = DialogResult.Yes
+                MelvaNexStart.Click(f.cmdDeleteMotionTypes)
+                Assert.Equal("0", d.Sql(MelvaNexStart.Main, "SELECT COUNT(*) FROM MotionTypes"))
+                Assert.Empty(f.lstMotionTypes.Items)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Preferences_document_folders_are_kept_per_company()
         Using d As New DataFolder(), m As New MelvaNexStart(d, "Preferences")
             Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
@@ -355,6 +411,32 @@ Public Class MelvaNexTests
                 Assert.Equal("acme1|pw9", d.Sql(MelvaNexStart.Main, "SELECT UserName, CPassword FROM Creditors"))
                 Assert.Equal("OHARA", d.Sql(MelvaNexStart.Main, "SELECT CompanyUser FROM PreferencesOther"))
                 Assert.Equal("OHARA", d.Sql(MelvaNexStart.Rps, "SELECT CompanyUser FROM RPSUsers"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_client_watch_edits_refused_on_leaving_stay_open()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Creditors (IdNumber, C_CreditorsIDName, OnlineID) VALUES ('CR1', 'Acme', 'ONLINE1'), ('CR2', 'Beta', 'ONLINE1'); " &
+                  "INSERT INTO PreferencesOther (OnlineID) VALUES ('ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                d.Sql(MelvaNexStart.Rps, "UPDATE RPSUsers SET CompanyID = 'ONLINE1'")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                MelvaNexStart.Click(f.cmdCreditorsWithOut)
+                f.lstAccess.SelectedIndex = f.lstAccess.FindString("Acme")
+                MelvaNexStart.MouseClick(f.lstAccess)
+                MelvaNexStart.Type(f.txtCompanyUser, "OHARA")
+                MelvaNexStart.Type(f.txtClientUser, "acme1")
+                MelvaNexStart.Type(f.txtClientPass, "pw-9")
+                m.Answer = DialogResult.Yes
+                f.lstAccess.SelectedIndex = f.lstAccess.FindString("Beta")
+                MelvaNexStart.MouseClick(f.lstAccess)
+                Assert.Contains("You can only use A - Z and 0 - 9", m.Messages.Last())
+                Assert.Equal("Acme|acme1", f.lblClientName.Text & "|" & f.txtClientUser.Text)
+                MelvaNexStart.Type(f.txtClientPass, "pw9")
+                MelvaNexStart.Click(f.cmdSave1)
+                Assert.Equal("acme1|pw9", d.Sql(MelvaNexStart.Main, "SELECT UserName, CPassword FROM Creditors WHERE IdNumber = 'CR1'"))
             End Using
         End Using
     End Sub
@@ -503,6 +585,30 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
+    Public Sub MarylandData_a_record_without_an_award_date_loads()
+        Using d As New DataFolder()
+            d.Sql("online/appdata.db", "INSERT INTO MarylandDataGarrinix (JCName, JDName, CaseNumber) VALUES ('ACME BANK', 'DOE JOHN', 'SP-1'); " &
+                  "INSERT INTO MarylandDataClient (JCName, JDName, CaseNumber, MultiJudgment) VALUES ('ALPHA', 'A', 'SP-2', 'True')")
+            Using m As New MelvaNexStart(d, "MDMenu", "J212086A28A20115A22A34X61QD70Q8NSK")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmMDMenu)
+                MelvaNexStart.Type(f.txtSearch, "AC")
+                MelvaNexStart.Click(f.cmdSearch)
+                f.lstMain.SelectedIndex = 0
+                MelvaNexStart.MouseClick(f.lstMain, True)
+                Assert.Equal("SP-1|", f.txtCaseNumber.Text & "|" & f.txtAwardDate.Text)
+                MelvaNexStart.Click(f.cmdSolicitation)
+                Dim r = MelvaNexStart.WaitFor(Function() Application.OpenForms.OfType(Of MelvaNex.FrmMDRecords).FirstOrDefault(Function(x) x.Visible))
+                MelvaNexStart.Pump(300)
+                MelvaNexStart.Type(r.txtSearch, "10")
+                MelvaNexStart.Click(r.cmdSearch)
+                r.lstMain.SelectedIndex = 0
+                MelvaNexStart.MouseClick(r.lstMain, True)
+                Assert.Equal("SP-2|", r.txtCaseNumber.Text & "|" & r.txtAwardDate.Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Statistics_annual_recovery_puts_payments_in_their_year_less_all_fees()
         Using d As New DataFolder()
             Dim today As String = Date.Today.ToString("yyyy-MM-dd") & " 00:00:00"
@@ -602,6 +708,31 @@ Public Class MelvaNexTests
                 MelvaNexStart.Click(f.cmdDeletePool)
                 Assert.Equal("Main", d.Sql(MelvaNexStart.Main, "SELECT group_concat(DebtPool) FROM DebtPools"))
                 Assert.Equal("Main", d.Sql(MelvaNexStart.Main, "SELECT DebtPool FROM Judgment"))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_a_cleared_state_keeps_its_accounts_and_cancel_puts_swapped_states_back()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO PreferencesOther (State1, State2, OnlineID) VALUES ('MD', 'VA', 'ONLINE1'); " &
+                  "INSERT INTO Payment1 (AccountNumber, StateName, OnlineID) VALUES ('A1', 'MD', 'ONLINE1'), ('A2', 'VA', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                Dim leave = Sub(c As TextBox, s As String)
+                                c.Text = s
+                                GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+                            End Sub
+                Dim states = Function() d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, StateName FROM Payment1 ORDER BY 1")
+                leave(f.txtState2, "")
+                Assert.Equal("A1|MD" & vbLf & "A2|VA", states())
+                leave(f.txtState2, "VA")
+                leave(f.txtState1, "DC")
+                leave(f.txtState2, "MD")
+                leave(f.txtState1, "VA")
+                Assert.Equal("A1|VA" & vbLf & "A2|MD", states())
+                MelvaNexStart.Click(f.CmdCancel)
+                Assert.Equal("A1|MD" & vbLf & "A2|VA", states())
             End Using
         End Using
     End Sub
