@@ -271,10 +271,12 @@ Public Class FrmAccountTests
         f.txtD_FIRST_NAME1.Text = "Jane"
         Click(f.cmdAddNewCreditor1)
         f.txtC_CreditorsIDName1.Text = "Acme Bank"
+        f.txtNewNotes1.Text = "  " & vbNewLine
         f.CmdSave.PerformClick()
         Dim creditor As String = Online("SELECT IdNumber FROM Creditors WHERE C_CreditorsIDName = 'Acme Bank'")
-        ' The calling list's LastDate and RecNum are left alone by a save from the menu.
-        Assert.Equal("Doe|Jane|| A600|" & debtor & " " & creditor, Online("SELECT D_LAST_NAME, D_FIRST_NAME, LastDate, RecNum FROM Debtors WHERE IdNumber = '" & debtor & "'") & " " &
+        ' The calling list's LastDate and RecNum are left alone by a save from the menu, and a
+        ' blank note stamps nothing into the remarks.
+        Assert.Equal("Doe|Jane||| A600|" & debtor & " " & creditor, Online("SELECT D_LAST_NAME, D_FIRST_NAME, LastDate, RecNum, Remarks FROM Debtors WHERE IdNumber = '" & debtor & "'") & " " &
                      Online("SELECT AccountNumber, IdNumber FROM DebtorIndex") & " " & Online("SELECT CreditorID FROM Judgment"))
         f = AddFromMenu("A600", True)
         WaitFor(Function() f.CmdSave.Enabled)

@@ -624,6 +624,21 @@ Public Class MelvaNexTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Statistics_expense_dated_without_an_amount_adds_nothing_to_its_year()
+        Using d As New DataFolder()
+            Dim today As String = Date.Today.ToString("yyyy-MM-dd")
+            d.Sql(MelvaNexStart.Main, "INSERT INTO Payment1 (AccountNumber, OnlineID) VALUES ('E1', 'ONLINE1'); " &
+                  "INSERT INTO Expenses (AccountNumber, ExpenseDate1, ExpenseAmount1, OnlineID) VALUES ('E1', '" & today & "', 100, 'ONLINE1'), ('E1', '" & today & "', NULL, 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "StatsMenu")
+                MelvaNexStart.Click(DirectCast(m.Screen, MelvaNex.FrmStatsMenu).cmdGrossIncome)
+                Dim f = MelvaNexStart.WaitFor(Function() Application.OpenForms.OfType(Of MelvaNex.FrmStats).FirstOrDefault(Function(x) x.Visible AndAlso x.lblYear1.Text > ""))
+                MelvaNexStart.Pump(300)
+                Assert.Equal(FormatCurrency(100), f.lblExpenses1.Text)
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Preferences, then its Letters button, as the user reaches the Letters screen.</summary>
     Private Shared Function OpenLetters(m As MelvaNexStart) As MelvaNex.FrmLetters
         MelvaNexStart.Click(DirectCast(m.Screen, MelvaNex.FrmPreferences).cmdGoLetters)
