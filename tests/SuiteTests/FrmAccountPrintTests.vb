@@ -67,6 +67,24 @@ Partial Public Class FrmAccountTests
     End Sub
 
     <Fact>
+    Public Sub MonthlyStatementKeepsEachAccountsOwnTotals()
+        Dim f = AccountToPrint("P210", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\Monthly.rpt")
+        f.txtPrincipalPerC1.Text = "50"
+        Leave(f.txtDate1, Today.ToShortDateString())
+        Leave(f.txtPayment1, "100")
+        f.CmdRecordPayment.PerformClick()
+        f.CmdSave.PerformClick()
+        ' A second account of the same creditor, with its own stored totals.
+        Online("INSERT INTO Judgment (AccountNumber, CreditorID, Amount, CourtCost, OJCFees, OnlineID) VALUES ('P211', '" & f.txtJudgmentCreditor1ID.Text & "', 500, 0, 0, '" & DraraFenFixture.CompanyID & "'); " &
+               "INSERT INTO Payment1 (AccountNumber, TotalPayments, OnlineID) VALUES ('P211', 40, '" & DraraFenFixture.CompanyID & "')")
+        Dim pause As Short = DraraFen.RecoveryModule.p_shoTimer
+        DraraFen.RecoveryModule.p_shoTimer = 100
+        Click(f.cmdMonthlyStatement1)
+        DraraFen.RecoveryModule.p_shoTimer = pause
+        Assert.Equal("P210:100 P211:40", m_Data.Sql(W, "SELECT group_concat(AccountNumber || ':' || TotalPayments, ' ') FROM (SELECT * FROM Payment1 ORDER BY AccountNumber)"))
+    End Sub
+
+    <Fact>
     Public Sub J13_LetterAndManualFormPrintedInTheCopiesAsked()
         Dim f = AccountToPrint("P300", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', ''); " &
             "INSERT INTO NonScheduledLetters (Account, LetterName, LetterPath, OnlineID) VALUES (1, 'Demand', 'C:\DraraFen\Letters\Demand.rpt', '" & DraraFenFixture.CompanyID & "'), " &
