@@ -841,6 +841,46 @@ Public Class FrmAccountTests
         Assert.Equal("CV-77 1/2/2019", score.txtCaseNumber1.Text & " " & score.txtDate1.Text)
     End Sub
 
+    <Fact>
+    Public Sub NewDebtorsCourtNamesSavedOnTheirOwnRows()
+        Dim f = NewAccount("A961")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME1.Text = "Doe"
+        f.txtD_Name4Court1.Text = "Jane Doe"
+        Click(f.CmdLockUnlockDebtor)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME2.Text = "Roe"
+        f.txtD_Name4Court2.Text = "Rick Roe"
+        f.CmdSave.PerformClick()
+        Assert.Equal("Jane Doe Rick Roe", Online("SELECT group_concat(D_Name4Court, ' ') FROM (SELECT D_Name4Court FROM Name4Court WHERE AccountNumber = 'A961' ORDER BY D_Name4Court)"))
+    End Sub
+
+    <Fact>
+    Public Sub RateChangePushedOffTheFiveRowsGoesToPayment2()
+        Dim f = NewAccount("A962")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtInterestDate, "1/1/2020")
+        Leave(f.txtAPR, "10")
+        Leave(f.txtAmount, "1000")
+        ' Four payments, saved; reopened, the rate changed to 12% with no payment, then four more
+        ' payments: the last one pushes the rate change off the five rows.
+        For i = 1 To 9
+            If i = 5 Then
+                f.CmdSave.PerformClick()
+                f = AddFromMenu("A962", True)
+                WaitFor(Function() f.CmdSave.Enabled)
+                f.chkChangeRate1.Checked = True
+                Leave(f.txtAPR1, "12")
+            Else
+                Leave(f.txtPayment1, "100")
+            End If
+            Leave(f.txtDate1, "2/" & i & "/2020")
+            f.CmdRecordPayment.PerformClick()
+        Next
+        Assert.Equal("2020-02-05 00:00:00|0|12", Online("SELECT PaymentDate, Payment, APR FROM Payment2 WHERE AccountNumber = 'A962' AND ChangeRate <> 0"))
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
