@@ -136,10 +136,13 @@ Partial Public Class FrmPreferences
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterVALMEMEX.Fill(m_recSelect1)
                     Case UCase("VALMEMEX")
+                        m_recSelectVALMEMEX.Clear()
                         m_daDataAdapterVALMEMEX.Fill(m_recSelectVALMEMEX)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterVALMEMEX.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -149,10 +152,13 @@ Partial Public Class FrmPreferences
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterVALMEMEX.Fill(m_recSelect1)
                         Case UCase("VALMEMEX")
+                            m_recSelectVALMEMEX.Clear()
                             m_daDataAdapterVALMEMEX.Fill(m_recSelectVALMEMEX)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterVALMEMEX.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception

@@ -51,12 +51,16 @@ Partial Public Class FrmPreferences
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1)
                     Case UCase("PG")
+                        m_recSelectPG.Clear()
                         m_daDataAdapterW.Fill(m_recSelectPG)
                     Case UCase("W")
+                        m_recSelectW.Clear()
                         m_daDataAdapterW.Fill(m_recSelectW)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterW.Fill(m_recSelect)
                 End Select
             Catch ex6 As Exception
@@ -68,12 +72,16 @@ Partial Public Class FrmPreferences
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterW.Fill(m_recSelect1)
                         Case UCase("PG")
+                            m_recSelectPG.Clear()
                             m_daDataAdapterW.Fill(m_recSelectPG)
                         Case UCase("W")
+                            m_recSelectW.Clear()
                             m_daDataAdapterW.Fill(m_recSelectW)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterW.Fill(m_recSelect)
                     End Select
                 Catch ex7 As Exception

@@ -341,6 +341,7 @@ Err_Renamed:
                     If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                         GetConnectionW()
                     End If
+                    m_recSelect1W.Clear()
                     m_daDataAdapterW.Fill(m_recSelect1W)
                 Catch excep2 As Exception
                     Threading.Thread.Sleep(p_shoTimer * 2)
@@ -348,6 +349,7 @@ Err_Renamed:
                         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                             GetConnectionW()
                         End If
+                        m_recSelect1W.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1W)
                     Catch excep3 As Exception
                         m_shoWhereToGo = 1
@@ -519,6 +521,7 @@ Err_Renamed:
                     If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                         GetConnectionW()
                     End If
+                    m_recSelect1W.Clear()
                     m_daDataAdapterW.Fill(m_recSelect1W)
                 Catch excep2 As Exception
                     Threading.Thread.Sleep(p_shoTimer * 2)
@@ -526,6 +529,7 @@ Err_Renamed:
                         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                             GetConnectionW()
                         End If
+                        m_recSelect1W.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1W)
                     Catch excep3 As Exception
                         m_shoWhereToGo = 1
@@ -617,6 +621,7 @@ Err_Renamed:
                     If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                         GetConnectionW()
                     End If
+                    m_recSelect1W.Clear()
                     m_daDataAdapterW.Fill(m_recSelect1W)
                 Catch excep2 As Exception
                     Threading.Thread.Sleep(p_shoTimer * 2)
@@ -624,6 +629,7 @@ Err_Renamed:
                         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                             GetConnectionW()
                         End If
+                        m_recSelect1W.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1W)
                     Catch excep3 As Exception
                         m_shoWhereToGo = 1
@@ -711,6 +717,7 @@ Err_Renamed:
                     If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                         GetConnectionW()
                     End If
+                    m_recSelect1W.Clear()
                     m_daDataAdapterW.Fill(m_recSelect1W)
                 Catch excep2 As Exception
                     Threading.Thread.Sleep(p_shoTimer * 2)
@@ -718,6 +725,7 @@ Err_Renamed:
                         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                             GetConnectionW()
                         End If
+                        m_recSelect1W.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1W)
                     Catch excep3 As Exception
                         m_shoWhereToGo = 1

@@ -619,8 +619,10 @@ ErrorLine:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -666,8 +668,10 @@ ErrorLine:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

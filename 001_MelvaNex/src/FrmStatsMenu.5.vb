@@ -398,8 +398,10 @@ NotIs_False:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case "1"
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -423,8 +425,10 @@ NotIs_False:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case "1"
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

@@ -143,18 +143,23 @@ Partial Public Class FrmAccount
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
 
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
 
                     Case UCase("A")
+                        m_recSelectA.Clear()
                         m_daDataAdapter.Fill(m_recSelectA)
 
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapter.Fill(m_recSelectU)
 
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
 
                 End Select
@@ -191,18 +196,23 @@ Partial Public Class FrmAccount
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
 
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
 
                         Case UCase("A")
+                            m_recSelectA.Clear()
                             m_daDataAdapter.Fill(m_recSelectA)
 
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapter.Fill(m_recSelectU)
 
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
 
                     End Select

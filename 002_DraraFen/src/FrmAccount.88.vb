@@ -277,18 +277,25 @@ Partial Public Class FrmAccount
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("C")
+                        m_recSelectC.Clear()
                         m_daDataAdapter.Fill(m_recSelectC)
                     Case UCase("D")
+                        m_recSelectD.Clear()
                         m_daDataAdapter.Fill(m_recSelectD)
                     Case UCase("NS")
+                        m_recSelectNS.Clear()
                         m_daDataAdapter.Fill(m_recSelectNS)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapter.Fill(m_recSelectU)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapter.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
 
@@ -298,18 +305,25 @@ Partial Public Class FrmAccount
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("C")
+                            m_recSelectC.Clear()
                             m_daDataAdapter.Fill(m_recSelectC)
                         Case UCase("D")
+                            m_recSelectD.Clear()
                             m_daDataAdapter.Fill(m_recSelectD)
                         Case UCase("NS")
+                            m_recSelectNS.Clear()
                             m_daDataAdapter.Fill(m_recSelectNS)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapter.Fill(m_recSelectU)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapter.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
 

@@ -104,12 +104,16 @@ Partial Public Class FrmAdmin
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect2)
                     Case UCase("D")
+                        m_recSelectD.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectD)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -141,12 +145,16 @@ Partial Public Class FrmAdmin
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect2)
                         Case UCase("D")
+                            m_recSelectD.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectD)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

@@ -371,18 +371,25 @@ Partial Public Class FrmCollection
                 'Used to read a record set with recordset name passed from m_strWhichRead
                 Select Case UCase(m_strWhichRead)
                     Case Is = UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case Is = UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
                     Case Is = UCase("_Other")
+                        m_recSelect_Other.Clear()
                         m_daDataAdapter.Fill(m_recSelect_Other)
                     Case Is = UCase("A")
+                        m_recSelectA.Clear()
                         m_daDataAdapter.Fill(m_recSelectA)
                     Case Is = UCase("Accounts")
+                        m_recSelectAccounts.Clear()
                         m_daDataAdapter.Fill(m_recSelectAccounts)
                     Case Is = UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapter.Fill(m_recSelectU)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch exError1 As Exception
@@ -417,18 +424,25 @@ Partial Public Class FrmCollection
                     'Used to read a record set with recordset name passed from m_strWhichRead
                     Select Case UCase(m_strWhichRead)
                         Case Is = UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case Is = UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
                         Case Is = UCase("_Other")
+                            m_recSelect_Other.Clear()
                             m_daDataAdapter.Fill(m_recSelect_Other)
                         Case Is = UCase("A")
+                            m_recSelectA.Clear()
                             m_daDataAdapter.Fill(m_recSelectA)
                         Case Is = UCase("Accounts")
+                            m_recSelectAccounts.Clear()
                             m_daDataAdapter.Fill(m_recSelectAccounts)
                         Case Is = UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapter.Fill(m_recSelectU)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch exError2 As Exception

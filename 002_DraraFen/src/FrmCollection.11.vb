@@ -130,18 +130,25 @@ Partial Public Class FrmCollection
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1") 'Member
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("2") 'Misc
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
                     Case UCase("_Other")
+                        m_recSelect_Other.Clear()
                         m_daDataAdapter.Fill(m_recSelect_Other)
                     Case UCase("A")
+                        m_recSelectA.Clear()
                         m_daDataAdapter.Fill(m_recSelectA)
                     Case UCase("Accounts") 'Member
+                        m_recSelectAccounts.Clear()
                         m_daDataAdapter.Fill(m_recSelectAccounts)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapter.Fill(m_recSelectU)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex2 As System.Exception
@@ -178,18 +185,25 @@ Partial Public Class FrmCollection
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1") 'Member
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("2") 'Misc
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
                         Case UCase("_Other")
+                            m_recSelect_Other.Clear()
                             m_daDataAdapter.Fill(m_recSelect_Other)
                         Case UCase("A")
+                            m_recSelectA.Clear()
                             m_daDataAdapter.Fill(m_recSelectA)
                         Case UCase("Accounts") 'Member
+                            m_recSelectAccounts.Clear()
                             m_daDataAdapter.Fill(m_recSelectAccounts)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapter.Fill(m_recSelectU)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex3 As System.Exception

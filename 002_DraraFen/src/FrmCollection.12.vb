@@ -226,18 +226,25 @@ Partial Public Class FrmCollection
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("A")
+                        m_recSelectA.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectA)
                     Case UCase("_Other")
+                        m_recSelect_Other.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect_Other)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect2)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectU)
                     Case UCase("Accounts")
+                        m_recSelectAccounts.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectAccounts)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -257,18 +264,25 @@ Partial Public Class FrmCollection
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("A")
+                            m_recSelectA.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectA)
                         Case UCase("_Other")
+                            m_recSelect_Other.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect_Other)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect2)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectU)
                         Case UCase("Accounts")
+                            m_recSelectAccounts.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectAccounts)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

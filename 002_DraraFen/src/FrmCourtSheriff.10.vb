@@ -54,12 +54,16 @@ Partial Public Class FrmCourtSheriff
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterW.Fill(m_recSelectR)
                     Case UCase("W")
+                        m_recSelectW.Clear()
                         m_daDataAdapterW.Fill(m_recSelectW)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterW.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -70,12 +74,16 @@ Partial Public Class FrmCourtSheriff
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterW.Fill(m_recSelect1)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterW.Fill(m_recSelectR)
                         Case UCase("W")
+                            m_recSelectW.Clear()
                             m_daDataAdapterW.Fill(m_recSelectW)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterW.Fill(m_recSelect)
                     End Select
 
@@ -185,10 +193,13 @@ Partial Public Class FrmCourtSheriff
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapter.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -199,10 +210,13 @@ Partial Public Class FrmCourtSheriff
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapter.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception

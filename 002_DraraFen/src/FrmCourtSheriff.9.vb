@@ -134,12 +134,16 @@ Partial Public Class FrmCourtSheriff
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapter.Fill(m_recSelectR)
                     Case UCase("W")
+                        m_recSelectW.Clear()
                         m_daDataAdapter.Fill(m_recSelectW)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
 
@@ -184,12 +188,16 @@ Partial Public Class FrmCourtSheriff
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapter.Fill(m_recSelectR)
                         Case UCase("W")
+                            m_recSelectW.Clear()
                             m_daDataAdapter.Fill(m_recSelectW)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
 

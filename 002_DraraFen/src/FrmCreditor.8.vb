@@ -339,8 +339,10 @@ Partial Public Class FrmCreditor
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch exx As Exception
@@ -364,8 +366,10 @@ Partial Public Class FrmCreditor
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch exxx As Exception
@@ -394,11 +398,13 @@ Partial Public Class FrmCreditor
             Thread.Sleep(p_shoTimer * 2)
             If m_ConnectionM.State = ConnectionState.Closed Or m_ConnectionM.State = ConnectionState.Broken Then GetConnectionM()
             Try
+                m_recSelectM.Clear()
                 m_daDataAdapterM.Fill(m_recSelectM)
             Catch exx As Exception
                 Thread.Sleep(p_shoTimer * 2)
                 If m_ConnectionM.State = ConnectionState.Closed Or m_ConnectionM.State = ConnectionState.Broken Then GetConnectionM()
                 Try
+                    m_recSelectM.Clear()
                     m_daDataAdapterM.Fill(m_recSelectM)
                 Catch exxx As Exception
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & exxx.Message & "    " & exxx.StackTrace & "    " & exxx.Source _

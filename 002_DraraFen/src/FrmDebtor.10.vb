@@ -69,18 +69,25 @@ Partial Public Class FrmDebtor
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapterW.Fill(m_recSelect2)
                     Case UCase("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapterW.Fill(m_recSelect3)
                     Case UCase("Garn")
+                        m_recSelectGarn.Clear()
                         m_daDataAdapterW.Fill(m_recSelectGarn)
                     Case UCase("M")
+                        m_recSelectM.Clear()
                         m_daDataAdapterW.Fill(m_recSelectM)
                     Case UCase("Z")
+                        m_recSelectZ.Clear()
                         m_daDataAdapterW.Fill(m_recSelectZ)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterW.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -93,18 +100,25 @@ Partial Public Class FrmDebtor
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterW.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapterW.Fill(m_recSelect2)
                         Case UCase("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapterW.Fill(m_recSelect3)
                         Case UCase("Garn")
+                            m_recSelectGarn.Clear()
                             m_daDataAdapterW.Fill(m_recSelectGarn)
                         Case UCase("M")
+                            m_recSelectM.Clear()
                             m_daDataAdapterW.Fill(m_recSelectM)
                         Case UCase("Z")
+                            m_recSelectZ.Clear()
                             m_daDataAdapterW.Fill(m_recSelectZ)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterW.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception

@@ -250,18 +250,25 @@ dovar3Resize:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
                     Case UCase("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapter.Fill(m_recSelect3)
                     Case UCase("Garn")
+                        m_recSelectGarn.Clear()
                         m_daDataAdapter.Fill(m_recSelectGarn)
                     Case UCase("M")
+                        m_recSelectM.Clear()
                         m_daDataAdapter.Fill(m_recSelectM)
                     Case UCase("Z")
+                        m_recSelectZ.Clear()
                         m_daDataAdapter.Fill(m_recSelectZ)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -297,18 +304,25 @@ dovar3Resize:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
                         Case UCase("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapter.Fill(m_recSelect3)
                         Case UCase("Garn")
+                            m_recSelectGarn.Clear()
                             m_daDataAdapter.Fill(m_recSelectGarn)
                         Case UCase("M")
+                            m_recSelectM.Clear()
                             m_daDataAdapter.Fill(m_recSelectM)
                         Case UCase("Z")
+                            m_recSelectZ.Clear()
                             m_daDataAdapter.Fill(m_recSelectZ)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception
@@ -383,18 +397,25 @@ dovar3Resize:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterM.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapterM.Fill(m_recSelect2)
                     Case UCase("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapterM.Fill(m_recSelect3)
                     Case UCase("Garn")
+                        m_recSelectGarn.Clear()
                         m_daDataAdapterM.Fill(m_recSelectGarn)
                     Case UCase("M")
+                        m_recSelectM.Clear()
                         m_daDataAdapterM.Fill(m_recSelectM)
                     Case UCase("Z")
+                        m_recSelectZ.Clear()
                         m_daDataAdapterM.Fill(m_recSelectZ)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterM.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -405,18 +426,25 @@ dovar3Resize:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterM.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapterM.Fill(m_recSelect2)
                         Case UCase("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapterM.Fill(m_recSelect3)
                         Case UCase("Garn")
+                            m_recSelectGarn.Clear()
                             m_daDataAdapterM.Fill(m_recSelectGarn)
                         Case UCase("M")
+                            m_recSelectM.Clear()
                             m_daDataAdapterM.Fill(m_recSelectM)
                         Case UCase("Z")
+                            m_recSelectZ.Clear()
                             m_daDataAdapterM.Fill(m_recSelectZ)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterM.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception

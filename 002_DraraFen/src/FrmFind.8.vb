@@ -70,10 +70,13 @@ Partial Public Class FrmFind
             End Select
             Try
                 If UCase(m_strWhichRead) = UCase("1") Then
+                    m_recSelect1.Clear()
                     m_daDataAdapterOnline.Fill(m_recSelect1)
                 ElseIf UCase(m_strWhichRead) = UCase("U") Then
+                    m_recSelectU.Clear()
                     m_daDataAdapterOnline.Fill(m_recSelectU)
                 Else
+                    m_recSelect.Clear()
                     m_daDataAdapterOnline.Fill(m_recSelect)
                 End If
             Catch excp As Exception
@@ -92,10 +95,13 @@ Partial Public Class FrmFind
                 End Select
                 Try
                     If UCase(m_strWhichRead) = UCase("1") Then
+                        m_recSelect1.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect1)
                     ElseIf UCase(m_strWhichRead) = UCase("U") Then
+                        m_recSelectU.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectU)
                     Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                     End If
                 Catch excep As Exception

@@ -170,12 +170,16 @@ Partial Public Class FrmGarnishees
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapter.Fill(m_recSelectR)
                     Case UCase("W")
+                        m_recSelectW.Clear()
                         m_daDataAdapter.Fill(m_recSelectW)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -217,12 +221,16 @@ Partial Public Class FrmGarnishees
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapter.Fill(m_recSelectR)
                         Case UCase("W")
+                            m_recSelectW.Clear()
                             m_daDataAdapter.Fill(m_recSelectW)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

@@ -73,12 +73,16 @@ Partial Public Class FrmGarnishees
          Try
             Select Case UCase(m_strWhichRead)
                Case UCase("1")
+                  m_recSelect1.Clear()
                   m_daDataAdapterW.Fill(m_recSelect1)
                Case UCase("R")
+                  m_recSelectR.Clear()
                   m_daDataAdapterW.Fill(m_recSelectR)
                Case UCase("W")
+                  m_recSelectW.Clear()
                   m_daDataAdapterW.Fill(m_recSelectW)
                Case Else
+                  m_recSelect.Clear()
                   m_daDataAdapterW.Fill(m_recSelect)
             End Select
          Catch exD As Exception
@@ -89,12 +93,16 @@ Partial Public Class FrmGarnishees
             Try
                Select Case UCase(m_strWhichRead)
                   Case UCase("1")
+                     m_recSelect1.Clear()
                      m_daDataAdapterW.Fill(m_recSelect1)
                   Case UCase("R")
+                     m_recSelectR.Clear()
                      m_daDataAdapterW.Fill(m_recSelectR)
                   Case UCase("W")
+                     m_recSelectW.Clear()
                      m_daDataAdapterW.Fill(m_recSelectW)
                   Case Else
+                     m_recSelect.Clear()
                      m_daDataAdapterW.Fill(m_recSelect)
                End Select
             Catch exDB As Exception
@@ -151,10 +159,13 @@ Partial Public Class FrmGarnishees
          Try
             Select Case UCase(m_strWhichRead)
                Case UCase("1")
+                  m_recSelect1.Clear()
                   m_daDataAdapter.Fill(m_recSelect1)
                Case UCase("R")
+                  m_recSelectR.Clear()
                   m_daDataAdapter.Fill(m_recSelectR)
                Case Else
+                  m_recSelect.Clear()
                   m_daDataAdapter.Fill(m_recSelect)
             End Select
          Catch exD As Exception
@@ -165,10 +176,13 @@ Partial Public Class FrmGarnishees
             Try
                Select Case UCase(m_strWhichRead)
                   Case UCase("1")
+                     m_recSelect1.Clear()
                      m_daDataAdapter.Fill(m_recSelect1)
                   Case UCase("R")
+                     m_recSelectR.Clear()
                      m_daDataAdapter.Fill(m_recSelectR)
                   Case Else
+                     m_recSelect.Clear()
                      m_daDataAdapter.Fill(m_recSelect)
                End Select
             Catch exDB As Exception

@@ -139,16 +139,16 @@ Partial Public Class FrmLogin
 
             Try
                 Select Case UCase(m_strWhichRead)
-                    Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                    Case UCase("4") : m_daDataAdapter.Fill(m_recSelect4)
-                    Case UCase("5") : m_daDataAdapter.Fill(m_recSelect5)
-                    Case UCase("6") : m_daDataAdapter.Fill(m_recSelect6)
-                    Case UCase("CO") : m_daDataAdapter.Fill(m_recSelectCo)
-                    Case UCase("R") : m_daDataAdapter.Fill(m_recSelectR)
-                    Case UCase("W") : m_daDataAdapter.Fill(m_recSelectW)
-                    Case UCase("WO") : m_daDataAdapter.Fill(m_recSelectWO)
-                    Case UCase("SyncCount") : m_daDataAdapter.Fill(m_recSelectSyncCount)
-                    Case Else : m_daDataAdapter.Fill(m_recSelect)
+                    Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                    Case UCase("4") : m_recSelect4.Clear() : m_daDataAdapter.Fill(m_recSelect4)
+                    Case UCase("5") : m_recSelect5.Clear() : m_daDataAdapter.Fill(m_recSelect5)
+                    Case UCase("6") : m_recSelect6.Clear() : m_daDataAdapter.Fill(m_recSelect6)
+                    Case UCase("CO") : m_recSelectCo.Clear() : m_daDataAdapter.Fill(m_recSelectCo)
+                    Case UCase("R") : m_recSelectR.Clear() : m_daDataAdapter.Fill(m_recSelectR)
+                    Case UCase("W") : m_recSelectW.Clear() : m_daDataAdapter.Fill(m_recSelectW)
+                    Case UCase("WO") : m_recSelectWO.Clear() : m_daDataAdapter.Fill(m_recSelectWO)
+                    Case UCase("SyncCount") : m_recSelectSyncCount.Clear() : m_daDataAdapter.Fill(m_recSelectSyncCount)
+                    Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                 End Select
 
             Catch ex1 As Exception
@@ -192,16 +192,16 @@ Partial Public Class FrmLogin
 
                 Try
                     Select Case UCase(m_strWhichRead)
-                        Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                        Case UCase("4") : m_daDataAdapter.Fill(m_recSelect4)
-                        Case UCase("5") : m_daDataAdapter.Fill(m_recSelect5)
-                        Case UCase("6") : m_daDataAdapter.Fill(m_recSelect6)
-                        Case UCase("CO") : m_daDataAdapter.Fill(m_recSelectCo)
-                        Case UCase("R") : m_daDataAdapter.Fill(m_recSelectR)
-                        Case UCase("W") : m_daDataAdapter.Fill(m_recSelectW)
-                        Case UCase("WO") : m_daDataAdapter.Fill(m_recSelectWO)
-                        Case UCase("SyncCount") : m_daDataAdapter.Fill(m_recSelectSyncCount)
-                        Case Else : m_daDataAdapter.Fill(m_recSelect)
+                        Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                        Case UCase("4") : m_recSelect4.Clear() : m_daDataAdapter.Fill(m_recSelect4)
+                        Case UCase("5") : m_recSelect5.Clear() : m_daDataAdapter.Fill(m_recSelect5)
+                        Case UCase("6") : m_recSelect6.Clear() : m_daDataAdapter.Fill(m_recSelect6)
+                        Case UCase("CO") : m_recSelectCo.Clear() : m_daDataAdapter.Fill(m_recSelectCo)
+                        Case UCase("R") : m_recSelectR.Clear() : m_daDataAdapter.Fill(m_recSelectR)
+                        Case UCase("W") : m_recSelectW.Clear() : m_daDataAdapter.Fill(m_recSelectW)
+                        Case UCase("WO") : m_recSelectWO.Clear() : m_daDataAdapter.Fill(m_recSelectWO)
+                        Case UCase("SyncCount") : m_recSelectSyncCount.Clear() : m_daDataAdapter.Fill(m_recSelectSyncCount)
+                        Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                     End Select
 
                 Catch ex2 As Exception

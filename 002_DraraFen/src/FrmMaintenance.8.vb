@@ -151,11 +151,11 @@ Partial Public Class FrmMaintenance
             End If
             Try
                 Select Case UCase(m_strWhichRead)
-                    Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                    Case UCase("Index") : m_daDataAdapter.Fill(m_recSelectIndex)
-                    Case UCase("3") : m_daDataAdapter.Fill(m_recSelect3)
-                    Case UCase("U") : m_daDataAdapter.Fill(m_recSelectU)
-                    Case Else : m_daDataAdapter.Fill(m_recSelect)
+                    Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                    Case UCase("Index") : m_recSelectIndex.Clear() : m_daDataAdapter.Fill(m_recSelectIndex)
+                    Case UCase("3") : m_recSelect3.Clear() : m_daDataAdapter.Fill(m_recSelect3)
+                    Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapter.Fill(m_recSelectU)
+                    Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch excError2 As Exception
                 System.Threading.Thread.Sleep(p_shoTimer * 2)
@@ -195,11 +195,11 @@ Partial Public Class FrmMaintenance
                 End If
                 Try
                     Select Case UCase(m_strWhichRead)
-                        Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                        Case UCase("Index") : m_daDataAdapter.Fill(m_recSelectIndex)
-                        Case UCase("3") : m_daDataAdapter.Fill(m_recSelect3)
-                        Case UCase("U") : m_daDataAdapter.Fill(m_recSelectU)
-                        Case Else : m_daDataAdapter.Fill(m_recSelect)
+                        Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                        Case UCase("Index") : m_recSelectIndex.Clear() : m_daDataAdapter.Fill(m_recSelectIndex)
+                        Case UCase("3") : m_recSelect3.Clear() : m_daDataAdapter.Fill(m_recSelect3)
+                        Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapter.Fill(m_recSelectU)
+                        Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch excError3 As Exception
                     ' After the third failure the error is shown, not rethrown. ReadData then

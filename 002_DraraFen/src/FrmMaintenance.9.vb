@@ -97,14 +97,19 @@ Partial Public Class FrmMaintenance
             Try
                 Select Case UCase$(m_strWhichRead)
                     Case UCase$("Index")
+                        m_recSelectIndex.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectIndex)
                     Case UCase$("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect1)
                     Case UCase$("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect3)
                     Case UCase$("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectU)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -134,14 +139,19 @@ Partial Public Class FrmMaintenance
                 Try
                     Select Case UCase$(m_strWhichRead)
                         Case UCase$("Index")
+                            m_recSelectIndex.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectIndex)
                         Case UCase$("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect1)
                         Case UCase$("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect3)
                         Case UCase$("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectU)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

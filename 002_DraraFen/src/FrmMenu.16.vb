@@ -223,17 +223,17 @@ Partial Public Class FrmMenu
             End If
             Try
                 Select Case UCase(m_strWhichRead)
-                    Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                    Case UCase("2") : m_daDataAdapter.Fill(m_recSelect2)
-                    Case UCase("3") : m_daDataAdapter.Fill(m_recSelect3)
-                    Case UCase("A") : m_daDataAdapter.Fill(m_recSelectA)
-                    Case UCase("W") : m_daDataAdapter.Fill(m_recSelectW)
-                    Case UCase("_Other") : m_daDataAdapter.Fill(m_recSelect_Other)
-                    Case UCase("U") : m_daDataAdapter.Fill(m_recSelectU)
-                    Case UCase("U1") : m_daDataAdapter.Fill(m_recSelectU1)
-                    Case UCase("Users") : m_daDataAdapter.Fill(m_recSelectUsers)
-                    Case UCase("main") : m_daDataAdapter.Fill(m_recSelectMain)
-                    Case Else : m_daDataAdapter.Fill(m_recSelect)
+                    Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                    Case UCase("2") : m_recSelect2.Clear() : m_daDataAdapter.Fill(m_recSelect2)
+                    Case UCase("3") : m_recSelect3.Clear() : m_daDataAdapter.Fill(m_recSelect3)
+                    Case UCase("A") : m_recSelectA.Clear() : m_daDataAdapter.Fill(m_recSelectA)
+                    Case UCase("W") : m_recSelectW.Clear() : m_daDataAdapter.Fill(m_recSelectW)
+                    Case UCase("_Other") : m_recSelect_Other.Clear() : m_daDataAdapter.Fill(m_recSelect_Other)
+                    Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapter.Fill(m_recSelectU)
+                    Case UCase("U1") : m_recSelectU1.Clear() : m_daDataAdapter.Fill(m_recSelectU1)
+                    Case UCase("Users") : m_recSelectUsers.Clear() : m_daDataAdapter.Fill(m_recSelectUsers)
+                    Case UCase("main") : m_recSelectMain.Clear() : m_daDataAdapter.Fill(m_recSelectMain)
+                    Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
                 Threading.Thread.Sleep(p_shoTimer * 2)
@@ -255,17 +255,17 @@ Partial Public Class FrmMenu
                 End If
                 Try
                     Select Case UCase(m_strWhichRead)
-                        Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                        Case UCase("2") : m_daDataAdapter.Fill(m_recSelect2)
-                        Case UCase("3") : m_daDataAdapter.Fill(m_recSelect3)
-                        Case UCase("A") : m_daDataAdapter.Fill(m_recSelectA)
-                        Case UCase("W") : m_daDataAdapter.Fill(m_recSelectW)
-                        Case UCase("_Other") : m_daDataAdapter.Fill(m_recSelect_Other)
-                        Case UCase("U") : m_daDataAdapter.Fill(m_recSelectU)
-                        Case UCase("U1") : m_daDataAdapter.Fill(m_recSelectU1)
-                        Case UCase("Users") : m_daDataAdapter.Fill(m_recSelectUsers)
-                        Case UCase("main") : m_daDataAdapter.Fill(m_recSelectMain)
-                        Case Else : m_daDataAdapter.Fill(m_recSelect)
+                        Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                        Case UCase("2") : m_recSelect2.Clear() : m_daDataAdapter.Fill(m_recSelect2)
+                        Case UCase("3") : m_recSelect3.Clear() : m_daDataAdapter.Fill(m_recSelect3)
+                        Case UCase("A") : m_recSelectA.Clear() : m_daDataAdapter.Fill(m_recSelectA)
+                        Case UCase("W") : m_recSelectW.Clear() : m_daDataAdapter.Fill(m_recSelectW)
+                        Case UCase("_Other") : m_recSelect_Other.Clear() : m_daDataAdapter.Fill(m_recSelect_Other)
+                        Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapter.Fill(m_recSelectU)
+                        Case UCase("U1") : m_recSelectU1.Clear() : m_daDataAdapter.Fill(m_recSelectU1)
+                        Case UCase("Users") : m_recSelectUsers.Clear() : m_daDataAdapter.Fill(m_recSelectUsers)
+                        Case UCase("main") : m_recSelectMain.Clear() : m_daDataAdapter.Fill(m_recSelectMain)
+                        Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception
                     ' The message is shown only after the third failure, and it includes m_strSQL.

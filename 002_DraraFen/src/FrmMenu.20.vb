@@ -514,16 +514,22 @@ Partial Public Class FrmMenu
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
                     Case UCase("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapter.Fill(m_recSelect3)
                     Case UCase("A")
+                        m_recSelectA.Clear()
                         m_daDataAdapter.Fill(m_recSelectA)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapter.Fill(m_recSelectU)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -534,16 +540,22 @@ Partial Public Class FrmMenu
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
                         Case UCase("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapter.Fill(m_recSelect3)
                         Case UCase("A")
+                            m_recSelectA.Clear()
                             m_daDataAdapter.Fill(m_recSelectA)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapter.Fill(m_recSelectU)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

@@ -219,10 +219,13 @@ Partial Public Class FrmOtherAddresses
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("O")
+                        m_recSelectO.Clear()
                         m_daDataAdapter.Fill(m_recSelectO)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch RDException2 As Exception
@@ -248,10 +251,13 @@ Partial Public Class FrmOtherAddresses
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("O")
+                            m_recSelectO.Clear()
                             m_daDataAdapter.Fill(m_recSelectO)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch RDException3 As Exception

@@ -121,10 +121,13 @@ Partial Public Class FrmOtherAddresses
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapter.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -135,10 +138,13 @@ Partial Public Class FrmOtherAddresses
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapter.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception
@@ -192,12 +198,16 @@ Partial Public Class FrmOtherAddresses
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterW.Fill(m_recSelect1)
                     Case UCase("W")
+                        m_recSelectW.Clear()
                         m_daDataAdapterW.Fill(m_recSelectW)
                     Case UCase("Z")
+                        m_recSelectZ.Clear()
                         m_daDataAdapterW.Fill(m_recSelectZ)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterW.Fill(m_recSelect)
                 End Select
             Catch ex1 As Exception
@@ -208,12 +218,16 @@ Partial Public Class FrmOtherAddresses
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterW.Fill(m_recSelect1)
                         Case UCase("W")
+                            m_recSelectW.Clear()
                             m_daDataAdapterW.Fill(m_recSelectW)
                         Case UCase("Z")
+                            m_recSelectZ.Clear()
                             m_daDataAdapterW.Fill(m_recSelectZ)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterW.Fill(m_recSelect)
                     End Select
                 Catch ex2 As Exception

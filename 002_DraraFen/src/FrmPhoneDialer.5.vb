@@ -133,12 +133,16 @@ Partial Public Class FrmPhoneDialer
          Try
             Select Case UCase(m_strWhichRead)
                Case UCase("1")
+                  m_recSelect1.Clear()
                   m_daDataAdapter.Fill(m_recSelect1)
                Case UCase("2")
+                  m_recSelect2.Clear()
                   m_daDataAdapter.Fill(m_recSelect2)
                Case UCase("Accounts")
+                  m_recSelectAccounts.Clear()
                   m_daDataAdapter.Fill(m_recSelectAccounts)
                Case Else
+                  m_recSelect.Clear()
                   m_daDataAdapter.Fill(m_recSelect)
             End Select
 
@@ -177,12 +181,16 @@ Partial Public Class FrmPhoneDialer
             Try
                Select Case UCase(m_strWhichRead)
                   Case UCase("1")
+                     m_recSelect1.Clear()
                      m_daDataAdapter.Fill(m_recSelect1)
                   Case UCase("2")
+                     m_recSelect2.Clear()
                      m_daDataAdapter.Fill(m_recSelect2)
                   Case UCase("Accounts")
+                     m_recSelectAccounts.Clear()
                      m_daDataAdapter.Fill(m_recSelectAccounts)
                   Case Else
+                     m_recSelect.Clear()
                      m_daDataAdapter.Fill(m_recSelect)
                End Select
 

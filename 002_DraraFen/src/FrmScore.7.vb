@@ -533,8 +533,10 @@ DBCloseErr:
             Try
                 Select Case UCase$(m_strWhichRead)
                     Case UCase$("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch excep1 As Exception
@@ -575,8 +577,10 @@ DBCloseErr:
                 Try
                     Select Case UCase$(m_strWhichRead)
                         Case UCase$("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch excep2 As Exception

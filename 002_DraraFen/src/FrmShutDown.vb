@@ -1689,14 +1689,19 @@ L0:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
                     Case UCase("Sync99")
+                        m_recSelectSync99.Clear()
                         m_daDataAdapter.Fill(m_recSelectSync99)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapter.Fill(m_recSelectU)
                     Case UCase("U1")
+                        m_recSelectU1.Clear()
                         m_daDataAdapter.Fill(m_recSelectU1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch exSQL As Exception
@@ -1734,14 +1739,19 @@ L0:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
                         Case UCase("Sync99")
+                            m_recSelectSync99.Clear()
                             m_daDataAdapter.Fill(m_recSelectSync99)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapter.Fill(m_recSelectU)
                         Case UCase("U1")
+                            m_recSelectU1.Clear()
                             m_daDataAdapter.Fill(m_recSelectU1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch exbug As Exception
@@ -1856,12 +1866,16 @@ L0:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("Sync99")
+                        m_recSelectSync99.Clear()
                         m_daDataAdapterUsersLogged.Fill(m_recSelectSync99)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapterUsersLogged.Fill(m_recSelectU)
                     Case UCase("U1")
+                        m_recSelectU1.Clear()
                         m_daDataAdapterUsersLogged.Fill(m_recSelectU1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterUsersLogged.Fill(m_recSelect)
                 End Select
             Catch exSQL As Exception
@@ -1899,12 +1913,16 @@ L0:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("Sync99")
+                            m_recSelectSync99.Clear()
                             m_daDataAdapterUsersLogged.Fill(m_recSelectSync99)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapterUsersLogged.Fill(m_recSelectU)
                         Case UCase("U1")
+                            m_recSelectU1.Clear()
                             m_daDataAdapterUsersLogged.Fill(m_recSelectU1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterUsersLogged.Fill(m_recSelect)
                     End Select
                 Catch exbug As Exception
@@ -2007,14 +2025,19 @@ L0:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("Sync99")
+                        m_recSelectSync99.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectSync99)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect1)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectU)
                     Case UCase("U1")
+                        m_recSelectU1.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectU1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch exSQL As Exception
@@ -2046,14 +2069,19 @@ L0:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("Sync99")
+                            m_recSelectSync99.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectSync99)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect1)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectU)
                         Case UCase("U1")
+                            m_recSelectU1.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectU1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch exbug As Exception
@@ -2152,12 +2180,16 @@ L0:
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("Sync99")
+                        m_recSelectSync99.Clear()
                         m_daDataAdapterUsersLoggedOnline.Fill(m_recSelectSync99)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapterUsersLoggedOnline.Fill(m_recSelectU)
                     Case UCase("U1")
+                        m_recSelectU1.Clear()
                         m_daDataAdapterUsersLoggedOnline.Fill(m_recSelectU1)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterUsersLoggedOnline.Fill(m_recSelect)
                 End Select
             Catch exSQL As Exception
@@ -2189,12 +2221,16 @@ L0:
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("Sync99")
+                            m_recSelectSync99.Clear()
                             m_daDataAdapterUsersLoggedOnline.Fill(m_recSelectSync99)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapterUsersLoggedOnline.Fill(m_recSelectU)
                         Case UCase("U1")
+                            m_recSelectU1.Clear()
                             m_daDataAdapterUsersLoggedOnline.Fill(m_recSelectU1)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterUsersLoggedOnline.Fill(m_recSelect)
                     End Select
                 Catch exbug As Exception

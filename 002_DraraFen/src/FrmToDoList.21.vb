@@ -83,24 +83,24 @@ Partial Public Class FrmToDoList
             End If
             Try
                 Select Case UCase(m_strWhichRead)
-                    Case UCase("A") : m_daDataAdapterW.Fill(m_recSelectA)
-                    Case UCase("Head") : m_daDataAdapterW.Fill(m_recSelectHead)
-                    Case UCase("LT") : m_daDataAdapterW.Fill(m_recSelectLT)
-                    Case UCase("1") : m_daDataAdapterW.Fill(m_recSelect1)
-                    Case UCase("2") : m_daDataAdapterW.Fill(m_recSelect2)
-                    Case UCase("3") : m_daDataAdapterW.Fill(m_recSelect3)
-                    Case UCase("4") : m_daDataAdapterW.Fill(m_recSelect4)
-                    Case UCase("5") : m_daDataAdapterW.Fill(m_recSelect5)
-                    Case UCase("P") : m_daDataAdapterW.Fill(m_recSelectP)
-                    Case UCase("Print") : m_daDataAdapterW.Fill(m_recSelectPrint)
-                    Case UCase("M") : m_daDataAdapterW.Fill(m_recSelectM)
-                    Case UCase("_Other") : m_daDataAdapterW.Fill(m_recSelect_Other)
-                    Case UCase("W") : m_daDataAdapterW.Fill(m_recSelectW)
-                    Case UCase("R") : m_daDataAdapterW.Fill(m_recSelectR)
-                    Case UCase("Sync") : m_daDataAdapterW.Fill(m_recSelectSync)
-                    Case UCase("U") : m_daDataAdapterW.Fill(m_recSelectU)
-                    Case UCase("X") : m_daDataAdapterW.Fill(m_recSelectX)
-                    Case Else : m_daDataAdapterW.Fill(m_recSelect)
+                    Case UCase("A") : m_recSelectA.Clear() : m_daDataAdapterW.Fill(m_recSelectA)
+                    Case UCase("Head") : m_recSelectHead.Clear() : m_daDataAdapterW.Fill(m_recSelectHead)
+                    Case UCase("LT") : m_recSelectLT.Clear() : m_daDataAdapterW.Fill(m_recSelectLT)
+                    Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapterW.Fill(m_recSelect1)
+                    Case UCase("2") : m_recSelect2.Clear() : m_daDataAdapterW.Fill(m_recSelect2)
+                    Case UCase("3") : m_recSelect3.Clear() : m_daDataAdapterW.Fill(m_recSelect3)
+                    Case UCase("4") : m_recSelect4.Clear() : m_daDataAdapterW.Fill(m_recSelect4)
+                    Case UCase("5") : m_recSelect5.Clear() : m_daDataAdapterW.Fill(m_recSelect5)
+                    Case UCase("P") : m_recSelectP.Clear() : m_daDataAdapterW.Fill(m_recSelectP)
+                    Case UCase("Print") : m_recSelectPrint.Clear() : m_daDataAdapterW.Fill(m_recSelectPrint)
+                    Case UCase("M") : m_recSelectM.Clear() : m_daDataAdapterW.Fill(m_recSelectM)
+                    Case UCase("_Other") : m_recSelect_Other.Clear() : m_daDataAdapterW.Fill(m_recSelect_Other)
+                    Case UCase("W") : m_recSelectW.Clear() : m_daDataAdapterW.Fill(m_recSelectW)
+                    Case UCase("R") : m_recSelectR.Clear() : m_daDataAdapterW.Fill(m_recSelectR)
+                    Case UCase("Sync") : m_recSelectSync.Clear() : m_daDataAdapterW.Fill(m_recSelectSync)
+                    Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapterW.Fill(m_recSelectU)
+                    Case UCase("X") : m_recSelectX.Clear() : m_daDataAdapterW.Fill(m_recSelectX)
+                    Case Else : m_recSelect.Clear() : m_daDataAdapterW.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
                 ' This is the second and last pause. A third failure goes straight to the message
@@ -115,24 +115,24 @@ Partial Public Class FrmToDoList
                 End If
                 Try
                     Select Case UCase(m_strWhichRead)
-                        Case UCase("A") : m_daDataAdapterW.Fill(m_recSelectA)
-                        Case UCase("Head") : m_daDataAdapterW.Fill(m_recSelectHead)
-                        Case UCase("LT") : m_daDataAdapterW.Fill(m_recSelectLT)
-                        Case UCase("1") : m_daDataAdapterW.Fill(m_recSelect1)
-                        Case UCase("2") : m_daDataAdapterW.Fill(m_recSelect2)
-                        Case UCase("3") : m_daDataAdapterW.Fill(m_recSelect3)
-                        Case UCase("4") : m_daDataAdapterW.Fill(m_recSelect4)
-                        Case UCase("5") : m_daDataAdapterW.Fill(m_recSelect5)
-                        Case UCase("P") : m_daDataAdapterW.Fill(m_recSelectP)
-                        Case UCase("Print") : m_daDataAdapterW.Fill(m_recSelectPrint)
-                        Case UCase("M") : m_daDataAdapterW.Fill(m_recSelectM)
-                        Case UCase("_Other") : m_daDataAdapterW.Fill(m_recSelect_Other)
-                        Case UCase("W") : m_daDataAdapterW.Fill(m_recSelectW)
-                        Case UCase("R") : m_daDataAdapterW.Fill(m_recSelectR)
-                        Case UCase("Sync") : m_daDataAdapterW.Fill(m_recSelectSync)
-                        Case UCase("U") : m_daDataAdapterW.Fill(m_recSelectU)
-                        Case UCase("X") : m_daDataAdapterW.Fill(m_recSelectX)
-                        Case Else : m_daDataAdapterW.Fill(m_recSelect)
+                        Case UCase("A") : m_recSelectA.Clear() : m_daDataAdapterW.Fill(m_recSelectA)
+                        Case UCase("Head") : m_recSelectHead.Clear() : m_daDataAdapterW.Fill(m_recSelectHead)
+                        Case UCase("LT") : m_recSelectLT.Clear() : m_daDataAdapterW.Fill(m_recSelectLT)
+                        Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapterW.Fill(m_recSelect1)
+                        Case UCase("2") : m_recSelect2.Clear() : m_daDataAdapterW.Fill(m_recSelect2)
+                        Case UCase("3") : m_recSelect3.Clear() : m_daDataAdapterW.Fill(m_recSelect3)
+                        Case UCase("4") : m_recSelect4.Clear() : m_daDataAdapterW.Fill(m_recSelect4)
+                        Case UCase("5") : m_recSelect5.Clear() : m_daDataAdapterW.Fill(m_recSelect5)
+                        Case UCase("P") : m_recSelectP.Clear() : m_daDataAdapterW.Fill(m_recSelectP)
+                        Case UCase("Print") : m_recSelectPrint.Clear() : m_daDataAdapterW.Fill(m_recSelectPrint)
+                        Case UCase("M") : m_recSelectM.Clear() : m_daDataAdapterW.Fill(m_recSelectM)
+                        Case UCase("_Other") : m_recSelect_Other.Clear() : m_daDataAdapterW.Fill(m_recSelect_Other)
+                        Case UCase("W") : m_recSelectW.Clear() : m_daDataAdapterW.Fill(m_recSelectW)
+                        Case UCase("R") : m_recSelectR.Clear() : m_daDataAdapterW.Fill(m_recSelectR)
+                        Case UCase("Sync") : m_recSelectSync.Clear() : m_daDataAdapterW.Fill(m_recSelectSync)
+                        Case UCase("U") : m_recSelectU.Clear() : m_daDataAdapterW.Fill(m_recSelectU)
+                        Case UCase("X") : m_recSelectX.Clear() : m_daDataAdapterW.Fill(m_recSelectX)
+                        Case Else : m_recSelect.Clear() : m_daDataAdapterW.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception
                     ' m_strErrorLine must be set by the caller, or the message shows an empty line
@@ -194,9 +194,9 @@ Partial Public Class FrmToDoList
             End If
             Try
                 Select Case UCase(m_strWhichRead)
-                    Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                    Case UCase("R") : m_daDataAdapter.Fill(m_recSelectR)
-                    Case Else : m_daDataAdapter.Fill(m_recSelect)
+                    Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                    Case UCase("R") : m_recSelectR.Clear() : m_daDataAdapter.Fill(m_recSelectR)
+                    Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
                 Threading.Thread.Sleep(p_shoTimer * 2) 'Just a short wait, then re-try to see if it refreshes
@@ -209,9 +209,9 @@ Partial Public Class FrmToDoList
                 End If
                 Try
                     Select Case UCase(m_strWhichRead)
-                        Case UCase("1") : m_daDataAdapter.Fill(m_recSelect1)
-                        Case UCase("R") : m_daDataAdapter.Fill(m_recSelectR)
-                        Case Else : m_daDataAdapter.Fill(m_recSelect)
+                        Case UCase("1") : m_recSelect1.Clear() : m_daDataAdapter.Fill(m_recSelect1)
+                        Case UCase("R") : m_recSelectR.Clear() : m_daDataAdapter.Fill(m_recSelectR)
+                        Case Else : m_recSelect.Clear() : m_daDataAdapter.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception
                     ' No exception is raised to the caller. The message is the only sign that all

@@ -164,54 +164,72 @@ Partial Public Class FrmToDoList
                 Select Case UCase(m_strWhichRead)
                     Case UCase("A")
                         ' hourly calendar
+                        m_recSelectA.Clear()
                         m_daDataAdapterM.Fill(m_recSelectA)
                     Case UCase("Head")
                         ' left nav button list
+                        m_recSelectHead.Clear()
                         m_daDataAdapterM.Fill(m_recSelectHead)
                     Case UCase("LT")
                         ' left nav list of tasks
+                        m_recSelectLT.Clear()
                         m_daDataAdapterM.Fill(m_recSelectLT)
 
                     Case UCase("1")
                         ' send contact demographic
+                        m_recSelect1.Clear()
                         m_daDataAdapterM.Fill(m_recSelect1)
                     Case UCase("2")
                         ' get contact list of call or email copy or task to this contact
+                        m_recSelect2.Clear()
                         m_daDataAdapterM.Fill(m_recSelect2)
                     Case UCase("3")
                         ' default answers demographic
+                        m_recSelect3.Clear()
                         m_daDataAdapterM.Fill(m_recSelect3)
                     Case UCase("4")
                         ' task association list
+                        m_recSelect4.Clear()
                         m_daDataAdapterM.Fill(m_recSelect4)
                     Case UCase("5")
                         ' criteria met
+                        m_recSelect5.Clear()
                         m_daDataAdapterM.Fill(m_recSelect5)
                     Case UCase("P")
                         ' check for already printed
+                        m_recSelectP.Clear()
                         m_daDataAdapterM.Fill(m_recSelectP)
                     Case UCase("Print")
                         ' check for already printed
+                        m_recSelectPrint.Clear()
                         m_daDataAdapterM.Fill(m_recSelectPrint)
                     Case UCase("M")
                         ' money line - goal page
+                        m_recSelectM.Clear()
                         m_daDataAdapterM.Fill(m_recSelectM)
                     Case UCase("_Other")
                         ' combobox data fill from other channels
+                        m_recSelect_Other.Clear()
                         m_daDataAdapterM.Fill(m_recSelect_Other)
                     Case UCase("W")
                         ' recur
+                        m_recSelectW.Clear()
                         m_daDataAdapterM.Fill(m_recSelectW)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterM.Fill(m_recSelectR)
                     Case UCase("Sync")
+                        m_recSelectSync.Clear()
                         m_daDataAdapterM.Fill(m_recSelectSync)
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapterM.Fill(m_recSelectU)
                     Case UCase("X")
+                        m_recSelectX.Clear()
                         m_daDataAdapterM.Fill(m_recSelectX)
                     Case Else
                         ' do all
+                        m_recSelect.Clear()
                         m_daDataAdapterM.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -227,54 +245,72 @@ Partial Public Class FrmToDoList
                     Select Case UCase(m_strWhichRead)
                         Case UCase("A")
                             ' hourly calendar
+                            m_recSelectA.Clear()
                             m_daDataAdapterM.Fill(m_recSelectA)
                         Case UCase("Head")
                             ' left nav button list
+                            m_recSelectHead.Clear()
                             m_daDataAdapterM.Fill(m_recSelectHead)
                         Case UCase("LT")
                             ' left nav list of tasks
+                            m_recSelectLT.Clear()
                             m_daDataAdapterM.Fill(m_recSelectLT)
 
                         Case UCase("1")
                             ' send contact demographic
+                            m_recSelect1.Clear()
                             m_daDataAdapterM.Fill(m_recSelect1)
                         Case UCase("2")
                             ' get contact list of call or email copy or task to this contact
+                            m_recSelect2.Clear()
                             m_daDataAdapterM.Fill(m_recSelect2)
                         Case UCase("3")
                             ' default answers demographic
+                            m_recSelect3.Clear()
                             m_daDataAdapterM.Fill(m_recSelect3)
                         Case UCase("4")
                             ' task association list
+                            m_recSelect4.Clear()
                             m_daDataAdapterM.Fill(m_recSelect4)
                         Case UCase("5")
                             ' criteria met
+                            m_recSelect5.Clear()
                             m_daDataAdapterM.Fill(m_recSelect5)
                         Case UCase("P")
                             ' check for already printed
+                            m_recSelectP.Clear()
                             m_daDataAdapterM.Fill(m_recSelectP)
                         Case UCase("Print")
                             ' check for already printed
+                            m_recSelectPrint.Clear()
                             m_daDataAdapterM.Fill(m_recSelectPrint)
                         Case UCase("M")
                             ' money line - goal page
+                            m_recSelectM.Clear()
                             m_daDataAdapterM.Fill(m_recSelectM)
                         Case UCase("_Other")
                             ' combobox data fill from other channels
+                            m_recSelect_Other.Clear()
                             m_daDataAdapterM.Fill(m_recSelect_Other)
                         Case UCase("W")
                             ' recur
+                            m_recSelectW.Clear()
                             m_daDataAdapterM.Fill(m_recSelectW)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterM.Fill(m_recSelectR)
                         Case UCase("Sync")
+                            m_recSelectSync.Clear()
                             m_daDataAdapterM.Fill(m_recSelectSync)
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapterM.Fill(m_recSelectU)
                         Case UCase("X")
+                            m_recSelectX.Clear()
                             m_daDataAdapterM.Fill(m_recSelectX)
                         Case Else
                             ' do all
+                            m_recSelect.Clear()
                             m_daDataAdapterM.Fill(m_recSelect)
                     End Select
                 Catch exMsg As Exception

@@ -166,18 +166,23 @@ Partial Public Class FrmWIP
                 Select Case UCase(m_strWhichRead)
 
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapter.Fill(m_recSelect1)
 
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapter.Fill(m_recSelect2)
 
                     Case UCase("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapter.Fill(m_recSelect3)
 
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapter.Fill(m_recSelectU)
 
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapter.Fill(m_recSelect)
 
                 End Select
@@ -221,18 +226,23 @@ Partial Public Class FrmWIP
                     Select Case UCase(m_strWhichRead)
 
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapter.Fill(m_recSelect1)
 
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapter.Fill(m_recSelect2)
 
                         Case UCase("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapter.Fill(m_recSelect3)
 
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapter.Fill(m_recSelectU)
 
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapter.Fill(m_recSelect)
 
                     End Select

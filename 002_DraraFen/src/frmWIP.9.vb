@@ -114,17 +114,22 @@ Partial Public Class FrmWIP
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
+                        m_recSelect1.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect1)
                     Case UCase("2")
+                        m_recSelect2.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect2)
 
                     Case UCase("3")
+                        m_recSelect3.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect3)
 
                     Case UCase("U")
+                        m_recSelectU.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectU)
 
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
 
                 End Select
@@ -157,17 +162,22 @@ Partial Public Class FrmWIP
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
+                            m_recSelect1.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect1)
                         Case UCase("2")
+                            m_recSelect2.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect2)
 
                         Case UCase("3")
+                            m_recSelect3.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect3)
 
                         Case UCase("U")
+                            m_recSelectU.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectU)
 
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
 
                     End Select

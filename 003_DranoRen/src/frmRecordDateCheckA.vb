@@ -863,8 +863,10 @@ SkipIt:
 
                 Select Case UCase(m_strWhichRead)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch excp2 As Exception
@@ -896,8 +898,10 @@ SkipIt:
 
                     Select Case UCase(m_strWhichRead)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch excp3 As Exception
@@ -1000,8 +1004,10 @@ SkipIt:
 
                 Select Case UCase(m_strWhichRead)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch excp2 As Exception
@@ -1033,8 +1039,10 @@ SkipIt:
 
                     Select Case UCase(m_strWhichRead)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch excp3 As Exception

@@ -812,8 +812,10 @@ Public Class frmRecordDateCheckID
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch exTwo As Exception
@@ -836,8 +838,10 @@ Public Class frmRecordDateCheckID
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch exErrorTwo As Exception
@@ -916,8 +920,10 @@ Public Class frmRecordDateCheckID
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch exTwo As Exception
@@ -940,8 +946,10 @@ Public Class frmRecordDateCheckID
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch exErrorTwo As Exception

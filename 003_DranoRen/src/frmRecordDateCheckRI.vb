@@ -865,8 +865,10 @@ Public Class frmRecordDateCheckRI
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -898,8 +900,10 @@ Public Class frmRecordDateCheckRI
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception
@@ -993,8 +997,10 @@ Public Class frmRecordDateCheckRI
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("R")
+                        m_recSelectR.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelectR)
                     Case Else
+                        m_recSelect.Clear()
                         m_daDataAdapterOnline.Fill(m_recSelect)
                 End Select
             Catch ex2 As Exception
@@ -1026,8 +1032,10 @@ Public Class frmRecordDateCheckRI
                 Try
                     Select Case UCase(m_strWhichRead)
                         Case UCase("R")
+                            m_recSelectR.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelectR)
                         Case Else
+                            m_recSelect.Clear()
                             m_daDataAdapterOnline.Fill(m_recSelect)
                     End Select
                 Catch ex3 As Exception

@@ -1327,14 +1327,17 @@ Public Class frmStartUp
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
                         If p_shoNoConnection = 0 Then
+                            m_recSelect1.Clear()
                             m_daDataAdapterRPS.Fill(m_recSelect1)
                         End If
                     Case UCase("RPS")
                         If p_shoNoConnection = 0 Then
+                            m_recSelectRPS.Clear()
                             m_daDataAdapterRPS.Fill(m_recSelectRPS)
                         End If
                     Case Else
                         If p_shoNoConnection = 0 Then
+                            m_recSelect.Clear()
                             m_daDataAdapterRPS.Fill(m_recSelect)
                         End If
                 End Select
@@ -1348,14 +1351,17 @@ Public Class frmStartUp
                     Select Case UCase(m_strWhichRead)
                         Case UCase("1")
                             If p_shoNoConnection = 0 Then
+                                m_recSelect1.Clear()
                                 m_daDataAdapterRPS.Fill(m_recSelect1)
                             End If
                         Case UCase("RPS")
                             If p_shoNoConnection = 0 Then
+                                m_recSelectRPS.Clear()
                                 m_daDataAdapterRPS.Fill(m_recSelectRPS)
                             End If
                         Case Else
                             If p_shoNoConnection = 0 Then
+                                m_recSelect.Clear()
                                 m_daDataAdapterRPS.Fill(m_recSelect)
                             End If
                     End Select
