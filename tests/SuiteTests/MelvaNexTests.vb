@@ -14,6 +14,16 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
+    Public Sub Started_with_no_screen_asked_for_it_hands_back_to_DraraFen_when_its_wait_is_over()
+        Using d As New DataFolder(), p As Process = Process.Start(New ProcessStartInfo("mono", "MelvaNex.exe") With {.UseShellExecute = False, .WorkingDirectory = d.Dir})
+            Dim blnEnded As Boolean = p.WaitForExit(60000) ' TimerToFrom waits 20 s
+            If Not blnEnded Then p.Kill()
+            Assert.True(blnEnded)
+            Assert.Equal("1", d.Sql(MelvaNexStart.W, "SELECT SendHome FROM FromApps"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Preferences_save_writes_company_info_e_mail_colours_and_statement_choice()
         Using d As New DataFolder()
             d.Sql(MelvaNexStart.Main, "INSERT INTO CompanyInfo (OnlineID, Company_Name) VALUES ('ONLINE1', 'Old'); INSERT INTO PreferencesOther (OnlineID) VALUES ('ONLINE1')")
@@ -686,6 +696,23 @@ Public Class MelvaNexTests
             m.Answer = DialogResult.Yes
             MelvaNexStart.Click(f.cmdDelete)
             Assert.Equal("1", d.Sql(MelvaNexStart.Main, "SELECT NeedDelete FROM NonScheduledLetters WHERE LetterName = 'Demand 2'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Letters_an_edited_letter_opened_again_can_still_be_saved()
+        Using d As New DataFolder(), m As New MelvaNexStart(d, "Preferences")
+            Dim f = OpenLetters(m)
+            f.lstMrpt.SelectedIndex = f.lstMrpt.FindString("Release of Wages")
+            MelvaNexStart.MouseClick(f.lstMrpt)
+            MelvaNexStart.Click(f.cmdAdd)
+            f.lstNameList.SelectedIndex = 0
+            MelvaNexStart.MouseClick(f.lstNameList, True)
+            MelvaNexStart.Type(f.txtLetterName, "Release of Wages MD")
+            f.lstNameList.SelectedIndex = 0
+            MelvaNexStart.MouseClick(f.lstNameList, True) ' the same letter again: the edit stays
+            MelvaNexStart.Click(f.cmdLetterSave)
+            Assert.Equal("Release of Wages MD", d.Sql(MelvaNexStart.Main, "SELECT LetterName FROM NonScheduledLetters"))
         End Using
     End Sub
 
