@@ -228,7 +228,7 @@ L0:
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), ", TRUE")
+            lngFindText = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngFindText > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngFindText - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngFindText - 5)
             End If

@@ -1854,22 +1854,6 @@ MyErrorHandler:
 
     End Sub
 
-    Private Function FindOutsideQuotes(ByVal strText As String, ByVal strFind As String) As Long
-
-        ' Returns the first match with an even number of apostrophes before it, that is, one
-        ' outside any quoted literal; 0 when there is none.
-        Dim lngStart As Long = InStr(UCase(strText), strFind)
-        Dim strBefore As String
-        Do While lngStart > 0
-            strBefore = Microsoft.VisualBasic.Left(strText, CInt(lngStart - 1))
-            If (Len(strBefore) - Len(Replace(strBefore, "'", ""))) Mod 2 = 0 Then
-                Return lngStart
-            End If
-            lngStart = InStr(CInt(lngStart + 1), UCase(strText), strFind)
-        Loop
-        Return 0
-
-    End Function
     ''' <summary>
     ''' Reads m_strSQL from online database m_shoDatabase (1 to 5). The result goes into
     ''' m_recSelect1 when m_strWhichRead is "1", otherwise into m_recSelect, and that target is
