@@ -240,6 +240,7 @@ Partial Public Class FrmMenu
                 If strNeedPermissions = "1" Then
                     TimerToFrom.Enabled = True
                     Do
+                        Application.DoEvents()
                         ' strToFrom starts empty. If this table has no rows, this loop only ends
                         ' when m_shoClose becomes 1.
                         strSQL = "SELECT ToFromAppsPermissions1.* FROM ToFromAppsPermissions1;"
@@ -347,6 +348,7 @@ Partial Public Class FrmMenu
 
                     TimerToFrom.Enabled = True
                     Do
+                        Application.DoEvents()
                         ' strToFrom still holds "From" from the previous table. So if this table
                         ' has no rows, the loop ends after one pass and the row-count check below
                         ' takes the restart path.
@@ -450,6 +452,7 @@ Partial Public Class FrmMenu
 
                     TimerToFrom.Enabled = True
                     Do
+                        Application.DoEvents()
                         strSQL = "SELECT ToFromAppsPermissions3.* FROM ToFromAppsPermissions3;"
 
                         If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
