@@ -115,6 +115,9 @@ Partial Public Class FrmAccount
         '>>>>>>>>try to connect...else popup msgbos and wait<<<<<<<<<
         '>>>>>>>>if msgbox retry chosen restart sub else end<<<<<<<<<
         On Error GoTo L0
+        ' Static keeps the count across Resume; a successful open resets it, so each run of
+        ' errors gets its silent retries before the prompt.
+        Static intAttempts As Int16
         ' A state of 3 is closed first and then reopened by the next check. Any state other
         ' than 0 or 3 leaves the connection as it is and returns.
         If m_Connection.State = 3 Then
@@ -124,13 +127,10 @@ Partial Public Class FrmAccount
             m_Connection.Open()
         End If
         Cursor.Current = Cursors.Default
+        intAttempts = 0
         Exit Sub
 
 L0:
-        ' Static keeps the count across calls for the life of the form, and nothing here
-        ' resets it. The ten silent retries are shared by every call, so once the count
-        ' reaches 10, every later error goes straight to the prompt.
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         ' Resume reruns the statement that failed, either the Close or the Open.
         If intAttempts < 10 Then Resume
@@ -165,6 +165,7 @@ L0:
         '>>>>>>>>if msgbox retry chosen restart sub else end<<<<<<<<<
 
         On Error GoTo L0
+        Static intAttempts As Int16
         If m_Connection3.State = 3 Then
             m_Connection3.Close()
         End If
@@ -172,10 +173,10 @@ L0:
             m_Connection3.Open()
         End If
         Cursor.Current = Cursors.Default
+        intAttempts = 0
         Exit Sub
 
 L0:
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         If intAttempts < 10 Then Resume
         Cursor.Current = Cursors.Default
@@ -202,15 +203,16 @@ L0:
     ''' </summary>
     Private Sub GetConnection7()
         On Error GoTo L0
+        Static intAttempts As Int16
         If m_Connection7.State = 3 Then
             m_Connection7.Close()
         End If
         If m_Connection7.State = 0 Then
             m_Connection7.Open()
         End If
+        intAttempts = 0
         Exit Sub
 L0:
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         If intAttempts < 10 Then Resume
         Cursor.Current = Cursors.Default
@@ -235,16 +237,17 @@ L0:
     ''' </summary>
     Private Sub GetConnection7A()
         On Error GoTo L0
+        Static intAttempts As Int16
         If m_Connection7A.State = 3 Then
             m_Connection7A.Close()
         End If
         If m_Connection7A.State = 0 Then
             m_Connection7A.Open()
         End If
+        intAttempts = 0
         Exit Sub
 
 L0:
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         If intAttempts < 10 Then Resume
         Cursor.Current = Cursors.Default
@@ -273,6 +276,7 @@ L0:
         '>>>>>>>>if msgbox retry chosen restart sub else end<<<<<<<<<
 
         On Error GoTo L0
+        Static intAttempts As Int16
         If m_ConnectionH.State = 3 Then
             m_ConnectionH.Close()
         End If
@@ -280,10 +284,10 @@ L0:
             m_ConnectionH.Open()
         End If
         Cursor.Current = Cursors.Default
+        intAttempts = 0
         Exit Sub
 
 L0:
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         If intAttempts < 10 Then Resume
         Cursor.Current = Cursors.Default
@@ -313,6 +317,7 @@ L0:
         '>>>>>>>>if msgbox retry chosen restart sub else end<<<<<<<<<
 
         On Error GoTo L0
+        Static intAttempts As Int16
         If m_ConnectionM.State = 3 Then
             m_ConnectionM.Close()
         End If
@@ -320,10 +325,10 @@ L0:
             m_ConnectionM.Open()
         End If
         Cursor.Current = Cursors.Default
+        intAttempts = 0
         Exit Sub
 
 L0:
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         If intAttempts < 10 Then Resume
         Cursor.Current = Cursors.Default
@@ -353,6 +358,7 @@ L0:
         '>>>>>>>>if msgbox retry chosen restart sub else end<<<<<<<<<
 
         On Error GoTo L0
+        Static intAttempts As Int16
         If m_ConnectionW.State = 3 Then
             m_ConnectionW.Close()
         End If
@@ -360,10 +366,10 @@ L0:
             m_ConnectionW.Open()
         End If
         Cursor.Current = Cursors.Default
+        intAttempts = 0
         Exit Sub
 
 L0:
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         If intAttempts < 10 Then Resume
         Cursor.Current = Cursors.Default
@@ -393,6 +399,7 @@ L0:
         '>>>>>>>>if msgbox retry chosen restart sub else end<<<<<<<<<
 
         On Error GoTo L0
+        Static intAttempts As Int16
         If m_ConnectionZ.State = 3 Then
             m_ConnectionZ.Close()
         End If
@@ -400,10 +407,10 @@ L0:
             m_ConnectionZ.Open()
         End If
         Cursor.Current = Cursors.Default
+        intAttempts = 0
         Exit Sub
 
 L0:
-        Static intAttempts As Int16
         intAttempts = intAttempts + 1
         If intAttempts < 10 Then Resume
         Cursor.Current = Cursors.Default

@@ -11,9 +11,8 @@ Partial Public Class FrmAccount
     ''' </summary>
     Private Sub GetConnectionDB1()
         On Error GoTo LocalError
-        ' Static keeps its value across calls and is never reset. The first 9 failures in the
-        ' whole life of the form are retried silently. From the 10th on, every failure goes
-        ' straight to the prompt.
+        ' Static, and reset after each successful open. The first 9 failures in a row are
+        ' retried silently. From the 10th on, every failure goes straight to the prompt.
         Static intCounter As Short
         If m_ConnectionDB1.State = ConnectionState.Broken Then
             m_ConnectionDB1.Close()
@@ -21,6 +20,7 @@ Partial Public Class FrmAccount
         If m_ConnectionDB1.State = ConnectionState.Closed Then
             m_ConnectionDB1.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -61,6 +61,7 @@ LocalError:
         If m_ConnectionDB2.State = ConnectionState.Closed Then
             m_ConnectionDB2.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -89,6 +90,7 @@ LocalError:
         If m_ConnectionDB3.State = ConnectionState.Closed Then
             m_ConnectionDB3.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -117,6 +119,7 @@ LocalError:
         If m_ConnectionDB4.State = ConnectionState.Closed Then
             m_ConnectionDB4.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -145,6 +148,7 @@ LocalError:
         If m_ConnectionDB5.State = ConnectionState.Closed Then
             m_ConnectionDB5.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -177,6 +181,7 @@ LocalError:
         If m_ConnectionHDB1.State = ConnectionState.Closed Then
             m_ConnectionHDB1.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -205,6 +210,7 @@ LocalError:
         If m_ConnectionHDB2.State = ConnectionState.Closed Then
             m_ConnectionHDB2.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -233,6 +239,7 @@ LocalError:
         If m_ConnectionHDB3.State = ConnectionState.Closed Then
             m_ConnectionHDB3.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -261,6 +268,7 @@ LocalError:
         If m_ConnectionHDB4.State = ConnectionState.Closed Then
             m_ConnectionHDB4.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:
@@ -289,6 +297,7 @@ LocalError:
         If m_ConnectionHDB5.State = ConnectionState.Closed Then
             m_ConnectionHDB5.Open()
         End If
+        intCounter = 0
         Exit Sub
 
 LocalError:

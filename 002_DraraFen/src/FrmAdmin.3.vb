@@ -342,6 +342,9 @@ LabelDone:
 
     Private Sub GetConnection4()
         On Error GoTo ErrorHandler
+        ' Static, and reset after each successful open. Resume re-runs the failed statement up
+        ' to 9 times without a prompt; after that, each failure asks the user.
+        Static m_shoCounter As Short
         ' Open works only from Closed, so a Broken connection is closed first.
         If m_Connection4.State = ConnectionState.Broken Then
             m_Connection4.Close()
@@ -350,11 +353,9 @@ LabelDone:
             m_Connection4.Open()
         End If
         Cursor.Current = Cursors.Default
+        m_shoCounter = 0
         Exit Sub
 ErrorHandler:
-        ' Static keeps the count across calls and nothing here resets it. Resume re-runs the
-        ' failed statement up to 9 times without a prompt; after that, each failure asks the user.
-        Static m_shoCounter As Short
         m_shoCounter = m_shoCounter + 1
         If m_shoCounter < 10 Then
             Resume

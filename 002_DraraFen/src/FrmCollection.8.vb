@@ -3,6 +3,9 @@ Partial Public Class FrmCollection
 
     Private Sub GetConnection()
         On Error GoTo PROC_ERR
+        ' Static keeps this count across retries; a successful connect resets it. Once ten
+        ' failures in a row have built up, every later failure goes straight to the prompt.
+        Static m_shoRetry As Short
 
 PROC_RETRY:
 
@@ -22,12 +25,10 @@ PROC_RETRY:
         ' cursor back here.
         Cursor.Current = Cursors.Default
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        ' Static keeps this count across calls for the life of the form, and nothing here resets
-        ' it. Once ten failures have built up, every later failure goes straight to the prompt.
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         ' The first nine failures retry silently. Resume clears the error and runs the state
@@ -58,6 +59,9 @@ PROC_ERR:
     End Sub
     Private Sub GetConnection7A()
         On Error GoTo PROC_ERR
+        ' This counter is separate from the other GetConnection routines, since each Static
+        ' belongs to its own method.
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_Connection7A.State = ConnectionState.Broken Then
@@ -68,13 +72,10 @@ PROC_RETRY:
             m_Connection7A.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        ' This counter is separate from the other GetConnection routines, since each Static
-        ' belongs to its own method. It is never reset, so ten lifetime failures here make every
-        ' later failure prompt at once.
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -98,6 +99,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionDB1()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
 
@@ -109,11 +111,11 @@ PROC_RETRY:
             m_ConnectionDB1.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 PROC_ERR:
         ' Same pattern as GetConnection. Nine silent retries, then the user decides whether to
         ' keep trying or close the form.
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -137,6 +139,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionDB2()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionDB2.State = ConnectionState.Broken Then
@@ -147,10 +150,10 @@ PROC_RETRY:
             m_ConnectionDB2.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -174,6 +177,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionDB3()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionDB3.State = ConnectionState.Broken Then
@@ -184,10 +188,10 @@ PROC_RETRY:
             m_ConnectionDB3.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -211,6 +215,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionDB4()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionDB4.State = ConnectionState.Broken Then
@@ -221,10 +226,10 @@ PROC_RETRY:
             m_ConnectionDB4.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -248,6 +253,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionDB5()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionDB5.State = ConnectionState.Broken Then
@@ -258,10 +264,10 @@ PROC_RETRY:
             m_ConnectionDB5.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -285,6 +291,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionH()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
 
@@ -297,12 +304,12 @@ PROC_RETRY:
         End If
 
         Cursor.Current = Cursors.Default
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
         ' Counted apart from the other connections. The message below names the H database so the
         ' user knows which link failed.
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -327,6 +334,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionHDB1()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionHDB1.State = ConnectionState.Broken Then
@@ -337,9 +345,9 @@ PROC_RETRY:
             m_ConnectionHDB1.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -363,6 +371,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionHDB2()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionHDB2.State = ConnectionState.Broken Then
@@ -373,10 +382,10 @@ PROC_RETRY:
             m_ConnectionHDB2.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -400,6 +409,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionHDB3()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionHDB3.State = ConnectionState.Broken Then
@@ -410,10 +420,10 @@ PROC_RETRY:
             m_ConnectionHDB3.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -437,6 +447,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionHDB4()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionHDB4.State = ConnectionState.Broken Then
@@ -447,10 +458,10 @@ PROC_RETRY:
             m_ConnectionHDB4.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -475,6 +486,7 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionHDB5()
         On Error GoTo PROC_ERR
+        Static m_shoRetry As Short
 
 PROC_RETRY:
         If m_ConnectionHDB5.State = ConnectionState.Broken Then
@@ -485,10 +497,10 @@ PROC_RETRY:
             m_ConnectionHDB5.Open()
         End If
 
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then
@@ -512,6 +524,8 @@ PROC_ERR:
     End Sub
     Private Sub GetConnectionW()
         On Error GoTo PROC_ERR
+        ' Static failure count for this connection only, reset after each successful connect.
+        Static m_shoRetry As Short
 
 PROC_RETRY:
 
@@ -524,12 +538,10 @@ PROC_RETRY:
         End If
 
         Cursor.Current = Cursors.Default
+        m_shoRetry = 0
         Exit Sub
 
 PROC_ERR:
-        ' Static failure count for this connection only. It carries across calls and is never
-        ' reset here.
-        Static m_shoRetry As Short
         m_shoRetry = m_shoRetry + 1
 
         If m_shoRetry < 10 Then

@@ -28,6 +28,10 @@ Partial Public Class FrmCreditor
     Private Sub GetConnection()
 
         On Error GoTo Wait_Connect
+        ' shoCount is Static and is reset after each successful open, so it counts failures in
+        ' a row. The first nine are retried silently; from the tenth on, every failure goes
+        ' straight to the prompt.
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -43,12 +47,9 @@ Partial Public Class FrmCreditor
         End If
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        shoCount = 0
         Exit Sub
 Wait_Connect:
-        ' shoCount is Static and is never reset, so it counts every failure over the life of
-        ' the form. The first nine failures are retried silently; from the tenth on, every
-        ' failure goes straight to the prompt.
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -85,6 +86,7 @@ Wait_Connect:
     Private Sub GetConnectionDB1()
 
         On Error GoTo Wait_Connect_DB1
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -99,9 +101,9 @@ Wait_Connect:
 
         ' On success the cursor is not reset here, unlike GetConnection, GetConnectionM,
         ' GetConnectionW and GetConnectionZ.
+        shoCount = 0
         Exit Sub
 Wait_Connect_DB1:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -125,6 +127,7 @@ Wait_Connect_DB1:
     Private Sub GetConnectionDB2()
 
         On Error GoTo Wait_Connect_DB2
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -137,9 +140,9 @@ Wait_Connect_DB1:
             m_ConnectionDB2.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 Wait_Connect_DB2:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -164,6 +167,7 @@ Wait_Connect_DB2:
     Private Sub GetConnectionDB3()
 
         On Error GoTo Wait_Connect_DB3
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -176,9 +180,9 @@ Wait_Connect_DB2:
             m_ConnectionDB3.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 Wait_Connect_DB3:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -203,6 +207,7 @@ Wait_Connect_DB3:
     Private Sub GetConnectionDB4()
 
         On Error GoTo Wait_Connect_DB4
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -215,9 +220,9 @@ Wait_Connect_DB3:
             m_ConnectionDB4.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 Wait_Connect_DB4:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -242,6 +247,7 @@ Wait_Connect_DB4:
     Private Sub GetConnectionDB5()
 
         On Error GoTo Wait_Connect_DB5
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -254,9 +260,9 @@ Wait_Connect_DB4:
             m_ConnectionDB5.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 Wait_Connect_DB5:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -280,6 +286,7 @@ Wait_Connect_DB5:
     Private Sub GetConnectionM()
 
         On Error GoTo Wait_Connect_M
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -293,9 +300,9 @@ Wait_Connect_DB5:
         End If
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        shoCount = 0
         Exit Sub
 Wait_Connect_M:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -320,6 +327,7 @@ Wait_Connect_M:
     Private Sub GetConnectionW()
 
         On Error GoTo Wait_Connect_W
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -333,9 +341,9 @@ Wait_Connect_M:
         End If
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        shoCount = 0
         Exit Sub
 Wait_Connect_W:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1
@@ -360,6 +368,7 @@ Wait_Connect_W:
     Private Sub GetConnectionZ()
 
         On Error GoTo Wait_Connect_Z
+        Static shoCount As Short
 
         'always ensure connection is closed before attempting to open it
         'otherwise errors occurs on bolt down connections
@@ -373,9 +382,9 @@ Wait_Connect_W:
         End If
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        shoCount = 0
         Exit Sub
 Wait_Connect_Z:
-        Static shoCount As Short
 
         'if more than 10 close options are executed, exit the loop
         shoCount = shoCount + 1

@@ -16,6 +16,10 @@ Partial Public Class FrmFind
         ' OUTPUT:       None
         '
         ' *******************************************************************************
+        ' The counter is Static and is reset after each successful open. Only the first nine
+        ' failures in a row retry silently. Once the count reaches 10, each later failure goes
+        ' straight to the prompt.
+        Static oResp As Short
 
 lblTryAgain:
 
@@ -28,14 +32,11 @@ lblTryAgain:
             m_ConnectionW.Open()
         End If
         Cursor.Current = Cursors.Default
+        oResp = 0
         Exit Sub
 
 Failed:
 
-        ' The counter is Static, so it keeps counting across every call for the life of the form
-        ' and is never reset. Only the first nine failures retry silently. Once the count reaches
-        ' 10, each later failure goes straight to the prompt.
-        Static oResp As Short
         oResp += 1
         If oResp < 10 Then
             ' Resume jumps back and re-runs both state checks, so a connection that opened partway

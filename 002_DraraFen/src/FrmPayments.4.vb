@@ -264,9 +264,8 @@ Partial Public Class FrmPayments
 
 
     Private Sub GetConnection()
-        ' Static, so the count survives between calls and is never reset, even after a successful
-        ' open. Only the first nine failures over the form's life retry silently. After that,
-        ' every failure asks the user.
+        ' Static, and reset after each successful open. Only the first nine failures in a row
+        ' retry silently. After that, every failure asks the user.
         Static shoCount As Short
 
         On Error GoTo LabelError
@@ -282,6 +281,7 @@ Partial Public Class FrmPayments
         End If
 
         Cursor.Current = System.Windows.Forms.Cursors.Default
+        shoCount = 0
         Exit Sub
 
 LabelError:
@@ -322,6 +322,7 @@ LabelError:
             m_ConnectionDB1.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 LabelError:
         shoCount = shoCount + 1
@@ -353,6 +354,7 @@ LabelError:
             m_ConnectionDB2.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 
 LabelError:
@@ -385,6 +387,7 @@ LabelError:
             m_ConnectionDB3.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 LabelError:
         shoCount = shoCount + 1
@@ -416,6 +419,7 @@ LabelError:
             m_ConnectionDB4.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 LabelError:
         shoCount = shoCount + 1
@@ -447,6 +451,7 @@ LabelError:
             m_ConnectionDB5.Open()
         End If
 
+        shoCount = 0
         Exit Sub
 LabelError:
         shoCount = shoCount + 1
@@ -484,6 +489,7 @@ LabelError:
         End If
 
         Cursor.Current = System.Windows.Forms.Cursors.Default
+        shoCount = 0
         Exit Sub
 
 LabelError:

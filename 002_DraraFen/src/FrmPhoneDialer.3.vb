@@ -76,19 +76,19 @@ Partial Public Class FrmPhoneDialer
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        ' Static, and reset after each successful open. After ten failures in a row, any later
+        ' failure goes straight to the prompt with no silent retries.
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionDB1.State = ConnectionState.Broken Then m_ConnectionDB1.Close()
         If m_ConnectionDB1.State = ConnectionState.Closed Then m_ConnectionDB1.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        ' Static keeps this count for the life of the form, across calls, and nothing resets it.
-        ' After ten failures in total, any later failure goes straight to the prompt with no
-        ' silent retries.
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -123,16 +123,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionDB2.State = ConnectionState.Broken Then m_ConnectionDB2.Close()
         If m_ConnectionDB2.State = ConnectionState.Closed Then m_ConnectionDB2.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -163,16 +164,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionDB3.State = ConnectionState.Broken Then m_ConnectionDB3.Close()
         If m_ConnectionDB3.State = ConnectionState.Closed Then m_ConnectionDB3.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -201,16 +203,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionDB4.State = ConnectionState.Broken Then m_ConnectionDB4.Close()
         If m_ConnectionDB4.State = ConnectionState.Closed Then m_ConnectionDB4.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -239,16 +242,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionDB5.State = ConnectionState.Broken Then m_ConnectionDB5.Close()
         If m_ConnectionDB5.State = ConnectionState.Closed Then m_ConnectionDB5.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -326,16 +330,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionHDB1.State = ConnectionState.Broken Then m_ConnectionHDB1.Close()
         If m_ConnectionHDB1.State = ConnectionState.Closed Then m_ConnectionHDB1.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -365,16 +370,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionHDB2.State = ConnectionState.Broken Then m_ConnectionHDB2.Close()
         If m_ConnectionHDB2.State = ConnectionState.Closed Then m_ConnectionHDB2.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -403,16 +409,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionHDB3.State = ConnectionState.Broken Then m_ConnectionHDB3.Close()
         If m_ConnectionHDB3.State = ConnectionState.Closed Then m_ConnectionHDB3.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -441,16 +448,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionHDB4.State = ConnectionState.Broken Then m_ConnectionHDB4.Close()
         If m_ConnectionHDB4.State = ConnectionState.Closed Then m_ConnectionHDB4.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.
@@ -479,16 +487,17 @@ CantConnect:
 
         'Attempt to connect to the DataBase
         On Error GoTo CantConnect
+        Static shoMonkey As Short
 ReConnect:
         'Open the Database
         If m_ConnectionHDB5.State = ConnectionState.Broken Then m_ConnectionHDB5.Close()
         If m_ConnectionHDB5.State = ConnectionState.Closed Then m_ConnectionHDB5.Open()
 
+        shoMonkey = 0
         Exit Sub
 
         'We can't find the drive
 CantConnect:
-        Static shoMonkey As Short
         shoMonkey += 1
         'The server is a pain in the butt and sometimes it goes out but if we keep hitting refresh it comes back
         'Change this number to the number of times we want to HIT retry.

@@ -511,6 +511,7 @@ Partial Public Class FrmToDoList
 
     Private Sub GetConnection()
         On Error GoTo L0
+        Static sintReconnect As Short
 
         If m_Connection.State = ConnectionState.Broken Then
             m_Connection.Close()
@@ -522,10 +523,10 @@ Partial Public Class FrmToDoList
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
+        sintReconnect = 0
         Exit Sub
 
 L0:
-        Static sintReconnect As Short
 
         sintReconnect += 1
         If sintReconnect < 10 Then
@@ -554,6 +555,7 @@ L0:
 
     Private Sub GetConnectionDB1()
         On Error GoTo L0
+        Static sintReconnect As Short
 
         If m_ConnectionDB1.State = ConnectionState.Broken Then
             m_ConnectionDB1.Close()
@@ -563,10 +565,10 @@ L0:
             m_ConnectionDB1.Open()
         End If
 
+        sintReconnect = 0
         Exit Sub
 
 L0:
-        Static sintReconnect As Short
 
         sintReconnect += 1
         If sintReconnect < 10 Then
@@ -595,6 +597,7 @@ L0:
 
     Private Sub GetConnectionDB2()
         On Error GoTo L0
+        Static sintReconnect As Short
 
         If m_ConnectionDB2.State = ConnectionState.Broken Then
             m_ConnectionDB2.Close()
@@ -604,10 +607,10 @@ L0:
             m_ConnectionDB2.Open()
         End If
 
+        sintReconnect = 0
         Exit Sub
 
 L0:
-        Static sintReconnect As Short
 
         sintReconnect += 1
         If sintReconnect < 10 Then
@@ -636,6 +639,7 @@ L0:
 
     Private Sub GetConnectionDB3()
         On Error GoTo L0
+        Static sintReconnect As Short
 
         If m_ConnectionDB3.State = ConnectionState.Broken Then
             m_ConnectionDB3.Close()
@@ -645,10 +649,10 @@ L0:
             m_ConnectionDB3.Open()
         End If
 
+        sintReconnect = 0
         Exit Sub
 
 L0:
-        Static sintReconnect As Short
 
         sintReconnect += 1
         If sintReconnect < 10 Then
