@@ -108,7 +108,10 @@ Partial Public Class FrmOwedCreditors
 
         'ini new printer stuff
         Dim WSHNetwork = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> DialogResult.OK Then
+            SetHeaderOriginal()
+            Exit Sub
+        End If
         WSHNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
 
         Cursor.Current = Cursors.WaitCursor

@@ -151,8 +151,14 @@ Partial Public Class FrmOwedCreditors
             strLine2 = "Ready to Continue?"
         End If
         msgAnswer = MsgBox(strLine, shoMsgBox, strLine2)
-        ' Cancel puts back only the controls disabled above. The temporary tables were already
-        ' cleared, so nothing is restored there.
+        If m_shoPDFPrint = 0 And msgAnswer <> MsgBoxResult.Cancel Then
+            ' The WScript.Network COM object is late-bound to change the Windows default printer.
+            ' It is set back to m_strOldPrinter at the end of the run.
+            objMy = CreateObject("WScript.Network")
+            If PrintDialog1.ShowDialog() <> DialogResult.OK Then msgAnswer = MsgBoxResult.Cancel
+        End If
+        ' Cancel, here or in the print dialog, puts back only the controls disabled above. The
+        ' temporary tables were already cleared, so nothing is restored there.
         If msgAnswer = MsgBoxResult.Cancel Then
             cmdExit.Enabled = True
             cmdRefresh.Enabled = True
@@ -172,12 +178,6 @@ Partial Public Class FrmOwedCreditors
             Exit Sub
         End If
         If m_shoPDFPrint = 0 Then
-            ' The WScript.Network COM object is late-bound to change the Windows default printer.
-            ' It is set back to m_strOldPrinter at the end of the run.
-            objMy = CreateObject("WScript.Network")
-            ' The dialog result is not checked. On cancel, the printer already held in
-            ' PrinterSettings becomes the default.
-            PrintDialog1.ShowDialog()
             objMy.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
         End If
         '*****************************************************************

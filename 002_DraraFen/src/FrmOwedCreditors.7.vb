@@ -63,7 +63,11 @@ Partial Public Class FrmOwedCreditors
         ' PrintToPrinter sends to the Windows default printer, so the chosen printer is made the
         ' default here. Each normal exit sets it back to m_strOldPrinter.
         Dim objNetwork As Object = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> DialogResult.OK Then
+            Cursor.Current = Cursors.Default
+            Call SetHeaderOriginal()
+            Exit Sub
+        End If
 
         objNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
 

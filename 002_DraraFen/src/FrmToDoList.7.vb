@@ -9,7 +9,7 @@ Partial Public Class FrmToDoList
         Dim strSQL As String
 
         'RE-SET DEFAULT PRINTER TO THE ONE SELECTED
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         WScriptNetwork.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
 
         m_strOldHeaderName = ""
