@@ -169,6 +169,7 @@ Partial Public Class FrmImport
         'Keep trying to connect when the database is locked
         '******************************************************
         On Error GoTo PROC_ERR
+        Static intOpenCounter As Short
 
         If m_Connection.State = ConnectionState.Broken Then
             m_Connection.Close()
@@ -179,14 +180,14 @@ Partial Public Class FrmImport
 
         Cursor.Current = Cursors.Default
 
+        intOpenCounter = 0
         Exit Sub
 
 PROC_ERR:
         If p_shoCloseOut = 1 Then Exit Sub
-        ' Static keeps this counter across calls for the life of the form, and it is never reset.
-        ' The first nine failures retry at once with no delay, and after that every failure goes
-        ' to the prompt.
-        Static intOpenCounter As Short
+        ' Static keeps this counter across calls; a successful open resets it. The first nine
+        ' failures in a row retry at once with no delay, and after that every failure goes to
+        ' the prompt.
         intOpenCounter = intOpenCounter + 1
         If intOpenCounter < 10 Then
             ' Resume re-runs the statement that raised the error, which is the failed Close or
@@ -249,6 +250,7 @@ PROC_ERR:
         'Keep trying to connect when the database is locked
         '******************************************************
         On Error GoTo PROC_ERR
+        Static intOpenCounter As Short
 
         If m_ConnectionDB1.State = ConnectionState.Broken Then
             m_ConnectionDB1.Close()
@@ -257,11 +259,11 @@ PROC_ERR:
             m_ConnectionDB1.Open()
         End If
 
+        intOpenCounter = 0
         Exit Sub
 
 PROC_ERR:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static intOpenCounter As Short
         intOpenCounter = intOpenCounter + 1
         If intOpenCounter < 10 Then
             Resume
@@ -291,6 +293,7 @@ PROC_ERR:
         'Keep trying to connect when the database is locked
         '******************************************************
         On Error GoTo PROC_ERR
+        Static intOpenCounter As Short
 
         If m_ConnectionDB2.State = ConnectionState.Broken Then
             m_ConnectionDB2.Close()
@@ -299,11 +302,11 @@ PROC_ERR:
             m_ConnectionDB2.Open()
         End If
 
+        intOpenCounter = 0
         Exit Sub
 
 PROC_ERR:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static intOpenCounter As Short
         intOpenCounter = intOpenCounter + 1
         If intOpenCounter < 10 Then
             Resume
@@ -333,6 +336,7 @@ PROC_ERR:
         'Keep trying to connect when the database is locked
         '******************************************************
         On Error GoTo PROC_ERR
+        Static intOpenCounter As Short
 
         If m_ConnectionDB3.State = ConnectionState.Broken Then
             m_ConnectionDB3.Close()
@@ -341,11 +345,11 @@ PROC_ERR:
             m_ConnectionDB3.Open()
         End If
 
+        intOpenCounter = 0
         Exit Sub
 
 PROC_ERR:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static intOpenCounter As Short
         intOpenCounter = intOpenCounter + 1
         If intOpenCounter < 10 Then
             Resume
@@ -376,6 +380,7 @@ PROC_ERR:
         'Keep trying to connect when the database is locked
         '******************************************************
         On Error GoTo PROC_ERR
+        Static intOpenCounter As Short
 
         If m_ConnectionDB4.State = ConnectionState.Broken Then
             m_ConnectionDB4.Close()
@@ -384,11 +389,11 @@ PROC_ERR:
             m_ConnectionDB4.Open()
         End If
 
+        intOpenCounter = 0
         Exit Sub
 
 PROC_ERR:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static intOpenCounter As Short
         intOpenCounter = intOpenCounter + 1
         If intOpenCounter < 10 Then
             Resume
@@ -418,6 +423,7 @@ PROC_ERR:
         'Keep trying to connect when the database is locked
         '******************************************************
         On Error GoTo PROC_ERR
+        Static intOpenCounter As Short
 
         If m_ConnectionDB5.State = ConnectionState.Broken Then
             m_ConnectionDB5.Close()
@@ -426,11 +432,11 @@ PROC_ERR:
             m_ConnectionDB5.Open()
         End If
 
+        intOpenCounter = 0
         Exit Sub
 
 PROC_ERR:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static intOpenCounter As Short
         intOpenCounter = intOpenCounter + 1
         If intOpenCounter < 10 Then
             Resume
@@ -457,6 +463,7 @@ PROC_ERR:
         'Keep trying to connect when the database is locked
         '******************************************************
         On Error GoTo PROC_ERR
+        Static intOpenCounter As Short
 
         If m_ConnectionW.State = ConnectionState.Broken Then
             m_ConnectionW.Close()
@@ -467,11 +474,11 @@ PROC_ERR:
 
         Cursor.Current = Cursors.Default
 
+        intOpenCounter = 0
         Exit Sub
 
 PROC_ERR:
         If p_shoCloseOut = 1 Then Exit Sub
-        Static intOpenCounter As Short
         intOpenCounter = intOpenCounter + 1
         ' This connection allows only seven silent retries before prompting, compared with nine
         ' elsewhere.
@@ -633,10 +640,8 @@ PROC_ERR:
     End Sub
 
     ''' <summary>
-    ''' Builds m_strNewIDNumber from the current UTC time with spaces, colons and slashes removed,
-    ''' followed by p_strComputerNumber. The date is turned into text in the current culture's
-    ''' format, so other separators and any AM/PM marker stay in the ID. A time of 2:07:09 PM
-    ''' contributes "20709PM".
+    ''' Builds m_strNewIDNumber from the current UTC time as yyyyMMddHHmmss digits, followed by
+    ''' p_strComputerNumber. A time of 2:07:09 PM contributes "140709".
     ''' </summary>
     Private Sub NewIDNumber()
         Dim m_strNumberOnly As String
@@ -646,7 +651,7 @@ PROC_ERR:
         Dim m_DateNow As DateTime
         m_DateNow = Now.ToUniversalTime
         Dim m_strNow As String
-        m_strNow = Trim(m_DateNow)
+        m_strNow = m_DateNow.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim m_strChar As String
 
         For intCounter = 1 To Len(m_strNow)
