@@ -263,10 +263,7 @@ Partial Public Class FrmLetters
         l_strFixTimeStamp = ""
 
         Dim dtTemp As DateTime = DateAndTime.Now.ToUniversalTime
-        ' Trim converts the date to text with Visual Basic's own conversion, so the layout follows
-        ' the current culture. Only spaces, colons and slashes are stripped below; any other
-        ' separator stays in the ID.
-        Dim l_strTempTime As String = Trim(dtTemp)
+        Dim l_strTempTime As String = dtTemp.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         For l_lngcntr = 1 To Len(l_strTempTime)
             l_strLetter = Mid(l_strTempTime, l_lngcntr, 1)
             If l_strLetter <> " " And l_strLetter <> ":" And l_strLetter <> "/" Then l_strFixTimeStamp = l_strFixTimeStamp + l_strLetter

@@ -242,10 +242,7 @@ Partial Public Class FrmAccount
         strTemp1 = ""
         ' UTC does not repeat an hour when daylight saving time ends, as local time would.
         dtmDate = Now.ToUniversalTime
-        ' Turning the Date into text uses the current culture's short date and long time patterns,
-        ' so the layout of the ID depends on regional settings. Only spaces, colons and slashes
-        ' are removed below; any other separator, such as a dot or dash, stays in the ID.
-        strPath = Trim(dtmDate)
+        strPath = dtmDate.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         For lngTemp = 1 To Len(strPath) Step 1
             strTemp2 = Mid(strPath, lngTemp, 1)
             If strTemp2 <> " " _
@@ -255,8 +252,8 @@ Partial Public Class FrmAccount
             End If
         Next lngTemp
         ' The appended computer number keeps apart two computers that create an ID in the same
-        ' second. For example, a time part ending in 20509PM with computer number 07 gives an ID
-        ' ending in 20509PM07.
+        ' second. For example, a time part ending in 140509 with computer number 07 gives an ID
+        ' ending in 14050907.
         m_strNewIDNumber = strTemp1 & p_strComputerNumber
         ' The ID text changes only once per second, so waiting 1100 ms makes sure the next call on
         ' this computer falls in a later second and cannot repeat this ID. The caller is blocked

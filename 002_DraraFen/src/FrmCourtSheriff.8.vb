@@ -381,13 +381,13 @@ Partial Public Class FrmCourtSheriff
 
     ''' <summary>
     ''' The ID is the current UTC time with spaces, colons and slashes removed, followed by the
-    ''' workstation number. Its exact digits depend on the culture's default date format.
+    ''' workstation number.
     ''' </summary>
     Private Sub NewIDNumber()
         Dim strTmpNew As String = ""
         Dim lngTime As Long
         Dim strNow As Date = Now.ToUniversalTime
-        Dim strOne As String = Trim(strNow)
+        Dim strOne As String = strNow.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim strChar As String
         Dim lngLen As Long
 

@@ -104,21 +104,17 @@ Partial Public Class FrmCreditor
         End Try
     End Sub
     ''' <summary>
-    ''' Builds an ID from the current UTC time in the culture's default date-time text, with spaces,
-    ''' colons and slashes removed, then appends p_strComputerNumber. For example, the time part
-    ''' "2:07:09 PM" becomes "20709PM". Digits are not zero-padded, so IDs vary in length. Two calls
-    ''' in the same second on the same computer give the same ID.
+    ''' Builds an ID from the current UTC time as yyyyMMddHHmmss, then appends p_strComputerNumber.
+    ''' Two calls in the same second on the same computer give the same ID.
     ''' </summary>
     Private Sub NewIDNumber()
         Dim strNewID As String = ""
         Dim lngSpot As Long
         Dim strCurrDate As DateTime = Now.ToUniversalTime
-        Dim strCurrNow As String = Trim(strCurrDate)
+        Dim strCurrNow As String = strCurrDate.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim strOne As String
         For lngSpot = 1 To Len(strCurrNow)
             strOne = Mid(strCurrNow, lngSpot, 1)
-            ' Only these three separators are stripped, so other cultures' separators, such as "."
-            ' or "-", and AM/PM letters stay in the ID.
             If strOne <> " " And strOne <> ":" And strOne <> "/" Then strNewID = strNewID & strOne
         Next lngSpot
         m_strNewIDNumber = strNewID & p_strComputerNumber

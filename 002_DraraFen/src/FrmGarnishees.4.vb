@@ -421,15 +421,13 @@ Partial Public Class FrmGarnishees
         End If
     End Sub
     ''' <summary>
-    ''' Builds an ID from the current UTC time plus the workstation number. CStr uses the current
-    ''' culture's date format, so the digits and their order depend on regional settings. Only
-    ''' spaces, colons and slashes are removed; letters such as an AM/PM marker stay in.
+    ''' Builds an ID from the current UTC time as yyyyMMddHHmmss plus the workstation number.
     ''' </summary>
     Private Sub NewIDNumber()
         Dim strMyNum As String = ""
         Dim min As Long
         Dim Sender As Date = Now.ToUniversalTime
-        Dim strSender As String = Trim(CStr(Sender))
+        Dim strSender As String = Sender.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim Sender2 As String
         Dim max As Long
 

@@ -139,12 +139,10 @@ Partial Public Class FrmMenu
 
         ReturnVar = ""
         datStamp = Now.ToUniversalTime
-        strStamp = Trim(CStr(datStamp))
+        strStamp = datStamp.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
 
         For LenNumber = 1 To Len(strStamp)
             DumpWord = Mid(strStamp, LenNumber, 1)
-            ' Dropping spaces, colons and slashes packs the stamp; what remains depends on the
-            ' current culture's date format.
             If DumpWord <> " " And DumpWord <> ":" And DumpWord <> "/" Then ReturnVar = ReturnVar & DumpWord
         Next LenNumber
 

@@ -11,10 +11,8 @@ Partial Public Class FrmOtherAddresses
     End Sub
 
     ''' <summary>
-    ''' Builds a record ID from the current UTC time as text, with spaces, colons and slashes
-    ''' removed, and p_strComputerNumber appended. The text follows the current culture's date
-    ''' format, so separators such as dots or dashes stay in and the length is not fixed. A time
-    ''' part of 2:05:09 PM becomes 20509PM. Two calls in the same second on one computer give the
+    ''' Builds a record ID from the current UTC time as yyyyMMddHHmmss, with p_strComputerNumber
+    ''' appended. Two calls in the same second on one computer give the
     ''' same ID.
     ''' </summary>
     Private Sub NewIDNumber()
@@ -25,7 +23,7 @@ Partial Public Class FrmOtherAddresses
         Dim strDateLong As String
         Dim strCharacter As String
 
-        strDateLong = VB.Trim(timeUtc)
+        strDateLong = timeUtc.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         strDate = ""
         For objLoop = 1 To Len(strDateLong)
             strCharacter = Mid(strDateLong, objLoop, 1)

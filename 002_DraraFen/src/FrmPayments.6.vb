@@ -46,9 +46,7 @@ Partial Public Class FrmPayments
         Dim strAddon As String = ""
         Dim lngC As Long
         Dim lngTicks As Date = Now.ToUniversalTime
-        ' CStr follows the current culture's date format, so other separators or AM/PM letters
-        ' stay in the ID.
-        Dim strAllTicks As String = Trim(CStr(lngTicks))
+        Dim strAllTicks As String = lngTicks.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim strTickLetter As String
         Dim lngTickLength As Long = Len(strAllTicks)
         For lngC = 1 To lngTickLength

@@ -326,16 +326,10 @@ Partial Public Class FrmScore
         Dim strCurrentCharacter As String
         Dim strTempID As String = ""
         Dim Date1 As Date = Now.ToUniversalTime
-        ' Trim on a Date turns it into text using the current culture's date and time format. The
-        ' ID's length and content therefore depend on regional settings; the time is UTC, but the
-        ' layout is not fixed.
-        Dim strtempdate As String = Trim(Date1)
+        Dim strtempdate As String = Date1.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
 
         For lngPosition = 1 To Len(strtempdate)
             strCurrentCharacter = Mid(strtempdate, lngPosition, 1)
-            ' Only spaces, colons and slashes are dropped. Other separators a culture may use,
-            ' such as dots or dashes, and any AM/PM marker stay in the ID. For example, a time
-            ' shown as 2:07:09 PM adds 20709PM.
             If strCurrentCharacter <> " " And strCurrentCharacter <> ":" And strCurrentCharacter <> "/" Then
                 strTempID = strTempID & strCurrentCharacter
             End If

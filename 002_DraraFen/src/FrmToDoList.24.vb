@@ -222,10 +222,7 @@ Partial Public Class FrmToDoList
         Dim strDateTime As Date = Now.ToUniversalTime()
         Dim strTemp As String
         Dim strTemp2 As String
-        ' Trim turns the Date into text using the current culture's format. Only spaces, colons
-        ' and slashes are removed below, so any other separator or AM/PM letters stay in the ID,
-        ' and its length follows the culture.
-        strTemp = Trim(strDateTime)
+        strTemp = strDateTime.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         For lngX = 1 To Len(strTemp)
             strTemp2 = Mid(strTemp, lngX, 1)
             If strTemp2 <> " " And strTemp2 <> ":" And strTemp2 <> "/" Then strX = strX & strTemp2

@@ -29,13 +29,10 @@ Partial Public Class FrmLogin
         Dim strTempCheck As String
 
         dtmNow = Now
-        ' Converting a Date with CType follows the current culture's date and time format, so the
-        ' ID layout depends on regional settings. Only spaces, colons and slashes are dropped
-        ' below; any other separators stay in the ID.
-        strTempCheck = CType(dtmNow.ToUniversalTime, String)
+        strTempCheck = dtmNow.ToUniversalTime.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         strTemp = Trim(strTempCheck)
-        ' Example: "1/2/2003 4:05:06 PM" becomes "12200340506PM" before the computer number is
-        ' appended.
+        ' Example: 2 January 2003 4:05:06 PM UTC gives "20030102160506" before the computer
+        ' number is appended.
         For lngStringPosition = 1 To Len(strTemp)
             strLetterOfString = Mid(strTemp, CInt(lngStringPosition), 1)
             If strLetterOfString <> " " And strLetterOfString <> ":" And strLetterOfString <> "/" Then

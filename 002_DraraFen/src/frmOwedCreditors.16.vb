@@ -197,7 +197,7 @@ Partial Public Class FrmOwedCreditors
         Dim strData As String = ""
         Dim intCounter As Long
         Dim datDate As Date = Now.ToUniversalTime
-        Dim strWhat As String = Trim(CStr(datDate))
+        Dim strWhat As String = datDate.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim strTemp As String
         Dim lngLen As Long = Len(strWhat)
         'strip out stuff
