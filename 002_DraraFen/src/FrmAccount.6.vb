@@ -125,7 +125,11 @@ EventExitSub:
         'Set to Default Printer
         Dim oWsh As Object = CreateObject("WScript.Network")
 
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            EnableButtons()
+            lstLetters.Enabled = True
+            GoTo EventExitSub
+        End If
 
         ' The picked printer becomes the Windows default for this job and is set back to
         ' m_strOldPrinter afterwards.

@@ -94,7 +94,13 @@ Partial Public Class FrmAccount
 
             'set the default printer to the one chosen in the print dialog
             PrinterSettings = CreateObject("WScript.Network")
-            PrintDialog1.ShowDialog()
+            If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                Panel2.Visible = False
+                Timer4.Enabled = False
+                EnableButtons()
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
             ' The Windows default printer is switched to the one picked here, and the line near
             ' the end puts m_strOldPrinter back, so both reports go to the chosen printer.
             PrinterSettings.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)

@@ -100,7 +100,12 @@ Partial Public Class FrmAccount
 
         'Select the printer and make it the default
         l_WshNet = CreateObject("WScript.Network")
-        PrintDialog1.ShowDialog()
+        If PrintDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Call EnableButtons
+            lstLetters.Enabled = True
+            Cursor.Current = Cursors.Default
+            Exit Sub
+        End If
         ' WScript.Network changes the Windows default printer to the one chosen in the dialog. The
         ' old default is put back from m_strOldPrinter after printing.
         l_WshNet.SetDefaultPrinter(PrintDialog1.PrinterSettings.PrinterName)
