@@ -80,7 +80,7 @@ Partial Public Class FrmAccount
         Dim b As String = ""
 
         'if account has remarks, append them
-        If txtNewNotes2.Text > "" Then
+        If txtNewNotes2.Text.Trim() > "" Then
             'first build a separator
             For intX As Long = 1 To 60
                 b = b & "-"

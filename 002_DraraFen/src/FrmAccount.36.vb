@@ -57,7 +57,7 @@ Partial Public Class FrmAccount
             m_strSQL = strSQL
             Call WriteData()
         End If
-        If TxtNewNotesG.Text > "" Then
+        If TxtNewNotesG.Text.Trim() > "" Then
             For I = 1 To 60
                 strDashes = strDashes & "-"
             Next I

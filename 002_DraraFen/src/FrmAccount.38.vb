@@ -196,7 +196,7 @@ Partial Public Class FrmAccount
             lblReviewAssigned10.Text = lblWhoAssigned.Text
         End If
 
-        If txtNewNotes.Text > "" Then
+        If txtNewNotes.Text.Trim() > "" Then
 
             For m_lngCounter1 = 1 To 60
                 strDelimiter = strDelimiter & "-"

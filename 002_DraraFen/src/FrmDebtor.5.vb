@@ -55,7 +55,7 @@ Partial Public Class FrmDebtor
 
 
             'Adding new notes, if any
-            If txtNewNotes.Text > "" Then
+            If txtNewNotes.Text.Trim() > "" Then
                 lngPointer = 1
                 Do Until lngPointer > 60
                     strOrgInput3 = strOrgInput3 + "-"
