@@ -115,17 +115,18 @@ Partial Public Class FrmAccount
             'this is a historical record and is to be used to populate the screen
             strSQL = "SELECT DefinedFields.* FROM DefinedFields WHERE HistoryDate = ?"
             strSQL = strSQL + " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
-            strSQL = strSQL + " AND OnlineID = ?;"
+            strSQL = strSQL + " AND OnlineID = ? AND AccountNumber = ?;"
             ' A closed or broken history connection is reopened before the command is built on it.
             If m_ConnectionH.State = ConnectionState.Closed Or m_ConnectionH.State = ConnectionState.Broken Then
                 Call GetConnectionH()
             End If
             Dim cmdSelect As New OleDbCommand(strSQL, m_ConnectionH)
-            ' OleDb binds ? markers by position, not by name, so these two parameters must stay in
+            ' OleDb binds ? markers by position, not by name, so these parameters must stay in
             ' the same order as in the SQL. CDate throws if the stripped list text is not a valid
             ' date.
             cmdSelect.Parameters.Add("@HistoryDate", OleDbType.Date).Value = CDate(m_strHistoryDate)
             cmdSelect.Parameters.Add("@OnlineID", OleDbType.VarWChar).Value = p_strOnlineID(p_shoDataBase)
+            cmdSelect.Parameters.Add("@AccountNumber", OleDbType.VarWChar).Value = m_strAccountNumber
             m_daDataAdapter = New OleDbDataAdapter(cmdSelect)
             m_recSelect1.Clear()
             m_daDataAdapter.Fill(m_recSelect1)

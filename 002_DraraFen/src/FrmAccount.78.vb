@@ -100,18 +100,19 @@ Partial Public Class FrmAccount
 
         ''Get other judgment fields
         If m_strHistoryDate > "" Then
-            ' The history row is picked by HistoryDate and OnlineID only. Reviews and remarks
-            ' above are always read by account number, so a restore shows historical judgment
+            ' The history row is picked by HistoryDate, account number and OnlineID. Reviews and
+            ' remarks above are read from the current tables, so a restore shows historical judgment
             ' fields with the current reviews.
-            strSQL = "SELECT Judgment.* From Judgment WHERE HistoryDate = ?"
+            strSQL = "SELECT Judgment.* From Judgment WHERE HistoryDate = ? AND AccountNumber = ?"
             strSQL = strSQL & " AND OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
             ' The history query opens m_ConnectionH itself when it is closed or broken.
             If m_ConnectionH.State = ConnectionState.Closed Or m_ConnectionH.State = ConnectionState.Broken Then GetConnectionH()
             m_daDataAdapter = New System.Data.OleDb.OleDbDataAdapter(strSQL, m_ConnectionH)
-            ' OLE DB matches "?" placeholders by position, not by name, so this must stay the only
-            ' parameter and its name is only a label. CDate throws if m_strHistoryDate is not a
-            ' date.
+            ' OLE DB matches "?" placeholders by position, not by name, so HistoryDate must stay
+            ' before AccountNumber and the names are only labels. CDate throws if m_strHistoryDate
+            ' is not a date.
             m_daDataAdapter.SelectCommand.Parameters.Add("HistoryDate", System.Data.OleDb.OleDbType.Date).Value = CDate(m_strHistoryDate)
+            m_daDataAdapter.SelectCommand.Parameters.AddWithValue("AccountNumber", m_strAccountNumber)
             ' The reviews row from the first query is still in m_recSelectA. Fill adds to what the
             ' table already holds, so without Clear, Rows(0) below would still be that earlier
             ' row. The review values were copied into the local arrays before this point, and that
