@@ -306,7 +306,7 @@ Partial Public Class FrmAccount
                 strSQL = strSQL & ", Notes = '" & m_strTxtNotes2 & "'"
                 strSQL = strSQL & ", PaymentStartDate = '" & txtPaymentStartDate2.Text & "'"
                 strSQL = strSQL & ", LetterReviewDate = '" & txtLetterReviewDate2.Text & "'"
-                strSQL = strSQL & ", WhoAssigned = '" & lblWhoAssigned.Text & "'"
+                strSQL = strSQL & ", WhoAssigned = '" & Replace(lblWhoAssigned.Text, "'", "''") & "'"
                 strSQL = strSQL & ", RecordStamp = '" & Now.ToUniversalTime & "'"
                 strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
                 strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
