@@ -72,6 +72,48 @@ Partial Public Class FrmAccount
             Dim strSavedInterest As String = Trim(m_recSelectP.Rows(uR)("SavedInterest").ToString)
             Dim dblOweTotal As String = Trim(m_recSelectP.Rows(uR)("OweTotal").ToString)
             Dim dblPaidTotal As String = Trim(m_recSelectP.Rows(uR)("PaidTotal").ToString)
+            If strCurrentPrincipal = "" Then strCurrentPrincipal = "$0.00"
+            If strCurrentInterest = "" Then strCurrentInterest = "$0.00"
+            If strCurrentRecoveryFees = "" Then strCurrentRecoveryFees = "$0.00"
+            If strCurrentOJCFees = "" Then strCurrentOJCFees = "$0.00"
+            If strCurrentCourtCosts = "" Then strCurrentCourtCosts = "$0.00"
+            If strCurrentBalance = "" Then strCurrentBalance = "$0.00"
+            If strLastPayment1 = "" Then strLastPayment1 = "$0.00"
+            If strLastPayment2 = "" Then strLastPayment2 = "$0.00"
+            If strLastPayment3 = "" Then strLastPayment3 = "$0.00"
+            If strLastPayment4 = "" Then strLastPayment4 = "$0.00"
+            If strLastPayment5 = "" Then strLastPayment5 = "$0.00"
+            If strLastRebate1 = "" Then strLastRebate1 = "$0.00"
+            If strLastRebate2 = "" Then strLastRebate2 = "$0.00"
+            If strLastRebate3 = "" Then strLastRebate3 = "$0.00"
+            If strLastRebate4 = "" Then strLastRebate4 = "$0.00"
+            If strLastRebate5 = "" Then strLastRebate5 = "$0.00"
+            If strLastRecoveryFees1 = "" Then strLastRecoveryFees1 = "$0.00"
+            If strLastRecoveryFees2 = "" Then strLastRecoveryFees2 = "$0.00"
+            If strLastRecoveryFees3 = "" Then strLastRecoveryFees3 = "$0.00"
+            If strLastRecoveryFees4 = "" Then strLastRecoveryFees4 = "$0.00"
+            If strLastRecoveryFees5 = "" Then strLastRecoveryFees5 = "$0.00"
+            If strLastCreditorFees1 = "" Then strLastCreditorFees1 = "$0.00"
+            If strLastCreditorFees2 = "" Then strLastCreditorFees2 = "$0.00"
+            If strLastCreditorFees3 = "" Then strLastCreditorFees3 = "$0.00"
+            If strLastCreditorFees4 = "" Then strLastCreditorFees4 = "$0.00"
+            If strLastCreditorFees5 = "" Then strLastCreditorFees5 = "$0.00"
+            If strLastCourtCosts1 = "" Then strLastCourtCosts1 = "$0.00"
+            If strLastCourtCosts2 = "" Then strLastCourtCosts2 = "$0.00"
+            If strLastCourtCosts3 = "" Then strLastCourtCosts3 = "$0.00"
+            If strLastCourtCosts4 = "" Then strLastCourtCosts4 = "$0.00"
+            If strLastCourtCosts5 = "" Then strLastCourtCosts5 = "$0.00"
+            If strLastInterestOwed = "" Then strLastInterestOwed = "$0.00"
+            If strLastPrincipalOwed = "" Then strLastPrincipalOwed = "$0.00"
+            If strLastCourtOwed = "" Then strLastCourtOwed = "$0.00"
+            If strSavedPayments = "" Then strSavedPayments = "$0.00"
+            If strSavedRebates = "" Then strSavedRebates = "$0.00"
+            If strSavedRecoveryFees = "" Then strSavedRecoveryFees = "$0.00"
+            If strSavedCreditorFees = "" Then strSavedCreditorFees = "$0.00"
+            If strSavedCourtCosts = "" Then strSavedCourtCosts = "$0.00"
+            If strSavedInterest = "" Then strSavedInterest = "$0.00"
+            If dblOweTotal = "" Then dblOweTotal = "$0.00"
+            If dblPaidTotal = "" Then dblPaidTotal = "$0.00"
             '-----------------------
             'Account Exists In Payment1 so delete it and replace it.
             strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & m_strAccountNumber & "'"
@@ -254,6 +296,11 @@ Partial Public Class FrmAccount
             Dim strAccountStatus As String = Trim(m_recSelectPrint.Rows(intU)("AccountStatus").ToString)
             Dim strCollected As String = Trim(m_recSelectPrint.Rows(intU)("Collected").ToString)
             Dim strCourtOrderedPayments As String = Trim(m_recSelectPrint.Rows(intU)("CourtOrderedPayment").ToString)
+            If strAmount = "" Then strAmount = "$0.00"
+            If strCourtCost = "" Then strCourtCost = "$0.00"
+            If strOJCFees = "" Then strOJCFees = "$0.00"
+            If strCollected = "" Then strCollected = "$0.00"
+            If strCourtOrderedPayments = "" Then strCourtOrderedPayments = "$0.00"
             CheckAccount()
 
             '-----------------------

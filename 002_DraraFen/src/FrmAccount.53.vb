@@ -152,6 +152,11 @@ Partial Public Class FrmAccount
             Dim tstrAccountStatus As String = Trim(m_recSelectPrint.Rows(CurrentRow).Item("AccountStatus").ToString)
             Dim tstrCollected As String = Trim(m_recSelectPrint.Rows(CurrentRow).Item("Collected").ToString)
             Dim tstrCourtOrderedPayment As String = Trim(m_recSelectPrint.Rows(CurrentRow).Item("CourtOrderedPayment").ToString)
+            If tstrAmount = "" Then tstrAmount = "$0.00"
+            If tstrCourtCost = "" Then tstrCourtCost = "$0.00"
+            If tstrOJCFees = "" Then tstrOJCFees = "$0.00"
+            If tstrCollected = "" Then tstrCollected = "$0.00"
+            If tstrCourtOrderedPayment = "" Then tstrCourtOrderedPayment = "$0.00"
             CheckAccount()
             strSQL = "DELETE FROM Judgment WHERE AccountNumber = '" & SqlText(strAccountNumber) & "'"
             strSQL = strSQL & " AND OnlineID = '" & SqlText(p_strOnlineID(p_shoDataBase)) & "';"
@@ -206,8 +211,8 @@ Partial Public Class FrmAccount
             strSQL = strSQL & ", '" & SqlText(m_strSTATE) & "'"
             strSQL = strSQL & ", '" & SqlText(UCase(m_strSTATE)) & "'"
             ' FormatCurrency stores the amount as text in the current culture's currency format.
-            ' Under en-US, 1234.5 becomes "$1,234.50". A NULL source value reads as "", and CDec
-            ' throws on it after the DELETE above has already run.
+            ' Under en-US, 1234.5 becomes "$1,234.50". A NULL source value reads as "", which was
+            ' set to "$0.00" above.
             strSQL = strSQL & ", '" & FormatCurrency(CDec(tstrAmount)) & "'"
             strSQL = strSQL & ", '" & SqlText(tstrAwardDate) & "'"
             strSQL = strSQL & ", '" & SqlText(tstrInterestDate) & "'"
@@ -315,6 +320,48 @@ Partial Public Class FrmAccount
             Dim tstrSavedInterest As String = Trim(m_recSelectP.Rows(CurrentRow).Item("SavedInterest").ToString)
             Dim tstrOweTotal As String = Trim(m_recSelectP.Rows(CurrentRow).Item("OweTotal").ToString)
             Dim tstrPaidTotal As String = Trim(m_recSelectP.Rows(CurrentRow).Item("PaidTotal").ToString)
+            If tstrCurrentPrincipal = "" Then tstrCurrentPrincipal = "$0.00"
+            If tstrCurrentInterest = "" Then tstrCurrentInterest = "$0.00"
+            If tstrCurrentRecoveryFees = "" Then tstrCurrentRecoveryFees = "$0.00"
+            If tstrCurrentOJCFees = "" Then tstrCurrentOJCFees = "$0.00"
+            If tstrCurrentCourtCosts = "" Then tstrCurrentCourtCosts = "$0.00"
+            If tstrCurrentBalance = "" Then tstrCurrentBalance = "$0.00"
+            If tstrLastPayment1 = "" Then tstrLastPayment1 = "$0.00"
+            If tstrLastPayment2 = "" Then tstrLastPayment2 = "$0.00"
+            If tstrLastPayment3 = "" Then tstrLastPayment3 = "$0.00"
+            If tstrLastPayment4 = "" Then tstrLastPayment4 = "$0.00"
+            If tstrLastPayment5 = "" Then tstrLastPayment5 = "$0.00"
+            If tstrLastRebate1 = "" Then tstrLastRebate1 = "$0.00"
+            If tstrLastRebate2 = "" Then tstrLastRebate2 = "$0.00"
+            If tstrLastRebate3 = "" Then tstrLastRebate3 = "$0.00"
+            If tstrLastRebate4 = "" Then tstrLastRebate4 = "$0.00"
+            If tstrLastRebate5 = "" Then tstrLastRebate5 = "$0.00"
+            If tstrLastRecoveryFees1 = "" Then tstrLastRecoveryFees1 = "$0.00"
+            If tstrLastRecoveryFees2 = "" Then tstrLastRecoveryFees2 = "$0.00"
+            If tstrLastRecoveryFees3 = "" Then tstrLastRecoveryFees3 = "$0.00"
+            If tstrLastRecoveryFees4 = "" Then tstrLastRecoveryFees4 = "$0.00"
+            If tstrLastRecoveryFees5 = "" Then tstrLastRecoveryFees5 = "$0.00"
+            If tstrLastCreditorFees1 = "" Then tstrLastCreditorFees1 = "$0.00"
+            If tstrLastCreditorFees2 = "" Then tstrLastCreditorFees2 = "$0.00"
+            If tstrLastCreditorFees3 = "" Then tstrLastCreditorFees3 = "$0.00"
+            If tstrLastCreditorFees4 = "" Then tstrLastCreditorFees4 = "$0.00"
+            If tstrLastCreditorFees5 = "" Then tstrLastCreditorFees5 = "$0.00"
+            If tstrLastCourtCosts1 = "" Then tstrLastCourtCosts1 = "$0.00"
+            If tstrLastCourtCosts2 = "" Then tstrLastCourtCosts2 = "$0.00"
+            If tstrLastCourtCosts3 = "" Then tstrLastCourtCosts3 = "$0.00"
+            If tstrLastCourtCosts4 = "" Then tstrLastCourtCosts4 = "$0.00"
+            If tstrLastCourtCosts5 = "" Then tstrLastCourtCosts5 = "$0.00"
+            If tstrLastInterestOwed = "" Then tstrLastInterestOwed = "$0.00"
+            If tstrLastPrincipalOwed = "" Then tstrLastPrincipalOwed = "$0.00"
+            If tstrLastCourtOwed = "" Then tstrLastCourtOwed = "$0.00"
+            If tstrSavedPayments = "" Then tstrSavedPayments = "$0.00"
+            If tstrSavedRebates = "" Then tstrSavedRebates = "$0.00"
+            If tstrSavedRecoveryFees = "" Then tstrSavedRecoveryFees = "$0.00"
+            If tstrSavedCreditorFees = "" Then tstrSavedCreditorFees = "$0.00"
+            If tstrSavedCourtCosts = "" Then tstrSavedCourtCosts = "$0.00"
+            If tstrSavedInterest = "" Then tstrSavedInterest = "$0.00"
+            If tstrOweTotal = "" Then tstrOweTotal = "$0.00"
+            If tstrPaidTotal = "" Then tstrPaidTotal = "$0.00"
             ' Keyed by strAccountNumber from the judgment row rather than m_strAccountNumber, so
             ' the judgment step must run before this one.
             strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & SqlText(strAccountNumber) & "'"
@@ -394,8 +441,8 @@ Partial Public Class FrmAccount
             End If
             ' These Last* and Saved* amounts are plain decimals turned back into text, with no
             ' currency symbol or rounding, so 25.5 is stored as "25.5". In this block only
-            ' LastCourtOwed, OweTotal and PaidTotal go through FormatCurrency. CDec throws on a
-            ' blank value here as well.
+            ' LastCourtOwed, OweTotal and PaidTotal go through FormatCurrency. A blank value was
+            ' set to "$0.00" above.
             strSQL = strSQL & ", '" & CDec(tstrLastPayment1) & "'"
             strSQL = strSQL & ", '" & CDec(tstrLastPayment2) & "'"
             strSQL = strSQL & ", '" & CDec(tstrLastPayment3) & "'"

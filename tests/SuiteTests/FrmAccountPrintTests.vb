@@ -119,6 +119,19 @@ Partial Public Class FrmAccountTests
     End Sub
 
     <Fact>
+    Public Sub LetterPrintsWhenTheSaveBeforeItStopsOnAClientWatchNameWithoutPassword()
+        ' The new account was never saved, so its amounts are still empty when the letter is printed.
+        Dim f = NewAccount("P310", "JCMonthlyStatement, CompanyUser) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', '', 'CW'); " &
+            "INSERT INTO NonScheduledLetters (Account, LetterName, LetterPath, OnlineID) VALUES (1, 'Demand', 'C:\DraraFen\Letters\Demand.rpt', '" & DraraFenFixture.CompanyID)
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.TxtUserName.Text = "acme"
+        f.lstLetters.SelectedIndex = 0
+        MelvaNexStart.MouseClick(f.lstLetters)
+        Click(f.cmdPrint)
+        Assert.Equal("SetDefaultPrinter  / PrintToPrinter report=C:\DraraFen\Letters\Demand.rpt / SetDefaultPrinter ", Printed())
+    End Sub
+
+    <Fact>
     Public Sub StatementsWithoutTheirTemplateDebtorOrBalanceStopWithTheCodesMessage()
         Dim f = NewAccount("P400", "JCMonthlyStatement, PayAsYouGo) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\Monthly.rpt', 'C:\DraraFen\Letters\PAYG.rpt")
         WaitFor(Function() f.CmdSave.Enabled)
