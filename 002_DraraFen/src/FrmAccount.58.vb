@@ -13,9 +13,8 @@ Partial Public Class FrmAccount
         '*****************START OF STRIP -03-28-2014-*****************
         If txtNextNumber.Text > "" Then
 
-            shoNextNumber = Val(txtNextNumber.Text)
-
-            If shoNextNumber > 0 And shoNextNumber <= m_RecSelectContact.Rows.Count Then
+            If Val(txtNextNumber.Text) > 0 And Val(txtNextNumber.Text) <= m_RecSelectContact.Rows.Count Then
+                shoNextNumber = Val(txtNextNumber.Text)
 
                 'set a var so the cmd's will know which record to go to
                 m_shoRowNumber = 1
@@ -63,7 +62,6 @@ Partial Public Class FrmAccount
             End If
         End If
 
-        p_shoDataBase = Val(strOnToNextAccount)
         DoOnClose()
 
         If p_shoMaster = 0 Then
@@ -104,6 +102,8 @@ Partial Public Class FrmAccount
             m_strSQL = strUpdateSQL
             WriteOnline()
         End If
+
+        p_shoDataBase = Val(strOnToNextAccount)
 
         '*****************END OF STRIP -03-28-2014-*****************
 
