@@ -249,11 +249,11 @@ Partial Public Class FrmAccount
             End If
             If Replace = 1 Then
                 ' "John Smith Iii" matches " III" at X = 11 with Y = 4; the left 10 characters
-                ' plus " III" give "John Smith III", and nothing follows since length 14 is not
-                ' above 15.
+                ' plus " III" give "John Smith III", and nothing follows since length 14 is
+                ' below 15.
                 If X > 1 Then strPreName = Strings.Left(strNewName, X - 1)
                 strPreName = strPreName & SearchTerm
-                If Len(strNewName) > X + Y Then strPreName = strPreName & Strings.Right(strNewName, Len(strNewName) - X - Y + 1)
+                If Len(strNewName) >= X + Y Then strPreName = strPreName & Strings.Right(strNewName, Len(strNewName) - X - Y + 1)
                 strNewName = strPreName
             End If
         Next A
@@ -272,7 +272,7 @@ Partial Public Class FrmAccount
             If Replace = 1 Then
                 If X > 1 Then strPreName = Strings.Left(strNewName, X - 1)
                 strPreName = strPreName & SearchTerm
-                If Len(strNewName) > X + Y Then strPreName = strPreName & Strings.Right(strNewName, Len(strNewName) - X - Y + 1)
+                If Len(strNewName) >= X + Y Then strPreName = strPreName & Strings.Right(strNewName, Len(strNewName) - X - Y + 1)
                 strNewName = strPreName
             End If
         Next A
@@ -367,12 +367,20 @@ Partial Public Class FrmAccount
                 objDoc.CheckSpelling()
             Catch ex As Exception
                 MsgBox("You need Microsoft Word to use Spell Check!", MsgBoxStyle.Critical)
+                Try
+                    objDoc.Close(False)
+                    objWordApp.Quit()
+                Catch
+                End Try
+                Marshal.FinalReleaseComObject(objWordApp)
                 Exit Sub
             End Try
             ' allows for not grammar check
             Try
                 ' If reading back fails, m_strCheckText keeps the text that was sent.
-                m_strCheckText = objDoc.Range.Text
+                Dim strRead As String = objDoc.Range.Text
+                If strRead.EndsWith(vbCr) Then strRead = strRead.Substring(0, strRead.Length - 1)
+                m_strCheckText = strRead.Replace(vbCrLf, vbCr).Replace(vbCr, vbCrLf)
             Catch exu As Exception
 
             End Try
