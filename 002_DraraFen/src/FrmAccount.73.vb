@@ -44,10 +44,10 @@ Partial Public Class FrmAccount
             For Each ctl As Control In Me.Controls
                 ' The comparison is on the exact full type name. Derived types such as a
                 ' FlowLayoutPanel, a TableLayoutPanel or a CheckedListBox do not match and are
-                ' handled as ordinary controls. Panels and group boxes keep their font because a
-                ' container font changed here would flow to children that don't set their own.
+                ' handled as ordinary controls. Panels, group boxes and tab controls keep their font
+                ' because a container font changed here would flow to children that don't set their own.
                 ' Those children would then be scaled a second time in the container's own loop.
-                If (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL") And (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX") Then
+                If (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL") And (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX") And (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.TABCONTROL") Then
                     If UCase(ctl.GetType.ToString) = "SYSTEM.WINDOWS.FORMS.LISTBOX" Then
                         ' The list box height is captured before the font changes. With
                         ' IntegralHeight on, a list box can snap its height to whole items once
@@ -90,12 +90,14 @@ Partial Public Class FrmAccount
             ' pTABCONTROL set the tab control on the FACE to the current reso
             For Each tpg As TabPage In TbcMain.TabPages
                 ' Tab page children follow the same rules as the form's own controls, except that
-                ' list boxes gain one extra pixel instead of two, so 100 at 1.2 gives 121. Every
-                ' page is scaled, shown or not. The tab pages themselves are sized by their tab
-                ' control and are not scaled here.
+                ' list boxes gain one extra pixel instead of two, so 100 at 1.2 gives 121, and
+                ' nested tab controls keep their font like panels. Every page is scaled, shown or
+                ' not. The tab pages themselves are sized by their tab control and are not scaled
+                ' here.
                 For Each ctl As Control In tpg.Controls
                     If (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL") And
-                   (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX") Then
+                   (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX") And
+                   (UCase(ctl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.TABCONTROL") Then
                         If UCase(ctl.GetType.ToString) = "SYSTEM.WINDOWS.FORMS.LISTBOX" Then
                             WhatThisIs = ctl.Size.Height * dblYRes + 1
                         End If
