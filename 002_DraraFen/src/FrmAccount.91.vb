@@ -114,6 +114,8 @@ Partial Public Class FrmAccount
                 DisableMotionFields()
                 ClearMotionFields()
                 shoMotionNameUpdate = 1
+            ElseIf txtMotionRI.Text > "" Then
+                EnableMotionFields()
             End If
 
             Dim strTable As String
