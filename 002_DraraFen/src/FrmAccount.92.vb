@@ -82,7 +82,7 @@ Partial Public Class FrmAccount
         End If
         ' start date must be a date
         If txtMotionStartDate.Text = "" Then txtMotionStartDate.Text = Today
-        If Len(m_strJDName) > 35 Then m_strJDName = Strings.Left(m_strJDName, 35)
+        If Len(m_strJDName) > 35 Then m_strJDName = Replace(Strings.Left(Replace(m_strJDName, "''", "'"), 35), "'", "''")
         ' make a new record
         NewIDNumber()
         ' new
@@ -296,6 +296,10 @@ Partial Public Class FrmAccount
             If m_msgResponse = MsgBoxResult.Yes Then
                 ' save the motion first
                 SaveMotion()
+                If m_shoMotionChanged = 1 Then
+                    MsgBox("The motion was not saved. You need to have a Motion / Action Type and a Debtor Name selected.", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
             End If
         End If
         m_strOldMotionName = ""
