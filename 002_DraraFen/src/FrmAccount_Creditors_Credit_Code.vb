@@ -112,6 +112,11 @@ Partial Public Class FrmAccount
                 If m_strPercentCourtCosts = "" Then m_strPercentCourtCosts = "0"
                 If m_strOweTotal = "" Then m_strOweTotal = "0"
 
+                m_decPercentPrincipal(m_shoN) = CDec(Val(m_strPercentPrincipal) / 100)
+                m_decPercentCreditorFees(m_shoN) = CDec(Val(m_strPercentCreditorFees) / 100)
+                m_decPercentCourtCosts(m_shoN) = CDec(Val(m_strPercentCourtCosts) / 100)
+                m_decCPOweTotal(m_shoN) = CDec(Val(m_strOweTotal))
+
             Next m_shoS
         End If
 
