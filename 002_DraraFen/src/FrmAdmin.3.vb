@@ -69,7 +69,7 @@ Partial Public Class FrmAdmin
         m_shoDebtorCount = m_recSelect1.Rows.Count
         ' txtNumber caps how many rows are listed. Blank, non-numeric, zero or negative input
         ' becomes 1 and is written back to the box.
-        m_shoTemp1 = Val(txtNumber.Text)
+        m_shoTemp1 = Math.Max(Math.Min(Val(txtNumber.Text), Short.MaxValue), 0)
         If m_shoTemp1 <= 0 Then
             m_shoTemp1 = 1
             txtNumber.Text = "1"
@@ -230,7 +230,7 @@ LabelDone:
         End If
         Dim m_shoTemp1 As Short
         m_shoDebtorCount = m_recSelect1.Rows.Count
-        m_shoTemp1 = Val(txtNumber.Text)
+        m_shoTemp1 = Math.Max(Math.Min(Val(txtNumber.Text), Short.MaxValue), 0)
         If m_shoTemp1 <= 0 Then
             m_shoTemp1 = 1
             txtNumber.Text = "1"
@@ -500,6 +500,7 @@ Loop1:
             End If
         End If
         lstDebtors.Items.Clear()
+        If sender.SelectedIndex < 0 Then Exit Sub
         m_strSQL = "SELECT IDNumber FROM DebtorIndex"
         m_strSQL = m_strSQL & " WHERE AccountNumber = '" & Replace(m_strDebtor, "'", "''") & "'"
         m_strSQL = m_strSQL & " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
