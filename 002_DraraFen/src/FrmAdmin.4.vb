@@ -132,6 +132,7 @@ Partial Public Class FrmAdmin
             ' After a confirmed transfer the list stays disabled until the lock button is used, so
             ' a stray second click cannot move the account again.
             lstTransfer.Enabled = False
+            cmdLock.Text = "Unlock Transfer List"
             '
             For intLoop = 1 To 2
                 Select Case intLoop
