@@ -259,6 +259,16 @@ Partial Public Class FrmCollection
             If p_shoQuickCollectSelect(p_shoDataBase) = 1 Then Panel2.Enabled = True
             Panel6.Enabled = True
             Panel7.Enabled = True
+            ChkSkipC1.Enabled = True
+            ChkSkipC2.Enabled = True
+            ChkSkipC3.Enabled = True
+            ChkSkipC4.Enabled = True
+            ChkSkipC5.Enabled = True
+            ChkSkipC6.Enabled = True
+            ChkSkipC7.Enabled = True
+            ChkSkipC8.Enabled = True
+            ChkSkipC9.Enabled = True
+            CheckedListBox1.Enabled = True
         Else
             ' Set only after at least one queue row was inserted.
             m_shoWhereToGo = 1
