@@ -558,6 +558,7 @@ Partial Public Class FrmCollection
                 Try
                     cnnExcel.Open()
                 Catch excError As Exception
+                    cnnExcel.Dispose()
                     MsgBox("A connection to spreadsheet: " & strFile & " failed to open. Try closing the spreadsheet and trying again.", MsgBoxStyle.OkOnly)
                     Panel3.Visible = False
                     cmdExit.Enabled = True
@@ -584,14 +585,18 @@ Partial Public Class FrmCollection
                 ' Fill adds to whatever rows the table already holds, so rows from an earlier read
                 ' are cleared first.
                 m_recSelect2.Clear()
-                If cnnExcel.State = ConnectionState.Broken Then
-                    cnnExcel.Close()
-                End If
-                If cnnExcel.State = ConnectionState.Closed Then
-                    cnnExcel.Open()
-                End If
-                m_daDataAdapter = New OleDb.OleDbDataAdapter(strMySQL, cnnExcel)
-                m_daDataAdapter.Fill(m_recSelect2)
+                Try
+                    If cnnExcel.State = ConnectionState.Broken Then
+                        cnnExcel.Close()
+                    End If
+                    If cnnExcel.State = ConnectionState.Closed Then
+                        cnnExcel.Open()
+                    End If
+                    m_daDataAdapter = New OleDb.OleDbDataAdapter(strMySQL, cnnExcel)
+                    m_daDataAdapter.Fill(m_recSelect2)
+                Finally
+                    cnnExcel.Dispose()
+                End Try
 
                 strAccount = ""
                 shoDid = 0
