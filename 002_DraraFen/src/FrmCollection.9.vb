@@ -131,7 +131,7 @@ Partial Public Class FrmCollection
                                 End If
                             End If
                             If rdoSelect.Checked Then
-                                If rdoMyAccounts.Checked Then
+                                If rdoSelect.Checked Then
                                     If UCase(strReviewsA(lngY)) = UCase(Trim(lstWhoAssigned.Text)) Then
                                         shoLoop = 1
 
@@ -585,7 +585,7 @@ Partial Public Class FrmCollection
                     strWork = strWork & " AND (Closed = FALSE OR Closed IS NULL)"
                     strWork = strWork & " AND (Purged = FALSE OR Purged IS NULL)"
                     strWork = strWork & " AND (Solicitation = FALSE OR Solicitation IS NULL)"
-                    strWork = strWork & " AND accountsubstatus <> 'Contract Out-S'"
+                    strWork = strWork & " AND (accountsubstatus <> 'Contract Out-S' OR accountsubstatus IS NULL)"
                 End If
 
                 If rdoCollections.Checked And cboSubStatusC.Text = "" Then
