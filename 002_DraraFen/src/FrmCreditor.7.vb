@@ -457,7 +457,7 @@ Partial Public Class FrmCreditor
             If shoNowRoman = 1 Then
                 If shoFound > 1 Then strCorrectionNote = Microsoft.VisualBasic.Left(strAddressCorrection, shoFound - 1)
                 strCorrectionNote = strCorrectionNote & strSecondPart
-                If Len(strAddressCorrection) > shoFound + shoWordLen Then
+                If Len(strAddressCorrection) >= shoFound + shoWordLen Then
                     ' Example: "10 Ne Oak" matches " NE " at position 3 with length 4. The left
                     ' part is "10", and the right part takes 9 - 3 - 4 + 1 = 3 characters, "Oak",
                     ' giving "10 NE Oak".
@@ -485,7 +485,7 @@ Partial Public Class FrmCreditor
 
                 If shoFound > 1 Then strCorrectionNote = Microsoft.VisualBasic.Left(strAddressCorrection, shoFound - 1)
                 strCorrectionNote = strCorrectionNote & strSecondPart
-                If Len(strAddressCorrection) > shoFound + shoWordLen Then
+                If Len(strAddressCorrection) >= shoFound + shoWordLen Then
                     strCorrectionNote = strCorrectionNote & Microsoft.VisualBasic.Right(strAddressCorrection, Len(strAddressCorrection) - shoFound - shoWordLen + 1)
                 End If
                 strAddressCorrection = strCorrectionNote
