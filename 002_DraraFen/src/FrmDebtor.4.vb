@@ -28,6 +28,7 @@ Partial Public Class FrmDebtor
         Dim strCreditorsIDName As String
         Dim strDebtAmount As String
         Dim strTemp3 As String
+        Dim strLastResult As String = ""
         Dim strEAddress As String
         Dim strEFirm As String
         Dim strEOther As String
@@ -873,7 +874,7 @@ Partial Public Class FrmDebtor
             End If
             strTemp3 = Trim$(m_recSelect1.Rows(0)("LastResult").ToString)
             If strTemp3 > "" Then
-                cboLastResult.Text = strTemp3
+                strLastResult = strTemp3
             End If
             strTemp3 = Trim$(m_recSelect1.Rows(0)("Remarks").ToString)
             If strTemp3 > "" Then
@@ -1188,9 +1189,9 @@ Partial Public Class FrmDebtor
             End If
         End If
 
-        ' The result list is rebuilt after LastResult was written to the box above. The blank
-        ' first entry allows choosing no result. Only statuses of type "2" that are not wiped are
-        ' offered.
+        ' The result list is built here, and the LastResult read above is selected once it is in
+        ' the list. The blank first entry allows choosing no result. Only statuses of type "2"
+        ' that are not wiped are offered.
         cboLastResult.Items.Clear()
         cboLastResult.Items.Add("")
 
@@ -1210,6 +1211,11 @@ Partial Public Class FrmDebtor
                 End If
             Next intCount
         End If
+
+        ' Selecting the loaded result is not a user's change, so it does not mark the debtor changed.
+        m_shoOnShow = 1
+        cboLastResult.Text = strLastResult
+        m_shoOnShow = 0
 
         PopulateGarnishees()
 
