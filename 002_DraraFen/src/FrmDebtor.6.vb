@@ -120,8 +120,8 @@ Err_Handler:
     Private Sub GetConnection3()
 
         On Error GoTo Err_Handler
-        If m_ConnectionDB3.State = ConnectionState.Broken Then
-            m_ConnectionDB3.Close()
+        If m_Connection3.State = ConnectionState.Broken Then
+            m_Connection3.Close()
         End If
         If m_Connection3.State = ConnectionState.Closed Then m_Connection3.Open()
         Cursor.Current = Cursors.Default
