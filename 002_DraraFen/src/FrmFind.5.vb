@@ -231,8 +231,8 @@ Partial Public Class FrmFind
                         strPrint = Strings.Left(strPrint, 30)
                         strPrint = strPrint & Space(5) & "Court/Sheriff"
                         strPrint = strPrint & Space(50) & "####" & strIDNumber
-                        strPrint = strPrint & "######" & p_strOnlineID(1)
-                        strPrint = strPrint & "#######1"
+                        strPrint = strPrint & "######" & p_strOnlineID(p_shoDataBase)
+                        strPrint = strPrint & "#######" & Trim(p_shoDataBase)
                         If lngReminders > 0 Then lstResults.Items.Add(strPrint)
                     End If
                 Next
@@ -276,8 +276,8 @@ Partial Public Class FrmFind
                         strPrint = Strings.Left(strPrint, 30)
                         strPrint = strPrint & Space(5) & "Other Addresses"
                         strPrint = strPrint & Space(50) & "#####" & strIDNumber
-                        strPrint = strPrint & "######" & p_strOnlineID(1)
-                        strPrint = strPrint & "#######1"
+                        strPrint = strPrint & "######" & p_strOnlineID(p_shoDataBase)
+                        strPrint = strPrint & "#######" & Trim(p_shoDataBase)
                         If lngReminders > 0 Then lstResults.Items.Add(strPrint)
                     End If
                 Next
