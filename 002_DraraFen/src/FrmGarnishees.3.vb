@@ -188,7 +188,7 @@ Partial Public Class FrmGarnishees
         Dim lngLength As Long
 
         Do
-            lngLength = InStr(UCase(m_strSQL), "= TRUE")
+            lngLength = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngLength > 0 Then
                 ' Each pass swaps the six characters of "= TRUE" for "= 'TRUE'". lngLength is
                 ' 1-based, so Left keeps lngLength - 1 characters and Right drops the match. For
@@ -199,14 +199,14 @@ Partial Public Class FrmGarnishees
         Loop Until lngLength = 0
 
         Do
-            lngLength = InStr(UCase(m_strSQL), ", TRUE")
+            lngLength = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngLength > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngLength - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLength - 5)
             End If
         Loop Until lngLength = 0
 
         Do
-            lngLength = InStr(UCase(m_strSQL), "= FALSE")
+            lngLength = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngLength > 0 Then
                 ' "= FALSE" is seven characters, so Right drops one more than the TRUE case. "<>
                 ' FALSE" below is eight and drops seven.
@@ -215,20 +215,35 @@ Partial Public Class FrmGarnishees
         Loop Until lngLength = 0
 
         Do
-            lngLength = InStr(UCase(m_strSQL), ", FALSE")
+            lngLength = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngLength > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngLength - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLength - 6)
             End If
         Loop Until lngLength = 0
 
         Do
-            lngLength = InStr(UCase(m_strSQL), "<> FALSE")
+            lngLength = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngLength > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngLength - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLength - 7)
             End If
         Loop Until lngLength = 0
 
     End Sub
+
+    ''' <summary>
+    ''' Returns the 1-based position of strFind (upper case) in strText that lies outside any
+    ''' single-quoted literal, or 0 when there is none.
+    ''' </summary>
+    Private Function FindOutsideQuotes(strText As String, strFind As String) As Long
+        Dim strUpper As String = UCase(strText)
+        Dim intPos As Integer = InStr(strUpper, strFind)
+        Do While intPos > 0
+            Dim strBefore As String = Strings.Left(strText, intPos - 1)
+            If (Len(strBefore) - Len(Replace(strBefore, "'", ""))) Mod 2 = 0 Then Return intPos
+            intPos = InStr(intPos + 1, strUpper, strFind)
+        Loop
+        Return 0
+    End Function
 
     Private Sub GetConnection()
 
