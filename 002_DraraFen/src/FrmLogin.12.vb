@@ -1300,7 +1300,7 @@ Partial Public Class FrmLogin
                     If intFields = 2 Or intFields = 4 Then ReadHistory5()
                 Catch ex As Exception
                     m_strSQL = "DELETE FROM SearchDates WHERE RecordID > ''"
-                    m_strSQL = m_strSQL & " AND OnlineID = '" & strCoID1 & "';"
+                    m_strSQL = m_strSQL & " AND OnlineID = '" & p_strCompanyID & "';"
                     m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber
                     If intFields = 1 Or intFields = 3 Then WriteMain()
                     If intFields = 2 Or intFields = 4 Then WriteHistory()
