@@ -295,15 +295,6 @@ Partial Public Class FrmLogin
         End Try
 
         Try
-            m_strSQL = "SELECT MainStructure20110607 FROM DBChanges1;"
-            m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
-            ReadMain9()
-        Catch ex As Exception
-            m_strSQL = "ALTER TABLE DBChanges1 ADD COLUMN MainStructure20110607 char(1);"
-            WriteMain()
-        End Try
-
-        Try
             m_strSQL = "SELECT RecordStamp20200216 FROM DBChanges1;"
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
             ReadMain9()
@@ -1334,8 +1325,8 @@ Partial Public Class FrmLogin
             End If
         Next X
 
-        ' The marker checked at 261 is added through WriteMain. This second probe reads through
-        ' m_Connection, and CheckDBMainStructure runs only when this read fails.
+        ' The marker is probed here only, so CheckDBMainStructure runs once, after the steps above,
+        ' on a database that lacks it.
         Try
             m_strSQL = "SELECT MainStructure20110607 FROM DBChanges1;"
             If m_Connection.State = ConnectionState.Closed _
