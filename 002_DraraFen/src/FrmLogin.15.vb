@@ -273,9 +273,9 @@ Partial Public Class FrmLogin
                                    & "    " & vbNewLine & "    m_strSQL = " & m_strSQL _
                                    & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
                                    vbCritical, )
-                            ' This exit skips the reset at the end of the method. A database
-                            ' number chosen by the caller therefore stays in force for the next
-                            ' WriteOnline call.
+                            ' The database number is reset before this exit, so the next
+                            ' WriteOnline call falls back to p_shoDataBase.
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -311,6 +311,7 @@ Partial Public Class FrmLogin
                                    & "    " & vbNewLine & "    m_strSQL = " & m_strSQL _
                                    & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
                                    vbCritical, )
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -345,6 +346,7 @@ Partial Public Class FrmLogin
                                    & "    " & vbNewLine & "    m_strSQL = " & m_strSQL _
                                    & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
                                    vbCritical, )
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -380,6 +382,7 @@ Partial Public Class FrmLogin
                                    & "    " & vbNewLine & "    m_strSQL = " & m_strSQL _
                                    & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
                                    vbCritical, )
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -415,6 +418,7 @@ Partial Public Class FrmLogin
                                    & "    " & vbNewLine & "    m_strSQL = " & m_strSQL _
                                    & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.",
                                    vbCritical, )
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
