@@ -63,9 +63,9 @@ Partial Public Class FrmLogin
                         ' messages leave it out because each Case already fixes the database
                         ' number.
                         MsgBox("DraraFen" & " - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & StrDup(5, Chr(32)) & "m_shoUseDatabase = " & m_shoUseDatabase & StrDup(6, Chr(32)) & "Run Time Error Number: " & Trim(Str(Err.Number)) & StrDup(4, Chr(32)) & ex3.Message & StrDup(4, Chr(32)) & ex3.StackTrace & StrDup(4, Chr(32)) & ex3.Source & StrDup(4, Chr(32)) & vbCrLf & "    " & "m_strSQL = " & m_strSQL & StrDup(7, Chr(32)) & "Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
-                        ' Exit Sub skips the reset at the end of this proc, so after a failure
-                        ' m_shoUseDatabase keeps its value and the next call writes to the same
-                        ' database instead of falling back to p_shoDataBase.
+                        ' m_shoUseDatabase is reset here because Exit Sub skips the reset at the
+                        ' end of this proc, so the next call falls back to p_shoDataBase.
+                        m_shoUseDatabase = 0
                         Exit Sub
                     End Try
                 End Try
@@ -100,9 +100,10 @@ Partial Public Class FrmLogin
                                 m_lngReturn = m_commandDB1.ExecuteNonQuery
                             Catch ex3 As Exception
                                 ' This message appears only after the third failure on database 1.
-                                ' The proc then exits without the reset, as in the Local Office
-                                ' branch.
+                                ' The proc then resets m_shoUseDatabase and exits, as in the Local
+                                ' Office branch.
                                 MsgBox("DraraFen" & " - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & StrDup(5, Chr(32)) & "Run Time Error Number: " & Trim(Str(Err.Number)) & StrDup(4, Chr(32)) & ex3.Message & StrDup(4, Chr(32)) & ex3.StackTrace & StrDup(4, Chr(32)) & ex3.Source & StrDup(4, Chr(32)) & vbCrLf & "    " & "m_strSQL = " & m_strSQL & StrDup(7, Chr(32)) & "Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                                m_shoUseDatabase = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -132,6 +133,7 @@ Partial Public Class FrmLogin
                                 m_lngReturn = m_commandDB2.ExecuteNonQuery
                             Catch ex3 As Exception
                                 MsgBox("DraraFen" & " - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & StrDup(5, Chr(32)) & "Run Time Error Number: " & Trim(Str(Err.Number)) & StrDup(4, Chr(32)) & ex3.Message & StrDup(4, Chr(32)) & ex3.StackTrace & StrDup(4, Chr(32)) & ex3.Source & StrDup(4, Chr(32)) & vbCrLf & "    " & "m_strSQL = " & m_strSQL & StrDup(7, Chr(32)) & "Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                                m_shoUseDatabase = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -161,6 +163,7 @@ Partial Public Class FrmLogin
                                 m_lngReturn = m_commandDB3.ExecuteNonQuery
                             Catch ex3 As Exception
                                 MsgBox("DraraFen" & " - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & StrDup(5, Chr(32)) & "Run Time Error Number: " & Trim(Str(Err.Number)) & StrDup(4, Chr(32)) & ex3.Message & StrDup(4, Chr(32)) & ex3.StackTrace & StrDup(4, Chr(32)) & ex3.Source & StrDup(4, Chr(32)) & vbCrLf & "    " & "m_strSQL = " & m_strSQL & StrDup(7, Chr(32)) & "Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                                m_shoUseDatabase = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -190,6 +193,7 @@ Partial Public Class FrmLogin
                                 m_lngReturn = m_commandDB4.ExecuteNonQuery
                             Catch ex3 As Exception
                                 MsgBox("DraraFen" & " - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & StrDup(5, Chr(32)) & "Run Time Error Number: " & Trim(Str(Err.Number)) & StrDup(4, Chr(32)) & ex3.Message & StrDup(4, Chr(32)) & ex3.StackTrace & StrDup(4, Chr(32)) & ex3.Source & StrDup(4, Chr(32)) & vbCrLf & "    " & "m_strSQL = " & m_strSQL & StrDup(7, Chr(32)) & "Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                                m_shoUseDatabase = 0
                                 Exit Sub
                             End Try
                         End Try
@@ -219,6 +223,7 @@ Partial Public Class FrmLogin
                                 m_lngReturn = m_commandDB5.ExecuteNonQuery
                             Catch ex3 As Exception
                                 MsgBox("DraraFen" & " - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & StrDup(5, Chr(32)) & "Run Time Error Number: " & Trim(Str(Err.Number)) & StrDup(4, Chr(32)) & ex3.Message & StrDup(4, Chr(32)) & ex3.StackTrace & StrDup(4, Chr(32)) & ex3.Source & StrDup(4, Chr(32)) & vbCrLf & "    " & "m_strSQL = " & m_strSQL & StrDup(7, Chr(32)) & "Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                                m_shoUseDatabase = 0
                                 Exit Sub
                             End Try
                         End Try
