@@ -587,24 +587,19 @@ L0:
 
         Dim shoGoTo As Short
         ' txtNextNumber is one-based. Val reads leading digits, so "12abc" gives 12, and text
-        ' with no leading digits gives 0. A value above 32767 makes CShort throw.
+        ' with no leading digits gives 0.
         If txtNextNumber.Text > "" Then
-            shoGoTo = CShort(Val(txtNextNumber.Text))
             ' A number outside 1 to Rows.Count is ignored, and the button acts as plain Next.
-            If shoGoTo > 0 And shoGoTo <= m_recSelectContact.Rows.Count Then
-                ' This temporary value only feeds the last-row check below; it is overwritten
-                ' with shoGoTo - 1 once the save has run.
-                m_shoRowNumber = 1
-            Else
-                shoGoTo = 0
+            If Val(txtNextNumber.Text) > 0 And Val(txtNextNumber.Text) <= m_recSelectContact.Rows.Count Then
+                shoGoTo = Val(txtNextNumber.Text)
             End If
         End If
         txtNextNumber.Text = ""
 
         ' m_shoRowNumber is zero-based, so with 5 rows index 4 is the last and the click does
         ' nothing, not even a save. This return comes before any flag is set or button
-        ' disabled, so nothing needs undoing.
-        If m_shoRowNumber = m_recSelectContact.Rows.Count - 1 Then Exit Sub
+        ' disabled, so nothing needs undoing. A typed record number skips this check.
+        If shoGoTo = 0 And m_shoRowNumber = m_recSelectContact.Rows.Count - 1 Then Exit Sub
 
         ' m_shoQuickCollect stays 1 for the whole move and is cleared at the end.
         m_shoQuickCollect = 1
@@ -638,11 +633,6 @@ L0:
             End If
         End If
 
-
-        ' p_shoDataBase now belongs to the next row, and the history update below indexes
-        ' p_strUserID and p_strOnlineID with it, so UserName and OnlineID come from that row's
-        ' database entry.
-        p_shoDataBase = CShort(Val(dataOnline))
 
         ' Both flags stay 1 through DoOnClose and all the clear calls, and are reset just
         ' before DoOnLoad.
@@ -709,6 +699,9 @@ L0:
             m_strSQL = strSQL
             WriteOnline()
         End If
+        ' p_shoDataBase moves to the next row only now: DoOnClose and the history update above
+        ' write for the account being left, in its own database.
+        p_shoDataBase = CShort(Val(dataOnline))
         ClearAll()
         ClearCreditor1()
         ClearDebtor1()
