@@ -377,6 +377,8 @@ Partial Public Class FrmAccount
                 strPaidPreAssignment = Trim(m_recSelect1.Rows(0)("PaidPreAssignment").ToString)
                 strInterestStartDate = Trim(m_recSelect1.Rows(0)("InterestStartDate").ToString)
             End If
+            ' No row, or a row never saved through SavePayment, leaves the amount empty; it is $0.00.
+            If strPaidPreAssignment = "" Then strPaidPreAssignment = "0"
             strPaidPreAssignment = FormatCurrency(strPaidPreAssignment)
 
             strSQL = "INSERT INTO CreditorPayments (AccountNumber,"
