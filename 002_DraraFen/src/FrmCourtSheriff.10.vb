@@ -11,8 +11,8 @@ Partial Public Class FrmCourtSheriff
     ''' </summary>
     Private Sub ReadDataW()
 
-        ' The target is cleared once, before the first attempt. The retries below fill it without
-        ' clearing it again.
+        ' The target is cleared before the first attempt, and the retries below clear it again
+        ' before each fill.
         Select Case UCase(m_strWhichRead)
             Case UCase("1")
                 m_recSelect1.Clear()

@@ -38,8 +38,8 @@ Partial Public Class FrmDebtor
         End If
         'Link To Database and fill DataTable.
         m_daDataAdapterW = New OleDbDataAdapter(m_strSQL, m_ConnectionW)
-        ' Each attempt fills the table chosen by m_strWhichRead, which was cleared once above
-        ' before the first attempt.
+        ' Each attempt fills the table chosen by m_strWhichRead, which was cleared above before
+        ' the first attempt and is cleared again before each retry.
         Try
             Select Case UCase(m_strWhichRead)
                 Case UCase("1")

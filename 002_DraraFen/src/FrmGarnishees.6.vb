@@ -32,8 +32,8 @@ Partial Public Class FrmGarnishees
    ''' </summary>
    Private Sub ReadDataW()
 
-      ' The target table is emptied once, before the first attempt, so rows left from an earlier
-      ' read are not kept.
+      ' The target table is emptied before the first attempt, and again before each retry, so
+      ' rows left from an earlier read or a failed attempt are not kept.
       Select Case UCase(m_strWhichRead)
          Case UCase("1")
             m_recSelect1.Clear()
@@ -243,8 +243,8 @@ Partial Public Class FrmGarnishees
             m_daDataAdapterOnline = New OleDb.OleDbDataAdapter(m_strSQL, m_ConnectionDB5)
       End Select
 
-      ' Unlike the other read methods, each attempt here clears its table just before filling, so
-      ' rows from a failed attempt are dropped.
+      ' Each attempt here clears its table just before filling, so rows from a failed attempt
+      ' are dropped.
       Try
          Select Case UCase(m_strWhichRead)
             Case UCase("1")
