@@ -239,4 +239,55 @@ Partial Public Class FrmAccountTests
         Assert.Equal("Record #: 2 of 2 $300.00", f.lblDebtorCount.Text & " " & f.txtAmount.Text)
         Assert.Equal("300", Online("SELECT Amount FROM Judgment WHERE AccountNumber = 'C300'"))
     End Sub
+
+    <Fact>
+    Public Sub CallingListGoesToATypedRecordOnTwoRowsAndIgnoresOneTooLarge()
+        Dim f = NewAccount("C400")
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.CmdCancel.PerformClick()
+        f = OpenCallingList("C400", "C400")
+        f.txtNextNumber.Text = "2"
+        Click(f.cmdNext)
+        Assert.Equal("Record #: 2 of 2", f.lblDebtorCount.Text)
+        ' A number beyond a Short is ignored and the button moves one record.
+        f.txtNextNumber.Text = "40000"
+        Click(f.cmdPrevious)
+        Assert.Equal("Record #: 1 of 2", f.lblDebtorCount.Text)
+        f.txtNextNumber.Text = "40000"
+        Click(f.cmdNext)
+        Assert.Equal("Record #: 2 of 2", f.lblDebtorCount.Text)
+    End Sub
+    <Fact>
+    Public Sub CallingListRecordsTheExitOfAnAccountLeftForAnotherDatabase()
+        Dim f = NewAccount("C500")
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.CmdCancel.PerformClick()
+        ' Company slot 2 is slot 1's company under another user name, put back afterwards.
+        Dim slots = GetType(DraraFen.FrmAccount).Assembly.GetType("DraraFen.RecoveryModule").GetFields().Where(Function(x) x.FieldType.IsArray).
+            ToDictionary(Function(x) CType(x.GetValue(Nothing), Array), Function(x) CType(CType(x.GetValue(Nothing), Array).Clone(), Array))
+        For Each a In slots.Keys
+            If a.Rank = 1 AndAlso a.Length > 2 Then a.SetValue(a.GetValue(1), 2)
+            If a.Rank = 2 Then
+                For j = 0 To a.GetUpperBound(1)
+                    a.SetValue(a.GetValue(1, j), 2, j)
+                Next
+            End If
+        Next
+        DraraFen.RecoveryModule.p_strUserID(2) = "OTHER"
+        Try
+            m_Data.Sql("C:\DraraFen\Contact2.mdb", "INSERT INTO Contact1 (ACCOUNTNO, OnlineID, strDatabase) VALUES ('C500', '" & DraraFenFixture.CompanyID & "', '1'), ('C500', '" & DraraFenFixture.CompanyID & "', '2')")
+            DraraFen.RecoveryModule.p_strFromScreen = "collectionmenu"
+            DraraFen.My.MyProject.Forms.FrmAccount.Show()
+            f = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible))
+            WaitFor(Function() f.cmdNext.Enabled)
+            Click(f.cmdNext)
+            Assert.Equal("Record #: 2 of 2", f.lblDebtorCount.Text)
+            ' The account left has its exit time under its own database's user.
+            Assert.Equal("0", Online("SELECT count(*) FROM DBHistory WHERE UserName = '" & DraraFen.RecoveryModule.p_strUserID(1) & "' AND ifnull(DateOut, '') = ''"))
+        Finally
+            For Each a In slots
+                Array.Copy(a.Value, a.Key, a.Key.Length)
+            Next
+        End Try
+    End Sub
 End Class
