@@ -208,4 +208,31 @@ Public Class DraraFenWorkListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Collection_lists_work_without_a_sub_status_and_a_selected_collectors_due_reviews()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, WhoAssigned, Judgment, AccountSubStatus, ReviewDate1, ReviewAssigned1, OnlineID) VALUES " &
+                  "('A1', 'TESTER', 1, NULL, '" & Today.AddDays(-1).ToString("yyyy-MM-dd") & "', 'Limbo', '" & Co & "'), ('A2', 'TESTER', 1, 'Contract Out-S', NULL, NULL, '" & Co & "')")
+            Dim f = s.Open(New DraraFen.FrmCollection)
+            ' All statuses of my accounts: A1 has no sub-status, A2 is contracted out.
+            Assert.Equal({"A1"}, f.lstWIP.Items.Cast(Of String))
+            f.lstWhoAssigned.SelectedIndex = f.lstWhoAssigned.FindStringExact("Limbo")
+            f.cmdResetList1.PerformClick()
+            DraraFenScreenTests.Signed.Pump()
+            Assert.Equal({"A1"}, f.lstReview.Items.Cast(Of String))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Collection_lets_accounts_be_ticked_again_after_none_were_selected()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.Main, Debtor("D1", "Jones", "A1"))
+            Dim f = s.Open(New DraraFen.FrmCollection)
+            f.cmdPopSelectAccounts.PerformClick()
+            Assert.Equal("There are no accounts selected!", Assert.Single(s.Messages).Trim())
+            Assert.True(f.CheckedListBox1.Enabled)
+        End Using
+    End Sub
+
 End Class
