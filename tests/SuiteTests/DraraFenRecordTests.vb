@@ -182,4 +182,16 @@ Public Class DraraFenRecordTests
         m_Data.Dispose()
         Threading.Thread.CurrentThread.CurrentCulture = m_OldCulture
     End Sub
+
+    <Fact>
+    Public Sub Debtor_shows_and_keeps_its_last_result()
+        Sql("INSERT INTO Status (OnlineID, StatusName, StatusType) VALUES ('ONLINE1', 'Promised', '2'), ('ONLINE1', 'Refused', '2');" &
+            "INSERT INTO Debtors (IDNumber, OnlineID, D_LAST_NAME, D_CITY, LastResult) VALUES ('D1', 'ONLINE1', 'Smith', 'Baltimore', 'Promised');")
+        Dim f As DraraFen.FrmDebtor = OpenDebtor(False)
+        Assert.Equal("Promised", f.cboLastResult.Text)
+        f.txtD_CITY.Text = "Towson"
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Equal("Towson|Promised", Sql("SELECT D_CITY, LastResult FROM Debtors"))
+    End Sub
 End Class

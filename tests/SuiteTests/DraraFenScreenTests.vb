@@ -271,4 +271,31 @@ Public Class DraraFenScreenTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Creditor_recasing_keeps_the_one_character_after_a_fixed_token()
+        Using d As New DataFolder(), s As New Signed(d)
+            Dim f = s.Open(New DraraFen.FrmCreditor)
+            f.chkUpLow.Checked = True
+            f.txtC_PrimaryAddress1.Text = "us 1"
+            GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.txtC_PrimaryAddress1, {EventArgs.Empty})
+            Assert.Equal("US 1", f.txtC_PrimaryAddress1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Garnishee_saved_online_keeps_a_note_with_a_comma_before_true()
+        Using d As New DataFolder(), s As New Signed(d)
+            ' Slot 1 on its online database, where OnlineSQL quotes the check boxes' True and False.
+            DirectCast(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen.RecoveryModule").GetField("p_shoUseLO").GetValue(Nothing), Short())(1) = 0
+            Dim f = s.Open(New DraraFen.FrmGarnishees)
+            DirectCast(Ctl(f, "cmdNew"), Button).PerformClick()
+            Ctl(f, "txtListName").Text = "Harford"
+            Ctl(f, "txtNotes").Text = "Paid, true story = false"
+            DirectCast(Ctl(f, "cmdSave"), Button).PerformClick()
+            Signed.Pump()
+            Assert.Equal("Harford|Paid, true story = false", d.Sql(DraraFenFixture.OnlineDb, "SELECT ListName, Notes FROM Garnishees"))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
