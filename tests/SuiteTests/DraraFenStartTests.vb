@@ -270,4 +270,27 @@ Public Class DraraFenStartTests
             Assert.Equal("Yes", Sql(DraraFenFixture.OnlineDb, "SELECT LoggedIn FROM Users WHERE UserName = 'Helper'"))
         End If
     End Sub
+    <Fact>
+    Public Sub ASignInToADatabaseWithoutTheMainStructureMarkerAddsTheColumnsItsTablesLack()
+        DraraFenFixture.Register(m_Data)
+        Sql(DraraFenFixture.Main, "ALTER TABLE DBChanges1 DROP COLUMN MainStructure20110607; ALTER TABLE Motions DROP COLUMN MotionDate4;")
+        Sql("C:\DraraFen\DraraFenO.mdb", "INSERT INTO RPTablesW (TableName) VALUES ('Motions')")
+        LogIn("tester", "secret1")
+        WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+        Assert.Equal("1|1", Sql(DraraFenFixture.Main, "SELECT (SELECT COUNT(*) FROM pragma_table_info('Motions') WHERE name = 'MotionDate4') || '|' || (SELECT COUNT(*) FROM pragma_table_info('DBChanges1') WHERE name = 'MainStructure20110607')"))
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
+
+    <Fact>
+    Public Sub OneOfTheSixListedCompaniesHasOnlyItsOwnSearchDatesClearedAtSignIn()
+        Const first As String = "J212086A28A20115A22A34X61QD70Q8NSK", own As String = "H2120412A11A20178A37A1GZC12RP9EZB4"
+        DraraFenFixture.Register(m_Data)
+        Sql(DraraFenFixture.Main, "UPDATE ProgramSettings SET CompanyID = '" & own & "'; UPDATE CompanyInfo SET OnlineID = '" & own & "'; ALTER TABLE DBChanges1 DROP COLUMN SearchDates20170105; ALTER TABLE DBChanges1 DROP COLUMN UpdateDone20190214A;" &
+            "INSERT INTO SearchDates (RecordID, OnlineID) VALUES ('1', '" & first & "'), ('2', '" & own & "');")
+        Sql(DraraFenFixture.Rps, "UPDATE RPSUsers SET CompanyID = '" & own & "', OnlineID = '" & own & "'")
+        Sql(DraraFenFixture.OnlineDb, "UPDATE Users SET OnlineID = '" & own & "'")
+        LogIn("tester", "secret1")
+        WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+        Assert.Equal("1", Sql(DraraFenFixture.Main, "SELECT group_concat(RecordID) FROM SearchDates"))
+    End Sub
 End Class
