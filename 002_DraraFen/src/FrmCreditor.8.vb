@@ -84,12 +84,20 @@ Partial Public Class FrmCreditor
                 doc1.CheckSpelling()
             Catch ex As Exception
                 MsgBox("You need Microsoft Word to use Spell Check!", MsgBoxStyle.Critical)
+                Try
+                    doc1.Close(False)
+                    objWord.Quit()
+                Catch
+                End Try
+                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objWord)
                 Exit Sub
             End Try
 
             ' Get the text back from the word document With any corrections
             Try
-                m_strCheckText = doc1.Range.Text
+                Dim strRead As String = doc1.Range.Text
+                If strRead.EndsWith(vbCr) Then strRead = strRead.Substring(0, strRead.Length - 1)
+                m_strCheckText = strRead.Replace(vbCrLf, vbCr).Replace(vbCr, vbCrLf)
             Catch ex As Exception
             End Try
             ' False closes the scratch document without saving and without a save prompt.

@@ -282,13 +282,21 @@ Partial Public Class FrmDebtor
                 objDoc.CheckSpelling(obj, obj, obj, obj, obj, obj, obj, obj, obj, obj, obj, obj)
             Catch ex As Exception
                 MsgBox("You need Microsoft Word to use Spell Check!", MsgBoxStyle.Critical, Nothing)
+                Try
+                    objDoc.Close(False, obj, obj)
+                    objWord.Quit(obj, obj, obj)
+                Catch
+                End Try
+                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(objWord)
                 Exit Sub
             End Try
 
             Try
                 ' If the read fails, the error is ignored and m_strCheckText keeps the text from
                 ' before the check.
-                m_strCheckText = objDoc.Range(obj, obj).Text
+                Dim strRead As String = objDoc.Range(obj, obj).Text
+                If strRead.EndsWith(vbCr) Then strRead = strRead.Substring(0, strRead.Length - 1)
+                m_strCheckText = strRead.Replace(vbCrLf, vbCr).Replace(vbCr, vbCrLf)
             Catch SPELL As Exception
             End Try
 
