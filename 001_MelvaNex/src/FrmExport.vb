@@ -775,7 +775,7 @@ L0:
         If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
         Dim lngFindText As Long
         Do
-            lngFindText = InStr(UCase(m_strSQL), "= TRUE")
+            lngFindText = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngFindText > 0 Then
                 ' Len - position - 5 keeps everything after the six-character match "= TRUE". The
                 ' FALSE and "<> FALSE" loops use 6 and 7 for their longer matches.
@@ -783,25 +783,25 @@ L0:
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), ", TRUE")
+            lngFindText = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngFindText > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngFindText - 1) & ", 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngFindText - 5)
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), "= FALSE")
+            lngFindText = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngFindText > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngFindText - 1) & "= 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngFindText - 6)
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), ", FALSE")
+            lngFindText = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngFindText > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngFindText - 1) & ", 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngFindText - 6)
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), "<> FALSE")
+            lngFindText = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngFindText > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngFindText - 1) & "<> 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngFindText - 7)
             End If

@@ -91,7 +91,7 @@ Partial Public Class FrmImport
         Do While True
             ' Matching ignores case through UCase, but it needs exactly one space after the
             ' operator or comma. "=TRUE" and "=  TRUE" are not rewritten.
-            lngChrPosition = InStr(UCase(m_strSQL), "= TRUE")
+            lngChrPosition = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngChrPosition > 0 Then
                 ' Keeps the text before the match and everything after the six characters of "=
                 ' TRUE". For "A = TRUE" (length 8, match at 3) that is "A " plus Right(..., 0),
@@ -104,7 +104,7 @@ Partial Public Class FrmImport
         Loop
 
         Do While True
-            lngChrPosition = InStr(UCase(m_strSQL), ", TRUE")
+            lngChrPosition = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngChrPosition > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngChrPosition - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngChrPosition - 5)
             Else
@@ -117,7 +117,7 @@ Partial Public Class FrmImport
         '++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         Do While True
             ' "= FALSE" is seven characters, hence minus 6 here instead of minus 5.
-            lngChrPosition = InStr(UCase(m_strSQL), "= FALSE")
+            lngChrPosition = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngChrPosition > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngChrPosition - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngChrPosition - 6)
             Else
@@ -126,7 +126,7 @@ Partial Public Class FrmImport
         Loop
 
         Do While True
-            lngChrPosition = InStr(UCase(m_strSQL), ", FALSE")
+            lngChrPosition = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngChrPosition > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngChrPosition - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngChrPosition - 6)
             Else
@@ -140,7 +140,7 @@ Partial Public Class FrmImport
         Do While True
             ' "<> FALSE" is not caught by the "= FALSE" pass because the character before the
             ' space is ">". It needs its own pass, which removes eight characters.
-            lngChrPosition = InStr(UCase(m_strSQL), "<> FALSE")
+            lngChrPosition = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngChrPosition > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngChrPosition - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngChrPosition - 7)
             Else

@@ -162,7 +162,7 @@ Partial Public Class FrmLetters
         ' the pattern; a replacement that still contained the search text would never end. UCase
         ' is used only for finding, so the match ignores case.
         Do
-            lngI = InStr(UCase(m_strSQL), "= TRUE")
+            lngI = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngI > 0 Then
                 ' Example: "A = TRUE" has length 8 with the match at 3; Left keeps "A ", Right(8 -
                 ' 3 - 5) keeps the 0 characters after the six-character "= TRUE", giving "A =
@@ -173,7 +173,7 @@ Partial Public Class FrmLetters
         Loop Until lngI = 0
 
         Do
-            lngI = InStr(UCase(m_strSQL), ", TRUE")
+            lngI = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngI > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngI - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngI - 5)
             End If
@@ -181,7 +181,7 @@ Partial Public Class FrmLetters
         Loop Until lngI = 0
 
         Do
-            lngI = InStr(UCase(m_strSQL), "= FALSE")
+            lngI = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngI > 0 Then
                 ' "= FALSE" is seven characters, hence minus 6 here; the "<> FALSE" case below
                 ' uses minus 7 for eight characters.
@@ -191,7 +191,7 @@ Partial Public Class FrmLetters
         Loop Until lngI = 0
 
         Do
-            lngI = InStr(UCase(m_strSQL), ", FALSE")
+            lngI = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngI > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngI - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngI - 6)
             End If
@@ -199,7 +199,7 @@ Partial Public Class FrmLetters
         Loop Until lngI = 0
 
         Do
-            lngI = InStr(UCase(m_strSQL), "<> FALSE")
+            lngI = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngI > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngI - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngI - 7)
             End If

@@ -222,7 +222,7 @@ L0:
         If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
         Dim lngFindText As Long
         Do
-            lngFindText = InStr(UCase(m_strSQL), "= TRUE")
+            lngFindText = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngFindText > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngFindText - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngFindText - 5)
             End If
@@ -234,19 +234,19 @@ L0:
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), "= FALSE")
+            lngFindText = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngFindText > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngFindText - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngFindText - 6)
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), ", FALSE")
+            lngFindText = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngFindText > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngFindText - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngFindText - 6)
             End If
         Loop Until lngFindText = 0
         Do
-            lngFindText = InStr(UCase(m_strSQL), "<> FALSE")
+            lngFindText = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngFindText > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngFindText - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngFindText - 7)
             End If

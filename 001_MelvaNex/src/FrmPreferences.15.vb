@@ -373,7 +373,7 @@ Partial Public Class FrmPreferences
             ' Matching ignores case because of UCase, but the inserted literal is always upper
             ' case, so "= true" becomes "= 'TRUE'". Only one space after the "=" or "," is
             ' matched, so "=TRUE" or "=  TRUE" passes through unchanged.
-            xl = InStr(UCase(m_strSQL), "= TRUE")
+            xl = FindOutsideQuotes(m_strSQL, "= TRUE")
             ' "= TRUE" is six characters starting at xl, so Left keeps the xl - 1 characters
             ' before it and Right keeps the Len - xl - 5 characters after it. For "a = TRUE"
             ' (length 8), xl is 3: Left gives "a ", Right gives nothing, and the result is "a =
@@ -381,22 +381,22 @@ Partial Public Class FrmPreferences
             If xl > 0 Then m_strSQL = Strings.Left(m_strSQL, xl - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - xl - 5)
         Loop Until xl = 0
         Do
-            xl = InStr(UCase(m_strSQL), ", TRUE")
+            xl = FindOutsideQuotes(m_strSQL, ", TRUE")
             If xl > 0 Then m_strSQL = Strings.Left(m_strSQL, xl - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - xl - 5)
         Loop Until xl = 0
 
         Do
-            xl = InStr(UCase(m_strSQL), "= FALSE")
+            xl = FindOutsideQuotes(m_strSQL, "= FALSE")
             ' "= FALSE" is seven characters, so Len - xl - 6 characters are kept on the right. "<>
             ' FALSE" below is eight characters, so it keeps Len - xl - 7.
             If xl > 0 Then m_strSQL = Strings.Left(m_strSQL, xl - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - xl - 6)
         Loop Until xl = 0
         Do
-            xl = InStr(UCase(m_strSQL), ", FALSE")
+            xl = FindOutsideQuotes(m_strSQL, ", FALSE")
             If xl > 0 Then m_strSQL = Strings.Left(m_strSQL, xl - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - xl - 6)
         Loop Until xl = 0
         Do
-            xl = InStr(UCase(m_strSQL), "<> FALSE")
+            xl = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If xl > 0 Then m_strSQL = Strings.Left(m_strSQL, xl - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - xl - 7)
         Loop Until xl = 0
     End Sub

@@ -37,7 +37,7 @@ Partial Public Class FrmStats
             ' The search runs on an upper-cased copy, so "= true" also matches, but the
             ' replacement is always written as upper-case 'TRUE'. The loop ends because the
             ' inserted quote keeps the same spot from matching again.
-            lngCloseSQL = InStr(UCase(m_strSQL), "= TRUE")
+            lngCloseSQL = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngCloseSQL > 0 Then
                 ' "= TRUE" is six characters, so the text after the match is Len - pos - 5 long.
                 ' For "A = TRUE", pos is 3 and the tail is 8 - 3 - 5 = 0 characters, giving "A =
@@ -47,14 +47,14 @@ Partial Public Class FrmStats
             End If
         Loop Until lngCloseSQL = 0
         Do
-            lngCloseSQL = InStr(UCase(m_strSQL), ", TRUE")
+            lngCloseSQL = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngCloseSQL > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngCloseSQL - 1) & ", " & "'" & "TRUE" & "'" _
                     & Strings.Right(m_strSQL, Len(m_strSQL) - lngCloseSQL - 5)
             End If
         Loop Until lngCloseSQL = 0
         Do
-            lngCloseSQL = InStr(UCase(m_strSQL), "= FALSE")
+            lngCloseSQL = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngCloseSQL > 0 Then
                 ' "= FALSE" is seven characters, hence the tail length Len - pos - 6.
                 m_strSQL = Strings.Left(m_strSQL, lngCloseSQL - 1) & "= " & "'" & "FALSE" & "'" _
@@ -62,7 +62,7 @@ Partial Public Class FrmStats
             End If
         Loop Until lngCloseSQL = 0
         Do
-            lngCloseSQL = InStr(UCase(m_strSQL), ", FALSE")
+            lngCloseSQL = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngCloseSQL > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngCloseSQL - 1) & ", " & "'" & "FALSE" & "'" _
                     & Strings.Right(m_strSQL, Len(m_strSQL) - lngCloseSQL - 6)
@@ -70,7 +70,7 @@ Partial Public Class FrmStats
         Loop Until lngCloseSQL = 0
 
         Do
-            lngCloseSQL = InStr(UCase(m_strSQL), "<> FALSE")
+            lngCloseSQL = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngCloseSQL > 0 Then
                 ' "<> FALSE" is eight characters, hence the tail length Len - pos - 7.
                 m_strSQL = Strings.Left(m_strSQL, lngCloseSQL - 1) & "<> " & "'" & "FALSE" & "'" _

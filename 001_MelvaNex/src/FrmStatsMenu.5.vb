@@ -279,7 +279,7 @@ E_Handler:
 Is_True:
         ' Matching ignores case through UCase, but only this exact spacing is found, so "=TRUE" or
         ' "=  TRUE" stay as they are. The replacement is always upper case.
-        lngPlace = InStr(UCase(m_strSQL), "= TRUE")
+        lngPlace = FindOutsideQuotes(m_strSQL, "= TRUE")
         If lngPlace > 0 Then
             ' "= TRUE" is six characters, so Right keeps everything after the match. For "A =
             ' TRUE" (length 8, match at 3), Left gives "A " and Right takes 8 - 3 - 5 = 0
@@ -289,26 +289,26 @@ Is_True:
             GoTo Is_True
         End If
 Else_True:
-        lngPlace = InStr(UCase(m_strSQL), ", TRUE")
+        lngPlace = FindOutsideQuotes(m_strSQL, ", TRUE")
         If lngPlace > 0 Then
             m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngPlace - 1) + ", 'TRUE'" + Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngPlace - 5)
             GoTo Else_True
         End If
 Is_False:
-        lngPlace = InStr(UCase(m_strSQL), "= FALSE")
+        lngPlace = FindOutsideQuotes(m_strSQL, "= FALSE")
         If lngPlace > 0 Then
             ' "= FALSE" is seven characters, hence an offset of 6 instead of 5.
             m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngPlace - 1) + "= 'FALSE'" + Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngPlace - 6)
             GoTo Is_False
         End If
 Else_False:
-        lngPlace = InStr(UCase(m_strSQL), ", FALSE")
+        lngPlace = FindOutsideQuotes(m_strSQL, ", FALSE")
         If lngPlace > 0 Then
             m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngPlace - 1) + ", 'FALSE'" + Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngPlace - 6)
             GoTo Else_False
         End If
 NotIs_False:
-        lngPlace = InStr(UCase(m_strSQL), "<> FALSE")
+        lngPlace = FindOutsideQuotes(m_strSQL, "<> FALSE")
         If lngPlace > 0 Then
             ' "<> FALSE" is eight characters, hence an offset of 7.
             m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngPlace - 1) + "<> 'FALSE'" + Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngPlace - 7)

@@ -1797,7 +1797,7 @@ MyErrorHandler:
         ' contains the bare pattern.
         Do
             'Look for ( = TRUE ) statement
-            lngStart = InStr(UCase(m_strSQL), "= TRUE")
+            lngStart = FindOutsideQuotes(m_strSQL, "= TRUE")
             'Is it in there?
             If lngStart > 0 Then
                 'Stick it together
@@ -1821,7 +1821,7 @@ MyErrorHandler:
         ' "<> FALSE" below it is eight characters and Len - start - 7.
         Do
             'Look for ( = FALSE ) statement
-            lngStart = InStr(UCase(m_strSQL), "= FALSE")
+            lngStart = FindOutsideQuotes(m_strSQL, "= FALSE")
             'Is it in there?
             If lngStart > 0 Then
                 'Stick it together
@@ -1832,7 +1832,7 @@ MyErrorHandler:
 
         Do
             'Look for ( , FALSE ) statement
-            lngStart = InStr(UCase(m_strSQL), ", FALSE")
+            lngStart = FindOutsideQuotes(m_strSQL, ", FALSE")
             'Is it in there?
             If lngStart > 0 Then
                 'Stick it together
@@ -1843,7 +1843,7 @@ MyErrorHandler:
 
         Do
             'Look for ( <> FALSE ) statement
-            lngStart = InStr(UCase(m_strSQL), "<> FALSE")
+            lngStart = FindOutsideQuotes(m_strSQL, "<> FALSE")
             'Is it in there?
             If lngStart > 0 Then
                 'Stick it together

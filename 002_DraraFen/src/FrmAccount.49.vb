@@ -587,35 +587,35 @@ Partial Public Class FrmAccount
             ' exit sub
         Else
             Do
-                intWhere = InStr(UCase(m_strSQL), "= TRUE")
+                intWhere = FindOutsideQuotes(m_strSQL, "= TRUE")
                 If intWhere > 0 Then
                     m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, intWhere - 1) & "= 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - intWhere - 5)
                 End If
             Loop Until intWhere = 0
 
             Do
-                intWhere = InStr(UCase(m_strSQL), ", TRUE")
+                intWhere = FindOutsideQuotes(m_strSQL, ", TRUE")
                 If intWhere > 0 Then
                     m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, intWhere - 1) & ", 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - intWhere - 5)
                 End If
             Loop Until intWhere = 0
 
             Do
-                intWhere = InStr(UCase(m_strSQL), "= FALSE")
+                intWhere = FindOutsideQuotes(m_strSQL, "= FALSE")
                 If intWhere > 0 Then
                     m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, intWhere - 1) & "= 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - intWhere - 6)
                 End If
             Loop Until intWhere = 0
 
             Do
-                intWhere = InStr(UCase(m_strSQL), ", FALSE")
+                intWhere = FindOutsideQuotes(m_strSQL, ", FALSE")
                 If intWhere > 0 Then
                     m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, intWhere - 1) & ", 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - intWhere - 6)
                 End If
             Loop Until intWhere = 0
 
             Do
-                intWhere = InStr(UCase(m_strSQL), "<> FALSE")
+                intWhere = FindOutsideQuotes(m_strSQL, "<> FALSE")
                 If intWhere > 0 Then
                     m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, intWhere - 1) & "<> 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - intWhere - 7)
                 End If

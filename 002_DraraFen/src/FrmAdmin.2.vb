@@ -476,7 +476,7 @@ Partial Public Class FrmAdmin
         Do
             ' UCase makes the match case-insensitive. InStr is 1-based, so Left(intLoc - 1) keeps
             ' everything before the match.
-            intLoc = InStr(UCase(m_strSQL), "= TRUE")
+            intLoc = FindOutsideQuotes(m_strSQL, "= TRUE")
 
             If intLoc > 0 Then
                 ' "= TRUE" is 6 characters, so the tail is Len - (intLoc - 1) - 6 = Len - intLoc -
@@ -487,7 +487,7 @@ Partial Public Class FrmAdmin
         Loop While intLoc <> 0
 
         Do
-            intLoc = InStr(UCase(m_strSQL), ", TRUE")
+            intLoc = FindOutsideQuotes(m_strSQL, ", TRUE")
 
             If intLoc > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, intLoc - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - intLoc - 5)
@@ -496,7 +496,7 @@ Partial Public Class FrmAdmin
         Loop While intLoc <> 0
 
         Do
-            intLoc = InStr(UCase(m_strSQL), "= FALSE")
+            intLoc = FindOutsideQuotes(m_strSQL, "= FALSE")
 
             If intLoc > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, intLoc - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - intLoc - 6)
@@ -505,7 +505,7 @@ Partial Public Class FrmAdmin
         Loop While intLoc <> 0
 
         Do
-            intLoc = InStr(UCase(m_strSQL), ", FALSE")
+            intLoc = FindOutsideQuotes(m_strSQL, ", FALSE")
 
             If intLoc > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, intLoc - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - intLoc - 6)
@@ -515,7 +515,7 @@ Partial Public Class FrmAdmin
 
         ' "= FALSE" does not occur inside "<> FALSE", so this form needs its own pass.
         Do
-            intLoc = InStr(UCase(m_strSQL), "<> FALSE")
+            intLoc = FindOutsideQuotes(m_strSQL, "<> FALSE")
 
             If intLoc > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, intLoc - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - intLoc - 7)

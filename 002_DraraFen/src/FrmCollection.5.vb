@@ -141,7 +141,7 @@ Partial Public Class FrmCollection
             ' The search runs on an upper-cased copy, so any casing of TRUE matches, but the
             ' offset is used on the original string. The quoted form no longer contains "= TRUE",
             ' so each loop ends once every match is replaced.
-            longTemp = InStr(UCase(m_strSQL), "= TRUE")   'Discovery Lite included
+            longTemp = FindOutsideQuotes(m_strSQL, "= TRUE")   'Discovery Lite included
             If longTemp > 0 Then
                 ' Right keeps what follows the 6-character match. For "A = TRUE", with length 8
                 ' and match at 3, it keeps 8 - 3 - 5 = 0 characters.
@@ -150,7 +150,7 @@ Partial Public Class FrmCollection
         Loop Until longTemp = 0
 
         Do
-            longTemp = InStr(UCase(m_strSQL), ", TRUE")   'Discovery Lite included
+            longTemp = FindOutsideQuotes(m_strSQL, ", TRUE")   'Discovery Lite included
             If longTemp > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, longTemp - 1) & ", '" & UCase("TRUE") & "'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - longTemp - 5)
             End If
@@ -158,7 +158,7 @@ Partial Public Class FrmCollection
 
         'Find and place the quotes around any FALSE boolean criteria
         Do
-            longTemp = InStr(UCase(m_strSQL), "= FALSE")   'Discovery Lite included
+            longTemp = FindOutsideQuotes(m_strSQL, "= FALSE")   'Discovery Lite included
             If longTemp > 0 Then
                 ' "= FALSE" is 7 characters, so 6 is subtracted here instead of 5.
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, longTemp - 1) & "= '" & UCase("FALSE") & "'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - longTemp - 6)
@@ -166,7 +166,7 @@ Partial Public Class FrmCollection
         Loop Until longTemp = 0
 
         Do
-            longTemp = InStr(UCase(m_strSQL), ", FALSE")   'Discovery Lite included
+            longTemp = FindOutsideQuotes(m_strSQL, ", FALSE")   'Discovery Lite included
             If longTemp > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, longTemp - 1) & ", '" & UCase("FALSE") & "'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - longTemp - 6)
             End If
@@ -174,7 +174,7 @@ Partial Public Class FrmCollection
 
         'Find and place the quotes around any FALSE boolean criteria
         Do
-            longTemp = InStr(UCase(m_strSQL), "<> FALSE")   'Discovery Lite included
+            longTemp = FindOutsideQuotes(m_strSQL, "<> FALSE")   'Discovery Lite included
             If longTemp > 0 Then
                 ' "<> FALSE" is 8 characters, so 7 is subtracted here.
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, longTemp - 1) & "<> '" & UCase("FALSE") & "'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - longTemp - 7)

@@ -112,7 +112,7 @@ Partial Public Class FrmCourtSheriff
         Do
             ' Each loop repeats until no match is left. The quoted replacement no longer contains
             ' the search text, which lets the loop end.
-            lngIn = InStr(UCase(m_strSQL), "= TRUE")
+            lngIn = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngIn > 0 Then
                 ' "= TRUE" is 6 characters long. Left keeps the lngIn - 1 characters before it,
                 ' and Right keeps the Len - lngIn - 5 characters after it. For example, "A= TRUE"
@@ -122,26 +122,26 @@ Partial Public Class FrmCourtSheriff
         Loop Until lngIn = 0
         Do
             ' This catches a literal that follows a comma rather than an equals sign.
-            lngIn = InStr(UCase(m_strSQL), ", TRUE")
+            lngIn = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngIn > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, (lngIn - 1)) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngIn - 5)
             End If
         Loop Until lngIn = 0
         Do
-            lngIn = InStr(UCase(m_strSQL), "= FALSE")
+            lngIn = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngIn > 0 Then
                 ' "= FALSE" is 7 characters long, so the tail length is Len - lngIn - 6.
                 m_strSQL = Strings.Left(m_strSQL, (lngIn - 1)) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngIn - 6)
             End If
         Loop Until lngIn = 0
         Do
-            lngIn = InStr(UCase(m_strSQL), ", FALSE")
+            lngIn = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngIn > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, (lngIn - 1)) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngIn - 6)
             End If
         Loop Until lngIn = 0
         Do
-            lngIn = InStr(UCase(m_strSQL), "<> FALSE")
+            lngIn = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngIn > 0 Then
                 ' "<> FALSE" is 8 characters long, so the tail length is Len - lngIn - 7. The "=
                 ' FALSE" pass does not touch it because "<>" contains no "=".

@@ -318,7 +318,7 @@ Partial Public Class FrmCreditor
         If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), "= TRUE")
+            lngLocation = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngLocation > 0 Then
                 ' Keeps the text before the match, the quoted literal, then everything after the
                 ' six-character "= TRUE". For "X = TRUE" (length 8, match at 3) the tail length is
@@ -329,7 +329,7 @@ Partial Public Class FrmCreditor
         Loop Until lngLocation = 0
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), ", TRUE")
+            lngLocation = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngLocation > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLocation - 1) & ", 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLocation - 5)
             End If
@@ -337,7 +337,7 @@ Partial Public Class FrmCreditor
 
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), "= FALSE")
+            lngLocation = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngLocation > 0 Then
                 ' "= FALSE" is seven characters, so one more is subtracted than in the TRUE cases;
                 ' "<> FALSE" below is eight.
@@ -346,14 +346,14 @@ Partial Public Class FrmCreditor
         Loop Until lngLocation = 0
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), ", FALSE")
+            lngLocation = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngLocation > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLocation - 1) & ", 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLocation - 6)
             End If
         Loop Until lngLocation = 0
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), "<> FALSE")
+            lngLocation = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngLocation > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLocation - 1) & "<> 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLocation - 7)
             End If

@@ -14,30 +14,30 @@ Partial Public Class FrmDebtor
         Dim e As Long
         If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
         Do
-            ' InStr with CompareMethod.Binary is case-sensitive, so the search runs on an
-            ' upper-cased copy while the cut is made in the original text. Upper-casing keeps the
-            ' length, so positions found in the copy line up with m_strSQL.
-            e = InStr(UCase(m_strSQL), "= TRUE", CompareMethod.Binary)
+            ' The search runs on an upper-cased copy, outside quoted text, while the cut is made
+            ' in the original text. Upper-casing keeps the length, so positions found in the copy
+            ' line up with m_strSQL.
+            e = FindOutsideQuotes(m_strSQL, "= TRUE")
             ' Positions are 1-based and the pattern is 6 characters long. For "A = TRUE" (length
             ' 8), e = 3, Left keeps "A " and Right keeps 8 - 3 - 5 = 0 characters, giving "A =
             ' 'TRUE'". The quoted form no longer contains "= TRUE", so the loop ends.
             If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 5)
         Loop Until e = 0
         Do
-            e = InStr(UCase(m_strSQL), ", TRUE", CompareMethod.Binary)
+            e = FindOutsideQuotes(m_strSQL, ", TRUE")
             If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 5)
         Loop Until e = 0
         Do
-            e = InStr(UCase(m_strSQL), "= FALSE", CompareMethod.Binary)
+            e = FindOutsideQuotes(m_strSQL, "= FALSE")
             ' "= FALSE" is 7 characters, so Right keeps Len - e - 6.
             If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 6)
         Loop Until e = 0
         Do
-            e = InStr(UCase(m_strSQL), ", FALSE", CompareMethod.Binary)
+            e = FindOutsideQuotes(m_strSQL, ", FALSE")
             If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 6)
         Loop Until e = 0
         Do
-            e = InStr(UCase(m_strSQL), "<> FALSE", CompareMethod.Binary)
+            e = FindOutsideQuotes(m_strSQL, "<> FALSE")
             ' "<> FALSE" is 8 characters, so Right keeps Len - e - 7. The "= FALSE" pass cannot
             ' have touched this text, because "<> FALSE" has no "= " in it.
             If e > 0 Then m_strSQL = Strings.Left(m_strSQL, e - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - e - 7)

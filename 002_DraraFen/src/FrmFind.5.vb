@@ -303,32 +303,32 @@ Partial Public Class FrmFind
 
         If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
         Do
-            lng = InStr(UCase(m_strSQL), "= TRUE")
+            lng = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lng > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lng - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lng - 5)
             End If
         Loop Until lng = 0
         Do
-            lng = InStr(UCase(m_strSQL), ", TRUE")
+            lng = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lng > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lng - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lng - 5)
             End If
         Loop Until lng = 0
         'or "= false" and replace it with "= 'False'"
         Do
-            lng = InStr(UCase(m_strSQL), "= FALSE")
+            lng = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lng > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lng - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lng - 6)
             End If
         Loop Until lng = 0
         Do
-            lng = InStr(UCase(m_strSQL), ", FALSE")
+            lng = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lng > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lng - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lng - 6)
             End If
         Loop Until lng = 0
         Do
-            lng = InStr(UCase(m_strSQL), "<> FALSE")
+            lng = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lng > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lng - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lng - 7)
             End If

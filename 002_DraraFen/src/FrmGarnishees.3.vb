@@ -230,21 +230,6 @@ Partial Public Class FrmGarnishees
 
     End Sub
 
-    ''' <summary>
-    ''' Returns the 1-based position of strFind (upper case) in strText that lies outside any
-    ''' single-quoted literal, or 0 when there is none.
-    ''' </summary>
-    Private Function FindOutsideQuotes(strText As String, strFind As String) As Long
-        Dim strUpper As String = UCase(strText)
-        Dim intPos As Integer = InStr(strUpper, strFind)
-        Do While intPos > 0
-            Dim strBefore As String = Strings.Left(strText, intPos - 1)
-            If (Len(strBefore) - Len(Replace(strBefore, "'", ""))) Mod 2 = 0 Then Return intPos
-            intPos = InStr(intPos + 1, strUpper, strFind)
-        Loop
-        Return 0
-    End Function
-
     Private Sub GetConnection()
 
         On Error GoTo L0

@@ -704,7 +704,7 @@ Failed_Server:
             ' replaced with uppercase 'TRUE'. The loop ends because the replacement puts a quote
             ' after the space, so the new text never matches again. A replacement that still
             ' contained its own pattern would loop forever.
-            lngCount = InStr(UCase(m_strSQL), "= TRUE")
+            lngCount = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngCount > 0 Then
                 ' "= TRUE" is six characters, so Right keeps Len - lngCount - 5 characters after
                 ' the match. For "X = TRUE", lngCount is 3 and Len is 8, so nothing follows and
@@ -714,14 +714,14 @@ Failed_Server:
         Loop While lngCount <> 0
 
         Do
-            lngCount = InStr(UCase(m_strSQL), ", TRUE")
+            lngCount = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngCount > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngCount - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngCount - 5)
             End If
         Loop While lngCount <> 0
 
         Do
-            lngCount = InStr(UCase(m_strSQL), "= FALSE")
+            lngCount = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngCount > 0 Then
                 ' The pattern is seven characters, so six is subtracted. In "X = FALSE" (Len 9)
                 ' the match is at 3, and 9 - 3 - 6 = 0 characters follow.
@@ -730,14 +730,14 @@ Failed_Server:
         Loop While lngCount <> 0
 
         Do
-            lngCount = InStr(UCase(m_strSQL), ", FALSE")
+            lngCount = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngCount > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngCount - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngCount - 6)
             End If
         Loop While lngCount <> 0
 
         Do
-            lngCount = InStr(UCase(m_strSQL), "<> FALSE")
+            lngCount = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngCount > 0 Then
                 ' "<> FALSE" is eight characters, hence the 7. It does not contain "= FALSE", so
                 ' the earlier loop leaves it for this one.

@@ -283,21 +283,21 @@ Partial Public Class FrmMaintenance
 			' longer matches. Example: "A = TRUE" has length 8 and matches at 3; Left 2 gives "A
 			' ", Right(8 - 3 - 5 = 0) gives "", and the result is "A = 'TRUE'". The search is
 			' case-blind on an upper-cased copy, but the cut uses positions in the original text.
-			l_lngFoundCharacters = InStr(UCase(m_strSQL), "= TRUE")
+			l_lngFoundCharacters = FindOutsideQuotes(m_strSQL, "= TRUE")
 			If l_lngFoundCharacters > 0 Then
 				m_strSQL = VB.Left(m_strSQL, l_lngFoundCharacters - 1) & "= 'TRUE'" & VB.Right(m_strSQL, Len(m_strSQL) - l_lngFoundCharacters - 5)
 			End If
 		Loop Until l_lngFoundCharacters = 0
 		
 		Do 
-			l_lngFoundCharacters = InStr(UCase(m_strSQL), ", TRUE")
+			l_lngFoundCharacters = FindOutsideQuotes(m_strSQL, ", TRUE")
 			If l_lngFoundCharacters > 0 Then
 				m_strSQL = VB.Left(m_strSQL, l_lngFoundCharacters - 1) & ", 'TRUE'" & VB.Right(m_strSQL, Len(m_strSQL) - l_lngFoundCharacters - 5)
 			End If
 		Loop Until l_lngFoundCharacters = 0
 		
 		Do 
-			l_lngFoundCharacters = InStr(UCase(m_strSQL), "= FALSE")
+			l_lngFoundCharacters = FindOutsideQuotes(m_strSQL, "= FALSE")
 			If l_lngFoundCharacters > 0 Then
 				' "= FALSE" is 7 characters, hence minus 6 here; "<> FALSE" below is 8, hence
 				' minus 7.
@@ -306,14 +306,14 @@ Partial Public Class FrmMaintenance
 		Loop Until l_lngFoundCharacters = 0
 		
 		Do 
-			l_lngFoundCharacters = InStr(UCase(m_strSQL), ", FALSE")
+			l_lngFoundCharacters = FindOutsideQuotes(m_strSQL, ", FALSE")
 			If l_lngFoundCharacters > 0 Then
 				m_strSQL = VB.Left(m_strSQL, l_lngFoundCharacters - 1) & ", 'FALSE'" & VB.Right(m_strSQL, Len(m_strSQL) - l_lngFoundCharacters - 6)
 			End If
 		Loop Until l_lngFoundCharacters = 0
 		
 		Do 
-			l_lngFoundCharacters = InStr(UCase(m_strSQL), "<> FALSE")
+			l_lngFoundCharacters = FindOutsideQuotes(m_strSQL, "<> FALSE")
 			If l_lngFoundCharacters > 0 Then
 				m_strSQL = VB.Left(m_strSQL, l_lngFoundCharacters - 1) & "<> 'FALSE'" & VB.Right(m_strSQL, Len(m_strSQL) - l_lngFoundCharacters - 7)
 			End If

@@ -15,7 +15,7 @@ Partial Public Class FrmMenu
 
         Dim k As Long
         Do
-            k = InStr(UCase(m_strSQL), "= TRUE")
+            k = FindOutsideQuotes(m_strSQL, "= TRUE")
             If k > 0 Then
                 ' Keeps the text before the match, then the text after the 6-character "= TRUE".
                 ' Example: "A = TRUE" has length 8 and k = 3, so Left takes "A " and Right takes 8
@@ -28,7 +28,7 @@ Partial Public Class FrmMenu
         Loop Until k = 0
 
         Do
-            k = InStr(UCase(m_strSQL), ", TRUE")
+            k = FindOutsideQuotes(m_strSQL, ", TRUE")
             If k > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, k - 1) _
                 & ", 'TRUE'" _
@@ -37,7 +37,7 @@ Partial Public Class FrmMenu
         Loop Until k = 0
 
         Do
-            k = InStr(UCase(m_strSQL), "= FALSE")
+            k = FindOutsideQuotes(m_strSQL, "= FALSE")
             If k > 0 Then
                 ' "= FALSE" is 7 characters, so the tail is Len - k - 6. The "<> FALSE" loop below
                 ' uses - 7 for its 8 characters.
@@ -48,7 +48,7 @@ Partial Public Class FrmMenu
         Loop Until k = 0
 
         Do
-            k = InStr(UCase(m_strSQL), ", FALSE")
+            k = FindOutsideQuotes(m_strSQL, ", FALSE")
             If k > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, k - 1) _
                 & ", 'FALSE'" _
@@ -57,7 +57,7 @@ Partial Public Class FrmMenu
         Loop Until k = 0
 
         Do
-            k = InStr(UCase(m_strSQL), "<> FALSE")
+            k = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If k > 0 Then
                 m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, k - 1) _
                 & "<> 'FALSE'" _

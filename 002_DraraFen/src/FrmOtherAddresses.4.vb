@@ -325,7 +325,7 @@ Partial Public Class FrmOtherAddresses
         Do
             ' Matching runs on an upper-cased copy, so "= true" is rewritten too. The loop ends
             ' because the quoted replacement no longer contains the searched text.
-            lngX = InStr(UCase(m_strSQL), "= TRUE")
+            lngX = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngX > 0 Then
                 ' InStr is 1-based, so Left keeps the text before the match and Right drops the
                 ' six characters of "= TRUE". Example: "A = TRUE;" has length 9 and a match at 3,
@@ -334,26 +334,26 @@ Partial Public Class FrmOtherAddresses
             End If
         Loop While lngX <> 0
         Do
-            lngX = InStr(UCase(m_strSQL), ", TRUE")
+            lngX = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngX > 0 Then
                 m_strSQL = VB.Left(m_strSQL, lngX - 1) & ", 'TRUE'" & VB.Right(m_strSQL, Len(m_strSQL) - lngX - 5)
             End If
         Loop While lngX <> 0
         Do
-            lngX = InStr(UCase(m_strSQL), "= FALSE")
+            lngX = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngX > 0 Then
                 ' "= FALSE" is seven characters, hence 6 here rather than 5.
                 m_strSQL = VB.Left(m_strSQL, lngX - 1) & "= 'FALSE'" & VB.Right(m_strSQL, Len(m_strSQL) - lngX - 6)
             End If
         Loop While lngX <> 0
         Do
-            lngX = InStr(UCase(m_strSQL), ", FALSE")
+            lngX = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngX > 0 Then
                 m_strSQL = VB.Left(m_strSQL, lngX - 1) & ", 'FALSE'" & VB.Right(m_strSQL, Len(m_strSQL) - lngX - 6)
             End If
         Loop While lngX <> 0
         Do
-            lngX = InStr(UCase(m_strSQL), "<> FALSE")
+            lngX = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngX > 0 Then
                 ' "<> FALSE" is eight characters, hence 7. It contains no "=", so the "= FALSE"
                 ' pass never touches it.

@@ -436,7 +436,7 @@ end_of_sub:
         Dim lngSpot As Long
 
         Do
-            lngSpot = InStr(UCase(m_strSQL), "= TRUE", CompareMethod.Binary)
+            lngSpot = FindOutsideQuotes(m_strSQL, "= TRUE")
             ' lngSpot is 1-based and the Right call drops the six characters of "= TRUE". For "A =
             ' TRUE", Len is 8 and lngSpot is 3, giving "A " & "= 'TRUE'" & "", that is "A =
             ' 'TRUE'". The replaced text no longer matches, so the loop ends.
@@ -444,23 +444,23 @@ end_of_sub:
         Loop Until lngSpot = 0
 
         Do
-            lngSpot = InStr(UCase(m_strSQL), ", TRUE", CompareMethod.Binary)
+            lngSpot = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngSpot > 0 Then m_strSQL = Strings.Left(m_strSQL, lngSpot - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngSpot - 5)
         Loop Until lngSpot = 0
 
         Do
-            lngSpot = InStr(UCase(m_strSQL), "= FALSE", CompareMethod.Binary)
+            lngSpot = FindOutsideQuotes(m_strSQL, "= FALSE")
             ' "= FALSE" is seven characters, hence 6 rather than 5.
             If lngSpot > 0 Then m_strSQL = Strings.Left(m_strSQL, lngSpot - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngSpot - 6)
         Loop Until lngSpot = 0
 
         Do
-            lngSpot = InStr(UCase(m_strSQL), ", FALSE", CompareMethod.Binary)
+            lngSpot = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngSpot > 0 Then m_strSQL = Strings.Left(m_strSQL, lngSpot - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngSpot - 6)
         Loop Until lngSpot = 0
 
         Do
-            lngSpot = InStr(UCase(m_strSQL), "<> FALSE", CompareMethod.Binary)
+            lngSpot = FindOutsideQuotes(m_strSQL, "<> FALSE")
             ' "<> FALSE" is eight characters, hence 7.
             If lngSpot > 0 Then m_strSQL = Strings.Left(m_strSQL, lngSpot - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngSpot - 7)
         Loop Until lngSpot = 0

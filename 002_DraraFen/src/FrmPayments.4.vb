@@ -237,26 +237,26 @@ Partial Public Class FrmPayments
         ' pattern. Only the exact spacing shown is matched, so "=TRUE" and "<> TRUE" pass
         ' unchanged.
         Do
-            lngPlace = InStr(UCase(m_strSQL), "= TRUE")
+            lngPlace = FindOutsideQuotes(m_strSQL, "= TRUE")
             ' "= TRUE" is six characters, so the text kept after the match is Len - (lngPlace - 1)
             ' - 6 = Len - lngPlace - 5 characters. The FALSE patterns are one and two characters
             ' longer, hence the -6 and -7 below.
             If lngPlace > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPlace - 1) + "= 'TRUE'" + Strings.Right(m_strSQL, Len(m_strSQL) - lngPlace - 5)
         Loop While lngPlace <> 0
         Do
-            lngPlace = InStr(UCase(m_strSQL), ", TRUE")
+            lngPlace = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngPlace > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPlace - 1) + ", 'TRUE'" + Strings.Right(m_strSQL, Len(m_strSQL) - lngPlace - 5)
         Loop While lngPlace <> 0
         Do
-            lngPlace = InStr(UCase(m_strSQL), "= FALSE")
+            lngPlace = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngPlace > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPlace - 1) + "= 'FALSE'" + Strings.Right(m_strSQL, Len(m_strSQL) - lngPlace - 6)
         Loop While lngPlace <> 0
         Do
-            lngPlace = InStr(UCase(m_strSQL), ", FALSE")
+            lngPlace = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngPlace > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPlace - 1) + ", 'FALSE'" + Strings.Right(m_strSQL, Len(m_strSQL) - lngPlace - 6)
         Loop While lngPlace <> 0
         Do
-            lngPlace = InStr(UCase(m_strSQL), "<> FALSE")
+            lngPlace = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngPlace > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPlace - 1) + "<> 'FALSE'" + Strings.Right(m_strSQL, Len(m_strSQL) - lngPlace - 7)
         Loop While lngPlace <> 0
 

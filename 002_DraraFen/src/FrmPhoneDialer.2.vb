@@ -473,27 +473,27 @@ Partial Public Class FrmPhoneDialer
         If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
 
         Do
-            l_longLocator = InStr(UCase(m_strSQL), "= TRUE")
+            l_longLocator = FindOutsideQuotes(m_strSQL, "= TRUE")
             If l_longLocator > 0 Then m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, l_longLocator - 1) & "= 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - l_longLocator - 5)
         Loop Until l_longLocator = 0
 
         Do
-            l_longLocator = InStr(UCase(m_strSQL), ", TRUE")
+            l_longLocator = FindOutsideQuotes(m_strSQL, ", TRUE")
             If l_longLocator > 0 Then m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, l_longLocator - 1) & ", 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - l_longLocator - 5)
         Loop Until l_longLocator = 0
 
         Do
-            l_longLocator = InStr(UCase(m_strSQL), "= FALSE")
+            l_longLocator = FindOutsideQuotes(m_strSQL, "= FALSE")
             If l_longLocator > 0 Then m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, l_longLocator - 1) & "= 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - l_longLocator - 6)
         Loop Until l_longLocator = 0
 
         Do
-            l_longLocator = InStr(UCase(m_strSQL), ", FALSE")
+            l_longLocator = FindOutsideQuotes(m_strSQL, ", FALSE")
             If l_longLocator > 0 Then m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, l_longLocator - 1) & ", 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - l_longLocator - 6)
         Loop Until l_longLocator = 0
 
         Do
-            l_longLocator = InStr(UCase(m_strSQL), "<> FALSE")
+            l_longLocator = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If l_longLocator > 0 Then m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, l_longLocator - 1) & "<> 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - l_longLocator - 7)
         Loop Until l_longLocator = 0
 

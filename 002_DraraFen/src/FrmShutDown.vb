@@ -337,7 +337,7 @@ Public Class FrmShutDown
             ' text is always upper case. Only a single space between the operator and the word
             ' matches, so "=True" and "=  True" pass through unchanged. The loop ends because the
             ' inserted quote stops the same text from matching again.
-            lngStringPosition = InStr(UCase(m_strSQL), "= TRUE")
+            lngStringPosition = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngStringPosition > 0 Then
                 ' Rewrites an unquoted boolean literal as a quoted upper-case string for the
                 ' online databases. InStr is 1-based and the match is 6 characters long, so Right
@@ -348,7 +348,7 @@ Public Class FrmShutDown
         Loop Until lngStringPosition = 0
 
         Do
-            lngStringPosition = InStr(UCase(m_strSQL), ", TRUE")
+            lngStringPosition = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngStringPosition > 0 Then
                 ' Same rewrite for a value after a comma, as in a SET or VALUES list: ", True"
                 ' becomes ", 'TRUE'".
@@ -357,7 +357,7 @@ Public Class FrmShutDown
         Loop Until lngStringPosition = 0
 
         Do
-            lngStringPosition = InStr(UCase(m_strSQL), "= FALSE")
+            lngStringPosition = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngStringPosition > 0 Then
                 ' "= FALSE" is 7 characters, hence Len - p - 6. Example from CheckUsersLogged: in
                 ' "WipeRow = False OR ..." p is 9. Positions 9 to 15 are replaced and everything
@@ -367,13 +367,13 @@ Public Class FrmShutDown
         Loop Until lngStringPosition = 0
 
         Do
-            lngStringPosition = InStr(UCase(m_strSQL), ", FALSE")
+            lngStringPosition = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngStringPosition > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngStringPosition - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngStringPosition - 6)
             End If
         Loop Until lngStringPosition = 0
         Do
-            lngStringPosition = InStr(UCase(m_strSQL), "<> FALSE")
+            lngStringPosition = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngStringPosition > 0 Then
                 ' "<> FALSE" is 8 characters, hence Len - p - 7. The "= FALSE" pass above leaves
                 ' it alone because the character before the space is ">", not "=".

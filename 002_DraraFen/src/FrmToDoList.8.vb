@@ -614,28 +614,28 @@ Partial Public Class FrmToDoList
         Do
             ' Matching goes through UCase, so "= true" is found too, but the text put back is
             ' always upper case. Only this exact spacing matches; "=TRUE" is not found.
-            lngLoc = InStr(UCase(m_strSQL), "= TRUE")
+            lngLoc = FindOutsideQuotes(m_strSQL, "= TRUE")
             ' The Right count is the length of the text after the 6-character match. For "WHERE X
             ' = TRUE" (14 characters, match at 9) it is 14 - 9 - 5 = 0, giving "WHERE X = 'TRUE'".
             ' The quote breaks the pattern, so each pass finds the next literal and the loop ends.
             If lngLoc > 0 Then : m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLoc - 1) & "= 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLoc - 5) : End If
         Loop While lngLoc <> 0
         Do
-            lngLoc = InStr(UCase(m_strSQL), ", TRUE")
+            lngLoc = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngLoc > 0 Then : m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLoc - 1) & ", 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLoc - 5) : End If
         Loop While lngLoc <> 0
         Do
-            lngLoc = InStr(UCase(m_strSQL), "= FALSE")
+            lngLoc = FindOutsideQuotes(m_strSQL, "= FALSE")
             ' "= FALSE" is 7 characters, so the offset is 6. Each pattern's offset is its length
             ' minus 1.
             If lngLoc > 0 Then : m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLoc - 1) & "= 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLoc - 6) : End If
         Loop While lngLoc <> 0
         Do
-            lngLoc = InStr(UCase(m_strSQL), ", FALSE")
+            lngLoc = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngLoc > 0 Then : m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLoc - 1) & ", 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLoc - 6) : End If
         Loop While lngLoc <> 0
         Do
-            lngLoc = InStr(UCase(m_strSQL), "<> FALSE")
+            lngLoc = FindOutsideQuotes(m_strSQL, "<> FALSE")
             ' "<> FALSE" is 8 characters, so the offset is 7.
             If lngLoc > 0 Then : m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngLoc - 1) & "<> 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngLoc - 7) : End If
         Loop While lngLoc <> 0

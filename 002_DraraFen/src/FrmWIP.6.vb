@@ -157,7 +157,7 @@ Partial Public Class FrmWIP
 		If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
 		Do
 			' Only the exact one-space forms are found. "=TRUE" or "=  TRUE" stays unchanged.
-			lngHere = InStr(UCase(m_strSQL), "= TRUE")
+			lngHere = FindOutsideQuotes(m_strSQL, "= TRUE")
 			If lngHere > 0 Then
 				' "= TRUE" is 6 characters, so the Right call keeps everything after the match.
 				' For "A = TRUE;" (length 9, match at 3) it keeps 9 - 3 - 5 = 1 character, ";".
@@ -166,13 +166,13 @@ Partial Public Class FrmWIP
 			End If
 		Loop While lngHere <> 0
 		Do
-			lngHere = InStr(UCase(m_strSQL), ", TRUE")
+			lngHere = FindOutsideQuotes(m_strSQL, ", TRUE")
 			If lngHere > 0 Then
 				m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngHere - 1) & ", 'TRUE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngHere - 5)
 			End If
 		Loop While lngHere <> 0
 		Do
-			lngHere = InStr(UCase(m_strSQL), "= FALSE")
+			lngHere = FindOutsideQuotes(m_strSQL, "= FALSE")
 			If lngHere > 0 Then
 				' "= FALSE" is one character longer than "= TRUE", hence the 6 here and the 7 for
 				' "<> FALSE".
@@ -180,13 +180,13 @@ Partial Public Class FrmWIP
 			End If
 		Loop While lngHere <> 0
 		Do
-			lngHere = InStr(UCase(m_strSQL), ", FALSE")
+			lngHere = FindOutsideQuotes(m_strSQL, ", FALSE")
 			If lngHere > 0 Then
 				m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngHere - 1) & ", 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngHere - 6)
 			End If
 		Loop While lngHere <> 0
 		Do
-			lngHere = InStr(UCase(m_strSQL), "<> FALSE")
+			lngHere = FindOutsideQuotes(m_strSQL, "<> FALSE")
 			If lngHere > 0 Then
 				m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, lngHere - 1) & "<> 'FALSE'" & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - lngHere - 7)
 			End If

@@ -94,4 +94,21 @@ Module DranoRenModule
     Public p_strlblTestID As String
     Public p_strlblTestA As String
     Public p_shoUseLocalOnline(5) As Short
+    Public Function FindOutsideQuotes(ByVal strText As String, ByVal strFind As String) As Long
+
+        ' Returns the first match with an even number of apostrophes before it, that is, one
+        ' outside any quoted literal; 0 when there is none.
+        Dim lngStart As Long = InStr(UCase(strText), strFind)
+        Dim strBefore As String
+        Do While lngStart > 0
+            strBefore = Microsoft.VisualBasic.Left(strText, CInt(lngStart - 1))
+            If (Len(strBefore) - Len(Replace(strBefore, "'", ""))) Mod 2 = 0 Then
+                Return lngStart
+            End If
+            lngStart = InStr(CInt(lngStart + 1), UCase(strText), strFind)
+        Loop
+        Return 0
+
+    End Function
+
 End Module

@@ -1415,8 +1415,8 @@ SkipIt:
 
     ''' <summary>
     ''' Turns bare TRUE and FALSE literals in m_strSQL into quoted strings, for online databases not
-    ''' flagged in p_shoUseLocalOnline. Matching is on the upper-cased raw text, so any occurrence
-    ''' is rewritten, including inside quoted values. The replacement is always upper case.
+    ''' flagged in p_shoUseLocalOnline. Matching is on the upper-cased raw text outside quoted
+    ''' values. The replacement is always upper case.
     ''' </summary>
     Private Sub OnlineSQL()
 
@@ -1427,7 +1427,7 @@ SkipIt:
         Dim lngLoc As Long
 
         Do
-            lngLoc = InStr(UCase(m_strSQL), "= TRUE")
+            lngLoc = FindOutsideQuotes(m_strSQL, "= TRUE")
             ' Removes the six characters of "= TRUE" and puts "= 'TRUE'" in their place. lngLoc is
             ' 1-based. For "A = TRUE;" (length 9), lngLoc is 3. Left keeps "A ", and Right keeps 9
             ' - 3 - 5 = 1 character, ";". The result is "A = 'TRUE';". The loop ends because the
@@ -1436,25 +1436,25 @@ SkipIt:
         Loop Until lngLoc = 0
 
         Do
-            lngLoc = InStr(UCase(m_strSQL), ", TRUE")
+            lngLoc = FindOutsideQuotes(m_strSQL, ", TRUE")
             ' Same rewrite for ", TRUE" inside a value list. This pattern is also six characters,
             ' hence the same minus 5.
             If lngLoc > 0 Then m_strSQL = Strings.Left(m_strSQL, lngLoc - 1) & ", '" & "TRUE" & "'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLoc - 5)
         Loop Until lngLoc = 0
 
         Do
-            lngLoc = InStr(UCase(m_strSQL), "= FALSE")
+            lngLoc = FindOutsideQuotes(m_strSQL, "= FALSE")
             ' "= FALSE" is seven characters, so the tail keeps Len - lngLoc - 6 characters.
             If lngLoc > 0 Then m_strSQL = Strings.Left(m_strSQL, lngLoc - 1) & "= '" & "FALSE" & "'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLoc - 6)
         Loop Until lngLoc = 0
 
         Do
-            lngLoc = InStr(UCase(m_strSQL), ", FALSE")
+            lngLoc = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngLoc > 0 Then m_strSQL = Strings.Left(m_strSQL, lngLoc - 1) & ", '" & "FALSE" & "'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLoc - 6)
         Loop Until lngLoc = 0
 
         Do
-            lngLoc = InStr(UCase(m_strSQL), "<> FALSE")
+            lngLoc = FindOutsideQuotes(m_strSQL, "<> FALSE")
             ' "<> FALSE" is eight characters, hence minus 7. It has no "=" right before the space,
             ' so the "= FALSE" pass above never touches it.
             If lngLoc > 0 Then m_strSQL = Strings.Left(m_strSQL, lngLoc - 1) & "<> '" & "FALSE" & "'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLoc - 7)

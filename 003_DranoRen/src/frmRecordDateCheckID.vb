@@ -1359,8 +1359,7 @@ Public Class frmRecordDateCheckID
 
         If p_shoUseLocalOnline(m_shoUseDatabase) = 1 Then Exit Sub
 
-        ' Matching is plain text over the whole statement, so the same patterns inside a quoted
-        ' value or a name are rewritten too.
+        ' Matching skips quoted values, so the same patterns inside them stay as they are.
         Dim lngReturn As Long
 
         ' Each loop rewrites one unquoted literal per pass and repeats until InStr finds no more.
@@ -1371,30 +1370,30 @@ Public Class frmRecordDateCheckID
         ' 9 - 2 - 5 = 2 characters " B", and the result is "A= 'TRUE' B". The loop ends because
         ' the rewritten text no longer holds the pattern.
         Do
-            lngReturn = InStr(UCase(m_strSQL), "= TRUE", CompareMethod.Binary)
+            lngReturn = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngReturn > 0 Then m_strSQL = Strings.Left(m_strSQL, lngReturn - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngReturn - 5)
         Loop Until lngReturn = 0
 
         Do
-            lngReturn = InStr(UCase(m_strSQL), ", TRUE", CompareMethod.Binary)
+            lngReturn = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngReturn > 0 Then m_strSQL = Strings.Left(m_strSQL, lngReturn - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngReturn - 5)
         Loop Until lngReturn = 0
 
         ' "= FALSE" and ", FALSE" are seven characters, so the kept tail is Len - p - 6. If a
         ' pattern changes length, its offset has to change with it.
         Do
-            lngReturn = InStr(UCase(m_strSQL), "= FALSE", CompareMethod.Binary)
+            lngReturn = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngReturn > 0 Then m_strSQL = Strings.Left(m_strSQL, lngReturn - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngReturn - 6)
         Loop Until lngReturn = 0
 
         Do
-            lngReturn = InStr(UCase(m_strSQL), ", FALSE", CompareMethod.Binary)
+            lngReturn = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngReturn > 0 Then m_strSQL = Strings.Left(m_strSQL, lngReturn - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngReturn - 6)
         Loop Until lngReturn = 0
 
         ' "<> FALSE" is eight characters, so the kept tail is Len - p - 7.
         Do
-            lngReturn = InStr(UCase(m_strSQL), "<> FALSE", CompareMethod.Binary)
+            lngReturn = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngReturn > 0 Then m_strSQL = Strings.Left(m_strSQL, lngReturn - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngReturn - 7)
         Loop Until lngReturn = 0
 

@@ -1457,7 +1457,7 @@ Public Class frmRecordDateCheckRI
         ' the replacement puts a quote between the operator and the word, and that spot cannot
         ' match again. A replacement that still held the search text would never end.
         Do
-            lngLocation = InStr(UCase(m_strSQL), "= TRUE")
+            lngLocation = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngLocation > 0 Then
                 ' When the 6-character "= TRUE" is found at position p, Left keeps the p - 1
                 ' characters before it and Right keeps the Len - p - 5 characters after it.
@@ -1468,14 +1468,14 @@ Public Class frmRecordDateCheckRI
         Loop Until lngLocation = 0
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), ", TRUE")
+            lngLocation = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngLocation > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngLocation - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLocation - 5)
             End If
         Loop Until lngLocation = 0
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), "= FALSE")
+            lngLocation = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngLocation > 0 Then
                 ' "= FALSE" is 7 characters long, so this one uses Len - p - 6. The "<> FALSE"
                 ' loop below uses Len - p - 7 for its 8 characters. The match also fires inside
@@ -1486,7 +1486,7 @@ Public Class frmRecordDateCheckRI
 
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), ", FALSE")
+            lngLocation = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngLocation > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngLocation - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLocation - 6)
             End If
@@ -1494,7 +1494,7 @@ Public Class frmRecordDateCheckRI
 
 
         Do
-            lngLocation = InStr(UCase(m_strSQL), "<> FALSE")
+            lngLocation = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngLocation > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngLocation - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngLocation - 7)
             End If

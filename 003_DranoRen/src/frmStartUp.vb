@@ -1882,7 +1882,7 @@ Public Class frmStartUp
         Do
             ' The search ignores case but needs exactly one space. "=TRUE" or "=  TRUE" is left as
             ' it is.
-            lngUse = InStr(UCase(m_strSQL), "= TRUE")
+            lngUse = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngUse > 0 Then
                 ' The match "= TRUE" is 6 characters, so Right keeps Len - lngUse - 5 characters,
                 ' which is everything after it. For "a = TRUE;" (length 9, match at 3) that is 9 -
@@ -1892,26 +1892,26 @@ Public Class frmStartUp
             End If
         Loop Until lngUse = 0
         Do
-            lngUse = InStr(UCase(m_strSQL), ", TRUE")
+            lngUse = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngUse > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngUse - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngUse - 5)
             End If
         Loop Until lngUse = 0
         Do
-            lngUse = InStr(UCase(m_strSQL), "= FALSE")
+            lngUse = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngUse > 0 Then
                 ' "= FALSE" is 7 characters, so one more is dropped than in the TRUE case.
                 m_strSQL = Strings.Left(m_strSQL, lngUse - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngUse - 6)
             End If
         Loop Until lngUse = 0
         Do
-            lngUse = InStr(UCase(m_strSQL), ", FALSE")
+            lngUse = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngUse > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngUse - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngUse - 6)
             End If
         Loop Until lngUse = 0
         Do
-            lngUse = InStr(UCase(m_strSQL), "<> FALSE")
+            lngUse = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngUse > 0 Then
                 ' "<> FALSE" is 8 characters, hence the offset of 7.
                 m_strSQL = Strings.Left(m_strSQL, lngUse - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngUse - 7)

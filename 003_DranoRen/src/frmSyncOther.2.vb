@@ -379,30 +379,30 @@ Partial Public Class frmSyncOther
         ' example, "WHERE Active = True" (19 chars) finds "= TRUE" at 14, keeps the left 13 chars
         ' and the right 19-14-5=0 chars, and gives "WHERE Active = 'TRUE'".
         Do
-            lngPOS = InStr(UCase(m_strSQL), "= TRUE")
+            lngPOS = FindOutsideQuotes(m_strSQL, "= TRUE")
             ' The right-hand length subtracts 5 because the 6-character match spans lngPOS to
             ' lngPOS+5.
             If lngPOS > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPOS - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPOS - 5)
         Loop While lngPOS
         ' Catches literals in value lists such as INSERT ... VALUES (1, True).
         Do
-            lngPOS = InStr(UCase(m_strSQL), ", TRUE")
+            lngPOS = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngPOS > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPOS - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPOS - 5)
         Loop While lngPOS
 
         Do
-            lngPOS = InStr(UCase(m_strSQL), "= FALSE")
+            lngPOS = FindOutsideQuotes(m_strSQL, "= FALSE")
             ' The offset is 6 for the 7-character "= FALSE".
             If lngPOS > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPOS - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPOS - 6)
         Loop While lngPOS
         Do
-            lngPOS = InStr(UCase(m_strSQL), ", FALSE")
+            lngPOS = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngPOS > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPOS - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPOS - 6)
         Loop While lngPOS
 
         ' "<> FALSE" is searched separately because the "= FALSE" search never matches it.
         Do
-            lngPOS = InStr(UCase(m_strSQL), "<> FALSE")
+            lngPOS = FindOutsideQuotes(m_strSQL, "<> FALSE")
             ' The offset is 7 for the 8-character "<> FALSE".
             If lngPOS > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPOS - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPOS - 7)
         Loop While lngPOS

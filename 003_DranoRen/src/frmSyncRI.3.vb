@@ -305,7 +305,7 @@ Partial Public Class frmSyncRI
         Do
             ' Each loop runs until no match is left. The quoted replacement no longer contains the
             ' search text, so the loop ends. For example, "A = TRUE" becomes "A = 'TRUE'".
-            lngSpace = InStr(UCase(m_strSQL), "= TRUE")
+            lngSpace = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngSpace > 0& Then
                 ' The kept tail is Len minus the match end. For "A = TRUE": 8 - 3 - 5 = 0
                 ' characters after the match.
@@ -313,26 +313,26 @@ Partial Public Class frmSyncRI
             End If
         Loop Until lngSpace = 0&
         Do
-            lngSpace = InStr(UCase(m_strSQL), ", TRUE")
+            lngSpace = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngSpace > 0& Then
                 m_strSQL = Strings.Left(m_strSQL, CInt(lngSpace - 1&)) & ", 'TRUE'" & Strings.Right(m_strSQL, CInt(Len(m_strSQL) - lngSpace - 5&))
             End If
         Loop Until lngSpace = 0&
         Do
-            lngSpace = InStr(UCase(m_strSQL), "= FALSE")
+            lngSpace = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngSpace > 0& Then
                 ' "= FALSE" is 7 characters, so the tail offset is 6 rather than 5.
                 m_strSQL = Strings.Left(m_strSQL, CInt(lngSpace - 1&)) & "= 'FALSE'" & Strings.Right(m_strSQL, CInt(Len(m_strSQL) - lngSpace - 6&))
             End If
         Loop Until lngSpace = 0&
         Do
-            lngSpace = InStr(UCase(m_strSQL), ", FALSE")
+            lngSpace = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngSpace > 0& Then
                 m_strSQL = Strings.Left(m_strSQL, CInt(lngSpace - 1&)) & ", 'FALSE'" & Strings.Right(m_strSQL, CInt(Len(m_strSQL) - lngSpace - 6&))
             End If
         Loop Until lngSpace = 0&
         Do
-            lngSpace = InStr(UCase(m_strSQL), "<> FALSE")
+            lngSpace = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngSpace > 0& Then
                 ' "<> FALSE" is 8 characters, so the tail offset is 7. This pattern has no "=", so
                 ' the "= FALSE" loop does not catch it.

@@ -57,14 +57,14 @@ Partial Public Class frmSyncRI2
             ' UCase makes the match ignore case, and the loop ends because "= 'TRUE'" no longer
             ' contains "= TRUE". Right keeps only the text after the 6-character match, e.g. "A=
             ' TRUE" gives Right(7 - 2 - 5), which is 0 characters.
-            lngPos = InStr(UCase(m_strSQL), "= TRUE")
+            lngPos = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngPos > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngPos - 1) & "= 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPos - 5)
             End If
         Loop While lngPos <> 0
 
         Do
-            lngPos = InStr(UCase(m_strSQL), ", TRUE")
+            lngPos = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngPos > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngPos - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPos - 5)
             End If
@@ -72,21 +72,21 @@ Partial Public Class frmSyncRI2
 
         Do
             ' "= FALSE" is 7 characters, so one more is skipped than for TRUE.
-            lngPos = InStr(UCase(m_strSQL), "= FALSE")
+            lngPos = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngPos > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngPos - 1) & "= 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPos - 6)
             End If
         Loop While lngPos <> 0
 
         Do
-            lngPos = InStr(UCase(m_strSQL), ", FALSE")
+            lngPos = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngPos > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngPos - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPos - 6)
             End If
         Loop While lngPos <> 0
 
         Do
-            lngPos = InStr(UCase(m_strSQL), "<> FALSE")
+            lngPos = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngPos > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngPos - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPos - 7)
             End If

@@ -231,7 +231,7 @@ Partial Public Class frmSyncRIH
         Do
             ' The search uses an upper-cased copy, but the positions are applied to the original
             ' string, which has the same length.
-            lngTempPos = InStr(UCase(m_strSQL), "= TRUE")
+            lngTempPos = FindOutsideQuotes(m_strSQL, "= TRUE")
             If lngTempPos > 0 Then
                 ' The cut skips the 6 matched characters. For "A = true" (length 8), the match is
                 ' at 3, so this gives Left 2 "A " + "= 'TRUE'" + Right(8 - 3 - 5 = 0). The result
@@ -241,14 +241,14 @@ Partial Public Class frmSyncRIH
         Loop While lngTempPos <> 0
         'Replace selected value in select statement ", TRUE" 
         Do
-            lngTempPos = InStr(UCase(m_strSQL), ", TRUE")
+            lngTempPos = FindOutsideQuotes(m_strSQL, ", TRUE")
             If lngTempPos > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngTempPos - 1) & ", 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngTempPos - 5)
             End If
         Loop While lngTempPos <> 0
         'Replace predicate in select statement "___ = FALSE" 
         Do
-            lngTempPos = InStr(UCase(m_strSQL), "= FALSE")
+            lngTempPos = FindOutsideQuotes(m_strSQL, "= FALSE")
             If lngTempPos > 0 Then
                 ' "FALSE" is one character longer, so 7 characters are skipped. This pattern does
                 ' not match "<> FALSE", because there the space before FALSE follows ">", not "=".
@@ -258,14 +258,14 @@ Partial Public Class frmSyncRIH
         Loop While lngTempPos <> 0
         'Replace selected value in select statement ", FALSE" 
         Do
-            lngTempPos = InStr(UCase(m_strSQL), ", FALSE")
+            lngTempPos = FindOutsideQuotes(m_strSQL, ", FALSE")
             If lngTempPos > 0 Then
                 m_strSQL = Strings.Left(m_strSQL, lngTempPos - 1) & ", 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngTempPos - 6)
             End If
         Loop While lngTempPos <> 0
         'Replace predicate in select statement "___ <> FALSE" 
         Do
-            lngTempPos = InStr(UCase(m_strSQL), "<> FALSE")
+            lngTempPos = FindOutsideQuotes(m_strSQL, "<> FALSE")
             If lngTempPos > 0 Then
                 ' Skips the 8 characters of "<> FALSE". It runs after the "= FALSE" loop, and
                 ' neither rewrite produces text that the other searches for.
