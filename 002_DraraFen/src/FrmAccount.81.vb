@@ -231,7 +231,7 @@ Partial Public Class FrmAccount
         End Try
 
         ' Reached after success and after the final message alike. The table was cleared above, so
-        ' after a failure it holds only what the failed attempts added. Resetting both fields
+        ' after a failure it holds only what the last failed attempt added. Resetting both fields
         ' makes the next call use the default store and m_recSelect unless they are set again.
         m_shoUseDatabase = Nothing
         m_strWhichRead = ""

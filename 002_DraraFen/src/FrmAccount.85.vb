@@ -17,8 +17,8 @@ Partial Public Class FrmAccount
         ' here but its rows land in a different table.
         Select Case UCase(m_strWhichRead)
             Case UCase("C")
-                ' The table is cleared only here, once, before the first attempt; retries fill
-                ' without clearing again.
+                ' The table is cleared here before the first attempt; each retry clears it again
+                ' before filling.
                 m_recSelectC.Clear()
             Case UCase("D")
                 m_recSelectD.Clear()
