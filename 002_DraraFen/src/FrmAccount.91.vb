@@ -29,6 +29,11 @@ Partial Public Class FrmAccount
                     m_shoNoRePop = 1
                     SaveMotion()
                     m_shoNoRePop = 0
+                    If lblMotionName.Text = "" Or lblMotionJDName.Text = "" Then
+                        m_shoMotionChanged = 1
+                        MsgBox("The motion was not saved. You need to have a Motion / Action Type and a Debtor Name selected.", MsgBoxStyle.Critical)
+                        Exit Sub
+                    End If
                 End If
             End If
 
