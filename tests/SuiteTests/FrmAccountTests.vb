@@ -881,6 +881,49 @@ Public Class FrmAccountTests
         Assert.Equal("2020-02-05 00:00:00|0|12", Online("SELECT PaymentDate, Payment, APR FROM Payment2 WHERE AccountNumber = 'A962' AND ChangeRate <> 0"))
     End Sub
 
+    <Fact>
+    Public Sub OtherCreditorEditedAheadOfAnotherOwesItsNewShare()
+        Dim f = NewAccount("A963")
+        WaitFor(Function() f.CmdSave.Enabled)
+        For Each c In {"C2|Beta Loans", "C3|Gamma Credit"}
+            Dim v = c.Split("|"c)
+            Online("INSERT INTO Creditors (IdNumber, C_CreditorsIDName, Active_Creditor, OnlineID) VALUES ('" & v(0) & "', '" & v(1) & "', 1, '" & DraraFenFixture.CompanyID & "')")
+        Next
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A963", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        For Each c In {"C2|25", "C3|10"}
+            f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.EndsWith("#" & c.Split("|"c)(0)))
+            Leave(f.txtPrincipalPerC2, c.Split("|"c)(1))
+            Leave(f.txtOJCFeesPerC2, "0")
+            Leave(f.txtCostsPerC2, "0")
+            Click(f.cmdSaveOtherCreditors)
+        Next
+        Leave(f.txtAmount, "1000")
+        Leave(f.txtDate1, "3/1/2020")
+        Leave(f.txtPayment1, "200")
+        f.CmdRecordPayment.PerformClick()
+        ' The first of the two splits edited to 30% owes 60 of the 200 paid.
+        f.lstOtherCreditors.SelectedIndex = f.lstOtherCreditors.FindString("Beta Loans")
+        Click(f.cmdEditOtherCreditors)
+        Leave(f.txtPrincipalPerC2, "30")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Equal("C2|30|60 C3|10|20", Online("SELECT group_concat(CreditorID || '|' || PercentPrincipal || '|' || OweTotal, ' ') FROM (SELECT * FROM OtherCreditors ORDER BY CreditorID)"))
+    End Sub
+
+    <Fact>
+    Public Sub MotionNotSavedOnNewKeepsItsFields()
+        Dim f = NewAccount("A964")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Click(f.cmdMotionNew)
+        f.txtMotionNotes.Text = "Filed"
+        ' Saving first is asked for, but with no motion type the motion cannot be saved.
+        m_Answer = DialogResult.Yes
+        Click(f.cmdMotionNew)
+        Assert.Contains("The motion was not saved.", m_Messages.Last())
+        Assert.Equal("Filed", f.txtMotionNotes.Text)
+    End Sub
+
     ''' <summary>The processes the program started in this data folder (their working folder).</summary>
     Private Function Companions() As IEnumerable(Of Integer)
         Return DataFolder.Run("bash", "-c 'for p in /proc/[0-9]*; do [ ""$(readlink $p/cwd)"" = """ & m_Data.Dir & """ ] && [ ${p#/proc/} != " &
