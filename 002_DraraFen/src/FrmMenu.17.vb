@@ -68,9 +68,9 @@ Partial Public Class FrmMenu
                         ' caller last set. The full SQL text and stack trace are included so the
                         ' message alone identifies the failing statement.
                         MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
-                        ' Returns without resetting m_shoUseDatabase and without raising, so the
-                        ' caller cannot tell this failure from a success except through the
-                        ' message.
+                        ' Returns without raising, so the caller cannot tell this failure from a
+                        ' success except through the message.
+                        m_shoUseDatabase = 0
                         Exit Sub
 
                     End Try
@@ -125,6 +125,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -163,6 +164,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -201,6 +203,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -239,6 +242,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -277,6 +281,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -292,8 +297,7 @@ Partial Public Class FrmMenu
         End If
 
         ' Putting the number back to 0 makes the next call use p_shoDataBase again, so an override
-        ' only lasts for one write. The Exit Sub after the final error message returns before this
-        ' line, so a failed write leaves the override in place.
+        ' only lasts for one write, failed or not.
         m_shoUseDatabase = 0
 
     End Sub
