@@ -25,10 +25,12 @@ Partial Public Class FrmImport
         ' When both ratios are 1, nothing is changed, including fonts.
         If dblWidth <> 1 Or dblHeight <> 1 Then
             For Each C As Windows.Forms.Control In Me.Controls
-                ' Panels and group boxes keep their font but are still moved and resized below.
+                ' Panels, group boxes and tab controls keep their font but are still moved and
+                ' resized below; a container font changed here would flow to children that don't
+                ' set their own, and those are scaled again in their container's loop.
                 ' The test compares the full runtime type name, so a class derived from Panel,
                 ' GroupBox or ListBox does not match and takes the general path.
-                If UCase(C.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(C.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                If UCase(C.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And UCase(C.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And UCase(C.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.TABCONTROL" Then
                     ' The list box height is read here, before the font is replaced, because a
                     ' list box can adjust its own height to whole rows when its font changes.
                     ' Reading it afterwards would scale that adjusted value. For example, 96 px at
