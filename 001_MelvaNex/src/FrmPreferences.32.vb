@@ -43,12 +43,14 @@ Partial Public Class FrmPreferences
 
             ' change form objects first
             For Each objControl As Control In Controls
-                ' The type is matched on its exact full name, upper-cased. Panels and group boxes
-                ' skip the font change, but they are still moved and resized below. A type derived
-                ' from Panel or GroupBox carries its own name, so it gets the font change like any
-                ' other control.
+                ' The type is matched on its exact full name, upper-cased. Panels, group boxes and
+                ' tab controls skip the font change, but they are still moved and resized below; a
+                ' container font changed here would flow to children that don't set their own, and
+                ' those are scaled again in their container's loop. A type derived from Panel or
+                ' GroupBox carries its own name, so it gets the font change like any other control.
                 If UCase(objControl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.PANEL" And _
-                  UCase(objControl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" Then
+                  UCase(objControl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.GROUPBOX" And _
+                  UCase(objControl.GetType.ToString) <> "SYSTEM.WINDOWS.FORMS.TABCONTROL" Then
 
                     ' Only the exact ListBox type takes the list box path. A CheckedListBox, for
                     ' example, has a different type name and is sized like any other control.
