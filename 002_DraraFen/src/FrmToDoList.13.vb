@@ -226,10 +226,10 @@ Partial Public Class FrmToDoList
                 SQLString = SQLString & " OR ReviewDate10 LIKE '%2099%')"
 
                 SQLString = SQLString & " AND (WithReview = FALSE OR WithReview IS NULL)"
-                SQLString = SQLString & " AND AccountSubStatus <> 'Working Other'"
+                SQLString = SQLString & " AND ((AccountSubStatus <> 'Working Other'"
                 SQLString = SQLString & " AND AccountSubStatus <> 'Working Other-J'"
                 SQLString = SQLString & " AND AccountSubStatus <> 'Do Not Work-J'"
-                SQLString = SQLString & " AND AccountSubStatus <> 'Out of State JD'"
+                SQLString = SQLString & " AND AccountSubStatus <> 'Out of State JD') OR AccountSubStatus IS NULL)"
             End If
 
             ' Every query in this method is limited to the current online ID.
