@@ -385,8 +385,7 @@ Partial Public Class FrmPhoneDialer
         strSQL = strSQL & " AND (Judgment.Satisfied = False OR Judgment.Satisfied IS NULL)"
         strSQL = strSQL & " AND (Judgment.Closed = False OR Judgment.Closed IS NULL)"
         strSQL = strSQL & " AND (Judgment.PendingBK = False OR Judgment.PendingBK IS NULL)"
-        ' A NULL accountsubstatus fails this comparison, so those accounts are left out too.
-        strSQL = strSQL & " AND (Judgment.accountsubstatus <> 'Pending Judgment-C')"
+        strSQL = strSQL & " AND (Judgment.accountsubstatus <> 'Pending Judgment-C' OR Judgment.accountsubstatus IS NULL)"
         strSQL = strSQL & " AND (Judgment.Purged = False OR Judgment.Purged IS NULL)"
         If shoMyAccounts = 1 Then strSQL = strSQL & " AND Judgment.WhoAssigned = '" & p_strUserID(p_shoDataBase) & "'"
         strSQL = strSQL & " AND Judgment.OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
