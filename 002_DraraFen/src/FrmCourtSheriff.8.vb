@@ -286,7 +286,7 @@ Partial Public Class FrmCourtSheriff
                     strTmp = Microsoft.VisualBasic.Left(strEntry, iProg - 1)            'prefix
                 End If
                 strTmp = strTmp & strProg       'desired upper case part
-                If Len(strEntry) > (iProg + iTotal) Then
+                If Len(strEntry) >= (iProg + iTotal) Then
                     strTmp = strTmp & Microsoft.VisualBasic.Right(strEntry, Len(strEntry) - (iProg + iTotal) + 1)
                 End If
                 strEntry = strTmp
@@ -309,7 +309,7 @@ Partial Public Class FrmCourtSheriff
                     strTmp = Microsoft.VisualBasic.Left(strEntry, iProg - 1)            'prefix
                 End If
                 strTmp = strTmp & strProg       'desired upper case part
-                If Len(strEntry) > (iProg + iTotal) Then
+                If Len(strEntry) >= (iProg + iTotal) Then
                     strTmp = strTmp & Microsoft.VisualBasic.Right(strEntry, Len(strEntry) - (iProg + iTotal) + 1)
                 End If
                 strEntry = strTmp

@@ -315,7 +315,7 @@ Partial Public Class FrmGarnishees
                 End If
                 strSender = strSender & strMyValue
                 ' When the match reaches the end of the string there is no tail to append.
-                If Len(strMyNewString) > iCheck2 + iLen Then
+                If Len(strMyNewString) >= iCheck2 + iLen Then
                     strSender = strSender & Strings.Right(strMyNewString, Len(strMyNewString) - (iCheck2 + iLen) + 1)
                 End If
                 strMyNewString = strSender
@@ -340,7 +340,7 @@ Partial Public Class FrmGarnishees
                     strSender = Strings.Left(strMyNewString, iCheck2 - 1)
                 End If
                 strSender = strSender & strMyValue
-                If Len(strMyNewString) > iCheck2 + iLen Then
+                If Len(strMyNewString) >= iCheck2 + iLen Then
                     strSender = strSender & Strings.Right(strMyNewString, Len(strMyNewString) - (iCheck2 + iLen) + 1)
                 End If
                 strMyNewString = strSender

@@ -646,7 +646,7 @@ CONZ_error:
                 End If
                 strSearch = strSearch & strFound
 
-                If Len(strResult) > shoCtrPo + shoLengthSearchState Then
+                If Len(strResult) >= shoCtrPo + shoLengthSearchState Then
                     strSearch = strSearch & (Strings.Right(strResult, Len(strResult) - (shoCtrPo + shoLengthSearchState) + 1))
                 End If
                 strResult = strSearch
@@ -675,7 +675,7 @@ CONZ_error:
                     strSearch = Strings.Left(strResult, shoCtrPo - 1)
                 End If
                 strSearch = strSearch & strFound
-                If Len(strResult) > shoCtrPo + shoLengthSearchState Then
+                If Len(strResult) >= shoCtrPo + shoLengthSearchState Then
                     strSearch = strSearch & (Strings.Right(strResult, Len(strResult) - (shoCtrPo + shoLengthSearchState) + 1))
                 End If
                 strResult = strSearch

@@ -160,7 +160,7 @@ Partial Public Class FrmDebtor
                 ' Text after the key is copied from position intS1 + intLenk on. Example: "Po Box
                 ' 12" finds "PO BOX" at 1 with intLenk 2, giving "" & "PO" & Right(s, 9 - 3 + 1 =
                 ' 7), which is "PO Box 12".
-                If Len(strFixedName) > intS1 + intLenk Then strNewName = strNewName & Microsoft.VisualBasic.Right(strFixedName, Len(strFixedName) - (intS1 + intLenk) + 1)
+                If Len(strFixedName) >= intS1 + intLenk Then strNewName = strNewName & Microsoft.VisualBasic.Right(strFixedName, Len(strFixedName) - (intS1 + intLenk) + 1)
                 strFixedName = strNewName
             End If
         Next lngI
@@ -175,7 +175,7 @@ Partial Public Class FrmDebtor
             If introman = 1 Then
                 If intS1 > 1 Then strNewName = Microsoft.VisualBasic.Left(strFixedName, intS1 - 1)
                 strNewName = strNewName & strFoundKey
-                If Len(strFixedName) > intS1 + intLenk Then strNewName = strNewName & Microsoft.VisualBasic.Right(strFixedName, Len(strFixedName) - (intS1 + intLenk) + 1)
+                If Len(strFixedName) >= intS1 + intLenk Then strNewName = strNewName & Microsoft.VisualBasic.Right(strFixedName, Len(strFixedName) - (intS1 + intLenk) + 1)
                 strFixedName = strNewName
             End If
         Next lngI
