@@ -790,10 +790,10 @@ Partial Public Class FrmPhoneDialer
                             strSQL = strSQL & "'" & strFirstName & "', "
                             strSQL = strSQL & "'" & strLastName & "',"
 
-                            ' CONTACT is limited to 50 characters, counted after the
-                            ' quote-doubling.
+                            ' CONTACT is limited to 50 characters of the name as typed; the
+                            ' quotes are doubled again after the cut, so none is split.
                             strContact = strFirstName & " " & strLastName
-                            If Len(strContact) > 50 Then strContact = Microsoft.VisualBasic.Left(strContact, 50)
+                            If Len(strContact) > 50 Then strContact = Replace(Microsoft.VisualBasic.Left(Replace(strContact, "''", "'"), 50), "'", "''")
                             strSQL = strSQL & "'" & strContact & "', "
 
                             strSQL = strSQL & "'" & strPhone1 & "', "
