@@ -298,4 +298,18 @@ Public Class DraraFenScreenTests
         End Using
     End Sub
 
+    <Theory>
+    <InlineData("FrmCourtSheriff", "txtCourtAddress1")>
+    <InlineData("FrmGarnishees", "txtAddress1")>
+    <InlineData("FrmOtherAddresses", "txtAddress1")>
+    Public Sub Address_book_recasing_keeps_the_one_character_after_a_fixed_token(form As String, box As String)
+        Using d As New DataFolder(), s As New Signed(d)
+            Dim f = s.Open(DirectCast(Activator.CreateInstance(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen." & form)), Form))
+            DirectCast(Ctl(f, "chkUpLow"), CheckBox).Checked = True
+            Ctl(f, box).Text = "us 1"
+            GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl(f, box), {EventArgs.Empty})
+            Assert.Equal("US 1", Ctl(f, box).Text)
+        End Using
+    End Sub
+
 End Class
