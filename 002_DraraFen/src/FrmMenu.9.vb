@@ -73,16 +73,16 @@ Partial Public Class FrmMenu
                     If UCase(p_strLastList) = UCase("solicitation") Then
                         ls_SQL = ls_SQL & " WHERE Judgment.Solicitation = true"
                     End If
-                    ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Closed-J'"
+                    ls_SQL = ls_SQL & " AND ((AccountSubStatus <> 'Closed-J'"
                     ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Purged-J'"
                     ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Satisfied-J'"
                     ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Closed-C'"
                     ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Purged-C'"
                     ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Satisfied-C'"
-                    ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Purged-S'"
+                    ls_SQL = ls_SQL & " AND AccountSubStatus <> 'Purged-S') OR AccountSubStatus IS NULL)"
                     ls_SQL = ls_SQL & " AND (DebtorIndex.NeedDelete = FALSE OR DebtorIndex.NeedDelete IS NULL)"
                     ls_SQL = ls_SQL & " AND (Debtors.NeedDelete = FALSE OR Debtors.NeedDelete IS NULL)"
-                    ls_SQL1 = "SELECT AccountNumber FROM Judgment WHERE " & p_strLastList & " = true AND AccountSubStatus NOT IN ('Closed-J', 'Purged-J', 'Satisfied-J', 'Closed-C', 'Purged-C', 'Satisfied-C', 'Purged-S')"
+                    ls_SQL1 = "SELECT AccountNumber FROM Judgment WHERE " & p_strLastList & " = true AND (AccountSubStatus NOT IN ('Closed-J', 'Purged-J', 'Satisfied-J', 'Closed-C', 'Purged-C', 'Satisfied-C', 'Purged-S') OR AccountSubStatus IS NULL)"
 
                 Else
                     ls_SQL = "SELECT Judgment.accountnumber, Debtors.D_LAST_NAME, Debtors.D_FIRST_NAME, Debtors.AKA, Debtors.IdNumber, Judgment.WhoAssigned,"

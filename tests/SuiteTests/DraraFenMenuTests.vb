@@ -249,4 +249,14 @@ Public Class DraraFenMenuTests
         acc = WaitFor(Function() Application.OpenForms.OfType(Of DraraFen.FrmAccount).FirstOrDefault(Function(x) x.Visible AndAlso x.lblAccountNumber.Text = "A2"))
         Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
     End Sub
+
+    <Fact>
+    Public Sub AJudgmentWithoutASubStatusIsListedAndCountedWithTheJudgments()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        Online("INSERT INTO Debtors (IDNumber, D_last_NAME, D_First_Name, OnlineID) VALUES ('D4', 'Brown', 'Cal', @ID);" &
+               "INSERT INTO Judgment (AccountNumber, Judgment, OnlineID) VALUES ('A3', 1, @ID);" &
+               "INSERT INTO DebtorIndex (AccountNumber, IDNumber, OnlineID) VALUES ('A3', 'D4', @ID);")
+        menu.cmdJudgments.PerformClick()
+        Assert.Equal("Brown, Cal,Smith, Ann|2", Names(menu.LstMain) & "|" & menu.lblListCount.Text)
+    End Sub
 End Class
