@@ -362,7 +362,7 @@ Partial Public Class FrmOwedCreditors
                     strSQL = strSQL & " AND (purged = false or purged is null)"
                     strSQL = strSQL & " AND (closed = false or closed is null)"
                     strSQL = strSQL & " AND (AccountSubStatus <> 'Pending BK-J'"
-                    strSQL = strSQL & " AND AccountSubStatus <> 'Pending BK-C')"
+                    strSQL = strSQL & " AND AccountSubStatus <> 'Pending BK-C' OR AccountSubStatus IS NULL)"
                     strSQL = strSQL & " AND AccountNumber = '" & strAccountNumber & "'"
                     strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
                     m_strSQL = strSQL

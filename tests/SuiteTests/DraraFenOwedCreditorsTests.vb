@@ -198,4 +198,17 @@ Public Class DraraFenOwedCreditorsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Debtor_statement_prints_for_a_payer_of_a_judgment_without_a_sub_status()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            Dim day As String = Today.AddDays(1 - Today.Day).AddMonths(-1).AddDays(9).ToString("yyyy-MM-dd")
+            d.Sql(DraraFenFixture.Main, "UPDATE Judgment SET AccountSubStatus = NULL;" &
+                  "INSERT INTO Debtors (IdNumber, D_MAILNAME, OnlineID) VALUES ('D1', 'Dan Debtor', '" & Id & "');" &
+                  "INSERT INTO Payment2 (IdNumber, AccountNumber, PaymentDate, Payment, Rebate, AppInterest, Recovery_Fees, OJC_Fees, Court_Costs, OnlineID) VALUES ('D1', 'A1', '" & day & "', 25, 0, 0, 0, 0, 0, '" & Id & "')")
+            Run(s.Open(New DraraFen.FrmOwedCreditors).cmdDebtorStatements)
+            Assert.Equal({"report=C:\DraraFen\Letters\JDMonthly.rpt copies=1 collated=True pages=0-0"}, Printed(d))
+        End Using
+    End Sub
+
 End Class
