@@ -183,10 +183,10 @@ Partial Public Class FrmStatsMenu
         ' satisfied, purged or closed.
         strSQL = "SELECT casenumber FROM Judgment WHERE"
         strSQL = strSQL & " Judgment = TRUE"
-        strSQL = strSQL & " AND AccountSubStatus <> 'Pending BK-J'"
+        strSQL = strSQL & " AND ((AccountSubStatus <> 'Pending BK-J'"
         strSQL = strSQL & " AND AccountSubStatus <> 'Satisfied-J'"
         strSQL = strSQL & " AND AccountSubStatus <> 'Purged-J'"
-        strSQL = strSQL & " AND AccountSubStatus <> 'Closed-J'"
+        strSQL = strSQL & " AND AccountSubStatus <> 'Closed-J') OR AccountSubStatus IS NULL)"
         strSQL = strSQL & " AND OnlineID = '" & strOnlineID & "';"
 
         m_strSQL = strSQL
@@ -205,11 +205,11 @@ Partial Public Class FrmStatsMenu
         ' purged, closed or pending judgment.
         strSQL = "SELECT casenumber FROM Judgment WHERE"
         strSQL = strSQL & " Collection = TRUE"
-        strSQL = strSQL & " AND AccountSubStatus <> 'Pending BK-C'"
+        strSQL = strSQL & " AND ((AccountSubStatus <> 'Pending BK-C'"
         strSQL = strSQL & " AND AccountSubStatus <> 'Satisfied-C'"
         strSQL = strSQL & " AND AccountSubStatus <> 'Purged-C'"
         strSQL = strSQL & " AND AccountSubStatus <> 'Closed-C'"
-        strSQL = strSQL & " AND AccountSubStatus <> 'Pending Judgment-C'"
+        strSQL = strSQL & " AND AccountSubStatus <> 'Pending Judgment-C') OR AccountSubStatus IS NULL)"
         strSQL = strSQL & " AND OnlineID = '" & strOnlineID & "';"
 
         m_strSQL = strSQL
@@ -225,7 +225,7 @@ Partial Public Class FrmStatsMenu
 
         ' Contract-out solicitations are left out here and counted separately below.
         strSQL = "SELECT casenumber FROM Judgment WHERE Solicitation = TRUE"
-        strSQL = strSQL & " AND AccountSubStatus <> 'Contract Out-S'"
+        strSQL = strSQL & " AND (AccountSubStatus <> 'Contract Out-S' OR AccountSubStatus IS NULL)"
         strSQL = strSQL & " AND OnlineID = '" & strOnlineID & "';"
 
         m_strSQL = strSQL
