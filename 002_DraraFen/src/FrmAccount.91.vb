@@ -27,10 +27,11 @@ Partial Public Class FrmAccount
                 If MsgBox("Do you want to save changes to " & lblMotionName.Text & "?", vbYesNo + vbCritical, "Save Changes First?") = vbYes Then
                     Cursor.Current = Cursors.WaitCursor
                     m_shoNoRePop = 1
+                    ' SaveMotion clears the flag only once the motion is saved.
+                    m_shoMotionChanged = 1
                     SaveMotion()
                     m_shoNoRePop = 0
-                    If lblMotionName.Text = "" Or lblMotionJDName.Text = "" Then
-                        m_shoMotionChanged = 1
+                    If m_shoMotionChanged = 1 Then
                         MsgBox("The motion was not saved. You need to have a Motion / Action Type and a Debtor Name selected.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
