@@ -152,8 +152,9 @@ Partial Public Class FrmLogin
             l_strSQL = l_strSQL & " AND OnlineID = '" & SqlText(p_strCompanyID) & "';"
 
             If m_Connection.State = ConnectionState.Closed Or m_Connection.State = ConnectionState.Broken Then GetConnection()
-            ' A failure on one table shows its name and moves on to the next table. IDs already
-            ' written for earlier rows of that table stay in place.
+            ' A failure on one table shows its name and stops the setup before the sync rows and
+            ' the wipe request are written. IDs already written for earlier rows of that table stay
+            ' in place.
             Try
               m_daDataAdapter = New System.Data.OleDb.OleDbDataAdapter(l_strSQL, m_Connection)
               ' This reuses m_recSelect1 and wipes the account list, so step 1 must be finished
@@ -197,6 +198,7 @@ Partial Public Class FrmLogin
               End If
             Catch ex As Exception
               MsgBox("Table = " & l_strWhichTable)
+              Exit Sub
             End Try
           Next l_lngWest
         End If
