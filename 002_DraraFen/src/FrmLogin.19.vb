@@ -75,6 +75,8 @@ Partial Public Class FrmLogin
             ' when the build has no debug symbols.
             m_strErrorLine = CStr(New System.Diagnostics.StackTrace _
                 (New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber())
+            ' Read online, as in steps 2 to 5: the local Judgment table has just been found empty.
+            m_shoUseLO(p_shoDataBase) = 0
             m_strWhichRead = "1"
             ReadData()
 
