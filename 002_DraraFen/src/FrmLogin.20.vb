@@ -226,7 +226,7 @@ Partial Public Class FrmLogin
             End Select
 
             ' The retry runs the same adapter and the same m_strSQL, so only the connection state
-            ' can differ from the first attempt. The table is not cleared again before this Fill.
+            ' can differ from the first attempt. The table is cleared again before this Fill.
             Try
                 Select Case UCase(m_strWhichRead)
                     Case UCase("1")
@@ -432,7 +432,7 @@ Partial Public Class FrmLogin
                     ' The message carries the SQL, stack trace and source so support can see the
                     ' failing query. Err.Number reflects the exception caught here. After the
                     ' message the method continues to the reset below, and the target table keeps
-                    ' only what the failed attempts loaded: it is empty if they loaded nothing.
+                    ' only what the last failed attempt loaded: it is empty if that loaded nothing.
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message _
                            & "    " & ex3.StackTrace & "    " & ex3.Source & "    " _
                            & vbCrLf & "    m_strSQL = " & m_strSQL & _
