@@ -185,7 +185,7 @@ Partial Public Class FrmLogin
                     strDB = strDB & ", LastSignedIn = '" & sys_datUpdateCheck & "'"
                     strDB = strDB & ", SignOutTime = '" & sys_datUpdateCheck2 & "'"
                     strDB = strDB & ", RecordStamp = '" & Now.ToUniversalTime & "'"
-                    strDB = strDB & " WHERE UserName = '" & p_strUserID(p_shoDataBase) & "'"
+                    strDB = strDB & " WHERE UserName = '" & SqlText(p_strUserID(p_shoDataBase)) & "'"
                     strDB = strDB & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                     m_strSQL = strDB
@@ -324,7 +324,7 @@ Partial Public Class FrmLogin
                         For sys_long1 = 0 To m_recSelectWO.Rows.Count - 1
                             sys_accountnumber = Trim(m_recSelectWO.Rows(sys_long1).Item("AccountNumber").ToString)
 
-                            strDB = "UPDATE Judgment SET WhoAssigned = '" & p_strUserID(p_shoDataBase) & "'"
+                            strDB = "UPDATE Judgment SET WhoAssigned = '" & SqlText(p_strUserID(p_shoDataBase)) & "'"
                             strDB = strDB & ", RecordStamp = '" & Now.ToUniversalTime & "'"
                             strDB = strDB & " WHERE AccountNumber = '" & SqlText(sys_accountnumber) & "'"
                             strDB = strDB & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
@@ -762,7 +762,7 @@ Partial Public Class FrmLogin
                 If sys_shoStartServer = 0 Then
                     strDB = "UPDATE Users SET LoggedIn = 'Yes'"
                     strDB = strDB & ", RecordStamp = '" & Now.ToUniversalTime & "'"
-                    strDB = strDB & " WHERE UserName = '" & p_strUserID(p_shoDataBase) & "'"
+                    strDB = strDB & " WHERE UserName = '" & SqlText(p_strUserID(p_shoDataBase)) & "'"
                     strDB = strDB & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                     m_strSQL = strDB
