@@ -24,6 +24,10 @@ Partial Public Class FrmLogin
         ' unchanged.
         If m_Connection4.State = ConnectionState.Closed Or m_Connection4.State = ConnectionState.Broken Then
             GetConnection4()
+            If m_Connection4.State <> ConnectionState.Open Then
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
         End If
         m_daDataAdapter = New OleDb.OleDbDataAdapter(strSQL, m_Connection4)
         ' Fill adds to the rows already in the table, so the table is cleared first to keep only
