@@ -234,7 +234,7 @@ Partial Public Class FrmLogin
                 strHistory(1) = Trim(m_recSelectMain9.Rows(lngCount).Item("OnlineID").ToString)
 
                 If strPaymentDate > "" Then
-                    strPaymentDate = CDate(strPaymentDate)
+                    strPaymentDate = CDate(strPaymentDate).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
                 End If
                 If strPayment = "" Then
                     strPayment = "0"
@@ -264,13 +264,17 @@ Partial Public Class FrmLogin
 
                 strSQL = "SELECT AutoNumber FROM Payment2 WHERE"
                 strSQL = strSQL & " AccountNumber = '" & strAccountNumber & "'"
-                strSQL = strSQL & " AND PaymentDate = #" & strPaymentDate & "#"
-                strSQL = strSQL & " AND Payment = " & CDec(strPayment)
-                strSQL = strSQL & " AND Rebate = " & CDec(strRebate)
-                strSQL = strSQL & " AND AppInterest = " & CDec(strAppInterest)
-                strSQL = strSQL & " AND Recovery_Fees = " & CDec(strRecoveryFees)
-                strSQL = strSQL & " AND OJC_Fees = " & CDec(strOtherFees)
-                strSQL = strSQL & " AND Court_Costs = " & CDec(strCourtCosts)
+                If strPaymentDate > "" Then
+                    strSQL = strSQL & " AND PaymentDate = #" & strPaymentDate & "#"
+                Else
+                    strSQL = strSQL & " AND PaymentDate IS NULL"
+                End If
+                strSQL = strSQL & " AND Payment = " & CDec(strPayment).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                strSQL = strSQL & " AND Rebate = " & CDec(strRebate).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                strSQL = strSQL & " AND AppInterest = " & CDec(strAppInterest).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                strSQL = strSQL & " AND Recovery_Fees = " & CDec(strRecoveryFees).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                strSQL = strSQL & " AND OJC_Fees = " & CDec(strOtherFees).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                strSQL = strSQL & " AND Court_Costs = " & CDec(strCourtCosts).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 strSQL = strSQL & " AND APR = '" & strAPR & "'"
                 strSQL = strSQL & " AND IdNumber = '" & strIdNumber & "'"
                 strSQL = strSQL & " AND StateName = '" & strState & "'"
@@ -301,6 +305,7 @@ Partial Public Class FrmLogin
                 End If
                 If m_recSelectMain8.Rows.Count > 1 Then 'got a dup
 
+                    shoArrayCount = 0
                     If strHistory(1) = p_strHankID Then
                         shoArrayCount = 1
                     End If
