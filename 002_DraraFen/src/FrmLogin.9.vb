@@ -39,6 +39,7 @@ Partial Public Class FrmLogin
       shoDeleteCount = m_recSelectMain9.Rows.Count
 
       If m_recSelectMain9.Rows.Count > 0 Then
+			ReDim strDupArray(m_recSelectMain9.Rows.Count)
 			For lngI = 0 To m_recSelectMain9.Rows.Count - 1
             ' strDupArray is 1-based: index 0 is unused and row 0 goes to slot 1. This matches
             ' lngRecordCount running from 1 below.
@@ -111,7 +112,7 @@ Partial Public Class FrmLogin
             ' Verify records
             If m_recSelectDups.Rows.Count > 0 Then
                For lngX = 0 To m_recSelectDups.Rows.Count - 1
-                  LblPanelLabel.Text = "Checking Database Step " & m_shoStartCount & " of " & m_shoEndCount & ": Record " & lngX + 1 & " of " & m_recSelectMain9.Rows.Count
+                  LblPanelLabel.Text = "Checking Database Step " & m_shoStartCount & " of " & m_shoEndCount & ": Record " & lngX + 1 & " of " & m_recSelectDups.Rows.Count
                   Application.DoEvents()
 
                   m_shoStatusBar = m_shoStatusBar + 1
