@@ -163,6 +163,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 2 'No Expired Agreement or Collection Termination:
+                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
                     strSQL2 = strSQL2 & " Agreement_Expires IS Null"
                     strSQL2 = strSQL2 & " AND (Solicitation = FALSE OR Solicitation IS NULL)"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
@@ -187,6 +188,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 3 'Judgment are Blank
+                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
                     strSQL2 = strSQL2 & " JC_Agreement_Name = ''"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
                     If shoDemoLimit = 1 Then strSQL2 = strSQL2 & " AND Judgment.WhoAssigned = '" & strWhoAssigned & "'"
@@ -205,6 +207,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 4 'Agreement are Blank or Letter Last Paragraph is Blank
+                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
                     strSQL2 = strSQL2 & " JD_Agreement_Name = ''"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
                     If shoDemoLimit = 1 Then strSQL2 = strSQL2 & " AND Judgment.WhoAssigned = '" & strWhoAssigned & "'"
@@ -223,6 +226,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
 
                 Case 5 'CreditorID is Blank or Letter First Paragraph is Blank
+                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
                     strSQL2 = strSQL2 & " CreditorID = ''"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
                     If shoDemoLimit = 1 Then strSQL2 = strSQL2 & " AND Judgment.WhoAssigned = '" & strWhoAssigned & "'"
@@ -382,6 +386,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 11 '11 = name is blank:
+                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
                     strSQL2 = "SELECT Debtors.D_MAILNAME, Debtors.IDNumber"
                     strSQL2 = strSQL2 & " FROM (Debtors INNER JOIN DebtorIndex ON"
                     strSQL2 = strSQL2 & " (Debtors.IDNumber = DebtorIndex.IDNumber)"
@@ -500,6 +505,7 @@ Partial Public Class FrmMaintenance
                 Case 14 'No Do DMV Searches not used in DraraFen
 
                 Case 15 'Indy Account Sub Status Payments Out of Balance
+                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
                     strSQL2 = "SELECT JD_Agreement_Name, AccountNumber, WhoAssigned, AccountSubStatus"
                     ' CreditorID > '' leaves out both empty and NULL creditor IDs.
                     strSQL2 = strSQL2 & " FROM Judgment WHERE CreditorID > ''"
@@ -528,6 +534,7 @@ Partial Public Class FrmMaintenance
                     If shoError = 0 Then
                         m_strSQL = strSQL2
                         m_strErrorLine = New System.Diagnostics.StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
+                        m_strWhichRead = "1"
                         ReadData()
                     End If
 
@@ -609,9 +616,9 @@ Partial Public Class FrmMaintenance
 
             End Select
 
-            ' This is cleared before every read. A list skipped with shoError = 1 then shows no
-            ' rows left over from the previous list's query.
-            m_recSelect1.Clear()
+            ' This is cleared before every read except list 15's second query, which adds to the
+            ' first. A list skipped with shoError = 1 then shows no rows left over from the previous list's query.
+            If m_shoNoClearSelect = 0 Then m_recSelect1.Clear()
             If shoError = 0 Then
                 m_strSQL = strSQL2
                 ' Captures the line number of this statement. StackFrame(True) yields 0 when the
@@ -622,8 +629,7 @@ Partial Public Class FrmMaintenance
             End If
             m_shoNoClearSelect = 0
 
-            ' Labels are rewritten only when the query returned rows. An empty result leaves a
-            ' label with whatever text it had before this run.
+            ' Labels are rewritten after every read, so an empty result shows the current count.
             If m_recSelect1.Rows.Count > 0 Then
                 For lngCount = 0 To m_recSelect1.Rows.Count - 1
                     'WhoAssigned:
@@ -727,6 +733,7 @@ Partial Public Class FrmMaintenance
                     End Select
 
                 Next
+            End If
                 Select Case lngCount2
                     Case 1
                         lblNumberDue01.Text = Trim(CStr(lstSearch_01.Items.Count)) & " Due"
@@ -763,7 +770,6 @@ Partial Public Class FrmMaintenance
                     Case 17
                         lblNumberDue12.Text = Trim(CStr(lstSearch_12.Items.Count)) & " Due"
                 End Select
-            End If
             lngCount2 = lngCount2 + 1
 
         Loop
@@ -839,6 +845,7 @@ Partial Public Class FrmMaintenance
             If chkSeeSolicitations.Checked = True Or chkSeeJudgments.Checked = True Then strSQL2 = strSQL2 & " OR "
             strSQL2 = strSQL2 & "Judgment.Collection = True"
         End If
+        If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then strSQL2 = strSQL2 & "1 = 0"
         strSQL2 = strSQL2 & ")"
         strSQL2 = strSQL2 & " AND Judgment.OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
 

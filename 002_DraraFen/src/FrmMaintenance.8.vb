@@ -16,13 +16,13 @@ Partial Public Class FrmMaintenance
         ' UCase on both sides makes the match case-insensitive, so "index" and "u" also match.
         ' An empty or unknown value falls through to m_recSelect.
         Select Case UCase(m_strWhichRead)
-            Case UCase("1") : m_recSelect1.Clear()
+            Case UCase("1") : If m_shoNoClearSelect = 0 Then m_recSelect1.Clear()
             Case UCase("Index") : m_recSelectIndex.Clear()
             Case UCase("3") : m_recSelect3.Clear()
             Case UCase("U") : m_recSelectU.Clear()
-            ' Only the default table honours m_shoNoClearSelect. A nonzero value keeps the
-            ' rows already in m_recSelect, so the next Fill adds to them. The other four
-            ' tables are always cleared.
+            ' m_recSelect1 and the default table honour m_shoNoClearSelect. A nonzero value keeps
+            ' the rows already there, so the next Fill adds to them (list 15's second query).
+            ' The other three tables are always cleared.
             Case Else : If m_shoNoClearSelect = 0 Then m_recSelect.Clear()
         End Select
 
