@@ -433,6 +433,7 @@ Err_Trap:
         l_Button = MsgBox(l_strTemp, MsgBoxStyle.YesNo + MsgBoxStyle.Critical, l_strTitle)
         If l_Button = MsgBoxResult.No Then
             MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical, Nothing)
+            m_shoWhereToGo = 0
             Call Me.Close()
         Else
             Cursor.Current = Cursors.WaitCursor
