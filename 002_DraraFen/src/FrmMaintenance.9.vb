@@ -364,6 +364,7 @@ Partial Public Class FrmMaintenance
         strSQL = "DELETE Contact1.* FROM Contact1;"
         If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
             GetConnection7A()
+            If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
         End If
         m_command7A.CommandText = strSQL
         m_command7A.ExecuteNonQuery()
@@ -382,7 +383,7 @@ Partial Public Class FrmMaintenance
             ' ArgumentException.
             strOnlineID = Microsoft.VisualBasic.Left(strAccount, Len(strAccount) - 6)
             'find last # in string, then remove up to that point
-            strOnlineID = Microsoft.VisualBasic.Right(strOnlineID, InStr(strOnlineID, "####"))
+            strOnlineID = Mid(strOnlineID, InStr(strOnlineID, "####") + 4)
             ' Each pass removes everything up to and including the first "#", so the loop ends
             ' with the text after the last "#", e.g. "a#b#c" becomes "b#c" and then "c". The
             ' length found here, plus a further 10, is cut from the end of strAccount below. A
@@ -410,14 +411,15 @@ Partial Public Class FrmMaintenance
             strSQL = strSQL & ");"
             If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
                 GetConnection7A()
+                If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
             End If
             m_command7A.CommandText = strSQL
             m_command7A.Parameters.Clear()
             ' Concatenating with "" turns Nothing into an empty string, so this parameter is never
             ' null.
             m_command7A.Parameters.AddWithValue("@ACCOUNTNO", "" & strAccount)
-            m_command7A.Parameters.AddWithValue("@strDatabase", Trim(CStr(p_shoDataBase)))
-            m_command7A.Parameters.AddWithValue("@OnlineID", "" & p_strOnlineID(p_shoDataBase))
+            m_command7A.Parameters.AddWithValue("@strDatabase", Trim(CStr(shoTheDatabase)))
+            m_command7A.Parameters.AddWithValue("@OnlineID", "" & strOnlineID)
             m_command7A.ExecuteNonQuery()
             m_command7A.Parameters.Clear()
         Next lngArray
