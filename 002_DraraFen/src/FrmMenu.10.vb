@@ -65,6 +65,15 @@ Partial Public Class FrmMenu
             End If
         Loop Until k = 0
 
+        Do
+            k = FindOutsideQuotes(m_strSQL, "<> TRUE")
+            If k > 0 Then
+                m_strSQL = Microsoft.VisualBasic.Left(m_strSQL, k - 1) _
+                & "<> 'TRUE'" _
+                & Microsoft.VisualBasic.Right(m_strSQL, Len(m_strSQL) - k - 6)
+            End If
+        Loop Until k = 0
+
     End Sub
 
     Private Sub CmdAdmin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdmin.Click
