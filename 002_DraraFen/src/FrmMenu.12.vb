@@ -90,10 +90,9 @@ Partial Public Class FrmMenu
             ' number, and this cut drops that tail. Worked layout: "Acme # 123####ABC     2" (23
             ' characters) becomes "Acme # 123####ABC".
             Dim xCyrelor As String = Microsoft.VisualBasic.Left(lstCreditorMainList.Text, Len(lstCreditorMainList.Text) - 6)
-            ' Right() keeps as many trailing characters as the 1-based position of "####". In the
-            ' example that position is 11, giving " 123####ABC", which reaches back past the
-            ' marker.
-            xCyrelor = Microsoft.VisualBasic.Right(xCyrelor, InStr(xCyrelor, "####"))
+            ' Right() keeps everything from the 1-based position of "####" onward. In the example
+            ' that position is 11, giving "####ABC".
+            xCyrelor = Microsoft.VisualBasic.Right(xCyrelor, Len(xCyrelor) - InStr(xCyrelor, "####") + 1)
 
             ' The body always runs once. Each pass drops everything through the first '#', so the
             ' result is the text after the last '#', here "ABC". With no '#' at all, InStr is 0
