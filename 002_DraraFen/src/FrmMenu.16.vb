@@ -296,7 +296,7 @@ Partial Public Class FrmMenu
 
         Try
             ' m_lngReturn holds the count of affected rows from ExecuteNonQuery. If all three
-            ' attempts fail, it keeps the value from an earlier call.
+            ' attempts fail, it is set to zero.
             m_lngReturn = m_command.ExecuteNonQuery()
         Catch ex As Exception
             ' This uses the same retry pattern as ReadData: three attempts, each wait p_shoTimer *
@@ -311,6 +311,7 @@ Partial Public Class FrmMenu
                 Try
                     m_lngReturn = m_command.ExecuteNonQuery()
                 Catch ex2 As Exception
+                    m_lngReturn = 0
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
                 End Try
 
