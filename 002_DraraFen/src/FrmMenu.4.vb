@@ -323,13 +323,13 @@ Partial Public Class FrmMenu
             m_strFontColor = Trim(m_recSelect1.Rows(0)("FontColor").ToString)
             If p_strFromScreen = "splash" Then
                 p_strLastList = Trim(m_recSelect1.Rows(0)("DefaultList").ToString)
-                ' This check ignores case, but the value is kept as stored, and the list test
-                ' below compares with case. A stored "Main" passes here yet does not match "main"
-                ' there, so it goes to Populate_Other. Any name other than these four becomes
-                ' "main".
+                ' This check ignores case, and the list test below compares with case, so a
+                ' stored "Main" in any case is set to "main" to match there. Any name other than
+                ' these four becomes "main".
                 If UCase(p_strLastList) <> UCase("judgment") And UCase(p_strLastList) <> UCase("solicitation") _
                   And UCase(p_strLastList) <> UCase("Collection") And
                   UCase(p_strLastList) <> UCase("main") Then p_strLastList = "main" ' 10.05.21
+                If UCase(p_strLastList) = UCase("main") Then p_strLastList = "main"
             End If
         End If
 
