@@ -48,12 +48,7 @@ Partial Public Class FrmMenu
     Private Sub RdoColl_Solicit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoCollection.CheckedChanged, rdoSolicitation.CheckedChanged
 
 
-        If Not rdoCollection.Checked Then
-            ChkUseNextCol.Checked = False
-            ChkUseNextCol.Enabled = False
-        End If
-
-        If Not rdoSolicitation.Checked Then
+        If Not rdoCollection.Checked AndAlso Not rdoSolicitation.Checked Then
             ChkUseNextCol.Checked = False
             ChkUseNextCol.Enabled = False
         End If
