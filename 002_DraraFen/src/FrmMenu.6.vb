@@ -493,7 +493,7 @@ Partial Public Class FrmMenu
             Try
 
                 CloseConnections()
-                p_strFromScreen = "main"
+                p_strFromScreen = "mainsearch"
                 FrmAccount.Show()
 
             Catch ex As Exception
@@ -505,7 +505,7 @@ Partial Public Class FrmMenu
                     MsgBox("Click 'OK' AFTER the Crystal Reports Runtime download and install is complete!", MsgBoxStyle.Information)
 
                     CloseConnections()
-                    p_strFromScreen = "main"
+                    p_strFromScreen = "mainsearch"
                     FrmAccount.Show()
 
                 Catch ex1 As Exception
