@@ -41,6 +41,7 @@ Partial Public Class FrmMenu
       lstSearch.Visible = False
       lblLeadHead.Visible = True
       lblLeadTotal.Visible = True
+      lblLeadTotal.Text = FormatCurrency(0)
       lstMain1.Visible = True
     Else
       lblLeadHead.Visible = False
@@ -379,6 +380,9 @@ Partial Public Class FrmMenu
               l_strSQL = l_strSQL + " AND (Judgment.Solicitation = FALSE OR Judgment.Solicitation IS NULL)"
             End If
             l_strSQL = l_strSQL + " AND Creditors.OnlineID = '" & Replace(p_strOnlineID(l_Count), "'", "''") & "'"
+            If p_shoMenuSeeAll(l_Count) = 0 Then
+              l_strSQL = l_strSQL + " AND judgment.WhoAssigned = '" & Replace(p_strUserID(l_Count), "'", "''") & "'"
+            End If
             l_strSQL = l_strSQL + " AND (Creditors.NeedDelete = FALSE OR Creditors.NeedDelete IS NULL);"
           Else
             l_strSQL = "SELECT DISTINCT Creditors.C_CreditorsIDName, Creditors.IdNumber,"
