@@ -22,9 +22,9 @@ Partial Public Class FrmOwedCreditors
         Try
             myReport.FileName = m_strPath
 
-            ' For a creditor of "Smith" the file is C:\DraraFen\Monthly\Smith.pdf. The creditor
-            ' text goes into the file name as it stands.
-            l_strSaveAs = m_strCreditor & ".pdf"
+            ' For a creditor of "Smith" the file is C:\DraraFen\Monthly\Smith.pdf. Characters of
+            ' the creditor text that are not allowed in file names are replaced with underscores.
+            l_strSaveAs = String.Join("_", (m_strCreditor & "").Split(System.IO.Path.GetInvalidFileNameChars())) & ".pdf"
             l_strDirectory = "C:\DraraFen\Monthly"
 
             l_diskDestinationOptions.DiskFileName = l_strDirectory & "\" & l_strSaveAs
@@ -45,29 +45,30 @@ Partial Public Class FrmOwedCreditors
         Try
             ' The sender, From and ReplyTo all use m_strReplyTo. m_strOutEmail is used only as the
             ' login.
-            Dim mMessage As New MailMessage(New MailAddress(m_strReplyTo), New MailAddress(m_strEmail))
-            With mMessage
-                .Subject = Trim(txtSubject.Text)
-                .Body = Trim(txtMessage.Text)
-                .ReplyTo = New MailAddress(m_strReplyTo)
-                .From = New MailAddress(m_strReplyTo)
-                ' The body is sent as HTML, so plain line breaks typed in txtMessage collapse when
-                ' the message is displayed.
-                .IsBodyHtml = True
-                Dim attachment As System.Net.Mail.Attachment
-                attachment = New System.Net.Mail.Attachment(l_strDirectory & "\" & l_strSaveAs)
-                .Attachments.Add(attachment)
-            End With
-            Dim client As New SmtpClient
-            With client
-                .UseDefaultCredentials = False
-                .Credentials = New System.Net.NetworkCredential(m_strOutEmail, m_strEmailPassword)
-                .Host = m_strOutMail
-                ' The Long is narrowed to Integer here. SmtpClient accepts only 1 to 65535, and
-                ' any other value throws, which the Catch below reports as a send failure.
-                .Port = m_lngSMPTPort
-                .Send(mMessage)
-            End With
+            Using mMessage As New MailMessage(New MailAddress(m_strReplyTo), New MailAddress(m_strEmail))
+                With mMessage
+                    .Subject = Trim(txtSubject.Text)
+                    .Body = Trim(txtMessage.Text)
+                    .ReplyTo = New MailAddress(m_strReplyTo)
+                    .From = New MailAddress(m_strReplyTo)
+                    ' The body is sent as plain text, so line breaks typed in txtMessage are kept
+                    ' when the message is displayed.
+                    .IsBodyHtml = False
+                    Dim attachment As System.Net.Mail.Attachment
+                    attachment = New System.Net.Mail.Attachment(l_strDirectory & "\" & l_strSaveAs)
+                    .Attachments.Add(attachment)
+                End With
+                Dim client As New SmtpClient
+                With client
+                    .UseDefaultCredentials = False
+                    .Credentials = New System.Net.NetworkCredential(m_strOutEmail, m_strEmailPassword)
+                    .Host = m_strOutMail
+                    ' The Long is narrowed to Integer here. SmtpClient accepts only 1 to 65535,
+                    ' and any other value throws, which the Catch below reports as a send failure.
+                    .Port = m_lngSMPTPort
+                    .Send(mMessage)
+                End With
+            End Using
         Catch ex As Exception
             MsgBox("There was a problem sending the email to: " & m_strEmail & " - the statement will be printed instead!", MsgBoxStyle.Critical)
             ' This is the same failure signal as after a failed export.
@@ -87,7 +88,7 @@ Partial Public Class FrmOwedCreditors
                 .To.Add(strTo)
                 .Subject = strSubject
                 .Body = strBody
-                .CC.Add(strCC)
+                If Not String.IsNullOrEmpty(strCC) Then .CC.Add(strCC)
                 'Add any attachments mentioned to be attached to email  
                 If Not strAttachments.Equals(String.Empty) Then
                     Dim strAttachment As String
@@ -95,7 +96,7 @@ Partial Public Class FrmOwedCreditors
 
                     arrayAttachments = strAttachments.Split(";")
                     For Each strAttachment In arrayAttachments
-                        .Attachments.Add(New Attachment(strAttachment.Trim))
+                        If strAttachment.Trim <> "" Then .Attachments.Add(New Attachment(strAttachment.Trim))
                     Next
                 End If
             End With
@@ -112,8 +113,8 @@ Partial Public Class FrmOwedCreditors
                 End With
             End If
         Catch ex As Exception
-            ' Errors go to the console only. The caller gets no return value and no exception.
-            Console.WriteLine(ex.Message)
+            ' Errors are shown to the user. The caller gets no return value and no exception.
+            MsgBox("There was a problem sending the email: " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -471,6 +472,7 @@ L0:
     Private Sub CloseConnections()
         ' Only Open or Broken connections are closed. Closed ones are left as they are.
         If m_Connection.State = ConnectionState.Open Or m_Connection.State = ConnectionState.Broken Then m_Connection.Close()
+        If m_ConnectionM.State = ConnectionState.Open Or m_ConnectionM.State = ConnectionState.Broken Then m_ConnectionM.Close()
 
         If m_ConnectionDB1.State = ConnectionState.Open Or m_ConnectionDB1.State = ConnectionState.Broken Then m_ConnectionDB1.Close()
         If m_ConnectionDB2.State = ConnectionState.Open Or m_ConnectionDB2.State = ConnectionState.Broken Then m_ConnectionDB2.Close()
