@@ -191,6 +191,7 @@ Partial Public Class FrmOwedCreditors
                 ReadData()
                 ' The creditor name must be taken here, because the next lookup reuses
                 ' m_recSelect2 and overwrites this result.
+                l_strAdjustedCreditorName = ""
                 If m_recSelect2.Rows.Count > 0 Then
                     l_strAdjustedCreditorName = Trim(m_recSelect2.Rows(0)("C_CreditorsIDName").ToString)
                 End If
@@ -208,6 +209,8 @@ Partial Public Class FrmOwedCreditors
                         l_strAdjustedCreditorName = Trim(m_recSelect2.Rows(0)("JC_Agreement_Name").ToString)
                     End If
                     l_strAgreement = Trim(m_recSelect2.Rows(0)("JD_Agreement_Name").ToString)
+                    l_strAdjustedCreditorName = Replace(l_strAdjustedCreditorName, "#", "")
+                    l_strAgreement = Replace(l_strAgreement, "#", "")
                     If rdoAlphbyDate.Checked = True Then
                         l_strDisplayLine = l_strDateOwed & Space(10)
                         l_strDisplayLine = Strings.Left(l_strDisplayLine, 10) & Space(3)
