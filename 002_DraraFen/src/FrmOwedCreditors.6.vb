@@ -254,6 +254,7 @@ Partial Public Class FrmOwedCreditors
                 ' The loop ends when exactly one row matches the new CreditorID and OnlineID, or
                 ' when shoCnt passes 50. With more than one matching row it always runs to the
                 ' cap.
+                shoCnt = 0
                 Do
                     shoCnt = shoCnt + 1
                     strLine = "UPDATE MonthlyStatementsTable"
@@ -379,6 +380,8 @@ Partial Public Class FrmOwedCreditors
                 End If
                 '********************************
             End If 'Creditor's Account WILL print
+            ' The GoTo after Populate4Query lands here and moves on to the next creditor.
+NextCreditor:
             '********************************
         Next
         '**************************************************************
@@ -479,7 +482,7 @@ Partial Public Class FrmOwedCreditors
 
                             strLine = "INSERT INTO payment1 (AccountNumber, CurrentPrincipal,"
                             strLine = strLine & " CurrentInterest, CurrentRecoveryFees, CurrentOJCFees,"
-                            strLine = strLine & " CurrentCourtCosts, CurrentBalance, PerDiem,"
+                            strLine = strLine & " CurrentCourtCosts, CurrentBalance, PerDiem, PaidPreAssignment,"
                             strLine = strLine & " OnlineID"
                             strLine = strLine & ") VALUES ('" & strDate1 & "', '"
                             strLine = strLine & strPay & "', '"
@@ -489,6 +492,7 @@ Partial Public Class FrmOwedCreditors
                             strLine = strLine & strCC & "', '"
                             strLine = strLine & strBal & "', '"
                             strLine = strLine & strPerDiem & "', '"
+                            strLine = strLine & strPPA & "', '"
                             strLine = strLine & p_strOnlineID(p_shoDataBase) & "');"
                             m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
                             m_strSQL = strLine
@@ -644,6 +648,7 @@ Partial Public Class FrmOwedCreditors
                         WriteDataW()
                         ' Same retry as in stage 1. It ends when exactly one row matches this
                         ' account and OnlineID, or when shoCnt passes 50.
+                        shoCnt = 0
                         Do
                             shoCnt = shoCnt + 1
                             strLine = "UPDATE MonthlyDetailTable"
@@ -712,8 +717,8 @@ Partial Public Class FrmOwedCreditors
                                 If strPDate > "" Then
                                     strLine = strLine & CDate(strPDate) & "', '"
                                 End If
-                                ' PaymentAmount has no blank default, so a blank amount makes
-                                ' FormatCurrency throw.
+                                ' A blank PaymentAmount is written as zero.
+                                If strPay = "" Then strPay = "0"
                                 strLine = strLine & FormatCurrency(strPay) & "', '"
                                 strLine = strLine & p_strOnlineID(p_shoDataBase) & "', '"
                                 strLine = strLine & Replace(strMemo, "'", "''") & "');"
@@ -785,8 +790,6 @@ Partial Public Class FrmOwedCreditors
         End If
         SetHeaderOriginal()
         Cursor.Current = Cursors.Default
-' The GoTo after Populate4Query lands here, passing over stage 2 and all the restore steps above.
-NextCreditor:
     End Sub
 
 
