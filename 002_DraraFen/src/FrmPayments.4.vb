@@ -157,7 +157,7 @@ Partial Public Class FrmPayments
                 txtRecoveryFees(nCount).Visible = True
                 txtCreditorFees(nCount).Visible = True
                 txtCourtCosts(nCount).Visible = True
-                txtDates(nCount + 1).Visible = True
+                If nCount + 1 < m_shoTotalFields Then txtDates(nCount + 1).Visible = True
             End If
             ' Rows past the last record are hidden. The row right after the last record keeps only
             ' its date box.
@@ -602,7 +602,7 @@ LabelError:
             index = ctrl.Name.ToLower.IndexOf(controlName.ToLower & separator)
             If index = 0 Then
                 ' the name starts with controlName + separator; get the index value
-                strName = ctrl.Name.Substring(controlName.Length)
+                strName = ctrl.Name.Substring((controlName & separator).Length)
                 If IsInteger(strName) Then
                     If Val(strName) > lastIndex Then lastIndex = Val(strName)
                 End If
