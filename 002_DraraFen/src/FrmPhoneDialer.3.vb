@@ -676,6 +676,7 @@ CantConnect:
             ' Setting Checked to True inside its own handler raises the event again when the value
             ' changes. The second pass finds it already True and only repeats the clearing.
             chkAllNumbers.Checked = True
+            chkCreditor.Checked = False
             chkState.Checked = False
             chkYear.Checked = False
             chkAmountHigh.Checked = False
