@@ -8,12 +8,13 @@ Partial Public Class FrmScore
     ''' </summary>
     Private Sub Points8_Leave(sender As Object, e As EventArgs) Handles txtDate8.Leave, cboType8.SelectedIndexChanged, chkPaid8.CheckedChanged, chkDrugs8.CheckedChanged
 
-        ' Zeroing comes before any early exit. That way a cleared, invalid, untyped or too-old
-        ' entry holds no points instead of keeping its previous score.
+        ' Zeroing and the refresh of the totals come before any early exit. That way a cleared,
+        ' invalid, untyped or too-old entry holds no points instead of keeping its previous score.
         lblCriminalScore8.Text = 0
         lblDollarScore8.Text = 0
         m_shoPointsD(8) = 0
         m_shoPointsC(8) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate8.Text
         Dim strType As String = cboType8.Text
@@ -84,8 +85,8 @@ Partial Public Class FrmScore
         ' text matched none of the six strings.
         If blnDrugs = True Then : m_shoPointsC(lngOrd) += m_shoPoints(lngRow, 7) : End If
 
-        ' Runs only when the entry passed every check. The early exits above return before
-        ' reaching it.
+        ' Shows the entry's new points in the totals. The early exits above return after the
+        ' refresh that follows the zeroing.
         PopPoints()
 
 
@@ -99,6 +100,7 @@ Partial Public Class FrmScore
         lblDollarScore9.Text = 0
         m_shoPointsD(9) = 0
         m_shoPointsC(9) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate9.Text
         Dim strType As String = cboType9.Text
@@ -163,6 +165,7 @@ Partial Public Class FrmScore
         lblDollarScore10.Text = 0
         m_shoPointsD(10) = 0
         m_shoPointsC(10) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate10.Text
         Dim strType As String = cboType10.Text
@@ -227,6 +230,7 @@ Partial Public Class FrmScore
         lblDollarScore11.Text = 0
         m_shoPointsD(11) = 0
         m_shoPointsC(11) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate11.Text
         Dim strType As String = cboType11.Text
@@ -291,6 +295,7 @@ Partial Public Class FrmScore
         lblDollarScore12.Text = 0
         m_shoPointsD(12) = 0
         m_shoPointsC(12) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate12.Text
         Dim strType As String = cboType12.Text
@@ -354,6 +359,7 @@ Partial Public Class FrmScore
         lblDollarScore13.Text = 0
         m_shoPointsD(13) = 0
         m_shoPointsC(13) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate13.Text
         Dim strType As String = cboType13.Text
