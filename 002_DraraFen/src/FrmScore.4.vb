@@ -20,6 +20,7 @@ Partial Public Class FrmScore
         lblDollarScore14.Text = 0
         m_shoPointsD(14) = 0
         m_shoPointsC(14) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate14.Text
         Dim strCrime As String = cboType14.Text
@@ -89,8 +90,8 @@ Partial Public Class FrmScore
         ' level text matched none of the six strings, and then the row scores column 7 alone.
         If blnDrug = True Then m_shoPointsC(i) = m_shoPointsC(i) + m_shoPoints(lngY, 7)
 
-        ' Totals are refreshed only on this path. The early exits above zero the row but return
-        ' before reaching this call.
+        ' Totals are refreshed again on this path. The early exits above return after the
+        ' refresh that follows the zeroing of the row.
         PopPoints()
     End Sub
 
@@ -105,6 +106,7 @@ Partial Public Class FrmScore
         lblDollarScore15.Text = 0
         m_shoPointsD(15) = 0
         m_shoPointsC(15) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate15.Text
         Dim strCrime As String = cboType15.Text
@@ -165,6 +167,7 @@ Partial Public Class FrmScore
         lblDollarScore16.Text = 0
         m_shoPointsD(16) = 0
         m_shoPointsC(16) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate16.Text
         Dim strCrime As String = cboType16.Text
@@ -225,6 +228,7 @@ Partial Public Class FrmScore
         lblDollarScore17.Text = 0
         m_shoPointsD(17) = 0
         m_shoPointsC(17) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate17.Text
         Dim strCrime As String = cboType17.Text
@@ -285,6 +289,7 @@ Partial Public Class FrmScore
         lblDollarScore18.Text = 0
         m_shoPointsD(18) = 0
         m_shoPointsC(18) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate18.Text
         Dim strCrime As String = cboType18.Text
@@ -345,6 +350,7 @@ Partial Public Class FrmScore
         lblDollarScore19.Text = 0
         m_shoPointsD(19) = 0
         m_shoPointsC(19) = 0
+        PopPoints()
 
         Dim strDate As String = txtDate19.Text
         Dim strCrime As String = cboType19.Text
