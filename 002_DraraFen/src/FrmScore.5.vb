@@ -130,7 +130,7 @@ Partial Public Class FrmScore
     ''' <summary>
     ''' Same scoring as row 20, applied to row 21 and its controls.
     ''' </summary>
-    Private Sub Points21_Leave() Handles txtDate21.Leave, cboType21.SelectedIndexChanged, chkDrugs21.CheckedChanged
+    Private Sub Points21_Leave() Handles txtDate21.Leave, cboType21.SelectedIndexChanged, chkDrugs21.CheckedChanged, chkPaid21.CheckedChanged
 
         lblCriminalScore21.Text = 0
         lblDollarScore21.Text = 0
@@ -228,7 +228,7 @@ Partial Public Class FrmScore
     ''' <summary>
     ''' Same scoring as row 20, applied to row 22 and its controls.
     ''' </summary>
-    Private Sub Points22_Leave() Handles txtDate22.Leave, cboType22.SelectedIndexChanged, chkDrugs22.CheckedChanged
+    Private Sub Points22_Leave() Handles txtDate22.Leave, cboType22.SelectedIndexChanged, chkDrugs22.CheckedChanged, chkPaid22.CheckedChanged
 
         lblCriminalScore22.Text = 0
         lblDollarScore22.Text = 0
@@ -326,7 +326,7 @@ Partial Public Class FrmScore
     ''' <summary>
     ''' Same scoring as row 20, applied to row 23 and its controls.
     ''' </summary>
-    Private Sub Points23_Leave() Handles txtDate23.Leave, cboType23.SelectedIndexChanged, chkDrugs23.CheckedChanged
+    Private Sub Points23_Leave() Handles txtDate23.Leave, cboType23.SelectedIndexChanged, chkDrugs23.CheckedChanged, chkPaid23.CheckedChanged
 
         lblCriminalScore23.Text = 0
         lblDollarScore23.Text = 0
@@ -424,7 +424,7 @@ Partial Public Class FrmScore
     ''' <summary>
     ''' Same scoring as row 20, applied to row 24 and its controls.
     ''' </summary>
-    Private Sub Points24_Leave() Handles txtDate24.Leave, cboType24.SelectedIndexChanged, chkDrugs24.CheckedChanged
+    Private Sub Points24_Leave() Handles txtDate24.Leave, cboType24.SelectedIndexChanged, chkDrugs24.CheckedChanged, chkPaid24.CheckedChanged
 
         lblCriminalScore24.Text = 0
         lblDollarScore24.Text = 0
@@ -522,7 +522,7 @@ Partial Public Class FrmScore
     ''' <summary>
     ''' Same scoring as row 20, applied to row 25 and its controls.
     ''' </summary>
-    Private Sub Points25_Leave() Handles txtDate25.Leave, cboType25.SelectedIndexChanged, chkDrugs25.CheckedChanged
+    Private Sub Points25_Leave() Handles txtDate25.Leave, cboType25.SelectedIndexChanged, chkDrugs25.CheckedChanged, chkPaid25.CheckedChanged
 
         lblCriminalScore25.Text = 0
         lblDollarScore25.Text = 0
