@@ -81,8 +81,9 @@ Public Class FrmSetResize
         If (m_Connection3.State = ConnectionState.Closed Or m_Connection3.State = ConnectionState.Broken) Then
             GetConnection3()
         End If
+        If m_Connection3.State <> ConnectionState.Open Then Exit Sub
         ' There are three attempts in all, with a pause of p_shoTimer between them. The last
-        ' failure is caught silently, so the message below appears whatever the outcome.
+        ' failure is reported, and the success message below is then skipped.
         Try
             m_command3.CommandText = shoSQLstring
             m_command3.ExecuteNonQuery()
@@ -92,6 +93,7 @@ Public Class FrmSetResize
                 If (m_Connection3.State = ConnectionState.Closed Or m_Connection3.State = ConnectionState.Broken) Then
                     GetConnection3()
                 End If
+                If m_Connection3.State <> ConnectionState.Open Then Exit Sub
                 m_command3.CommandText = shoSQLstring
                 m_command3.ExecuteNonQuery()
             Catch ex3 As Exception
@@ -100,9 +102,12 @@ Public Class FrmSetResize
                     If (m_Connection3.State = ConnectionState.Closed Or m_Connection3.State = ConnectionState.Broken) Then
                         GetConnection3()
                     End If
+                    If m_Connection3.State <> ConnectionState.Open Then Exit Sub
                     m_command3.CommandText = shoSQLstring
                     m_command3.ExecuteNonQuery()
                 Catch ex2 As Exception
+                    MsgBox("Your Settings could not be updated", MsgBoxStyle.Critical)
+                    Exit Sub
                 End Try
             End Try
         End Try
@@ -149,6 +154,7 @@ GetConnection_Error:
 
 
     Private Sub FrmRPSetResize_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        m_Connection3.Close()
         FrmMenu.Show()
 
     End Sub
