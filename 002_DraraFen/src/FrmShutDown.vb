@@ -243,6 +243,8 @@ Public Class FrmShutDown
                         End Select
                     Next lngCounter
                 End If
+                ' Cleared so the next database is routed by m_shoDataBase again.
+                m_shoUseDatabase = 0
             Next m_shoDataBase
 
             ' Open or Broken connections are closed. The SyncIDTable connection is left for the
@@ -504,6 +506,8 @@ Public Class FrmShutDown
                 m_strSQLTimerUser = strSQL
                 WriteTimerUserOnline()
             End If
+            ' Cleared so the next database is routed by m_shoDataBase again.
+            m_shoUseDatabase = 0
         Next m_shoDataBase
 
         TimerUser.Enabled = True
@@ -615,17 +619,19 @@ Public Class FrmShutDown
         If m_shoAldenia > 12 Then
 
             ' Loads p_shoUseLO(1..5) from SyncIDTable. Until this runs the globals keep the zeros
-            ' set in DoOnShown.
-            strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO1s").ToString)
-            p_shoUseLO(1) = Val(strSyncTimes)
-            strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO2s").ToString)
-            p_shoUseLO(2) = Val(strSyncTimes)
-            strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO3s").ToString)
-            p_shoUseLO(3) = Val(strSyncTimes)
-            strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO4s").ToString)
-            p_shoUseLO(4) = Val(strSyncTimes)
-            strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO5s").ToString)
-            p_shoUseLO(5) = Val(strSyncTimes)
+            ' set in DoOnShown. With no row they keep their last values.
+            If m_recSelectSync99.Rows.Count > 0 Then
+                strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO1s").ToString)
+                p_shoUseLO(1) = Val(strSyncTimes)
+                strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO2s").ToString)
+                p_shoUseLO(2) = Val(strSyncTimes)
+                strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO3s").ToString)
+                p_shoUseLO(3) = Val(strSyncTimes)
+                strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO4s").ToString)
+                p_shoUseLO(4) = Val(strSyncTimes)
+                strSyncTimes = Trim(m_recSelectSync99.Rows(0).Item("pw_shoUseLO5s").ToString)
+                p_shoUseLO(5) = Val(strSyncTimes)
+            End If
 
             Try
                 ' The minutes run from SyncTime to the local Now, so SyncTime must be stored in
