@@ -36,8 +36,8 @@ Public NotInheritable Class FrmSplashScreen
 
     ''' <summary>
     ''' Any click on the splash moves to the next screen early. Clicks are dispatched whenever
-    ''' messages are pumped. That includes the DoEvents calls and message boxes in
-    ''' FrmSplashScreen_Shown, before all settings have loaded.
+    ''' messages are pumped, including during FrmSplashScreen_Shown. ReadyToClose ignores any
+    ''' that arrive before the timer is enabled at the end of loading.
     ''' </summary>
     Private Sub ApplicationTitle_Click(sender As Object, e As EventArgs) Handles Label1.Click
         ReadyToClose()
@@ -362,6 +362,7 @@ Public NotInheritable Class FrmSplashScreen
             End Try
 
         End If
+        adbMain.Dispose()
 
         ' One retry is made after a pause of p_shoTimer1 milliseconds, using the same connection
         ' string. Only the second failure asks the user to locate the file.
@@ -614,6 +615,9 @@ Public NotInheritable Class FrmSplashScreen
     ''' pumps messages.
     ''' </summary>
     Private Sub ReadyToClose()
+        If Timer.Enabled = False Then
+            Exit Sub
+        End If
         Timer.Enabled = False
         Dim strSQL As String
         Dim strMonthDue As String
@@ -782,6 +786,13 @@ Public NotInheritable Class FrmSplashScreen
             End Try
 
         End If
+        ' Both connections close before either next screen opens.
+        If m_ConnectionMain.State = ConnectionState.Open Or m_ConnectionMain.State = ConnectionState.Broken Then
+            m_ConnectionMain.Close()
+        End If
+        If m_Connection3.State = ConnectionState.Open Or m_Connection3.State = ConnectionState.Broken Then
+            m_Connection3.Close()
+        End If
         ' A company ID shorter than 15 characters counts the same as an unaccepted agreement and
         ' leads to the agreement screen.
         If p_strAcceptedAgreement <> "1" Or Len(p_strCompanyID) < 15 Then
@@ -789,12 +800,6 @@ Public NotInheritable Class FrmSplashScreen
             FrmAgreement.Show()
             Me.Close()
         Else
-            If m_ConnectionMain.State = ConnectionState.Open Or m_ConnectionMain.State = ConnectionState.Broken Then
-                m_ConnectionMain.Close()
-            End If
-            If m_Connection3.State = ConnectionState.Open Or m_Connection3.State = ConnectionState.Broken Then
-                m_Connection3.Close()
-            End If
             FrmLogin.Show()
             Me.Close()
         End If
@@ -803,8 +808,8 @@ Public NotInheritable Class FrmSplashScreen
     End Sub
 
     ''' <summary>
-    ''' A Broken connection is closed first because Open is valid only from the Closed state. An
-    ''' exception from Open reaches the caller.
+    ''' A Broken connection is closed first because Open is valid only from the Closed state. If
+    ''' Open fails, a message is shown, the form closes and m_shoCloseForm is set to 1.
     ''' </summary>
     Private Sub GetConnection3()
         ' Routine to check if Path.mdb connection is busy.
@@ -814,7 +819,7 @@ Public NotInheritable Class FrmSplashScreen
 
         strSupport = "For further help, contact support:" & vbCr & vbCr
         strSupport = strSupport & "support@drarafensolutions.example" & vbCr & "(555) 010-0199"
-        ' On Error GoTo L0
+        On Error GoTo L0
         If m_Connection3.State = ConnectionState.Broken Then
             m_Connection3.Close()
         End If
