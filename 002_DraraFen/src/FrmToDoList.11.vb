@@ -827,7 +827,7 @@ Partial Public Class FrmToDoList
             ' From here on the method writes to the database, and a cancel further down exits
             ' without undoing rows already updated. This clears Tagged, PrintTag and LetterUpdate
             ' on every letter of this OnlineID, not only the due ones.
-            strSQL = "UPDATE LetterTable SET Tagged = '', PrintTag = '', LetterUpdate = ''"
+            strSQL = "UPDATE LetterTable SET Tagged = '', PrintTag = '', LetterUpdate = '', TodayDate = '" & Today & "'"
             strSQL = strSQL & " WHERE OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
             m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
             m_strSQL = strSQL
@@ -988,9 +988,8 @@ Partial Public Class FrmToDoList
                 End If
                 ' Only the row count is used; AccountNumber is fetched just to return a column.
                 strSQL = "SELECT AccountNumber FROM LetterTable"
-                ' This compares against LetterTable's own TodayDate column. This method writes
-                ' TodayDate only in DebtorLetters, so this filter uses whatever LetterTable
-                ' already holds.
+                ' This compares against LetterTable's own TodayDate column, which this method
+                ' sets to today together with DebtorLetters.TodayDate above.
                 strSQL = strSQL & " WHERE PrintDate <= TodayDate"
                 strSQL = strSQL & " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
                 strSQL = strSQL & " AND PaperType = '" & Trim(Str(lngLoop)) & "'"
