@@ -35,6 +35,9 @@ Partial Public Class FrmToDoList
         Dim FieldType(255) As String
         Dim FieldData(255) As String
         Dim strBalanceAccountNumber As String = ""
+        ' The Refresh button is lit only while an account status pick awaits it; its state is
+        ' kept here and given back on both exits.
+        Dim blnReviewReset As Boolean = cmdReviewReset.Enabled
 
         m_shoCancelMark = 0
         Cursor.Current = Cursors.WaitCursor
@@ -172,6 +175,7 @@ Partial Public Class FrmToDoList
                 chkSkip11.Enabled = True
                 cmdExpiringSOL.Enabled = True
                 cmdWIP.Enabled = True
+                cmdReviewReset.Enabled = blnReviewReset
                 cmdShowPayments.Enabled = True
                 cmdShowPrintHistory.Enabled = True
                 cmdAccountBalance.Enabled = True
@@ -405,6 +409,7 @@ Partial Public Class FrmToDoList
         chkSkip11.Enabled = True
         cmdExpiringSOL.Enabled = True
         cmdWIP.Enabled = True
+        cmdReviewReset.Enabled = blnReviewReset
         cmdShowPayments.Enabled = True
         cmdShowPrintHistory.Enabled = True
         cmdAccountBalance.Enabled = True
