@@ -191,38 +191,37 @@ Partial Public Class FrmToDoList
 
             ' An account counts as having no reviews when all ten ReviewDate slots are empty or
             ' hold text containing 2099. It must also have no WithReview flag and must not be in
-            ' one of the four listed sub-statuses. A NULL slot fails both tests and keeps the
-            ' account out.
+            ' one of the four listed sub-statuses. A NULL slot counts as empty.
             If chkWithOutReviews.Checked = True Then
 
-                SQLString = SQLString & " AND (ReviewDate1 = ''"
+                SQLString = SQLString & " AND (ReviewDate1 = '' OR ReviewDate1 IS NULL"
                 SQLString = SQLString & " OR ReviewDate1 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate2 = ''"
+                SQLString = SQLString & " AND (ReviewDate2 = '' OR ReviewDate2 IS NULL"
                 SQLString = SQLString & " OR ReviewDate2 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate3 = ''"
+                SQLString = SQLString & " AND (ReviewDate3 = '' OR ReviewDate3 IS NULL"
                 SQLString = SQLString & " OR ReviewDate3 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate4 = ''"
+                SQLString = SQLString & " AND (ReviewDate4 = '' OR ReviewDate4 IS NULL"
                 SQLString = SQLString & " OR ReviewDate4 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate5 = ''"
+                SQLString = SQLString & " AND (ReviewDate5 = '' OR ReviewDate5 IS NULL"
                 SQLString = SQLString & " OR ReviewDate5 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate6 = ''"
+                SQLString = SQLString & " AND (ReviewDate6 = '' OR ReviewDate6 IS NULL"
                 SQLString = SQLString & " OR ReviewDate6 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate7 = ''"
+                SQLString = SQLString & " AND (ReviewDate7 = '' OR ReviewDate7 IS NULL"
                 SQLString = SQLString & " OR ReviewDate7 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate8 = ''"
+                SQLString = SQLString & " AND (ReviewDate8 = '' OR ReviewDate8 IS NULL"
                 SQLString = SQLString & " OR ReviewDate8 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate9 = ''"
+                SQLString = SQLString & " AND (ReviewDate9 = '' OR ReviewDate9 IS NULL"
                 SQLString = SQLString & " OR ReviewDate9 LIKE '%2099%')"
 
-                SQLString = SQLString & " AND (ReviewDate10 = ''"
+                SQLString = SQLString & " AND (ReviewDate10 = '' OR ReviewDate10 IS NULL"
                 SQLString = SQLString & " OR ReviewDate10 LIKE '%2099%')"
 
                 SQLString = SQLString & " AND (WithReview = FALSE OR WithReview IS NULL)"
