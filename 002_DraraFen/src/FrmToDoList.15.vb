@@ -179,13 +179,13 @@ Partial Public Class FrmToDoList
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 15)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 15)
 
-                ' The header string gets no 2-space gap here, so its captions are cut at the same
-                ' totals as the data.
+                ' The header string gets its 2-space gap ahead of each caption, so its captions are cut
+                ' at the same totals as the data.
                 l_strTemp1 = l_strTemp1 & Space$(2)
 
                 If l_strMotionDate4 > "" Then l_strTemp1 = l_strTemp1 & CDate(l_strMotionDate4)
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & l_strMotionDateName4 & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & l_strMotionDateName4 & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 32)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 32)
@@ -194,7 +194,7 @@ Partial Public Class FrmToDoList
 
                 If l_strMotionDate3 > "" Then l_strTemp1 = l_strTemp1 & CDate(l_strMotionDate3)
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & l_strMotionDateName3 & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & l_strMotionDateName3 & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 49)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 49)
@@ -203,7 +203,7 @@ Partial Public Class FrmToDoList
 
                 If l_strMotionDate2 > "" Then l_strTemp1 = l_strTemp1 & CDate(l_strMotionDate2)
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & l_strMotionDateName2 & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & l_strMotionDateName2 & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 66)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 66)
@@ -212,7 +212,7 @@ Partial Public Class FrmToDoList
 
                 If l_strMotionDate1 > "" Then l_strTemp1 = l_strTemp1 & CDate(l_strMotionDate1)
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & l_strMotionDateName1 & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & l_strMotionDateName1 & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 83)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 83)
@@ -222,7 +222,7 @@ Partial Public Class FrmToDoList
 
                 If l_dteMotionStartDate > "" Then l_strTemp1 = l_strTemp1 & CDate(l_dteMotionStartDate)
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & "Start Date" & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & "Start Date" & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 100)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 100)
@@ -232,7 +232,7 @@ Partial Public Class FrmToDoList
 
                 If l_dteLastWorked > "" Then l_strTemp1 = l_strTemp1 & CDate(l_dteLastWorked)
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & "Last Worked" & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & "Last Worked" & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 117)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 117)
@@ -241,14 +241,14 @@ Partial Public Class FrmToDoList
                 ' User and debtor names longer than 15 characters are cut at the next limit.
                 l_strTemp1 = l_strTemp1 & Space$(2) & l_strWhoAssigned
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & "User" & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & "User" & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 134)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 134)
 
                 l_strTemp1 = l_strTemp1 & Space$(2) & l_strJD
                 l_strTemp1 = l_strTemp1 & Space(16)  'Originally 15 entries
-                l_strTemp7 = l_strTemp7 & "Debtor Name" & Space(16)  'Originally 15 entries
+                l_strTemp7 = l_strTemp7 & Space$(2) & "Debtor Name" & Space(16)  'Originally 15 entries
 
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 151)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 151)
