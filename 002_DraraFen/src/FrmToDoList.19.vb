@@ -110,8 +110,8 @@ Partial Public Class FrmToDoList
             End Select
         End If
 
-        ' The table was cleared only once, above. Each retry calls Fill again on the same table
-        ' with the adapter built above.
+        ' The table is cleared above, and again before each retry. Each retry calls Fill again on
+        ' the same table with the adapter built above.
         Try
             Select Case UCase(m_strWhichRead)
                 Case UCase("1")
