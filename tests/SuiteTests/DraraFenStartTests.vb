@@ -293,4 +293,15 @@ Public Class DraraFenStartTests
         WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
         Assert.Equal("1", Sql(DraraFenFixture.Main, "SELECT group_concat(RecordID) FROM SearchDates"))
     End Sub
+
+    <Fact>
+    Public Sub FromItsThirteenthTickTheSyncTimerCarriesOnWhenSyncIDTableHasNoRow()
+        ToMenu()
+        Sql("C:\DraraFen\DraraFenW.mdb", "DELETE FROM SyncIDTable")
+        Dim c As DraraFen.FrmShutDown = Tick(Function(x) x.TimerSync)
+        c.GetType().GetField("m_shoAldenia", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(c, 12S)
+        WaitFor(Function() c.TimerSync.Interval = 6000 OrElse m_Messages.Count > 0)
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        Assert.True(c.TimerSync.Enabled)
+    End Sub
 End Class
