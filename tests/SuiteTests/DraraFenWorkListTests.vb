@@ -235,4 +235,17 @@ Public Class DraraFenWorkListTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Maintenance_lists_zero_percent_creditors_of_the_account_and_of_its_other_creditors()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, WhoAssigned, Judgment, CreditorID, PercentPrincipal, OnlineID) VALUES " &
+                  "('A1', 'Own Zero', 'TESTER', 1, 'C1', '0', '" & Co & "'), ('A2', 'Other Zero', 'TESTER', 1, 'C1', '50', '" & Co & "');" &
+                  "INSERT INTO OtherCreditors (AccountNumber, PercentPrincipal, OnlineID) VALUES ('A2', '0', '" & Co & "')")
+            Dim f = s.Open(New DraraFen.FrmMaintenance)
+            Assert.Equal({"Own Zero", "Other Zero"}, f.lstSearch_15.Items.Cast(Of String).Select(Function(x) Strings.Left(x, 24).Trim()))
+            Assert.Equal("2 Due", f.lblNumberDue15.Text)
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
