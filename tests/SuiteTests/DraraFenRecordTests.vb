@@ -194,4 +194,19 @@ Public Class DraraFenRecordTests
         Pump()
         Assert.Equal("Towson|Promised", Sql("SELECT D_CITY, LastResult FROM Debtors"))
     End Sub
+
+    <Fact>
+    Public Sub Payments_open_with_all_160_rows_in_use()
+        Dim rows As String = String.Join(", ", Enumerable.Range(1, 159).Select(Function(i) "('A1', 'ONLINE1', '" & Today.AddDays(i - 300).ToString("yyyy-MM-dd") & "', 1, 'P" & i & "')"))
+        Sql("INSERT INTO Judgment (AccountNumber, OnlineID, AMOUNT, INTERESTDATE, APR, COURTCOST) VALUES ('A1', 'ONLINE1', 1000, '" & Today.AddDays(-400).ToShortDateString() & "', '10', 0);" &
+            "INSERT INTO Payment1 (AccountNumber, OnlineID, StateName, LastDate5, LastPayment5, RecordID5) VALUES ('A1', 'ONLINE1', 'MD', '" & Today.AddDays(-50).ToString("yyyy-MM-dd") & "', 100, 'R5');" &
+            "INSERT INTO Payment2 (AccountNumber, OnlineID, PaymentDate, Payment, RecordID) VALUES " & rows & ";")
+        p_strAccountNumber = "A1"
+        Dim f As DraraFen.FrmPayments = DraraFen.My.MyProject.Forms.FrmPayments
+        f.Show()
+        Pump(3000)
+        Assert.Equal("$100.00", f.txtPayment160.Text)
+        Assert.True(f.cmdSave.Enabled)
+        Assert.DoesNotContain(m_Messages, Function(m) m.Contains("FrmPayments"))
+    End Sub
 End Class
