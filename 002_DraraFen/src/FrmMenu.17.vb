@@ -347,6 +347,7 @@ Partial Public Class FrmMenu
 
                     Catch ex3 As Exception
                         MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                        m_shoUseDatabase = 0
                         Exit Sub
 
                     End Try
@@ -393,6 +394,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -431,6 +433,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -469,6 +472,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -507,6 +511,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -545,6 +550,7 @@ Partial Public Class FrmMenu
 
                             Catch ex3 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-support.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                                m_shoUseDatabase = 0
                                 Exit Sub
 
                             End Try
@@ -560,7 +566,7 @@ Partial Public Class FrmMenu
         End If
 
         ' Reset so that the next main or history write falls back to p_shoDataBase. A write that
-        ' ends in the error message returns before this reset.
+        ' ends in the error message resets it before it returns.
         m_shoUseDatabase = 0
 
     End Sub
