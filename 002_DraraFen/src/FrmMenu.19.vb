@@ -115,8 +115,8 @@ Partial Public Class FrmMenu
                     If m_ConnectionDB5.State = ConnectionState.Closed Or m_ConnectionDB5.State = ConnectionState.Broken Then GetConnectionDB5()
             End Select
 
-            ' The second attempt reuses the same adapter and SQL. Only the connection is
-            ' refreshed.
+            ' The second attempt reuses the same adapter and SQL. The connection is refreshed and
+            ' the table is cleared of any rows the failed attempt added.
             Try
                 Select Case UCase(m_strWhichRead)
 
