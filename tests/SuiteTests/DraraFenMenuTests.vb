@@ -259,4 +259,18 @@ Public Class DraraFenMenuTests
         menu.cmdJudgments.PerformClick()
         Assert.Equal("Brown, Cal,Smith, Ann|2", Names(menu.LstMain) & "|" & menu.lblListCount.Text)
     End Sub
+
+    ''' <summary>Issue 43 (FrmMenu.13.vb): a folder with an apostrophe in its name is handed to MelvaNex as it is, without a message.</summary>
+    <Fact>
+    Public Sub AFolderWithAnApostropheIsHandedToMelvaNex()
+        Dim menu As DraraFen.FrmMenu = ToMenu()
+        DraraFen.RecoveryModule.p_strInitialDirectoryLetters = "C:\Letters\O'Neil\"
+        Try
+            Press(menu.cmdStats)
+            Assert.Equal("C:\Letters\O'Neil\", Sql("C:\DraraFen\DraraFenW.mdb", "SELECT pw_strInitialDirectoryLetters FROM ToApps"))
+            Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+        Finally
+            DraraFen.RecoveryModule.p_strInitialDirectoryLetters = "C:"
+        End Try
+    End Sub
 End Class
