@@ -80,10 +80,9 @@ Partial Public Class FrmOwedCreditors
         WriteDataW()
 
         lstCreditors.Items.Clear()
-        strDate = Today
-        ' Takes the text before the first "/" of today's short date as the month number, which
-        ' holds only when the culture writes the month first. A date beginning "10/" gives 10. Val
-        ' of anything else gives 0, so only monthly creditors are picked.
+        strDate = Today.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+        ' Takes the text before the first "/" of today's date, written month first, as the month
+        ' number. A date beginning "10/" gives 10.
         strDate = Strings.Left(strDate, InStr(strDate, "/", CompareMethod.Binary) - 1)
         intDate = Val(strDate)
 
