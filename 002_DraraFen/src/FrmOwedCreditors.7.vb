@@ -285,6 +285,7 @@ Partial Public Class FrmOwedCreditors
                         m_strErrorLine = (New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True))).GetFrame(0).GetFileLineNumber()
                         m_strSQL = strSQL
                         Call WriteDataW()
+                        shoReqCount = 0
 
 ' Repeats this same-value UPDATE until it reports exactly one affected row, or until shoReqCount
 ' passes c_shoMaxLines (50). The statement is printed either way.
