@@ -511,6 +511,21 @@ Partial Public Class FrmOwedCreditors
                                 WriteDataW()
                             End If
                         Next
+                    Else
+                        strCurrentInfoPrincipal = ""
+                        strCurrentInfoInterest = ""
+                        strCurrentInfoRecFees = ""
+                        strCurrentInfoOJCFees = ""
+                        strCurrentInfoCourtCosts = ""
+                        strCurrentInfoBalance = ""
+                        strCurrentInfoPerDiem = ""
+                        Array.Clear(strLastDate, 0, strLastDate.Length)
+                        Array.Clear(strOnePayment, 0, strOnePayment.Length)
+                        Array.Clear(strOneRebate, 0, strOneRebate.Length)
+                        Array.Clear(strOneAppInt, 0, strOneAppInt.Length)
+                        Array.Clear(strOneRecFees, 0, strOneRecFees.Length)
+                        Array.Clear(strOneCredFees, 0, strOneCredFees.Length)
+                        Array.Clear(strOneCourtCosts, 0, strOneCourtCosts.Length)
                     End If
                     'make room for this persons payments
                     strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & strAccountNumber & "'"
