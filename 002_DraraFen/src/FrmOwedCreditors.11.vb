@@ -931,6 +931,7 @@ Partial Public Class FrmOwedCreditors
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                     m_strSQL = strSQL
                     WriteDataW()
+                    intDoCounter = 0
                     Do
                         intDoCounter = intDoCounter + 1
                         strSQL = "UPDATE MonthlyDetailTable"
