@@ -12,8 +12,8 @@ Partial Public Class FrmOwedCreditors
         'Try to fetch a sql query into a recordset. If the database is busy,
         'sleep x seconds and try again.
         Select Case UCase(m_strWhichRead)
-            ' The target table is emptied once before the first attempt, not again between
-            ' retries.
+            ' The target table is emptied before the first attempt and again before each
+            ' retry.
             Case UCase("1")
                 m_recSelect1.Clear()
             Case UCase("2")
