@@ -56,7 +56,7 @@ Partial Public Class FrmOwedCreditors
                 ' A blank date becomes 01/01/1900, so undated rows come first in date order
                 ' instead of failing CDate.
                 If l_strDateOwed = "" Then l_strDateOwed = "01/01/1900"
-                l_strDateOwed = CDate(l_strDateOwed)
+                l_strDateOwed = CDate(l_strDateOwed).ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
                 l_strMonthDay = Strings.Left(l_strDateOwed, Len(l_strDateOwed) - 5)
                 l_lngSlashLoc = InStr(l_strMonthDay, "/")
                 l_strMonth = "0" & Strings.Left(l_strMonthDay, l_lngSlashLoc - 1)
@@ -64,8 +64,8 @@ Partial Public Class FrmOwedCreditors
                 l_strDay = "0" & Strings.Right(l_strMonthDay, Len(l_strMonthDay) - l_lngSlashLoc)
                 l_strDay = Strings.Right(l_strDay, 2)
                 ' Rebuilds the date as YYYY/MM/DD with zero-padded month and day, so the leading
-                ' date text orders chronologically when compared as text. This expects CDate's
-                ' string form to be month, slash, day, a separator, then a four-digit year; for
+                ' date text orders chronologically when compared as text. The date is first
+                ' written month, slash, day, slash, four-digit year whatever the culture; for
                 ' example "M/D/YYYY" becomes "YYYY/0M/0D".
                 l_strDateOwed = Strings.Right(l_strDateOwed, 4) & "/" & l_strMonth & "/" & l_strDay
 
@@ -167,7 +167,7 @@ Partial Public Class FrmOwedCreditors
             For l_lngListIndex = 0 To m_recSelect1.Rows.Count - 1
                 l_strDateOwed = Trim(m_recSelect1.Rows(l_lngListIndex)("DateOwed").ToString)
                 If l_strDateOwed = "" Then l_strDateOwed = "01/01/1900"
-                l_strDateOwed = CDate(l_strDateOwed)
+                l_strDateOwed = CDate(l_strDateOwed).ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
                 l_strMonthDay = Strings.Left(l_strDateOwed, Len(l_strDateOwed) - 5)
                 l_lngSlashLoc = InStr(l_strMonthDay, "/")
                 l_strMonth = "0" & Strings.Left(l_strMonthDay, l_lngSlashLoc - 1)

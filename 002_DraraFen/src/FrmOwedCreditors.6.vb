@@ -125,7 +125,7 @@ Partial Public Class FrmOwedCreditors
         '**************************************************
         '* New PDF file name - changes when crossing Years *
         '***************************************************
-        strCurrentDate = Now
+        strCurrentDate = Now.ToString("M/d/yyyy H:mm:ss", Globalization.CultureInfo.InvariantCulture)
         strCurrentDate = CStr(strCurrentDate)
         ' Keeps the text before the first space, which drops the time of day.
         strCurrentDate = Strings.Left(strCurrentDate, InStr(strCurrentDate, " ") - 1)
