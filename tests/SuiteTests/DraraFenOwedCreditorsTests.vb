@@ -211,4 +211,44 @@ Public Class DraraFenOwedCreditorsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Other_creditor_without_a_creditor_record_is_listed_under_its_agreement_name()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            ' Beta Bank (CR2) has a creditor record; CR9 has none, so its row takes the account's JC agreement name.
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, OnlineID) VALUES ('CR2', 'Beta Bank', '" & Id & "');" &
+                  "INSERT INTO OtherCreditors (RecordID, AccountNumber, CreditorID, DateOwed, OweTotal, OnlineID) VALUES ('R2', 'A1', 'CR2', '2026-02-05', 80, '" & Id & "'), ('R3', 'A1', 'CR9', '2026-03-05', 20, '" & Id & "')")
+            Dim f = s.Open(New DraraFen.FrmOwedCreditors)
+            Assert.Matches("^2026/02/05 +Beta Bank +Dan Debtor +\$80\.00 +#CR2##A12$", f.lstCreditorList.Items(1))
+            Assert.Matches("^2026/03/05 +ACME Credit +Dan Debtor +\$20\.00 +#CR9##A12$", f.lstCreditorList.Items(2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Statement_keeps_the_accounts_paid_pre_assignment()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            d.Sql(DraraFenFixture.Main, "UPDATE Judgment SET Satisfied = 1; UPDATE Payment1 SET PaidPreAssignment = 25")
+            Dim f = s.Open(New DraraFen.FrmOwedCreditors)
+            f.chkNoJCpaymentsPrint.Checked = False
+            Run(f.cmdStatement)
+            Assert.Equal("550|25", d.Sql(Wdb, "SELECT CurrentBalance, PaidPreAssignment FROM Payment1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Debtor_statement_of_an_account_without_Payment1_takes_no_figures_of_the_account_before()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            Owing(d)
+            Dim day As String = Today.AddDays(1 - Today.Day).AddMonths(-1).AddDays(9).ToString("yyyy-MM-dd")
+            ' Account A2 (debtor Dora) paid last month too, but has no Payment1 row.
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, CreditorID, Casenumber, Judgment, AccountSubStatus, OnlineID) VALUES ('A2', 'CR1', 'C-2', 1, '', '" & Id & "');" &
+                  "INSERT INTO Debtors (IdNumber, D_MAILNAME, OnlineID) VALUES ('D1', 'Dan Debtor', '" & Id & "'), ('D2', 'Dora Debtor', '" & Id & "');" &
+                  "INSERT INTO Payment2 (IdNumber, AccountNumber, PaymentDate, Payment, Rebate, AppInterest, Recovery_Fees, OJC_Fees, Court_Costs, OnlineID) VALUES ('D1', 'A1', '" & day & "', 25, 0, 0, 0, 0, 0, '" & Id & "'), ('D2', 'A2', '" & day & "', 10, 0, 0, 0, 0, 0, '" & Id & "')")
+            Run(s.Open(New DraraFen.FrmOwedCreditors).cmdDebtorStatements)
+            Assert.Equal(2, Printed(d).Length)
+            Assert.Equal("A1|550" & vbLf & "A2|", d.Sql(Wdb, "SELECT AccountNumber, CurrentBalance FROM Payment1 ORDER BY 1"))
+        End Using
+    End Sub
+
 End Class
