@@ -7,13 +7,14 @@ Partial Public Class FrmScore
     ''' </summary>
     Private Sub Points20_Leave() Handles txtDate20.Leave, cboType20.SelectedIndexChanged, chkDrugs20.CheckedChanged, chkPaid20.CheckedChanged
 
-        ' The labels and stored points for row 20 are cleared before any check, so every early
-        ' exit below leaves this row scoring zero.
+        ' The labels and stored points for row 20 are cleared, and the totals shown without them,
+        ' before any check, so every early exit below leaves this row scoring zero.
         lblCriminalScore20.Text = 0
         lblDollarScore20.Text = 0
 
         m_shoPointsD(20) = 0
         m_shoPointsC(20) = 0
+        Call PopPoints()
 
         Dim dteDate As String = txtDate20.Text
         Dim strType As String = cboType20.Text
@@ -59,8 +60,7 @@ Partial Public Class FrmScore
         Next
 
         ' shoInt reaches 16 only when the date is before m_dteDate(15). Refusing it here keeps
-        ' every table lookup below within rows 1 to 15. The row keeps zero points and PopPoints is
-        ' not called.
+        ' every table lookup below within rows 1 to 15. The row keeps zero points.
         If shoInt = 16 Then
             MsgBox("The date entered is greater than 15 years old!", MsgBoxStyle.Critical)
             txtDate20.Focus()
@@ -122,7 +122,7 @@ Partial Public Class FrmScore
             m_shoPointsC(shoN) = m_shoPointsC(shoN) + m_shoPoints(shoInt, 7)
         End If
 
-        ' Runs only after both arrays hold this row's new values; the early exits above skip it.
+        ' Runs again once both arrays hold this row's new values.
         Call PopPoints()
 
     End Sub
@@ -137,6 +137,7 @@ Partial Public Class FrmScore
 
         m_shoPointsD(21) = 0
         m_shoPointsC(21) = 0
+        Call PopPoints()
 
         Dim dteDate As String = txtDate21.Text
         Dim strType As String = cboType21.Text
@@ -235,6 +236,7 @@ Partial Public Class FrmScore
 
         m_shoPointsD(22) = 0
         m_shoPointsC(22) = 0
+        Call PopPoints()
 
         Dim dteDate As String = txtDate22.Text
         Dim strType As String = cboType22.Text
@@ -333,6 +335,7 @@ Partial Public Class FrmScore
 
         m_shoPointsD(23) = 0
         m_shoPointsC(23) = 0
+        Call PopPoints()
 
         Dim dteDate As String = txtDate23.Text
         Dim strType As String = cboType23.Text
@@ -431,6 +434,7 @@ Partial Public Class FrmScore
 
         m_shoPointsD(24) = 0
         m_shoPointsC(24) = 0
+        Call PopPoints()
 
         Dim dteDate As String = txtDate24.Text
         Dim strType As String = cboType24.Text
@@ -529,6 +533,7 @@ Partial Public Class FrmScore
 
         m_shoPointsD(25) = 0
         m_shoPointsC(25) = 0
+        Call PopPoints()
 
         Dim dteDate As String = txtDate25.Text
         Dim strType As String = cboType25.Text
