@@ -209,4 +209,25 @@ Public Class DraraFenRecordTests
         Assert.True(f.cmdSave.Enabled)
         Assert.DoesNotContain(m_Messages, Function(m) m.Contains("FrmPayments"))
     End Sub
+
+    <Fact>
+    Public Sub Score_totals_drop_a_paid_rows_dollars_and_a_cleared_rows_points()
+        Dim d As DraraFen.FrmDebtor = OpenDebtor()
+        d.cmdScore.PerformClick()
+        Pump(1000)
+        Dim s As DraraFen.FrmScore = DraraFen.My.MyProject.Forms.FrmScore
+        Dim dte As String = Today.AddYears(-2).AddDays(-1).ToShortDateString()
+        ' Level 2 in the third band: 32 points and 40 dollars a row.
+        s.txtDate8.Text = dte
+        s.cboType8.Text = "Level 2"
+        s.txtDate21.Text = dte
+        s.cboType21.Text = "Level 2"
+        Assert.Equal("64|80", s.lblCriminalTotal.Text & "|" & s.lblDollarTotal.Text)
+        s.chkPaid21.Checked = True
+        s.txtDate8.Text = ""
+        Leave(s.txtDate8)
+        Assert.Equal("32|0", s.lblCriminalTotal.Text & "|" & s.lblDollarTotal.Text)
+        s.cmdUpdate.PerformClick()
+        Assert.Equal("32|0", d.txtScore1.Text & "|" & d.txtScore2.Text)
+    End Sub
 End Class
