@@ -626,7 +626,7 @@ CONZ_error:
                     End If
                 Case 17
                     shoCtrPo = (InStr(UCase(strResult), " PC,"))
-                    If shoCtrPo = 1 Then 'only if first 4 chars are " PC,"
+                    If shoCtrPo > 0 Then 'anywhere " PC," appears
                         strFound = " PC,"
                         shoLengthSearchState = 4
                         shoFoundIt = 1
