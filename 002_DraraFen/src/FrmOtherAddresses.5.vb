@@ -771,6 +771,8 @@ CONZ_error:
         'Make sure connection is open
         If m_ConnectionZ.State = ConnectionState.Closed Or m_ConnectionZ.State = ConnectionState.Broken Then
             GetConnectionZ()
+            ' Answering No to the reconnect prompt closes the form and leaves the connection shut.
+            If m_ConnectionZ.State <> ConnectionState.Open Then Exit Sub
         End If
 
         m_daDataAdapterZ = New System.Data.OleDb.OleDbDataAdapter(strZipSql, m_ConnectionZ)
