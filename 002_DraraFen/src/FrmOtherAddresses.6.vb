@@ -137,8 +137,7 @@ Partial Public Class FrmOtherAddresses
         Select Case UCase(m_strWhichRead)
             Case UCase("1")
                 ' Fill adds rows to a table rather than replacing them, so the target table is
-                ' emptied first. This happens only once, before the first attempt, not between
-                ' retries.
+                ' emptied first. Each retry below empties it again before its Fill.
                 m_recSelect1.Clear()
             Case UCase("O")
                 m_recSelectO.Clear()
