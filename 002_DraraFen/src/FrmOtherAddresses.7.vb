@@ -281,8 +281,8 @@ Partial Public Class FrmOtherAddresses
                 m_daDataAdapterOnline = New OleDbDataAdapter(m_strSQL, m_ConnectionDB5)
         End Select
         Try
-            ' Unlike ReadMain and ReadDataW, each attempt clears its table right before Fill.
-            ' Every retry therefore starts from an empty table.
+            ' Each attempt clears its table right before Fill, as the retries of ReadMain and
+            ' ReadDataW do. Every retry therefore starts from an empty table.
             Select Case UCase(m_strWhichRead)
                 Case UCase("1")
                     m_recSelect1.Clear()
