@@ -22,6 +22,7 @@ Public Class DraraFenToDoTests
             ", ('A5', 'Idle Debtor', 'ACME', 'Working', NULL, NULL, '" & Day(-40) & "'" & e & ", ('A6', 'Not Mine', 'ACME', 'Contract Out-S', '" & Day(-5) & "', '" & Day(10) & "', NULL" & e.Replace("TESTER", "OTHER") & ";" &
             "UPDATE Judgment SET ReviewDate1 = '" & Today.AddDays(-1).ToShortDateString() & "', ReviewDescription1 = 'Call the bank', ReviewAssigned1 = 'TESTER', ReviewDate2 = '" & Today.AddDays(5).ToShortDateString() & "', ReviewDescription2 = 'Later', ReviewAssigned2 = 'TESTER' WHERE AccountNumber = 'A4';" &
             "UPDATE Judgment SET ReviewDate1 = '', ReviewDate2 = '', ReviewDate3 = '', ReviewDate4 = '', ReviewDate5 = '', ReviewDate6 = '', ReviewDate7 = '', ReviewDate8 = '', ReviewDate9 = '', ReviewDate10 = '' WHERE AccountNumber = 'A5';" &
+            "UPDATE Judgment SET ReviewDate1 = '" & Today.AddDays(30).ToShortDateString() & "' WHERE AccountNumber IN ('A1', 'A2', 'A3');" &
             "INSERT INTO Garnishments (AccountNumber, ActiveGarnishment, DebtorName1, GarnisheeName, Type, ServeDate, OnlineID) VALUES ('A3', 1, 'Garn Debtor', 'Big Employer', 'Wage', '" & Day(-60) & "', '" & C & "');" &
             "INSERT INTO Payment1 (AccountNumber, CurrentBalance, OnlineID) VALUES ('A3', 125.5, '" & C & "');" &
             "INSERT INTO DebtorLetters (AccountNumber, JDAgreementName, JCAgreementName, Letter12, PaymentStartDate, LastDate2, LastDueDate, OnlineID) VALUES ('A4', 'Review Debtor', 'ACME', 1, '" & Day(-90) & "', '" & Day(-10) & "', '" & Day(20) & "', '" & C & "');" &
