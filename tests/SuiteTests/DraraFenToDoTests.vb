@@ -204,4 +204,14 @@ Public Class DraraFenToDoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub WIP_lists_an_account_whose_review_dates_were_never_set()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            SeedQueues(d)
+            d.Sql(DraraFenFixture.Main, "UPDATE Judgment SET " & String.Join(", ", Enumerable.Range(1, 10).Select(Function(n) "ReviewDate" & n & " = NULL")) & " WHERE AccountNumber = 'A5'")
+            Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+            Assert.Matches("Idle Debtor .*#A5 ", Assert.Single(Queue(f, "cmdWIP", "lstWIP")))
+        End Using
+    End Sub
+
 End Class
