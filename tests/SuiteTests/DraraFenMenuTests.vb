@@ -273,4 +273,34 @@ Public Class DraraFenMenuTests
             DraraFen.RecoveryModule.p_strInitialDirectoryLetters = "C:"
         End Try
     End Sub
+
+    ''' <summary>Issue 43: a user without see-all rights finds by a creditor search only the creditors of accounts assigned to them, as the creditors list shows.</summary>
+    <Fact>
+    Public Sub ACreditorSearchWithoutSeeAllRightsFindsOnlyTheUsersOwnCreditors()
+        DraraFenFixture.Register(m_Data)
+        Online("UPDATE Users SET MenuSeeAll = 0;" &
+               "INSERT INTO Creditors (IDNumber, C_CreditorsIDName, C_PrimaryLastName, Active_Creditor, OnlineID) VALUES ('C1', 'Acme Bank', 'Acme', 1, @ID), ('C3', 'Acme Loans', 'Acme', 1, @ID);" &
+               "INSERT INTO Judgment (AccountNumber, CreditorID, WhoAssigned, OnlineID) VALUES ('A1', 'C1', 'TESTER', @ID), ('A3', 'C3', 'OTHER', @ID);")
+        LogIn("tester", "secret1")
+        Dim menu As DraraFen.FrmMenu = WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+        menu.cmdCreditors.PerformClick()
+        Assert.Equal("Acme Bank", Names(menu.LstMain))
+        menu.rdoCreditor.Checked = True
+        menu.txtSearch.Text = "acme"
+        menu.cmdSearch.PerformClick()
+        Assert.Equal("Acme Bank", Names(menu.LstMain))
+    End Sub
+
+    ''' <summary>Issue 43: the leads' total is worked out afresh each time the list is shown: once no lead is left it is $0.00.</summary>
+    <Fact>
+    Public Sub TheLeadsTotalIsZeroOnceNoLeadIsLeft()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        Online("UPDATE Creditors SET EstValue = '1200' WHERE IDNumber = 'C2'")
+        menu.cmdLeads.PerformClick()
+        Assert.Equal("Lead Co|$1,200.00", Names(menu.lstMain1) & "|" & menu.lblLeadTotal.Text)
+        Online("UPDATE Creditors SET IsLead = 0 WHERE IDNumber = 'C2'")
+        menu.cmdLeads.PerformClick()
+        Assert.Equal("|$0.00", Names(menu.lstMain1) & "|" & menu.lblLeadTotal.Text)
+    End Sub
 End Class
