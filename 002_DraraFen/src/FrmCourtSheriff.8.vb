@@ -275,7 +275,7 @@ Partial Public Class FrmCourtSheriff
 
                 Case 17
                     iProg = InStr(UCase(strEntry), " PC,")
-                    If iProg = 1 Then
+                    If iProg > 0 Then 'anywhere " PC," appears
                         strProg = " PC,"
                         iTotal = 4
                         iOK = 1

@@ -277,7 +277,7 @@ Partial Public Class FrmGarnishees
                         iLen = 4
                         iCheck = 1
                     End If
-                ' Cases from here on act only when the text begins with the pattern (position 1),
+                ' Cases 15 to 17 act only when the text begins with the pattern (position 1),
                 ' not anywhere in it.
                 Case 15
                     iCheck2 = InStr(UCase(strMyNewString), "US ")
@@ -302,7 +302,7 @@ Partial Public Class FrmGarnishees
                     End If
                 Case 18
                     iCheck2 = InStr(UCase(strMyNewString), " PC,")
-                    If iCheck2 = 1 Then
+                    If iCheck2 > 0 Then 'anywhere " PC," appears
                         strMyValue = " PC,"
                         iLen = 4
                         iCheck = 1
