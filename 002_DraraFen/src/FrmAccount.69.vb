@@ -325,6 +325,8 @@ Partial Public Class FrmAccount
 
         If m_ConnectionZ.State = ConnectionState.Closed Or m_ConnectionZ.State = ConnectionState.Broken Then
             Call GetConnectionZ()
+            ' Answering No to the reconnect prompt closes the form and leaves the connection shut.
+            If m_ConnectionZ.State <> ConnectionState.Open Then Exit Sub
         End If
 
         m_daDataAdapter = New OleDb.OleDbDataAdapter(strQuery, m_ConnectionZ)

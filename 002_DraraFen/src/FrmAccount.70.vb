@@ -111,6 +111,8 @@ Partial Public Class FrmAccount
             ' broken.
             If m_ConnectionZ.State = ConnectionState.Closed Or m_ConnectionZ.State = ConnectionState.Broken Then
                 GetConnectionZ()
+                ' Answering No to the reconnect prompt closes the form and leaves the connection shut.
+                If m_ConnectionZ.State <> ConnectionState.Open Then Exit Sub
             End If
             cmdState = New OleDbCommand(strSQL, m_ConnectionZ)
             cmdState.Parameters.AddWithValue("StateAbbreviation", strState)

@@ -362,6 +362,8 @@ Partial Public Class FrmCourtSheriff
         strRetrieve = strRetrieve & " WHERE ZIPCodes.ZIPCode = ?;"
 
         If m_ConnectionZ.State = ConnectionState.Closed Or m_ConnectionZ.State = ConnectionState.Broken Then GetConnectionZ()
+        ' Answering No to the reconnect prompt closes the form and leaves the connection shut.
+        If m_ConnectionZ.State <> ConnectionState.Open Then Exit Sub
         m_daDataAdapter = New OleDbDataAdapter(strRetrieve, m_ConnectionZ)
         ' OleDb parameters are positional and the name "?" is ignored. A Nothing ZIP is sent as an
         ' empty string.

@@ -19,6 +19,8 @@ Partial Public Class FrmCreditor
         strSQL = strSQL & " WHERE ZIPCodes.ZIPCode = ?;"
 
         If m_ConnectionZ.State = ConnectionState.Closed Or m_ConnectionZ.State = ConnectionState.Broken Then GetConnectionZ()
+        ' Answering No to the reconnect prompt closes the form and leaves the connection shut.
+        If m_ConnectionZ.State <> ConnectionState.Open Then Exit Sub
         m_daDataAdapter = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionZ)
         ' OLE DB binds "?" placeholders by position, so the parameter name is ignored. A Nothing
         ' ZIP is sent as an empty string and matches no row.

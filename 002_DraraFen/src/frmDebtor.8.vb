@@ -222,6 +222,8 @@ Partial Public Class FrmDebtor
 
         ' Reopens the ZIP connection when it is closed or broken, before the adapter uses it.
         If m_ConnectionZ.State = ConnectionState.Closed Or m_ConnectionZ.State = ConnectionState.Broken Then GetConnectionZ()
+        ' Answering No to the reconnect prompt closes the form and leaves the connection shut.
+        If m_ConnectionZ.State <> ConnectionState.Open Then Exit Sub
 
         m_daDataAdapter = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionZ)
         ' OleDb binds "?" placeholders by position, so the parameter name is not matched against
