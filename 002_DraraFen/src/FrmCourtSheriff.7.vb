@@ -338,12 +338,12 @@ ErrorOccured:
     End Sub
 
     ''' <summary>
-    ''' Only Open or Broken connections are closed. m_ConnectionM and m_ConnectionZ are not touched
-    ''' here.
+    ''' Only Open or Broken connections are closed. m_ConnectionZ is not touched here.
     ''' </summary>
     Private Sub CloseConnections()
         'CLOSE CONNECTIONS
         If m_Connection.State = ConnectionState.Open Or m_Connection.State = ConnectionState.Broken Then m_Connection.Close()
+        If m_ConnectionM.State = ConnectionState.Open Or m_ConnectionM.State = ConnectionState.Broken Then m_ConnectionM.Close()
         If m_ConnectionDB1.State = ConnectionState.Open Or m_ConnectionDB1.State = ConnectionState.Broken Then m_ConnectionDB1.Close()
         If m_ConnectionDB2.State = ConnectionState.Open Or m_ConnectionDB2.State = ConnectionState.Broken Then m_ConnectionDB2.Close()
         If m_ConnectionDB3.State = ConnectionState.Open Or m_ConnectionDB3.State = ConnectionState.Broken Then m_ConnectionDB3.Close()

@@ -243,6 +243,9 @@ CONZ_error:
         If (m_Connection.State = ConnectionState.Open) Or (m_Connection.State = ConnectionState.Broken) Then
             m_Connection.Close()
         End If
+        If (m_ConnectionM.State = ConnectionState.Open) Or (m_ConnectionM.State = ConnectionState.Broken) Then
+            m_ConnectionM.Close()
+        End If
         If (m_ConnectionDB1.State = ConnectionState.Open) Or (m_ConnectionDB1.State = ConnectionState.Broken) Then
             m_ConnectionDB1.Close()
         End If
