@@ -166,6 +166,7 @@ Partial Public Class FrmCollection
         ' Reopens the connection only when it is closed or broken.
         If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
             GetConnection7A()
+            If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
         End If
         m_command7A.CommandText = aString : m_command7A.ExecuteNonQuery()
 
@@ -231,6 +232,7 @@ Partial Public Class FrmCollection
                     aString = aString & ");"
                     If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
                         GetConnection7A()
+                        If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
                     End If
                     m_command7A.CommandText = aString : m_command7A.ExecuteNonQuery()
                     shoAdded = 1

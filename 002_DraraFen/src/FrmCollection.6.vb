@@ -46,13 +46,15 @@ Partial Public Class FrmCollection
         cmdResetList3.Enabled = False
 
         ' Contact1 is emptied before any selection runs. Every early exit below therefore leaves
-        ' Contact1 with no rows, including an empty result and a failed spreadsheet open.
+        ' Contact1 with no rows, including an empty result and a failed spreadsheet open, except
+        ' a refused reconnect, which closes the form and leaves Contact1 as it stands.
         strDeleteSQL = "DELETE Contact1.* FROM Contact1;"
 
         ' The connection is reopened if it closed or broke since the last command. The same check
         ' comes before each insert below.
         If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
             GetConnection7A()
+            If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
         End If
         m_command7A.CommandText = strDeleteSQL
         m_command7A.ExecuteNonQuery()
@@ -517,6 +519,7 @@ Partial Public Class FrmCollection
 
                     If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
                         GetConnection7A()
+                        If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
                     End If
                     m_command7A.CommandText = strInsertSQL
                     m_command7A.ExecuteNonQuery()
@@ -625,6 +628,7 @@ Partial Public Class FrmCollection
 
                             If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
                                 GetConnection7A()
+                                If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
                             End If
                             m_command7A.CommandText = strInsertSQL
                             m_command7A.ExecuteNonQuery()
