@@ -398,6 +398,7 @@ Connection_Error:
         Dim response As MsgBoxResult = MsgBox(strError, style, strCaption)
         If response = MsgBoxResult.No Then        ' User chose No.
             MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
+            m_shoWhereToGo = 0
             Me.Close()
             Exit Sub
         Else
