@@ -9,6 +9,7 @@ Partial Public Class FrmScore
         lblDollarScore1.Text = 0
         m_shoPointsD(1) = 0
         m_shoPointsC(1) = 0
+        Call PopPoints()
 
         Dim strText As String = txtDate1.Text
         Dim strCrime As String = cboType1.Text
@@ -55,6 +56,7 @@ Partial Public Class FrmScore
         lblDollarScore2.Text = 0
         m_shoPointsD(2) = 0
         m_shoPointsC(2) = 0
+        Call PopPoints()
 
         Dim strText As String
         Dim strCrime As String
@@ -150,8 +152,8 @@ Partial Public Class FrmScore
         If blnDrugs = True Then m_shoPointsC(lngScore) = m_shoPointsC(lngScore) +
             m_shoPoints(lngDate, 7)
 
-        ' Reached only after both slots hold the final values for this entry. The early exits
-        ' above return before this call.
+        ' Shows the entry's final values in the totals. The early exits above return after the
+        ' refresh that follows the clearing.
         Call PopPoints()
     End Sub
 
@@ -164,6 +166,7 @@ Partial Public Class FrmScore
         lblDollarScore3.Text = 0
         m_shoPointsD(3) = 0
         m_shoPointsC(3) = 0
+        Call PopPoints()
 
         Dim strText As String
         Dim strCrime As String
@@ -257,6 +260,7 @@ Partial Public Class FrmScore
         lblDollarScore4.Text = 0
         m_shoPointsD(4) = 0
         m_shoPointsC(4) = 0
+        Call PopPoints()
 
         Dim strText As String
         Dim strCrime As String
@@ -350,6 +354,7 @@ Partial Public Class FrmScore
         lblDollarScore5.Text = 0
         m_shoPointsD(5) = 0
         m_shoPointsC(5) = 0
+        Call PopPoints()
 
         Dim strText As String
         Dim strCrime As String
@@ -443,6 +448,7 @@ Partial Public Class FrmScore
         lblDollarScore6.Text = 0
         m_shoPointsD(6) = 0
         m_shoPointsC(6) = 0
+        Call PopPoints()
 
         Dim strText As String
         Dim strCrime As String
@@ -536,6 +542,7 @@ Partial Public Class FrmScore
         lblDollarScore7.Text = 0
         m_shoPointsD(7) = 0
         m_shoPointsC(7) = 0
+        Call PopPoints()
 
         Dim strText As String
         Dim strCrime As String
