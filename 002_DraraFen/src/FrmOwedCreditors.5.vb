@@ -25,9 +25,9 @@ Partial Public Class FrmOwedCreditors
         Me.Text = Me.Text & " - " & p_strOnlineName(p_shoDataBase)
         Cursor.Current = Cursors.WaitCursor
         If p_shoShowNotice(p_shoDataBase) = 1 Then chkNotice.Visible = True
-        ' The month and year are both read back out of today's date rendered as text, so this
-        ' assumes a short date that starts with the month and ends with a four-digit year.
-        strYear = CStr(CDate(Today.ToString))
+        ' The month and year are both read back out of today's date, written month first and
+        ' ending with a four-digit year whatever the culture.
+        strYear = Today.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
         ' Takes the first one or two characters as the month. A "/" in the second position means
         ' the month is a single digit, so only the first character is kept.
         strYear = Microsoft.VisualBasic.Left(strYear, 2)
@@ -35,7 +35,7 @@ Partial Public Class FrmOwedCreditors
             strYear = Microsoft.VisualBasic.Left(strYear, 1)
         End If
         lngMonth = CShort(Val(strYear))
-        strYear = CStr(CDate(Today.ToString))
+        strYear = Today.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
         strYear = Microsoft.VisualBasic.Right(strYear, 4)
         ' The statement period is always the month before the current one. Month 1 rolls back to
         ' month 12 of the previous year.
