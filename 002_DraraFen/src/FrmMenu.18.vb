@@ -116,6 +116,7 @@ Partial Public Class FrmMenu
                         Try
                             m_lngReturn = m_commandDB1.ExecuteNonQuery()
                         Catch ex3 As Exception
+                            m_lngReturn = 0
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & _
                                     "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                                     "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
@@ -151,6 +152,7 @@ Partial Public Class FrmMenu
                         Try
                             m_lngReturn = m_commandDB2.ExecuteNonQuery()
                         Catch ex3 As Exception
+                            m_lngReturn = 0
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & _
                                    "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                                    "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
@@ -186,6 +188,7 @@ Partial Public Class FrmMenu
                         Try
                             m_lngReturn = m_commandDB3.ExecuteNonQuery()
                         Catch ex3 As Exception
+                            m_lngReturn = 0
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & _
                         "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                         "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
@@ -221,6 +224,7 @@ Partial Public Class FrmMenu
                         Try
                             m_lngReturn = m_commandDB4.ExecuteNonQuery()
                         Catch ex3 As Exception
+                            m_lngReturn = 0
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & _
                         "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                         "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
@@ -257,6 +261,7 @@ Partial Public Class FrmMenu
                         Try
                             m_lngReturn = m_commandDB5.ExecuteNonQuery()
                         Catch ex3 As Exception
+                            m_lngReturn = 0
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & _
                         "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                         "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
