@@ -617,7 +617,8 @@ Partial Public Class FrmMaintenance
             End Select
 
             ' This is cleared before every read except list 15's second query, which adds to the
-            ' first. A list skipped with shoError = 1 then shows no rows left over from the previous list's query.
+            ' first. A list skipped with shoError = 1 then shows no rows left over from the previous
+            ' list's query.
             If m_shoNoClearSelect = 0 Then m_recSelect1.Clear()
             If shoError = 0 Then
                 m_strSQL = strSQL2
