@@ -135,6 +135,10 @@ Partial Public Class FrmMaintenance
             ' row loop reads when shoIsDebtor = 0. The debtor cases replace the whole statement.
             strSQL2 = "SELECT JD_Agreement_Name, AccountNumber, WhoAssigned FROM Judgment WHERE"
 
+            ' With no account type ticked nothing can match, so the lists that filter by type are
+            ' skipped.
+            Dim blnNoTypeChecked As Boolean = chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False
+
             Select Case lngCount2
 
                 Case 1 'Not Card Received Judgment/Collections
@@ -163,7 +167,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 2 'No Expired Agreement or Collection Termination:
-                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
+                    If blnNoTypeChecked Then shoError = 1
                     strSQL2 = strSQL2 & " Agreement_Expires IS Null"
                     strSQL2 = strSQL2 & " AND (Solicitation = FALSE OR Solicitation IS NULL)"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
@@ -188,7 +192,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 3 'Judgment are Blank
-                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
+                    If blnNoTypeChecked Then shoError = 1
                     strSQL2 = strSQL2 & " JC_Agreement_Name = ''"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
                     If shoDemoLimit = 1 Then strSQL2 = strSQL2 & " AND Judgment.WhoAssigned = '" & strWhoAssigned & "'"
@@ -207,7 +211,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 4 'Agreement are Blank or Letter Last Paragraph is Blank
-                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
+                    If blnNoTypeChecked Then shoError = 1
                     strSQL2 = strSQL2 & " JD_Agreement_Name = ''"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
                     If shoDemoLimit = 1 Then strSQL2 = strSQL2 & " AND Judgment.WhoAssigned = '" & strWhoAssigned & "'"
@@ -226,7 +230,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
 
                 Case 5 'CreditorID is Blank or Letter First Paragraph is Blank
-                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
+                    If blnNoTypeChecked Then shoError = 1
                     strSQL2 = strSQL2 & " CreditorID = ''"
                     strSQL2 = strSQL2 & " AND (Purged = FALSE OR Purged IS NULL)"
                     If shoDemoLimit = 1 Then strSQL2 = strSQL2 & " AND Judgment.WhoAssigned = '" & strWhoAssigned & "'"
@@ -386,7 +390,7 @@ Partial Public Class FrmMaintenance
                     strSQL2 = strSQL2 & " ORDER BY JD_Agreement_Name;"
 
                 Case 11 '11 = name is blank:
-                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
+                    If blnNoTypeChecked Then shoError = 1
                     strSQL2 = "SELECT Debtors.D_MAILNAME, Debtors.IDNumber"
                     strSQL2 = strSQL2 & " FROM (Debtors INNER JOIN DebtorIndex ON"
                     strSQL2 = strSQL2 & " (Debtors.IDNumber = DebtorIndex.IDNumber)"
@@ -505,7 +509,7 @@ Partial Public Class FrmMaintenance
                 Case 14 'No Do DMV Searches not used in DraraFen
 
                 Case 15 'Indy Account Sub Status Payments Out of Balance
-                    If chkSeeSolicitations.Checked = False And chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then shoError = 1
+                    If blnNoTypeChecked Then shoError = 1
                     strSQL2 = "SELECT JD_Agreement_Name, AccountNumber, WhoAssigned, AccountSubStatus"
                     ' CreditorID > '' leaves out both empty and NULL creditor IDs.
                     strSQL2 = strSQL2 & " FROM Judgment WHERE CreditorID > ''"
