@@ -125,10 +125,7 @@ Partial Public Class FrmOwedCreditors
         '**************************************************
         '* New PDF file name - changes when crossing Years *
         '***************************************************
-        strCurrentDate = Now.ToString("M/d/yyyy H:mm:ss", Globalization.CultureInfo.InvariantCulture)
-        strCurrentDate = CStr(strCurrentDate)
-        ' Keeps the text before the first space, which drops the time of day.
-        strCurrentDate = Strings.Left(strCurrentDate, InStr(strCurrentDate, " ") - 1)
+        strCurrentDate = Today.ToString("M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
         strCurrentY = Strings.Right(strCurrentDate, 4)
         ' Removes "/YYYY", leaving "M/D".
         strCurrentDate = Strings.Left(strCurrentDate, Len(strCurrentDate) - 5)
