@@ -179,8 +179,8 @@ Partial Public Class FrmToDoList
                 l_strTemp1 = Microsoft.VisualBasic.Left(l_strTemp1, 15)
                 l_strTemp7 = Microsoft.VisualBasic.Left(l_strTemp7, 15)
 
-                ' The header string gets its 2-space gap ahead of each caption, so its captions are cut
-                ' at the same totals as the data.
+                ' The header string gets its 2-space gap ahead of each caption, so its captions are
+                ' cut at the same totals as the data.
                 l_strTemp1 = l_strTemp1 & Space$(2)
 
                 If l_strMotionDate4 > "" Then l_strTemp1 = l_strTemp1 & CDate(l_strMotionDate4)
