@@ -40,6 +40,7 @@ Partial Public Class FrmToDoList
                             ' This is the third and last attempt. After it the statement is given
                             ' up, and the full SQL text is shown in the message.
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & (vbCrLf) & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -67,6 +68,7 @@ Partial Public Class FrmToDoList
                             m_lngReturn = m_commandDB2.ExecuteNonQuery
                         Catch ex3 As Exception
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & (vbCrLf) & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -94,6 +96,7 @@ Partial Public Class FrmToDoList
                             m_lngReturn = m_commandDB3.ExecuteNonQuery
                         Catch ex3 As Exception
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & (vbCrLf) & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -121,6 +124,7 @@ Partial Public Class FrmToDoList
                             m_lngReturn = m_commandDB4.ExecuteNonQuery
                         Catch ex3 As Exception
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & (vbCrLf) & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -148,6 +152,7 @@ Partial Public Class FrmToDoList
                             m_lngReturn = m_commandDB5.ExecuteNonQuery
                         Catch ex3 As Exception
                             MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & (vbCrLf) & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical, Nothing)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
