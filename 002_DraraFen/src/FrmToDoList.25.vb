@@ -106,6 +106,7 @@ Partial Public Class FrmToDoList
 
                 For i5 = 2 To 5
                     If unbDates(i5) > "" Then
+                        If unbPayments(i5) = "" Then unbPayments(i5) = "0"
                         j5 = 0
                         datval1 = CDate(unbDates(i5))
                         If datval1 > datval2 Then j5 = 1
@@ -136,7 +137,7 @@ Partial Public Class FrmToDoList
                     End If
                 Next i5
 
-                unbTotal = CDec(unbSavedPayments)
+                unbTotal = If(unbSavedPayments = "", 0D, CDec(unbSavedPayments))
                 If unbTotal > 0 Then
                     strSQL = "SELECT PaymentDate, Payment FROM Payment2"
                     strSQL = strSQL & " WHERE OnlineID = '" & p_strOnlineID(p_shoDataBase) & "'"
@@ -220,13 +221,15 @@ Partial Public Class FrmToDoList
                     End If
                     ' was string screwing up sort order within case number
                     iQuoteLoc = InStr(strDate, "/")
-                    strHold = Strings.Right(strDate, 4)
-                    strhold1 = "0" & Strings.Left(strDate, iQuoteLoc - 1)
-                    strhold1 = Strings.Right(strhold1, 2)
-                    strHold2 = "0" & Mid(strDate, iQuoteLoc + 1, 2)
-                    If Strings.Right(strHold2, 1) = "/" Then strHold2 = Strings.Left(strHold2, Len(strHold2) - 1)
-                    strHold2 = Strings.Right(strHold2, 2)
-                    strDate = strhold1 & "/" & strHold2 & "/" & strHold
+                    If iQuoteLoc > 0 Then
+                        strHold = Strings.Right(strDate, 4)
+                        strhold1 = "0" & Strings.Left(strDate, iQuoteLoc - 1)
+                        strhold1 = Strings.Right(strhold1, 2)
+                        strHold2 = "0" & Mid(strDate, iQuoteLoc + 1, 2)
+                        If Strings.Right(strHold2, 1) = "/" Then strHold2 = Strings.Left(strHold2, Len(strHold2) - 1)
+                        strHold2 = Strings.Right(strHold2, 2)
+                        strDate = strhold1 & "/" & strHold2 & "/" & strHold
+                    End If
                     If rdoAmount.Checked = True Then
                         strJD = FormatCurrency(unbPayments1) & Space(20)
                         strJD = Strings.Left(strJD, 13) & Space(3) & strDate & Space(20)
