@@ -103,12 +103,12 @@ Partial Public Class FrmToDoList
             strDateTemp = Trim(m_recSelect1.Rows(0).Item("VerifyDays").ToString)
             ' Val turns an empty or non-numeric VerifyDays into 0.
             m_lngVerifyDays = Val(strDateTemp)
-            lngNumDays1 = Trim(m_recSelect1.Rows(0).Item("ExpiringSOL").ToString)
+            lngNumDays1 = Val(Trim(m_recSelect1.Rows(0).Item("ExpiringSOL").ToString))
             ' The cutoff is today plus the configured number of days. With ExpiringSOL at 90, the
             ' list later takes every SOLDate up to 90 days from today, including dates already
             ' past.
             m_dteExpiringSOL = DateAdd(DateInterval.Day, lngNumDays1, Today)
-            lngNumDays2 = Trim(m_recSelect1.Rows(0).Item("ExpiringAgreement").ToString)
+            lngNumDays2 = Val(Trim(m_recSelect1.Rows(0).Item("ExpiringAgreement").ToString))
             m_dteExpiringAgreement = DateAdd(DateInterval.Day, lngNumDays2, Today)
             strDateTemp = Trim(m_recSelect1.Rows(0).Item("DontVerify").ToString)
             ' The flag is only ever set to 1 here, never back to 0, so after it is set it stays on
