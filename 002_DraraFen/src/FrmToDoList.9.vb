@@ -69,6 +69,7 @@ Partial Public Class FrmToDoList
             If m_recSelectPrint.Rows.Count = 0 Then
                 strLastDayDate2 = Trim(m_recSelectP.Rows(0).Item("LastDate2").ToString)
                 strLastPayment2 = Trim(m_recSelectP.Rows(0).Item("LastPayment2").ToString)
+                If strLastPayment2 = "" Then strLastPayment2 = "0"
 
                 m_strSQL = "UPDATE Payment1 SET"
 
