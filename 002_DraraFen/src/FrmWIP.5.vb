@@ -503,6 +503,7 @@ Partial Public Class FrmWIP
                     strQuery = strQuery & " AND debtors.OnlineID = '" & strOnlineID & "'"
                     strQuery = strQuery & " ORDER BY debtors.Search15_date;"
             End Select
+            If chkSeeJudgments.Checked = False And chkSeeCollections.Checked = False Then strQuery = Replace(strQuery, " AND ()", " AND (False)")
             m_strSQL = strQuery
             m_strWhichRead = "1"
             ' This is set before ReadData runs. GetFileLineNumber yields 0 when the build carries
