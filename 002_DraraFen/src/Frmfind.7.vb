@@ -207,8 +207,9 @@ Partial Public Class FrmFind
                     m_lngReturn = m_command.ExecuteNonQuery()
                 Catch ex3 As Exception
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor-helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
-                    ' Exit Sub leaves m_lngReturn at the previous statement's row count, so a
-                    ' caller reading it cannot tell this failure from that earlier result.
+                    ' m_lngReturn is set to 0 before Exit Sub, so a caller reading it does not
+                    ' see the previous statement's row count after this failure.
+                    m_lngReturn = 0
                     Exit Sub
                 End Try
             End Try
