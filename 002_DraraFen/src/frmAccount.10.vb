@@ -346,7 +346,7 @@ Partial Public Class FrmAccount
         If lstOtherCreditors.Items.Count > 0 Then
             For l_shoCount = 0 To lstOtherCreditors.Items.Count - 1
                 l_strCreditor2 = lstOtherCreditors.Items(l_shoCount)
-                If InStr(l_strCreditor2, "#" & l_strIDNumber) > 0 Then
+                If l_strCreditor2.EndsWith("#" & l_strIDNumber, StringComparison.Ordinal) Then
                     l_shoOK = 0
                 End If
             Next l_shoCount
