@@ -23,7 +23,7 @@ Partial Public Class FrmOwedCreditors
             Exit Sub
         End If
 
-        If Trim(txtOJCPayment.Text) = "" Then
+        If Trim(txtOJCPayment.Text) = "" OrElse Not IsNumeric(txtOJCPayment.Text) Then
             MsgBox("You need a payment amount!", MsgBoxStyle.Information)
             txtOJCPayment.Focus()
             cmdSaveCreditorsPaid.Enabled = True
