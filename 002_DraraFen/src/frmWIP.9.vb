@@ -413,6 +413,7 @@ Partial Public Class FrmWIP
         l_strSQL = "DELETE Contact1.* FROM Contact1;"
         If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
             GetConnection7A()
+            If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
         End If
         m_command7A.CommandText = l_strSQL
         m_command7A.ExecuteNonQuery()
@@ -480,6 +481,7 @@ Partial Public Class FrmWIP
                     ' loop.
                     If m_Connection7A.State = ConnectionState.Closed Or m_Connection7A.State = ConnectionState.Broken Then
                         GetConnection7A()
+                        If m_Connection7A.State <> ConnectionState.Open Then Exit Sub
                     End If
                     m_command7A.CommandText = l_strSQL
                     m_command7A.ExecuteNonQuery()
