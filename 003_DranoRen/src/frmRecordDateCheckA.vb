@@ -133,7 +133,7 @@ Public Class frmRecordDateCheckA
 
         Dim dteToday As Date, dteLocalDate As Date
 
-        Dim shoDB As Short, shoT As Short, shoCheck As Short, shoForNum As Short
+        Dim shoDB As Short, shoT As Short, shoCheck As Short, shoForNum As Integer
 
         ' Table names are kept at indexes 1 to 100. A sync list longer than that throws on the
         ' assignment that fills this array.
@@ -239,8 +239,9 @@ Public Class frmRecordDateCheckA
                 ' as never checked.
                 strSQLLook = "UPDATE ProgramSettings SET DB" & strTempDate & "Date = '1/1/1900';"
 
-                ' A database whose last-check date could not be read is always checked.
-                shoDBCheck(shoDB) = 1
+                ' A database whose last-check date could not be read is checked when it has an
+                ' online ID.
+                If p_strOnlineID(shoDB) <> "" Then shoDBCheck(shoDB) = 1
 
                 m_strSQL = strSQLLook
                 m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber
@@ -314,6 +315,11 @@ Public Class frmRecordDateCheckA
 
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                 GetConnectionW()
+            End If
+            If m_ConnectionW.State <> ConnectionState.Open Then
+                p_shoRecordCheckRunningA = 0
+                m_shoStartTimer = 1
+                Exit Sub
             End If
             m_daDataAdapterW = New OleDbDataAdapter(strSQLLook, m_ConnectionW)
             m_recSelectW.Clear()
@@ -546,6 +552,14 @@ Public Class frmRecordDateCheckA
 
         Next
 
+        ' A read or write that failed three times set p_shoCloseDateCheckA, so the databases are
+        ' not marked as checked.
+        If p_shoNeedRestart = 1 Or p_shoReLog = 1 Or p_shoInternetDown = 1 Or p_shoCloseDateCheckA = 1 Or p_shoNormalClose = 1 Then
+            p_shoRecordCheckRunningA = 0
+            m_shoStartTimer = 1
+            Exit Sub
+        End If
+
         ' The last-check dates move to today only when both flags, set outside this form, are 1.
         ' Otherwise they stay as they were, and the same databases are checked again on the next
         ' run.
@@ -698,7 +712,8 @@ SkipIt:
     ''' <summary>
     ''' Clears first, so an early return for no connection leaves callers an empty table. Each retry
     ''' waits p_shoTimer * 2 ms: with p_shoTimer = 1000 that is 2 s per retry, up to 4 s over three
-    ''' fills. The third failure closes the form, and shows a message only when p_shoShowError is 1.
+    ''' fills. The third failure sets p_shoCloseDateCheckA, which stops the check, and shows a
+    ''' message only when p_shoShowError is 1.
     ''' </summary>
     Private Sub ReadMain()
 
@@ -730,7 +745,7 @@ SkipIt:
                     "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & _
                     "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                     End If
-                    Me.Close()
+                    p_shoCloseDateCheckA = 1
                 End Try
             End Try
         End Try
@@ -770,7 +785,7 @@ SkipIt:
                     "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & _
                     "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                     End If
-                    Me.Close()
+                    p_shoCloseDateCheckA = 1
                 End Try
             End Try
         End Try
@@ -907,11 +922,13 @@ SkipIt:
                 Catch excp3 As Exception
                     ' The last online read failure always shows this message, whatever
                     ' p_shoShowError says, and does not close the form. The caller carries on with
-                    ' whatever the target table holds after the failed fills.
+                    ' whatever the target table holds after the failed fills, until its next stop
+                    ' check sees p_shoCloseDateCheckA.
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & _
                 "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & excp3.Message & _
                 "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & _
                 "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                    p_shoCloseDateCheckA = 1
                 End Try
             End Try
         End Try
@@ -1050,6 +1067,7 @@ SkipIt:
                 "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & excp3.Message & _
                 "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & _
                 "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                    p_shoCloseDateCheckA = 1
                 End Try
             End Try
         End Try
@@ -1464,7 +1482,8 @@ SkipIt:
 
     ''' <summary>
     ''' Runs m_strSQL as a non-query on m_Connection, with three attempts, waiting p_shoTimer * 2 ms
-    ''' and reopening between them. The third failure closes the form.
+    ''' and reopening between them. The third failure sets p_shoCloseDateCheckA, which stops the
+    ''' check.
     ''' </summary>
     Private Sub WriteMain()
 
@@ -1495,7 +1514,7 @@ SkipIt:
                     If p_shoShowError = 1 Then
 
                         ' Lock-conflict errors reported by the database do not raise the message,
-                        ' but the form still closes after the third failure.
+                        ' but the check still stops after the third failure.
                         If InStr(UCase(excp3.Message), UCase("could not update; currently locked")) = 0 And _
                             InStr(UCase(excp3.Message), UCase("same data at the same time")) = 0 Then
 
@@ -1507,7 +1526,7 @@ SkipIt:
                         End If
 
                     End If
-                    Me.Close()
+                    p_shoCloseDateCheckA = 1
                 End Try
             End Try
         End Try
@@ -1523,9 +1542,8 @@ SkipIt:
 
         If p_shoNoConnection = 1 Then Exit Sub
 
-        ' m_shoUseDatabase is not cleared in this routine. It keeps this value after the write
-        ' returns, and while it is nonzero the next ReadOnline or WriteOnline uses it instead of
-        ' m_shoDataBase.
+        ' m_shoUseDatabase is cleared at the end of this routine, so the next ReadOnline or
+        ' WriteOnline falls back to m_shoDataBase.
         If m_shoUseDatabase = 0 Then m_shoUseDatabase = m_shoDataBase
 
         OnlineSQL()
@@ -1692,6 +1710,8 @@ SkipIt:
                     End Try
                 End Try
         End Select
+
+        m_shoUseDatabase = 0
 
     End Sub
 
@@ -1869,6 +1889,8 @@ SkipIt:
                 End Try
         End Select
 
+        m_shoUseDatabase = 0
+
     End Sub
 
     ''' <summary>
@@ -1924,6 +1946,7 @@ SkipIt:
         ' form closes on the next tick, up to 5 seconds after the worker finishes.
         If m_shoStartTimer = 1 Then
             p_shoRecordCheckRunningA = 0
+            CloseConnections()
             Me.Close()
         End If
 
