@@ -73,8 +73,8 @@ Public Class frmRecordDateCheckRI
     ''' <summary>
     ''' Slot override for ReadOnline, WriteOnline and their H forms, where 0 means "use
     ''' m_shoDataBase". ReadOnline and ReadOnlineH set it back to 0 when they finish. WriteOnline
-    ''' and WriteOnlineH leave the value they used in place, so it holds until the next read clears
-    ''' it.
+    ''' and WriteOnlineH leave the value they used in place, so it holds until the next read or the
+    ''' next slot clears it.
     ''' </summary>
     Dim m_shoUseDatabase As Short
     ''' <summary>
@@ -205,6 +205,7 @@ Public Class frmRecordDateCheckRI
 
             ' Each slot has its own column in ProgramSettings. For example, slot 3 reads DB3Date.
             strSection = Trim(CStr(shoX))
+            Dim shoDateRead As Short = 0
             Try
                 Application.DoEvents()
 
@@ -215,7 +216,7 @@ Public Class frmRecordDateCheckRI
                 Application.DoEvents()
 
                 ' The Fill below has no Try of its own, so a connection or query failure here also
-                ' ends in the Catch that alters ProgramSettings.
+                ' ends in the Catch below.
                 If m_Connection.State = ConnectionState.Closed Or m_Connection.State = ConnectionState.Broken Then
                     GetConnection()
                 End If
@@ -224,6 +225,7 @@ Public Class frmRecordDateCheckRI
                 ' Fill the rs with a filtered DB dump
                 m_recSelectMain.Clear()
                 m_daDataAdapterMain.Fill(m_recSelectMain)
+                shoDateRead = 1
                 ' Only the first row is read. An empty ProgramSettings table raises an error here
                 ' and also takes the Catch path.
                 strOnlineDateStamp = Trim(m_recSelectMain.Rows(0)("DB" & strSection & "Date").ToString)
@@ -244,19 +246,20 @@ Public Class frmRecordDateCheckRI
                     shoActive(shoX) = 0
                 End If
             Catch ex As Exception
-                ' Any failure in the Try lands here, not only a missing column. The ALTER adds
-                ' DB<n>Date as Datetime, the UPDATE seeds 1/1/1900, and the slot is forced active.
-                ' If the column already exists, the ALTER goes through WriteMain's three attempts
-                ' and its error handling before the UPDATE runs.
-                strSQL = "ALTER TABLE ProgramSettings ADD COLUMN DB" & strSection & "Date Datetime;"
-                m_strSQL = strSQL
-                m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
-                WriteMain()
-                strSQL = "UPDATE ProgramSettings SET DB" & strSection & "Date = '1/1/1900';"
+                ' Any failure in the Try lands here, not only a missing column. The slot is forced
+                ' active. Only when the read itself failed, taken to mean DB<n>Date is missing, does
+                ' the ALTER add it as Datetime and the UPDATE seed 1/1/1900.
                 shoActive(shoX) = 1
-                m_strSQL = strSQL
-                m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
-                WriteMain()
+                If shoDateRead = 0 Then
+                    strSQL = "ALTER TABLE ProgramSettings ADD COLUMN DB" & strSection & "Date Datetime;"
+                    m_strSQL = strSQL
+                    m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
+                    WriteMain()
+                    strSQL = "UPDATE ProgramSettings SET DB" & strSection & "Date = '1/1/1900';"
+                    m_strSQL = strSQL
+                    m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
+                    WriteMain()
+                End If
             End Try
         Next shoX
 
@@ -317,6 +320,11 @@ Public Class frmRecordDateCheckRI
                 If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                     GetConnectionW()
                 End If
+                If m_ConnectionW.State <> ConnectionState.Open Then
+                    p_shoRecordCheckRunningRI = 0
+                    m_shoStartTimer = 1
+                    Exit Sub
+                End If
                 ' Set up the dataadapter to run the SQL against the DB
                 m_daDataAdapterW = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionW)
                 ' Fill the rs with a filtered DB dump
@@ -345,6 +353,7 @@ Public Class frmRecordDateCheckRI
                         ' Tells ReadOnline and WriteOnline which slot's connection to use for this
                         ' whole table loop.
                         m_shoDataBase = shoY
+                        m_shoUseDatabase = 0
                         If shoActive(shoY) = 1 Then
                             '       Cycle through tables
                             For shoX = 1 To shoRecordCount
@@ -492,7 +501,7 @@ Public Class frmRecordDateCheckRI
                                         End If
 
                                         Application.DoEvents()
-                                        If shoDateNotMatch = 1 Then
+                                        If shoDateNotMatch = 1 And p_shoCloseDateCheckRI = 0 Then
                                             ' Add record to DranoRenRI
                                             Application.DoEvents()
                                             ' The queue row goes to the same online slot the
@@ -540,6 +549,14 @@ Public Class frmRecordDateCheckRI
 
 
             Next shoW
+
+            ' A read or write that failed three times set p_shoCloseDateCheckRI, so the slots are
+            ' not marked as checked.
+            If p_shoNeedRestart = 1 Or p_shoReLog = 1 Or p_shoInternetDown = 1 Or p_shoCloseDateCheckRI = 1 Or p_shoNormalClose = 1 Then
+                p_shoRecordCheckRunningRI = 0
+                m_shoStartTimer = 1
+                Exit Sub
+            End If
 
             ' DBnDate is only moved forward when p_shoRecordDateCheckDoneID and
             ' p_shoRecordDateCheckDoneA are both 1. Otherwise the slots stay due and are scanned
@@ -693,7 +710,7 @@ Public Class frmRecordDateCheckRI
     ''' Runs m_strSQL on m_Connection into m_recSelectMain, with three attempts spaced p_shoTimer *
     ''' 2 ms apart. The table is cleared before each attempt so a partly filled result never carries
     ''' into the next one. After the third failure, a message appears only when p_shoShowError is 1,
-    ''' and Me.Close is called either way.
+    ''' and p_shoCloseDateCheckRI is set either way, so the pass stops and the timer closes the form.
     ''' </summary>
     Private Sub ReadMain()
 
@@ -732,7 +749,7 @@ Public Class frmRecordDateCheckRI
                     If p_shoShowError = 1 Then
                         MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                     End If
-                    Me.Close()
+                    p_shoCloseDateCheckRI = 1
                 End Try
             End Try
         End Try
@@ -776,7 +793,7 @@ Public Class frmRecordDateCheckRI
                     If p_shoShowError = 1 Then
                         MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                     End If
-                    Me.Close()
+                    p_shoCloseDateCheckRI = 1
                 End Try
             End Try
         End Try
@@ -1544,13 +1561,13 @@ Public Class frmRecordDateCheckRI
                     End If
                 Catch ex3 As Exception
                     If p_shoShowError = 1 Then
-                        ' Lock and same-time edit messages are kept silent, but the form is still
-                        ' closed below.
+                        ' Lock and same-time edit messages are kept silent, but the pass is still
+                        ' stopped below.
                         If InStr(UCase(ex3.Message), UCase("could not update; currently locked")) = 0 And InStr(UCase(ex3.Message), UCase("same data at the same time")) = 0 Then
                             MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "    WriteMain sub     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                         End If
                     End If
-                    Me.Close()
+                    p_shoCloseDateCheckRI = 1
                 End Try
             End Try
         End Try
@@ -1558,8 +1575,8 @@ Public Class frmRecordDateCheckRI
     End Sub
     ''' <summary>
     ''' Executes m_strSQL, after OnlineSQL, on the chosen slot, with the same three-attempt pattern
-    ''' as WriteMain. The final message depends on p_shoShowError, and Me.Close is called either
-    ''' way.
+    ''' as WriteMain. The final message depends on p_shoShowError, and p_shoCloseDateCheckRI is set
+    ''' either way.
     ''' </summary>
     Private Sub WriteOnline()
 
@@ -1605,7 +1622,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1640,7 +1657,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1675,7 +1692,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1710,7 +1727,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1745,7 +1762,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1798,7 +1815,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1833,7 +1850,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1868,7 +1885,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1903,7 +1920,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1938,7 +1955,7 @@ Public Class frmRecordDateCheckRI
                             If p_shoShowError = 1 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & "     Please contact support at support@helpdesk.example.", vbOKOnly + vbCritical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckRI = 1
                         End Try
                     End Try
                 End Try
@@ -1950,8 +1967,8 @@ Public Class frmRecordDateCheckRI
         If m_Connection.State = ConnectionState.Open Or m_Connection.State = ConnectionState.Broken Then
             m_Connection.Close()
         End If
-        If m_ConnectionH.State = ConnectionState.Open Or m_Connection.State = ConnectionState.Broken Then
-            m_Connection.Close()
+        If m_ConnectionH.State = ConnectionState.Open Or m_ConnectionH.State = ConnectionState.Broken Then
+            m_ConnectionH.Close()
         End If
         If m_ConnectionDB1.State = ConnectionState.Open Or m_ConnectionDB1.State = ConnectionState.Broken Then
             m_ConnectionDB1.Close()
@@ -1968,20 +1985,20 @@ Public Class frmRecordDateCheckRI
         If m_ConnectionDB5.State = ConnectionState.Open Or m_ConnectionDB5.State = ConnectionState.Broken Then
             m_ConnectionDB5.Close()
         End If
-        If m_ConnectionDB1H.State = ConnectionState.Open Or m_ConnectionDB1.State = ConnectionState.Broken Then
-            m_ConnectionDB1.Close()
+        If m_ConnectionDB1H.State = ConnectionState.Open Or m_ConnectionDB1H.State = ConnectionState.Broken Then
+            m_ConnectionDB1H.Close()
         End If
-        If m_ConnectionDB2H.State = ConnectionState.Open Or m_ConnectionDB2.State = ConnectionState.Broken Then
-            m_ConnectionDB2.Close()
+        If m_ConnectionDB2H.State = ConnectionState.Open Or m_ConnectionDB2H.State = ConnectionState.Broken Then
+            m_ConnectionDB2H.Close()
         End If
-        If m_ConnectionDB3H.State = ConnectionState.Open Or m_ConnectionDB3.State = ConnectionState.Broken Then
-            m_ConnectionDB3.Close()
+        If m_ConnectionDB3H.State = ConnectionState.Open Or m_ConnectionDB3H.State = ConnectionState.Broken Then
+            m_ConnectionDB3H.Close()
         End If
-        If m_ConnectionDB4H.State = ConnectionState.Open Or m_ConnectionDB4.State = ConnectionState.Broken Then
-            m_ConnectionDB4.Close()
+        If m_ConnectionDB4H.State = ConnectionState.Open Or m_ConnectionDB4H.State = ConnectionState.Broken Then
+            m_ConnectionDB4H.Close()
         End If
-        If m_ConnectionDB5H.State = ConnectionState.Open Or m_ConnectionDB5.State = ConnectionState.Broken Then
-            m_ConnectionDB5.Close()
+        If m_ConnectionDB5H.State = ConnectionState.Open Or m_ConnectionDB5H.State = ConnectionState.Broken Then
+            m_ConnectionDB5H.Close()
         End If
         If m_ConnectionW.State = ConnectionState.Open Or m_ConnectionW.State = ConnectionState.Broken Then
             m_ConnectionW.Close()
