@@ -186,6 +186,7 @@ Public Class frmStartUp
                 strOnlineID4 = Trim(m_recSelectW.Rows(0)("OnlineID4").ToString)
                 strOnlineID5 = Trim(m_recSelectW.Rows(0)("OnlineID5").ToString)
             End If
+            Application.DoEvents()
         Loop Until p_strSyncID > "" Or m_shoOnce = 1
 
         Timer1.Enabled = False
@@ -958,9 +959,9 @@ Public Class frmStartUp
         Dim dteSyncTime As Date = Now
         Dim lngTimerCount As Long
         Dim strMessage As String
-        Dim shoRPTimeCount As Short
+        Static shoRPTimeCount As Short
         Dim shoJustOnce As Short
-        Dim dteBeginOnce As Date
+        Static dteBeginOnce As Date
         Dim blnShowSync As Boolean
         Dim strRPSything As String
 
@@ -1156,6 +1157,7 @@ Public Class frmStartUp
             ' The string-to-Date conversion uses the current culture, the same one IsDate checked
             ' it with above.
             Dim dteDranoRen As Date = strRPSything
+            shoRPTimeCount = 0
             ' DateDiff in minutes counts minute boundaries crossed, not elapsed time. RPTime
             ' 10:00:59 against 10:03:00 gives 3 and forces a relog after about two minutes.
             ' 10:00:00 against 10:02:59 gives 2 and does not.
