@@ -355,6 +355,10 @@ Partial Public Class frmSyncOther
                                 m_recSelectW.Clear()
                                 If p_shoNoConnection = 0 Then m_daDataAdapterW.Fill(m_recSelectW)
                             Catch ex As Exception
+                                ' Only a few tables have a second list (RP...1), so its failure on an
+                                ' open connection just skips it. Any other failure ends the pass before
+                                ' the sync markers are deleted, so the rows are sent on a later pass.
+                                If shoType = 1 Or m_ConnectionW.State <> Data.ConnectionState.Open Then Exit Sub
                                 shoFailed = 1
                             End Try
                             If shoFailed = 0 Then
