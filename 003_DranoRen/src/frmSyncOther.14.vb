@@ -124,6 +124,9 @@ Partial Public Class frmSyncOther
 							m_daDataAdapterW.Fill(m_recSelectW)
 						End If
 					Catch ex As Exception
+						If lngFieldC = 1 Or m_ConnectionW.State <> ConnectionState.Open Then
+							Exit Sub
+						End If
 						shoCheckExpense = 1
 					End Try
 
@@ -273,7 +276,7 @@ Partial Public Class frmSyncOther
 							Next
 							strSQLA = strSQLA & " WHERE " & strWhichTableID(lngRecordA) & " = '" & Replace(strID, "'", "''") & "'"
 							If IsDate(strHistoryDate) Then
-								strSQLA = strSQLA & " AND HistoryDate = #" & CDate(strHistoryDate) & "#;"
+								strSQLA = strSQLA & " AND HistoryDate = #" & CDate(strHistoryDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#;"
 							Else
 								strSQLA = strSQLA & " AND HistoryDate IS NULL;"
 							End If
