@@ -406,6 +406,11 @@ Partial Public Class frmSyncOther
             ' The offset is 7 for the 8-character "<> FALSE".
             If lngPOS > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPOS - 1) & "<> 'FALSE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPOS - 7)
         Loop While lngPOS
+        Do
+            lngPOS = FindOutsideQuotes(m_strSQL, "<> TRUE")
+            ' The offset is 6 for the 7-character "<> TRUE".
+            If lngPOS > 0 Then m_strSQL = Strings.Left(m_strSQL, lngPOS - 1) & "<> 'TRUE'" & Strings.Right(m_strSQL, Len(m_strSQL) - lngPOS - 6)
+        Loop While lngPOS
     End Sub
 
 End Class
