@@ -140,6 +140,10 @@ Partial Public Class frmSyncOther
                 ' The same DranoRenA delete is sent through WriteSyncFrom as well as WriteSyncTo.
                 WriteSyncFrom()
                 'Delete from DranoRenMultA.
+                ' The DranoRenMultA and DranoRenMA deletes are built but deliberately not run: an
+                ' account's deletion queues rows there for every user (DraraFen's FrmMenu purge,
+                ' MelvaNex's FrmPreferences), and these deletes, with no WhoFor or Tagged test,
+                ' would remove the other users' rows.
                 strSQL = "DELETE FROM DranoRenMultA"
                 strSQL = strSQL & " WHERE AccountNumber = '" & Replace(strDeleteAcct, "'", "''") & "'"
                 strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
@@ -170,6 +174,7 @@ Partial Public Class frmSyncOther
                         m_shoReviewsRemarks = 1
                     End If
                     WriteSyncTo()
+                Next lngU
                     'Add Tickets for all offline programs for the offline update with a query to delete subtable, DranoRenA, and DranoRenDeleteA for all tags
                     '     for one account numer in an online is a deletion.
                     If m_shoWhichOnline = 6 Then
@@ -190,7 +195,6 @@ Partial Public Class frmSyncOther
                             End If
                         Next shoOnlineUser
                     End If
-                Next lngU
             Next lngDA
             ' Runs only after every account is processed. A failure partway leaves the tagged rows
             ' in place.
