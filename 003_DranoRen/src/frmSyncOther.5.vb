@@ -63,6 +63,8 @@ Partial Public Class frmSyncOther
                 End If
 
                 m_daDataAdapterSyncTo = New OleDbDataAdapter(m_strSQL, m_ConnectionDB5)
+            Else
+                m_daDataAdapterSyncTo = Nothing
             End If
         End If
 
