@@ -327,7 +327,7 @@ Partial Public Class frmSyncOther
                                         If IsDate(strFieldValue(1)) = False Then
                                             strSQL = strSQL & strFieldName(1) & " = " & "NULL"
                                         Else
-                                            strSQL = strSQL & strFieldName(1) & " = '" & "" & CDate(strFieldValue(1)) & "'"
+                                            strSQL = strSQL & strFieldName(1) & " = '" & "" & CDate(strFieldValue(1)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                         End If
                                         shoA = 1
                                     End If
@@ -347,7 +347,7 @@ Partial Public Class frmSyncOther
                                             If IsDate(strFieldValue(lngFields)) = False Then
                                                 strSQL = strSQL & ", " & strFieldName(lngFields) & " = " & "NULL"
                                             Else
-                                                strSQL = strSQL & ", " & strFieldName(lngFields) & " = '" & "" & CDate(strFieldValue(lngFields)) & "'"
+                                                strSQL = strSQL & ", " & strFieldName(lngFields) & " = '" & "" & CDate(strFieldValue(lngFields)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                             End If
                                             shoA = 1
                                         End If
