@@ -273,8 +273,10 @@ Partial Public Class frmSyncRI
             End If
         Catch ex As Exception
             System.Threading.Thread.Sleep(p_shoTimer * 2)
-            ' No connection check is made between attempts here. Each retry uses m_ConnectionW in
-            ' whatever state the failed attempt left it.
+            ' A Closed or Broken m_ConnectionW is reopened before each retry.
+            If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
+                GetConnectionW()
+            End If
             Try
                 m_recSelectW.Clear()
                 If p_shoNoConnection = 0 Then
@@ -282,6 +284,9 @@ Partial Public Class frmSyncRI
                 End If
             Catch exErr As Exception
                 System.Threading.Thread.Sleep(p_shoTimer * 2)
+                If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
+                    GetConnectionW()
+                End If
                 Try
                     m_recSelectW.Clear()
                     If p_shoNoConnection = 0 Then
@@ -324,6 +329,9 @@ Partial Public Class frmSyncRI
             End If
         Catch ex As Exception
             System.Threading.Thread.Sleep(p_shoTimer * 2)
+            If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
+                GetConnectionW()
+            End If
             Try
                 m_recSelectW.Clear()
                 If p_shoNoConnection = 0 Then
@@ -331,6 +339,9 @@ Partial Public Class frmSyncRI
                 End If
             Catch exErr As Exception
                 System.Threading.Thread.Sleep(p_shoTimer * 2)
+                If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
+                    GetConnectionW()
+                End If
                 Try
                     m_recSelectW.Clear()
                     If p_shoNoConnection = 0 Then
