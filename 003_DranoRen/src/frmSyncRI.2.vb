@@ -172,6 +172,13 @@ Partial Public Class frmSyncRI
                                     End If
                                 Catch ex As Exception
                                     m_shoR = 1
+                                    ' Only some tables have the second list (RP...1), so the second read
+                                    ' failing just skips it. A failed first read stops the run and keeps
+                                    ' the queue row.
+                                    If m_shoLoop = 1 Then
+                                        m_shoStartTimer = 1
+                                        Exit Sub
+                                    End If
                                 End Try
 
                                 If m_shoR = 0 Then
@@ -425,7 +432,7 @@ Partial Public Class frmSyncRI
                                             If IsDate(m_strValue(1)) = False Then 'fix for bad dates
                                                 m_strSQL = m_strSQL & m_strField(1) & " = NULL"
                                             Else
-                                                m_strSQL = m_strSQL & m_strField(1) & " = '" & Date.Parse(m_strValue(1)) & "'"
+                                                m_strSQL = m_strSQL & m_strField(1) & " = '" & Date.Parse(m_strValue(1)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                             End If
                                             m_shoP = 1
                                         End If
@@ -452,7 +459,7 @@ Partial Public Class frmSyncRI
                                                 If IsDate(m_strValue(intCount)) = False Then 'fix for bad dates
                                                     m_strSQL = m_strSQL & ", " & m_strField(intCount) & " = NULL"
                                                 Else
-                                                    m_strSQL = m_strSQL & ", " & m_strField(intCount) & " = '" & Date.Parse(m_strValue(intCount)) & "'"
+                                                    m_strSQL = m_strSQL & ", " & m_strField(intCount) & " = '" & Date.Parse(m_strValue(intCount)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                                 End If
                                                 m_shoP = 1
                                             End If
