@@ -417,12 +417,13 @@ Partial Public Class frmSyncRI
                         ' Basic enters this Catch, so it belongs to the exception shown.
                         If InStr(UCase(ex3.Message), UCase("Deadlock")) = 0 Then MsgBox("DranoRen - " & Name & " - Error Line Number: " & m_strErrorLine & "     " & "Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       " & "Please contact support at support@vendor.example.", vbCritical, Nothing)
                     End If
-                    ' After the third failure no exception leaves this method. The caller finds
-                    ' the table cleared, or holding only what the last attempt read. The message
-                    ' is the only sign of failure, and none appears for deadlocks or when
-                    ' p_shoShowError is not 1.
+                    ' After the third failure no exception leaves this method, and no message
+                    ' appears for deadlocks or when p_shoShowError is not 1. The table is left
+                    ' cleared, or holding only what the last attempt read, so p_shoCloseSyncRI is
+                    ' set: SyncRI then stops before it deletes the queue row, and the form closes.
                     m_strWhichRead = ""
                     m_shoReviewsRemarks = 0
+                    p_shoCloseSyncRI = 1
                     Exit Sub
                 End Try
             End Try
