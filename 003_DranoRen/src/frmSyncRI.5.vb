@@ -79,8 +79,8 @@ Partial Public Class frmSyncRI
 			End If
 		Else
 			' When m_shoWhichOnline is 6, the source is the online database whose ID matches
-			' m_strOnlineID. If no ID in slots 1 to 5 matches, m_daDataAdapterSyncTo is not
-			' replaced, so the adapter left by the previous call is used.
+			' m_strOnlineID. If no ID in slots 1 to 5 matches, nothing is read and the table is not
+			' refilled, as WriteSyncTo writes nothing for such an ID.
 			Select Case m_strOnlineID
 				Case p_strOnlineID(1)
 					If m_shoReviewsRemarks = 0 Then
@@ -122,6 +122,10 @@ Partial Public Class frmSyncRI
 						If m_ConnectionDB5H.State = ConnectionState.Closed Or m_ConnectionDB5H.State = ConnectionState.Broken Then GetConnectionDB5H()
 						m_daDataAdapterSyncTo = New OleDbDataAdapter(m_strSQL, m_ConnectionDB5H)
 					End If
+				Case Else
+					m_strWhichRead = ""
+					m_shoReviewsRemarks = 0
+					Exit Sub
 			End Select
 		End If
 
