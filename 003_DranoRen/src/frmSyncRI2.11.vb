@@ -348,7 +348,7 @@ Partial Public Class frmSyncRI2
     End Sub
     Private Sub frmDranoRenRI2_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' The flag is cleared before the connections are closed. This handler closes the main, H,
-        ' W and DB1 to DB5 connections but not DB1H to DB5H.
+        ' W and DB1 to DB5 connections, then DB1H to DB5H through CloseConnections.
         p_shoCloseSyncRI2 = 0
         If m_ConnectionH.State = ConnectionState.Open Or
             m_ConnectionH.State = ConnectionState.Broken Then m_ConnectionH.Close()
@@ -367,6 +367,7 @@ Partial Public Class frmSyncRI2
         If m_ConnectionDB5.State = ConnectionState.Open Or
             m_ConnectionDB5.State = ConnectionState.Broken Then m_ConnectionDB5.Close()
 
+        CloseConnections()
     End Sub
     ''' <summary>
     ''' Each tick closes the form once m_shoStartTimer is 1. Close raises FormClosed, which closes
