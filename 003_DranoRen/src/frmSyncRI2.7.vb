@@ -51,7 +51,7 @@ Partial Public Class frmSyncRI2
             For l_lngK = 0 To m_recSelectA.Rows.Count - 1
                 p_dteSyncRI2 = Now
                 Application.DoEvents()
-                l_strRecordID = Trim(m_recSelectA.Rows(l_lngK).Item("RecordID").ToString)
+                l_strRecordID = Replace(Trim(m_recSelectA.Rows(l_lngK).Item("RecordID").ToString), "'", "''")
                 l_strWhichTable = Trim(m_recSelectA.Rows(l_lngK).Item("WhichTable").ToString)
                 m_strOnlineID = Trim(m_recSelectA.Rows(l_lngK).Item("OnlineID").ToString)
                 l_strWhereField = "RecordID"
@@ -75,8 +75,8 @@ Partial Public Class frmSyncRI2
                 l_strSQL = l_strSQL & " AND Tagged > ''"
                 l_strSQL = l_strSQL & " AND WhoFor = '" & p_strCompanyID & "'"
                 l_strSQL = l_strSQL & " AND RecordID = '" & l_strRecordID & "'"
-                l_strSQL = l_strSQL & " AND WhichTable = '" & l_strWhichTable & "'"
-                l_strSQL = l_strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                l_strSQL = l_strSQL & " AND WhichTable = '" & Replace(l_strWhichTable, "'", "''") & "'"
+                l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                 m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                 m_strSQL = l_strSQL
                 m_strWhichRead = "Check"
@@ -88,8 +88,8 @@ Partial Public Class frmSyncRI2
                     l_strSQL = l_strSQL & " WHERE Tagged = '" & m_strSyncID & "'"
                     l_strSQL = l_strSQL & " AND WhoFor = '" & p_strCompanyID & "'"
                     l_strSQL = l_strSQL & " AND RecordID = '" & l_strRecordID & "'"
-                    l_strSQL = l_strSQL & " AND WhichTable = '" & l_strWhichTable & "'"
-                    l_strSQL = l_strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                    l_strSQL = l_strSQL & " AND WhichTable = '" & Replace(l_strWhichTable, "'", "''") & "'"
+                    l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                     m_strSQL = l_strSQL
                     m_shoReviewsRemarks = 0
@@ -162,7 +162,7 @@ Partial Public Class frmSyncRI2
 
                             l_strSQL = "SELECT " & l_strWhichTable & ".* FROM " & l_strWhichTable
                             l_strSQL = l_strSQL & " WHERE " & l_strWhereField & "  = '" & l_strRecordID & "'"
-                            l_strSQL = l_strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                            l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                             m_strSQL = l_strSQL
                             m_strWhichRead = "SyncACD"
@@ -211,7 +211,7 @@ Partial Public Class frmSyncRI2
                                 If l_shoWhichControl = 1 Then
                                     l_strSQL = "SELECT RecordID FROM " & l_strWhichTable
                                     l_strSQL = l_strSQL & " WHERE " & l_strWhereField & " = '" & l_strRecordID & "'"
-                                    l_strSQL = l_strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                                    l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                                     m_strSQL = l_strSQL
                                     m_strWhichRead = "X"
@@ -225,7 +225,7 @@ Partial Public Class frmSyncRI2
                                         l_strSQL = l_strSQL & l_strWhereField & ", OnlineID"
                                         l_strSQL = l_strSQL & ") VALUES ("
                                         l_strSQL = l_strSQL & "'" & l_strRecordID & "'"
-                                        l_strSQL = l_strSQL & ", '" & m_strOnlineID & "');"
+                                        l_strSQL = l_strSQL & ", '" & Replace(m_strOnlineID, "'", "''") & "');"
                                         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                                         m_strSQL = l_strSQL
                                         If UCase(l_strWhichTable) = UCase("ReviewsRemarks") Then
@@ -247,7 +247,7 @@ Partial Public Class frmSyncRI2
                                     If Not IsDate(l_strFieldValue(1)) Then
                                         l_strSQL = l_strSQL & l_strFieldName(1) & " = NULL"
                                     Else
-                                        l_strSQL = l_strSQL & l_strFieldName(1) & " = '" & CDate(l_strFieldValue(1)) & "'"
+                                        l_strSQL = l_strSQL & l_strFieldName(1) & " = '" & CDate(l_strFieldValue(1)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                     End If
                                     l_shoDate = 1
                                 End If
@@ -269,7 +269,7 @@ Partial Public Class frmSyncRI2
                                         If Not IsDate(l_strFieldValue(l_lngJ)) Then
                                             l_strSQL = l_strSQL & ", " & l_strFieldName(l_lngJ) & " = NULL"
                                         Else
-                                            l_strSQL = l_strSQL & ", " & l_strFieldName(l_lngJ) & " = '" & CDate(l_strFieldValue(l_lngJ)) & "'"
+                                            l_strSQL = l_strSQL & ", " & l_strFieldName(l_lngJ) & " = '" & CDate(l_strFieldValue(l_lngJ)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                         End If
                                         l_shoDate = 1
                                     End If
@@ -279,7 +279,7 @@ Partial Public Class frmSyncRI2
                                 Next l_lngJ
 
                                 l_strSQL = l_strSQL & " WHERE " & l_strWhereField & " = '" & l_strRecordID & "'"
-                                l_strSQL = l_strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                                l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                                 m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                                 m_strSQL = l_strSQL
                                 If UCase(l_strWhichTable) = UCase("ReviewsRemarks") Then
@@ -290,8 +290,8 @@ Partial Public Class frmSyncRI2
                                 If m_shoWhichOnline = 6 Then
                                     l_strSQL = "DELETE FROM " & m_strWhichSync
                                     l_strSQL = l_strSQL & " WHERE RecordID = '" & l_strRecordID & "'"
-                                    l_strSQL = l_strSQL & " AND WhichTable = '" & l_strWhichTable & "'"
-                                    l_strSQL = l_strSQL & " AND OnlineID = '" & m_strOnlineID & "'"
+                                    l_strSQL = l_strSQL & " AND WhichTable = '" & Replace(l_strWhichTable, "'", "''") & "'"
+                                    l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "'"
                                     l_strSQL = l_strSQL & " AND (Tagged = '' OR Tagged IS NULL);"
                                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                                     m_strSQL = l_strSQL
@@ -303,8 +303,8 @@ Partial Public Class frmSyncRI2
                                             l_strSQL = l_strSQL & "RecordID, WhichTable, OnlineID, WhoFor"
                                             l_strSQL = l_strSQL & ") VALUES ("
                                             l_strSQL = l_strSQL & "'" & l_strRecordID & "'"
-                                            l_strSQL = l_strSQL & ", '" & l_strWhichTable & "'"
-                                            l_strSQL = l_strSQL & ", '" & m_strOnlineID & "'"
+                                            l_strSQL = l_strSQL & ", '" & Replace(l_strWhichTable, "'", "''") & "'"
+                                            l_strSQL = l_strSQL & ", '" & Replace(m_strOnlineID, "'", "''") & "'"
                                             l_strSQL = l_strSQL & ", '" & p_strOnlineUsers(l_shoWhichOnline, l_shoOnlineUser) & "'"
                                             l_strSQL = l_strSQL & ");"
                                             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
@@ -324,7 +324,7 @@ Partial Public Class frmSyncRI2
             If m_shoWhichOnline = 6 Then
                 l_strSQL = l_strSQL & ";"
             Else
-                l_strSQL = l_strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
             End If
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
             m_strSQL = l_strSQL
