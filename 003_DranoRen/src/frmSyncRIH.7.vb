@@ -105,6 +105,7 @@ Partial Public Class frmSyncRIH
                     p_dteSyncRIH = Now()
                     Application.DoEvents()
                     Dim shoRead As Short
+                    Dim shoReadError As Short = 0
                     For shoRead = 1 To 2
                         p_dteSyncRIH = Now()
                         Application.DoEvents()
@@ -124,6 +125,8 @@ Partial Public Class frmSyncRIH
                             If p_shoNoConnection = 0 Then m_daDataAdapterW.Fill(m_recSelectW)
                         Catch oExcept As Exception
                             shoErrorLine = 1 'Error Encountered
+                            'RP<Table>1 Exists Only For Some Tables, So Only RP<Table> Must Read
+                            If shoRead = 1 Then shoReadError = 1
                         End Try
                         If shoErrorLine = 0 Then
                             If shoRead = 2 Then
@@ -229,7 +232,7 @@ Partial Public Class frmSyncRIH
                                     If Not IsDate(strFieldValue(1)) Then
                                         strSQL = strSQL & strField(1) & " = NULL"
                                     Else
-                                        strSQL = strSQL & strField(1) & " = '" & CDate(strFieldValue(1)) & "'"
+                                        strSQL = strSQL & strField(1) & " = '" & CDate(strFieldValue(1)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                     End If
                                     shoPassTest = 1
                                 End If
@@ -249,7 +252,7 @@ Partial Public Class frmSyncRIH
                                         If Not IsDate(strFieldValue(lngA)) Then
                                             strSQL = strSQL & ", " & strField(lngA) & " = NULL"
                                         Else
-                                            strSQL = strSQL & ", " & strField(lngA) & " = '" & CDate(strFieldValue(lngA)) & "'"
+                                            strSQL = strSQL & ", " & strField(lngA) & " = '" & CDate(strFieldValue(lngA)).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                                         End If
                                         shoPassTest = 1
                                     End If
@@ -301,6 +304,19 @@ Partial Public Class frmSyncRIH
                             End If
                         End If
                     Next shoRead
+                    If shoReadError = 1 Then
+                        'Clear Tag So Update Log Can Be Made Again
+                        strSQL = "UPDATE " & m_strWhichSync & " SET Tagged = ''"
+                        strSQL = strSQL & " WHERE Tagged = '" & m_strSyncID & "'"
+                        strSQL = strSQL & " AND WhoFor = '" & p_strCompanyID & "'"
+                        strSQL = strSQL & " AND RecordID = '" & strRecordID & "'"
+                        strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
+                        strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                        m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
+                        m_strSQL = strSQL
+                        m_shoReviewsRemarks = 0
+                        WriteSyncFrom()
+                    End If
                 End If
             Next lngC
 
