@@ -32,6 +32,7 @@ Public Class frmShutDown
             m_Connection3.State = ConnectionState.Broken Then
             GetConnection3()
         End If
+        If m_Connection3.State <> ConnectionState.Open Then Exit Sub
 
         m_daDataAdapter = New OleDbDataAdapter(strSelect1, m_Connection3)
         m_recSelect1.Clear()
@@ -46,6 +47,7 @@ Public Class frmShutDown
 
         ' This blocks until compaction is done, then saves the elapsed seconds.
         ShutDownCounter()
+        If m_Connection3.State <> ConnectionState.Open Then Exit Sub
 
         Do
             If p_shoError1 = 1 Then
@@ -93,6 +95,7 @@ Public Class frmShutDown
             Label7.Visible = True
         End If
 
+        Me.Refresh()
         System.Threading.Thread.Sleep(3000)
         Me.Close()
 
@@ -130,6 +133,7 @@ Public Class frmShutDown
             m_Connection3.State = ConnectionState.Broken Then
             GetConnection3()
         End If
+        If m_Connection3.State <> ConnectionState.Open Then Exit Sub
 
         m_command3.CommandText = strUpdate
         m_command3.Parameters.Clear()
@@ -227,5 +231,9 @@ GetConnection3_Error:
 
     Private Sub frmShutDown_Load(sender As Object, e As EventArgs) Handles Me.Load
 
+    End Sub
+
+    Private Sub frmShutDown_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        m_Connection3.Close()
     End Sub
 End Class
