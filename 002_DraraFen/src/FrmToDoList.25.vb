@@ -153,6 +153,7 @@ Partial Public Class FrmToDoList
                         For i5 = 0 To CInt(m_recSelectR.Rows.Count - 1)
                             strDate = Trim(m_recSelectR.Rows(i5).Item("PaymentDate").ToString)
                             unbPayments1 = Trim(m_recSelectR.Rows(i5).Item("Payment").ToString)
+                            If unbPayments1 = "" Then unbPayments1 = "0"
                             j5 = 0
                             datval1 = CDate(strDate)
                             If datval1 > datval2 Then j5 = 1
