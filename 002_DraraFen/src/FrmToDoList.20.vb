@@ -7,8 +7,8 @@ Partial Public Class FrmToDoList
     ''' <summary>
     ''' Runs m_strSQL against one database, chosen by m_shoUseDatabase or else p_shoDataBase. It
     ''' tries up to three times, pausing between attempts and reopening the connection if it is
-    ''' closed or broken. After the third failure it shows a critical message and returns without
-    ''' resetting the target.
+    ''' closed or broken. After the third failure it shows a critical message, resets the target
+    ''' and returns.
     ''' </summary>
     Private Sub WriteData()
         '*********************************************************
@@ -46,6 +46,7 @@ Partial Public Class FrmToDoList
                         ' pass them to support.
                         MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbNewLine & _
                                "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                        m_shoUseDatabase = Nothing
                         Exit Sub
                     End Try
                 End Try
@@ -75,6 +76,7 @@ Partial Public Class FrmToDoList
                             Catch ex2 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbNewLine & _
                                        "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_shoUseDatabase = Nothing
                                 Exit Sub
                             End Try
                         End Try
@@ -97,6 +99,7 @@ Partial Public Class FrmToDoList
                             Catch ex2 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbNewLine & _
                                        "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_shoUseDatabase = Nothing
                                 Exit Sub
                             End Try
                         End Try
@@ -119,6 +122,7 @@ Partial Public Class FrmToDoList
                             Catch ex2 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbNewLine & _
                                        "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_shoUseDatabase = Nothing
                                 Exit Sub
                             End Try
                         End Try
@@ -141,6 +145,7 @@ Partial Public Class FrmToDoList
                             Catch ex2 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbNewLine & _
                                        "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_shoUseDatabase = Nothing
                                 Exit Sub
                             End Try
                         End Try
@@ -163,6 +168,7 @@ Partial Public Class FrmToDoList
                             Catch ex2 As Exception
                                 MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbNewLine & _
                                        "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                                m_shoUseDatabase = Nothing
                                 Exit Sub
                             End Try
                         End Try
