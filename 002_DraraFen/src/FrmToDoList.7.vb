@@ -661,6 +661,10 @@ Partial Public Class FrmToDoList
                                         m_strSQL = strSQL
                                         WriteData()
 
+                                        m_strHeaderName = "'rpsresetmain'"
+                                        GetLetterHeader()
+                                        ExitPrint()
+
                                         GoTo ExitIt
 
                                     End Try
