@@ -214,4 +214,15 @@ Public Class DraraFenToDoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Queues_fill_when_the_expiring_day_counts_are_not_set()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            SeedQueues(d)
+            d.Sql(DraraFenFixture.Main, "UPDATE PreferencesOther SET ExpiringSOL = NULL, ExpiringAgreement = NULL")
+            Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+            Assert.Matches("Contract Debtor .*#A1 ", Assert.Single(Queue(f, "cmdContractsOut", "lstContractsOut")))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
