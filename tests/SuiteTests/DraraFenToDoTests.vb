@@ -225,4 +225,16 @@ Public Class DraraFenToDoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Payment_history_lists_a_payment_of_an_account_without_saved_payments()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.Main, "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, Casenumber, AwardDate, WhoAssigned, Judgment, OnlineID) VALUES ('A1', 'Jo Smith', 'C-1', '" & Today.AddDays(-20).ToShortDateString() & "', 'TESTER', 1, '" & C & "');" &
+                "INSERT INTO Payment1 (AccountNumber, LastDate2, LastPayment2, LastDate3, OnlineID) VALUES ('A1', '" & Day(-3) & "', 50, '" & Day(-20) & "', '" & C & "')")
+            Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+            f.cmdShowPayments.PerformClick()
+            Assert.Matches("\$50\.00 .*Jo Smith +#A1$", Assert.Single(f.lstHistory.Items.Cast(Of String)))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
