@@ -237,4 +237,18 @@ Public Class DraraFenToDoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Print_regular_paper_prints_the_letter_of_an_account_without_a_second_payment()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO Judgment (AccountNumber, JD_Agreement_Name, WhoAssigned, Judgment, DebtPool, OnlineID) VALUES ('A1', 'Jo Smith', 'TESTER', 1, '', '" & C & "');" &
+                "INSERT INTO Payment1 (AccountNumber, CurrentBalance, OnlineID) VALUES ('A1', 300, '" & C & "');" &
+                "INSERT INTO PreferencesJudgments (OnlineID, Path1_J, CopiesJ1) VALUES ('" & C & "', 'C:\DraraFen\Reports\JLetter1.rpt', '2');" &
+                "INSERT INTO DebtorLetters (AccountNumber, IDNumber, Letter1, OnlineID) VALUES ('A1', 'D1', 1, '" & C & "');" &
+                "INSERT INTO LetterTable (AccountNumber, IDNumber, Type, LetterNumber, PrintDate, MailingName, OnlineID) VALUES ('A1', 'D1', 'J', '1', '" & Today.ToShortDateString() & "', 'Jo Smith', '" & C & "')")
+            Print(s, "cmdPrintRegularPaper")
+            Assert.Contains(" PrintToPrinter report=C:\DraraFen\Reports\JLetter1.rpt copies=2 ", Printed())
+            Assert.StartsWith("1 letter(s) sent to printer.", s.Messages(1))
+        End Using
+    End Sub
+
 End Class
