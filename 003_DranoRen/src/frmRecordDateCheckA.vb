@@ -1577,7 +1577,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1609,7 +1609,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1641,7 +1641,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1673,7 +1673,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1705,7 +1705,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1755,7 +1755,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1787,7 +1787,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1819,7 +1819,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1851,7 +1851,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
@@ -1883,7 +1883,7 @@ SkipIt:
                             "    " & excp3.StackTrace & "    " & excp3.Source & "    " & vbCrLf & "       m_strSQL = " & m_strSQL & _
                             "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Me.Close()
+                            p_shoCloseDateCheckA = 1
                         End Try
                     End Try
                 End Try
