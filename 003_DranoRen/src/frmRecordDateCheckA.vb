@@ -509,8 +509,9 @@ Public Class frmRecordDateCheckA
 
                                     ' The queue row goes to DranoRenRI in the online database for
                                     ' m_shoDataBase, not the local one. The table name is used
-                                    ' exactly as read from RPTablesLocal.
-                                    If shoCheck = 1 Then
+                                    ' exactly as read from RPTablesLocal. A local read that failed
+                                    ' three times set p_shoCloseDateCheckA and queues nothing.
+                                    If shoCheck = 1 And p_shoCloseDateCheckA = 0 Then
                                         Application.DoEvents()
                                         strSQLLook = "INSERT INTO DranoRenRI ("
                                         strSQLLook += "RecordID, OnlineID, WhoFor, WhichTable"
