@@ -186,6 +186,7 @@ Public Class frmRecordDateCheckA
             Application.DoEvents()
 
             strTempDate = Trim(shoDB)
+            Dim shoDateRead As Short = 0
             Try
                 Application.DoEvents()
 
@@ -206,6 +207,7 @@ Public Class frmRecordDateCheckA
                 m_daDataAdapterMain = New OleDbDataAdapter(m_strSQL, m_Connection)
                 m_recSelectMain.Clear()
                 m_daDataAdapterMain.Fill(m_recSelectMain)
+                shoDateRead = 1
 
                 ' Any failure in this read lands in the catch below, whether from a missing
                 ' DBnDate column or an empty ProgramSettings table.
@@ -226,6 +228,13 @@ Public Class frmRecordDateCheckA
 
             Catch ex As Exception
 
+                ' A database whose last-check date could not be read is checked when it has an
+                ' online ID.
+                If p_strOnlineID(shoDB) <> "" Then shoDBCheck(shoDB) = 1
+
+                ' Only a failed read is taken to mean the column is missing.
+                If shoDateRead = 1 Then Exit Try
+
                 ' Adds the column for this database number, e.g. DB3Date for shoDB = 3, typed as a
                 ' date/time.
                 strSQLLook = "ALTER TABLE ProgramSettings ADD COLUMN DB" & strTempDate & "Date Datetime;"
@@ -238,10 +247,6 @@ Public Class frmRecordDateCheckA
                 ' Seeds every ProgramSettings row with the earliest date, so the new column reads
                 ' as never checked.
                 strSQLLook = "UPDATE ProgramSettings SET DB" & strTempDate & "Date = '1/1/1900';"
-
-                ' A database whose last-check date could not be read is checked when it has an
-                ' online ID.
-                If p_strOnlineID(shoDB) <> "" Then shoDBCheck(shoDB) = 1
 
                 m_strSQL = strSQLLook
                 m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber
