@@ -321,14 +321,17 @@ Public Class frmRecordDateCheckA
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                 GetConnectionW()
             End If
-            If m_ConnectionW.State <> ConnectionState.Open Then
+            m_daDataAdapterW = New OleDbDataAdapter(strSQLLook, m_ConnectionW)
+            m_recSelectW.Clear()
+            ' A list that cannot be read, also when the W database did not open, ends the run
+            ' without marking it done, as nothing was checked.
+            Try
+                m_daDataAdapterW.Fill(m_recSelectW)
+            Catch exW As Exception
                 p_shoRecordCheckRunningA = 0
                 m_shoStartTimer = 1
                 Exit Sub
-            End If
-            m_daDataAdapterW = New OleDbDataAdapter(strSQLLook, m_ConnectionW)
-            m_recSelectW.Clear()
-            m_daDataAdapterW.Fill(m_recSelectW)
+            End Try
 
             shoNumberTables = m_recSelectW.Rows.Count
 
@@ -696,8 +699,8 @@ SkipIt:
     End Sub
 
     ''' <summary>
-    ''' Makes a single attempt, with no wait and no p_shoNoConnection check. A failure sets the
-    ''' close and done flags, which the stop checks in CheckRecordDatesA then see.
+    ''' Makes a single attempt, with no wait and no p_shoNoConnection check. A failure shows a
+    ''' message and sets the close flag; the list read that follows then ends the run.
     ''' </summary>
     Private Sub GetConnectionW()
 
@@ -711,7 +714,6 @@ SkipIt:
         Catch Excep As Exception
             MsgBox("There is an error connecting to the W database in the RecordDateCheck routine in DranoRen program")
             p_shoCloseDateCheckA = 1
-            p_shoRecordDateCheckDoneA = 1
         End Try
     End Sub
 
