@@ -2012,6 +2012,7 @@ Public Class frmRecordDateCheckRI
     Private Sub TimerCheck4ShutDown_Tick(sender As Object, e As EventArgs) Handles TimerCheck4ShutDown.Tick
         If m_shoStartTimer = 1 Then
             p_shoRecordCheckRunningRI = 0
+            CloseConnections()
             Me.Close()
         End If
     End Sub
