@@ -147,7 +147,7 @@ Public Class frmRecordDateCheckRI
 
         Dim shoX As Short
         Dim shoY As Short
-        Dim shoZ As Short
+        Dim shoZ As Integer
         Dim shoW As Integer
         Dim dteOnlineDateStamp As Date
         Dim dteLocalDateStamp As Date
