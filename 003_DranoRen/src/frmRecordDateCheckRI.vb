@@ -247,9 +247,10 @@ Public Class frmRecordDateCheckRI
                 End If
             Catch ex As Exception
                 ' Any failure in the Try lands here, not only a missing column. The slot is forced
-                ' active. Only when the read itself failed, taken to mean DB<n>Date is missing, does
-                ' the ALTER add it as Datetime and the UPDATE seed 1/1/1900.
-                shoActive(shoX) = 1
+                ' active when it has an online ID. Only when the read itself failed, taken to mean
+                ' DB<n>Date is missing, does the ALTER add it as Datetime and the UPDATE seed
+                ' 1/1/1900.
+                If p_strOnlineID(shoX) <> "" Then shoActive(shoX) = 1
                 If shoDateRead = 0 Then
                     strSQL = "ALTER TABLE ProgramSettings ADD COLUMN DB" & strSection & "Date Datetime;"
                     m_strSQL = strSQL
