@@ -804,8 +804,8 @@ Public Class frmRecordDateCheckRI
     ''' <summary>
     ''' Runs m_strSQL, after OnlineSQL, on slot m_shoUseDatabase, or on m_shoDataBase when that is
     ''' 0. It does not test p_shoNoConnection. Retries reconnect only when the connection is Closed
-    ''' or Broken. The third failure always shows a message, whatever p_shoShowError holds, and does
-    ''' not close the form. The caller then works with whatever the target table holds.
+    ''' or Broken. The third failure always shows a message, whatever p_shoShowError holds, and sets
+    ''' p_shoCloseDateCheckRI, so the pass stops at its next check and no slot is marked as checked.
     ''' </summary>
     Private Sub ReadOnline()
 
@@ -926,6 +926,7 @@ Public Class frmRecordDateCheckRI
                     End Select
                 Catch ex3 As Exception
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", vbOKOnly + vbCritical)
+                    p_shoCloseDateCheckRI = 1
                 End Try
             End Try
         End Try
@@ -1058,6 +1059,7 @@ Public Class frmRecordDateCheckRI
                     End Select
                 Catch ex3 As Exception
                     MsgBox("DraraFen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", vbOKOnly + vbCritical)
+                    p_shoCloseDateCheckRI = 1
                 End Try
             End Try
         End Try
