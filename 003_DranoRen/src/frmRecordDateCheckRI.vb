@@ -321,16 +321,18 @@ Public Class frmRecordDateCheckRI
                 If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
                     GetConnectionW()
                 End If
-                If m_ConnectionW.State <> ConnectionState.Open Then
+                ' Set up the dataadapter to run the SQL against the DB
+                m_daDataAdapterW = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionW)
+                ' Fill the rs with a filtered DB dump. A list that cannot be read, also when the W
+                ' database did not open, ends the pass without marking it done.
+                m_recSelectW.Clear()
+                Try
+                    m_daDataAdapterW.Fill(m_recSelectW)
+                Catch exW As Exception
                     p_shoRecordCheckRunningRI = 0
                     m_shoStartTimer = 1
                     Exit Sub
-                End If
-                ' Set up the dataadapter to run the SQL against the DB
-                m_daDataAdapterW = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionW)
-                ' Fill the rs with a filtered DB dump
-                m_recSelectW.Clear()
-                m_daDataAdapterW.Fill(m_recSelectW)
+                End Try
                 shoRecordCount = m_recSelectW.Rows.Count
                 If m_recSelectW.Rows.Count > 0 Then
                     For shoX = 0 To m_recSelectW.Rows.Count - 1
@@ -686,7 +688,7 @@ Public Class frmRecordDateCheckRI
     End Sub
     ''' <summary>
     ''' Makes one attempt and neither checks nor sets p_shoNoConnection. A failure marks this check
-    ''' closed and done instead.
+    ''' closed instead, and the list read that follows ends the pass.
     ''' </summary>
     Private Sub GetConnectionW()
 
@@ -702,7 +704,6 @@ Public Class frmRecordDateCheckRI
         Catch ex As Exception
             MsgBox("There is an error connecting to the W database in the RecordDateCheck routine in DranoRen program")
             p_shoCloseDateCheckRI = 1
-            p_shoRecordDateCheckDoneRI = 1
         End Try
 
     End Sub
