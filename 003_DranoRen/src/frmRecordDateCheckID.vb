@@ -101,7 +101,7 @@ Public Class frmRecordDateCheckID
         Dim shoTable As Short
         Dim dteToday As Date
         Dim dteCheck As Date
-        Dim shoCountRecords As Short
+        Dim shoCountRecords As Integer
         Dim shoMainCountRecords As Short
         Dim shoNumberDatabases As Short
         Dim strDateCheck As String
@@ -149,6 +149,7 @@ Public Class frmRecordDateCheckID
         For i = 1 To 5
             Application.DoEvents()
             strDBSelect = Trim(i)
+            Dim shoDateRead As Short = 0
 
             Try
                 Application.DoEvents()
@@ -166,6 +167,7 @@ Public Class frmRecordDateCheckID
                 m_recSelectMain.Clear()
 
                 m_daDataAdapterMain.Fill(m_recSelectMain)
+                shoDateRead = 1
 
                 ' Rows(0) needs at least one settings row. An empty table, a missing DBnDate
                 ' column, or text that CDate cannot read all raise here and go to the Catch below.
@@ -185,22 +187,25 @@ Public Class frmRecordDateCheckID
                 End If
 
             Catch exRC As Exception
+                ' The database is forced to run in this pass, whatever the Try had decided.
+                shoExecuteDB(i) = 1
+
+                ' Any error in the Try lands here, not only a missing column. Only a failed read
+                ' is taken to mean the column is missing.
+                If shoDateRead = 1 Then Exit Try
+
                 '    Add column for database date
                 strSQL = "ALTER TABLE ProgramSettings" &
                          " ADD COLUMN DB" & strDBSelect & "Date Datetime;"
 
-                ' Any error in the Try lands here, not only a missing column. The ALTER adds
-                ' DBnDate. If the column already exists, the ALTER fails inside WriteMain and
-                ' takes its retry and error path, which ends by closing the form. The UPDATE that
-                ' follows writes the fallback date into every settings row.
+                ' The ALTER adds DBnDate. The UPDATE that follows writes the fallback date into
+                ' every settings row.
                 m_strSQL = strSQL
                 m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
                 WriteMain()
 
                 ' Update Program Settings
                 strSQL = "UPDATE ProgramSettings SET DB" & strDBSelect & "Date = '1/1/1900';"
-                ' The database is forced to run in this pass, whatever the Try had decided.
-                shoExecuteDB(i) = 1
 
                 m_strSQL = strSQL
                 m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -267,13 +272,20 @@ Public Class frmRecordDateCheckID
                 strSQL = strSQL &
                          " AND WhichFieldSync = '" & strField & "';"
 
-                ' GetConnectionW tries once. On failure it shows a message and sets the close and
-                ' done flags, which the stop checks inside the database loop then act on.
+                ' GetConnectionW tries once. On failure it shows a message and sets the close flag.
+                ' A list that cannot be read, also when the W database did not open, ends the run
+                ' here without marking it done, as nothing was checked.
                 If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
                 m_daDataAdapterW = New OleDb.OleDbDataAdapter(strSQL, m_ConnectionW)
                 m_recSelectW.Clear()
 
-                m_daDataAdapterW.Fill(m_recSelectW)
+                Try
+                    m_daDataAdapterW.Fill(m_recSelectW)
+                Catch exListW As Exception
+                    p_shoRecordCheckRunningID = 0
+                    m_shoStartTimer = 1
+                    Exit Sub
+                End Try
 
                 shoListCount = m_recSelectW.Rows.Count
 
@@ -301,6 +313,7 @@ Public Class frmRecordDateCheckID
                         ' The online read and write routines pick their DBn connection from this
                         ' value whenever m_shoUseDatabase is 0.
                         m_shoDataBase = shoDB
+                        m_shoUseDatabase = 0
 
                         ' Loop through the number of databases
                         If shoExecuteDB(shoDB) = 1 Then
@@ -513,6 +526,14 @@ Public Class frmRecordDateCheckID
 
             Next j ' Done cycling through selection fields
 
+            ' A read or write that failed three times set p_shoCloseDateCheckID, so the databases
+            ' are not marked as checked.
+            If p_shoNeedRestart = 1 Or p_shoReLog = 1 Or p_shoInternetDown = 1 Or p_shoCloseDateCheckID = 1 Or p_shoNormalClose = 1 Then
+                p_shoRecordCheckRunningID = 0
+                m_shoStartTimer = 1
+                Exit Sub
+            End If
+
             ' After all databases have been looped through, update program settings
             If p_shoRecordDateCheckDoneRI = 1 And p_shoRecordDateCheckDoneA = 1 Then
                 ' The dates are stored only when the RI and A checks have also reported done
@@ -638,7 +659,7 @@ Public Class frmRecordDateCheckID
 
     ''' <summary>
     ''' Opens the W connection once, with no retry and no check of p_shoNoConnection. A failure sets
-    ''' the close and done flags for this check but does not set p_shoNoConnection.
+    ''' the close flag for this check but does not set p_shoNoConnection.
     ''' </summary>
     Private Sub GetConnectionW()
 
@@ -649,15 +670,14 @@ Public Class frmRecordDateCheckID
         Catch exErrorW As Exception
             MsgBox("There is an error connecting to the W database in the RecordDateCheck routine in DranoRen program")
             p_shoCloseDateCheckID = 1
-            p_shoRecordDateCheckDoneID = 1
         End Try
 
     End Sub
     ''' <summary>
     ''' Fills m_recSelectMain from the main connection using m_strSQL, with up to three attempts and
     ''' 2 × p_shoTimer milliseconds between them. The table is cleared before each attempt, so a
-    ''' failed fill leaves no partial rows. After the third failure the form is closed, and the
-    ''' message shows only when p_shoShowError is 1.
+    ''' failed fill leaves no partial rows. After the third failure p_shoCloseDateCheckID is set,
+    ''' which stops the check, and the message shows only when p_shoShowError is 1.
     ''' </summary>
     Private Sub ReadMain()
 
@@ -696,7 +716,7 @@ Public Class frmRecordDateCheckID
                                "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                     End If
 
-                    Me.Close()
+                    p_shoCloseDateCheckID = 1
                 End Try
             End Try
         End Try
@@ -737,15 +757,15 @@ Public Class frmRecordDateCheckID
                                "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                     End If
 
-                    Me.Close()
+                    p_shoCloseDateCheckID = 1
                 End Try
             End Try
         End Try
     End Sub
     ''' <summary>
     ''' Fills m_recSelectR when m_strWhichRead is "R", otherwise m_recSelect, from the online
-    ''' database given by m_shoUseDatabase. Unlike ReadMain, the table is not cleared between
-    ''' attempts. The last failure shows its message whatever p_shoShowError holds, and it does not
+    ''' database given by m_shoUseDatabase. Like ReadMain, the table is cleared before each
+    ''' attempt. The last failure shows its message whatever p_shoShowError holds, and it does not
     ''' close the form.
     ''' </summary>
     Private Sub ReadOnline()
@@ -1432,8 +1452,8 @@ Public Class frmRecordDateCheckID
                 Catch exErrorTwo As Exception
 
                     If p_shoShowError = 1 Then
-                        ' Lock and concurrent-edit errors only skip the message; the form is still
-                        ' closed below.
+                        ' Lock and concurrent-edit errors only skip the message; the check is still
+                        ' stopped below.
                         If InStr(UCase(exErrorTwo.Message), UCase("could not update; currently locked"), CompareMethod.Binary) = 0 And InStr(UCase(exErrorTwo.Message), UCase("same data at the same time"), CompareMethod.Binary) = 0 Then
                             MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine &
                            "    WriteMain sub     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & exErrorTwo.Message & "    " &
@@ -1442,7 +1462,7 @@ Public Class frmRecordDateCheckID
                            "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                         End If
                     End If
-                    Me.Close()
+                    p_shoCloseDateCheckID = 1
 
                 End Try
             End Try
@@ -1456,9 +1476,9 @@ Public Class frmRecordDateCheckID
 
         If p_shoNoConnection = 1 Then Exit Sub
 
-        ' The writes leave m_shoUseDatabase set after they run. It goes back to 0 only when
-        ' ReadOnline or ReadOnlineH next finishes, and until then every read and write keeps using
-        ' this database number.
+        ' The writes leave m_shoUseDatabase set after they run. It goes back to 0 when ReadOnline
+        ' or ReadOnlineH next finishes, or when the check moves on to the next database, and until
+        ' then every read and write keeps using this database number.
         If m_shoUseDatabase = 0 Then m_shoUseDatabase = m_shoDataBase
 
         OnlineSQL()
