@@ -1514,7 +1514,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1549,7 +1549,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1585,7 +1585,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1620,7 +1620,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1656,7 +1656,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1705,7 +1705,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1740,7 +1740,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1776,7 +1776,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1811,7 +1811,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
@@ -1847,7 +1847,7 @@ Public Class frmRecordDateCheckID
                                 "       m_strSQL = " & m_strSQL &
                                 "     Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                             End If
-                            Close()
+                            p_shoCloseDateCheckID = 1
                         End Try
                     End Try
                 End Try
