@@ -481,7 +481,9 @@ Public Class frmRecordDateCheckID
                                         End If
 
                                         Application.DoEvents()
-                                        If shoMainCountRecords = 1 Then
+                                        ' A local read that failed three times set
+                                        ' p_shoCloseDateCheckID and queues nothing.
+                                        If shoMainCountRecords = 1 And p_shoCloseDateCheckID = 0 Then
 
                                             Application.DoEvents()
 
