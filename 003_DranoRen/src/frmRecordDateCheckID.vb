@@ -767,8 +767,9 @@ Public Class frmRecordDateCheckID
     ''' <summary>
     ''' Fills m_recSelectR when m_strWhichRead is "R", otherwise m_recSelect, from the online
     ''' database given by m_shoUseDatabase. Like ReadMain, the table is cleared before each
-    ''' attempt. The last failure shows its message whatever p_shoShowError holds, and it does not
-    ''' close the form.
+    ''' attempt. The last failure shows its message whatever p_shoShowError holds, and sets
+    ''' p_shoCloseDateCheckID, so the check stops at its next test and no database is marked as
+    ''' checked.
     ''' </summary>
     Private Sub ReadOnline()
 
@@ -873,6 +874,7 @@ Public Class frmRecordDateCheckID
                            exErrorTwo.StackTrace & "    " & exErrorTwo.Source & "    " & vbNewLine &
                            "    m_strSQL = " & m_strSQL &
                            "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                    p_shoCloseDateCheckID = 1
                 End Try
             End Try
         End Try
@@ -981,6 +983,7 @@ Public Class frmRecordDateCheckID
                            exErrorTwo.StackTrace & "    " & exErrorTwo.Source & "    " & vbNewLine &
                            "    m_strSQL = " & m_strSQL &
                            "       Please contact support at support@helpdesk.example. Send error message and what you were doing at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                    p_shoCloseDateCheckID = 1
                 End Try
             End Try
         End Try
