@@ -1892,6 +1892,7 @@ Public Class frmRecordDateCheckID
     Private Sub TimerCheck4ShutDown_Tick(sender As Object, e As EventArgs) Handles TimerCheck4ShutDown.Tick
         If m_shoStartTimer = 1 Then
             p_shoRecordCheckRunningID = 0
+            CloseConnections()
             Me.Close()
         End If
     End Sub
