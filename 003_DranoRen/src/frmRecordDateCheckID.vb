@@ -187,8 +187,9 @@ Public Class frmRecordDateCheckID
                 End If
 
             Catch exRC As Exception
-                ' The database is forced to run in this pass, whatever the Try had decided.
-                shoExecuteDB(i) = 1
+                ' A database with an online ID is forced to run in this pass, whatever the Try had
+                ' decided.
+                If p_strOnlineID(i) <> "" Then shoExecuteDB(i) = 1
 
                 ' Any error in the Try lands here, not only a missing column. Only a failed read
                 ' is taken to mean the column is missing.
