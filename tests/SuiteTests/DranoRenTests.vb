@@ -349,3 +349,46 @@ Public Class DranoRenWipeUpTests
         Assert.Equal("1|Bars|Secret9|Yes|1|1", r.Q(DranoRenRun.Online, "SELECT AutoNumber, UserName, UserPassword, LoggedIn, AdminGen + 0, PrefGen + 0 FROM Users;"))
     End Sub
 End Class
+
+''' <summary>
+''' Issue 45: the first daily check after an upgrade, while ProgramSettings still lacks DB2Date (slot 2
+''' has no online ID). The column is added and slot 2 stays off, so its empty connection does not trip
+''' internet-down and end the program; slot 1's check is done.
+''' </summary>
+Public Class FirstCheckRun
+    Inherits DranoRenRun
+    Public CheckDone As Boolean, Running As Boolean, DB2Date As String
+
+    Public Sub New()
+        Try
+            Configure(Iso(Today.AddDays(-1)), 0)
+            Q(Main, "ALTER TABLE ProgramSettings DROP COLUMN DB2Date;")
+            Start()
+            CheckDone = WaitFor(Function() Q(Main, "SELECT substr(DB1Date, 1, 10) FROM ProgramSettings;") = Today.ToString("yyyy-MM-dd"), 40)
+            Running = Not Proc.HasExited
+            DB2Date = Q(Main, "SELECT substr(DB2Date, 1, 10) FROM ProgramSettings;")
+            Q(W, "UPDATE SyncIDTable SET SyncID = '';")
+            WaitForEnd()
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+End Class
+
+<Collection("DranoRen, RPShutDown")>
+Public Class DranoRenFirstCheckTests
+    Implements IClassFixture(Of FirstCheckRun)
+    Private ReadOnly r As FirstCheckRun
+
+    Public Sub New(run As FirstCheckRun)
+        r = run
+    End Sub
+
+    <Fact>
+    Public Sub FirstCheckAddsMissingDateColumnAndLeavesSlotWithoutOnlineIDOff()
+        Assert.True(r.CheckDone, "DB1Date was not set to today within 40 s")
+        Assert.True(r.Running, "DranoRen ended during the check")
+        Assert.Equal("1900-01-01", r.DB2Date)
+    End Sub
+End Class
