@@ -221,6 +221,10 @@ Partial Public Class frmSyncOther
                                     m_daDataAdapterW.Fill(m_recSelectW)
                                 End If
                             Catch ex As Exception
+                                ' Only a few tables have a second list (RP...1), so its failure on an
+                                ' open connection just skips it. Any other failure ends the pass before
+                                ' the sync markers are deleted, so the rows are sent on a later pass.
+                                If shoOtherTry = 1 Or m_ConnectionW.State <> ConnectionState.Open Then Exit Sub
                                 shoTableFound = 1
                             End Try
                             If shoTableFound = 0 Then
