@@ -438,7 +438,7 @@ Partial Public Class frmSyncOther
                                         If IsDate(arrValues(1)) = False Then
                                             strSQL = strSQL & arrFields(1) & " = NULL"
                                         Else
-                                            strSQL = strSQL & arrFields(1) & " = '" & CDate(arrValues(1)) & "'"
+                                            strSQL = strSQL & arrFields(1) & " = '" & CDate(arrValues(1)).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
                                         End If
                                         shoT = 1
                                     End If
@@ -455,7 +455,7 @@ Partial Public Class frmSyncOther
                                             If IsDate(arrValues(lngX)) = False Then
                                                 strSQL = strSQL & ", " & arrFields(lngX) & " = NULL"
                                             Else
-                                                strSQL = strSQL & ", " & arrFields(lngX) & " = '" & CDate(arrValues(lngX)) & "'"
+                                                strSQL = strSQL & ", " & arrFields(lngX) & " = '" & CDate(arrValues(lngX)).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
                                             End If
                                             shoT = 1
                                         End If
