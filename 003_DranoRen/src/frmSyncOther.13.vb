@@ -315,7 +315,7 @@ Partial Public Class frmSyncOther
                                 If Not IsDate(strFieldArray(1)) Then
                                     strSQL = strSQL & "NULL"
                                 Else
-                                    strSQL = strSQL & "'" & CDate(strFieldArray(1)) & "'"
+                                    strSQL = strSQL & "'" & CDate(strFieldArray(1)).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
                                 End If
                                 shoInsert = 1
                             End If
@@ -333,7 +333,7 @@ Partial Public Class frmSyncOther
                                     If Not IsDate(strFieldArray(c)) Then
                                         strSQL = strSQL & ", NULL"
                                     Else
-                                        strSQL = strSQL & ", '" & CDate(strFieldArray(c)) & "'"
+                                        strSQL = strSQL & ", '" & CDate(strFieldArray(c)).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
                                     End If
                                     shoInsert = 1
                                 End If
