@@ -74,7 +74,7 @@ Partial Public Class frmSyncOther
                     Catch excpt4 As Exception
                         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
                         If p_shoShowError = 1 Then MsgBox("DranoRen - " & Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & excpt4.Message & "    " & excpt4.StackTrace & "    " & excpt4.Source & "    " & vbCrLf & "    " &
-                            "m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
+                            "strSQL = " & strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                         Exit Sub
                     End Try
                 End Try
