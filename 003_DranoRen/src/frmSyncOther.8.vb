@@ -100,7 +100,7 @@ Partial Public Class frmSyncOther
                         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                         If p_shoShowError = 1 Then
                             MsgBox("DranoRen - " & Name & " - " & "Error Line Number: " & m_strErrorLine & "     " & "Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source &
-                               "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       " & "Please contact support at support@syncsupport.example.", MsgBoxStyle.Critical)
+                               "    " & vbCrLf & "    strSQL = " & strSQL & "       " & "Please contact support at support@syncsupport.example.", MsgBoxStyle.Critical)
                         End If
                         Exit Sub
                     End Try
@@ -401,7 +401,7 @@ Partial Public Class frmSyncOther
                                                     Catch ex3 As Exception
                                                         If p_shoShowError = 1 Then
                                                             MsgBox("DranoRen - " & Name & " - " & "Error Line Number: " & m_strErrorLine & "     " & "Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source &
-                                                                   "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       " & "Please contact support at support@syncsupport.example.", MsgBoxStyle.Critical)
+                                                                   "    " & vbCrLf & "    strSQL = " & strSQL & "       " & "Please contact support at support@syncsupport.example.", MsgBoxStyle.Critical)
                                                         End If
                                                         Exit Sub
                                                     End Try
