@@ -68,7 +68,7 @@ Partial Public Class frmSyncOther
                                 MsgBox("DranoRen - " + Me.Name + " - " +
                                        "Error Line Number: " & m_strErrorLine _
                                             & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
-                                            "    m_strSQLTick = " & m_strSQLTick _
+                                            "    m_strSQL = " & m_strSQL _
                                             & "       Please contact support at support@valrero.", MsgBoxStyle.Critical)
                             End If
                             ' Closing the form does not stop the caller. This Sub returns
@@ -114,7 +114,7 @@ Partial Public Class frmSyncOther
                                 MsgBox("DranoRen - " + Me.Name + " - " +
                                        "Error Line Number: " & m_strErrorLine _
                                             & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
-                                            "    m_strSQLTick = " & m_strSQLTick _
+                                            "    m_strSQL = " & m_strSQL _
                                             & "       Please contact support at support@valrero.", MsgBoxStyle.Critical)
                             End If
                             Me.Close()
@@ -156,7 +156,7 @@ Partial Public Class frmSyncOther
                                 MsgBox("DranoRen - " + Me.Name + " - " +
                                        "Error Line Number: " & m_strErrorLine _
                                             & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
-                                            "    m_strSQLTick = " & m_strSQLTick _
+                                            "    m_strSQL = " & m_strSQL _
                                             & "       Please contact support at support@valrero.", MsgBoxStyle.Critical)
                             End If
                             Me.Close()
@@ -198,7 +198,7 @@ Partial Public Class frmSyncOther
                                 MsgBox("DranoRen - " + Me.Name + " - " +
                                        "Error Line Number: " & m_strErrorLine _
                                             & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
-                                            "    m_strSQLTick = " & m_strSQLTick _
+                                            "    m_strSQL = " & m_strSQL _
                                             & "       Please contact support at support@valrero.", MsgBoxStyle.Critical)
                             End If
                             Me.Close()
@@ -240,7 +240,7 @@ Partial Public Class frmSyncOther
                                 MsgBox("DranoRen - " + Me.Name + " - " +
                                        "Error Line Number: " & m_strErrorLine _
                                             & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
-                                            "    m_strSQLTick = " & m_strSQLTick _
+                                            "    m_strSQL = " & m_strSQL _
                                             & "       Please contact support at support@valrero.", MsgBoxStyle.Critical)
                             End If
                             Me.Close()
@@ -286,7 +286,6 @@ Partial Public Class frmSyncOther
                     End If
                 Catch ex2 As Exception
                     If p_shoShowError = 1 Then
-                        ' This message shows m_strSQL, where the other readers show m_strSQLTick.
                         MsgBox("DranoRen - " + Me.Name + " - " +
                                "Error Line Number: " & m_strErrorLine _
                                     & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
@@ -340,7 +339,7 @@ Partial Public Class frmSyncOther
                         MsgBox("DranoRen - " + Me.Name + " - " +
                                "Error Line Number: " & m_strErrorLine _
                                     & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
-                                    "    m_strSQLTick = " & m_strSQLTick _
+                                    "    m_strSQL = " & m_strSQL _
                                     & "       Please contact support at support@valrero.", MsgBoxStyle.Critical)
                     End If
                     Me.Close()
@@ -388,7 +387,7 @@ Partial Public Class frmSyncOther
                         MsgBox("DranoRen - " + Me.Name + " - " +
                                "Error Line Number: " & m_strErrorLine _
                                     & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " & vbCrLf &
-                                    "    m_strSQLTick = " & m_strSQLTick _
+                                    "    m_strSQL = " & m_strSQL _
                                     & "       Please contact support at support@valrero.", MsgBoxStyle.Critical)
                     End If
                     Me.Close()
