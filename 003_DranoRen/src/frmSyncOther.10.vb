@@ -67,8 +67,8 @@ Partial Public Class frmSyncOther
                             ' Shown only when p_shoShowError is 1; otherwise the failure is silent
                             ' apart from the form closing. The details come from the third attempt
                             ' only, and the two earlier exceptions are dropped. m_strErrorLine and
-                            ' m_strSQLTick are reported as they were last set by the caller.
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            ' m_strSQL are reported as they were last set by the caller.
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             ' The form closes whether or not the message was shown. The Sub then
                             ' returns normally with an empty table, so callers get no exception
                             ' and must not rely on rows being present.
@@ -105,7 +105,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount.Fill(m_recSelectCount)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
@@ -136,7 +136,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount.Fill(m_recSelectCount)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
@@ -167,7 +167,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount.Fill(m_recSelectCount)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
@@ -198,7 +198,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount.Fill(m_recSelectCount)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
@@ -249,7 +249,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount1.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount1.Fill(m_recSelectCount1)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             ' As in ReadOnlineCount, the form closes and the Sub returns with
                             ' m_recSelectCount1 empty.
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
@@ -282,7 +282,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount1.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount1.Fill(m_recSelectCount1)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
@@ -313,7 +313,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount1.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount1.Fill(m_recSelectCount1)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
@@ -344,7 +344,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount1.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount1.Fill(m_recSelectCount1)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
@@ -375,7 +375,7 @@ Partial Public Class frmSyncOther
                             m_recSelectCount1.Clear()
                             If p_shoNoConnection = 0 Then m_daDataAdapterCount1.Fill(m_recSelectCount1)
                         Catch exData1 As System.Exception
-                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+                            If p_shoShowError = 1 Then MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & m_shoWhichOnline & "      Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exData1.Message & "    " & exData1.StackTrace & "    " & exData1.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                             Me.Close() ' close the form withour error because of not openong the database so it will close the form.
                         End Try
                     End Try
