@@ -266,7 +266,7 @@ Partial Public Class frmSyncOther
                         If p_shoNoConnection = 0 Then m_daDataAdapterW.Fill(m_recSelectW)
                     Catch ex2 As Exception
                         If p_shoShowError = 1 Then
-                            MsgBox("DranoRen - " + Me.Name + " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " + vbCrLf + "    m_strSQLTick = " & m_strSQLTick + "       Please contact support at support@syncdesk.example.", vbCritical)
+                            MsgBox("DranoRen - " + Me.Name + " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex2.Message & "    " & ex2.StackTrace & "    " & ex2.Source & "    " + vbCrLf + "    strSQL = " & strSQL + "       Please contact support at support@syncdesk.example.", vbCritical)
                         End If
                         Exit Sub
                     End Try
