@@ -91,7 +91,7 @@ Partial Public Class frmSyncOther
                     End If
                 Catch ex3 As Exception
                     If p_shoShowError = 1 Then
-                        MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@supportdesk.example.", MsgBoxStyle.Critical)
+                        MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    strSQL = " & strSQL & "       Please contact support at support@supportdesk.example.", MsgBoxStyle.Critical)
                     End If
                     Exit Sub
                 End Try
@@ -219,7 +219,7 @@ Partial Public Class frmSyncOther
                                 End If
                             Catch ex3 As Exception
                                 If p_shoShowError = 1 Then
-                                    MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    m_strSQLTick = " & m_strSQLTick & "       Please contact support at support@supportdesk.example.", MsgBoxStyle.Critical)
+                                    MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    strSQL = " & strSQL & "       Please contact support at support@supportdesk.example.", MsgBoxStyle.Critical)
                                 End If
                                 Exit Sub
                             End Try
