@@ -99,7 +99,7 @@ Partial Public Class frmSyncOther
 						End If
 					Catch ex2 As Exception
 						If p_shoShowError = 1 Then
-							MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & Space(5) & "Run Time Error Number: " & Trim(Str(Err.Number)) & Space(4) & ex2.Message & Space(4) & ex2.StackTrace & Space(4) & ex2.Source & Space(4) & vbCrLf & Space(4) & "m_strSQLTick = " & m_strSQLTick & Space(7) & "Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+							MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & Space(5) & "Run Time Error Number: " & Trim(Str(Err.Number)) & Space(4) & ex2.Message & Space(4) & ex2.StackTrace & Space(4) & ex2.Source & Space(4) & vbCrLf & Space(4) & "strSQL = " & strSQLA & Space(7) & "Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
 						End If
 						Exit Sub
 					End Try
@@ -342,7 +342,7 @@ Partial Public Class frmSyncOther
 								End If
 							Catch ex2 As Exception
 								If p_shoShowError = 1 Then
-									MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & Space(5) & "Run Time Error Number: " & Trim(Str(Err.Number)) & Space(4) & ex2.Message & Space(4) & ex2.StackTrace & Space(4) & ex2.Source & Space(4) & vbCrLf & Space(4) & "m_strSQLTick = " & m_strSQLTick & Space(7) & "Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
+									MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & Space(5) & "Run Time Error Number: " & Trim(Str(Err.Number)) & Space(4) & ex2.Message & Space(4) & ex2.StackTrace & Space(4) & ex2.Source & Space(4) & vbCrLf & Space(4) & "strSQL = " & strSQLA & Space(7) & "Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
 								End If
 								Exit Sub
 							End Try
