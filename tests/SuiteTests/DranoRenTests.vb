@@ -245,6 +245,13 @@ Public Class DranoRenSyncTests
     Public Sub NormalCloseStartsRPShutDown()
         Assert.True(r.RPShutDownStarted)
     End Sub
+
+    ''' <summary>An account deleted here (A2) is queued once for the other user, not once per sub-table.</summary>
+    <Fact>
+    Public Sub DeletedAccountIsQueuedOnceForEachOtherUser()
+        Assert.True(r.Done, "the queued work was not done within 60 s")
+        Assert.Equal("A2|TEST2|1", r.Q(DranoRenRun.Online, "SELECT AccountNumber, WhoFor, COUNT(*) FROM DranoRenDeleteA WHERE AccountNumber LIKE 'A%' GROUP BY 1, 2;"))
+    End Sub
 End Class
 
 ''' <summary>
