@@ -336,7 +336,8 @@ Partial Public Class frmSyncRI
 				Catch ex3 As Exception
 					' A detailed message appears only when p_shoShowError is 1. Failures whose
 					' text contains "deadlock" in any case are never shown. Either way, execution
-					' continues to the reset below.
+					' continues to the reset below, and p_shoCloseSyncRI is set so that SyncRI
+					' stops instead of taking the empty table for a missing record.
 					If p_shoShowError = 1 Then
 						' InStr returns 0 when the text is absent. Upper-casing both sides makes
 						' the match case-insensitive.
@@ -350,6 +351,7 @@ Partial Public Class frmSyncRI
 					' non-H connection.
 					m_strWhichRead = ""
 					m_shoReviewsRemarks = 0
+					p_shoCloseSyncRI = 1
 					Exit Sub
 				End Try
 			End Try
