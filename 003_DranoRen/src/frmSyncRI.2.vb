@@ -392,7 +392,7 @@ Partial Public Class frmSyncRI
                                             m_strWhichRead = "X"
                                             ReadSyncTo()
 
-                                            If m_recSelectX.Rows.Count = 0 Then
+                                            If m_recSelectX.Rows.Count = 0 And p_shoCloseSyncRI = 0 Then
                                                 m_strSQL = "INSERT INTO " & m_strWhichTable & " ("
                                                 m_strSQL = m_strSQL & m_strUseKey & ", OnlineID"
                                                 m_strSQL = m_strSQL & ") VALUES ("
