@@ -143,10 +143,10 @@ Partial Public Class frmSyncRI
 
         End Select
 
-        ' The same Clear-and-Fill block runs up to three times with the same adapter and SQL, and
-        ' the connection state is not checked again before the retries. A code added here has to
-        ' be added to all four Select Case blocks, or it falls to Case Else in the ones that lack
-        ' it.
+        ' The same Clear-and-Fill block runs up to three times with the same adapter and SQL. A
+        ' retry first closes a Broken connection, which Fill then opens again. A code added here
+        ' has to be added to all four Select Case blocks, or it falls to Case Else in the ones
+        ' that lack it.
         Try
             Select Case UCase(m_strWhichRead)
                 Case UCase("A")
@@ -241,6 +241,7 @@ Partial Public Class frmSyncRI
             ' second, so a read that fails three times spends about two seconds sleeping.
             System.Threading.Thread.Sleep(p_shoTimer * 2)
             Try
+                If m_daDataAdapterSyncFrom.SelectCommand.Connection.State = ConnectionState.Broken Then m_daDataAdapterSyncFrom.SelectCommand.Connection.Close()
                 Select Case UCase(m_strWhichRead)
                     Case UCase("A")
                         m_recSelectA.Clear()
@@ -328,6 +329,7 @@ Partial Public Class frmSyncRI
                 ' this wait.
                 System.Threading.Thread.Sleep(p_shoTimer * 2)
                 Try
+                    If m_daDataAdapterSyncFrom.SelectCommand.Connection.State = ConnectionState.Broken Then m_daDataAdapterSyncFrom.SelectCommand.Connection.Close()
                     Select Case UCase(m_strWhichRead)
                         Case UCase("A")
                             m_recSelectA.Clear()
