@@ -198,9 +198,11 @@ Partial Public Class frmSyncRI
 
 		Catch Ex As Exception
 			' Thread.Sleep takes milliseconds, so a p_shoTimer of 500 pauses 1000 ms before the
-			' first retry. The retry reuses the same adapter and SQL text.
+			' first retry. The retry reuses the same adapter and SQL text; a Broken connection is
+			' closed first, and Fill opens it again.
 			Thread.Sleep(p_shoTimer * 2)
 			Try
+				If m_daDataAdapterSyncTo.SelectCommand.Connection.State = ConnectionState.Broken Then m_daDataAdapterSyncTo.SelectCommand.Connection.Close()
 				Select Case UCase(m_strWhichRead)
 					Case UCase("A")
 						m_recSelectA.Clear()
@@ -270,6 +272,7 @@ Partial Public Class frmSyncRI
 				' failure.
 				Thread.Sleep(p_shoTimer * 2)
 				Try
+					If m_daDataAdapterSyncTo.SelectCommand.Connection.State = ConnectionState.Broken Then m_daDataAdapterSyncTo.SelectCommand.Connection.Close()
 					Select Case UCase(m_strWhichRead)
 						Case UCase("A")
 							m_recSelectA.Clear()
