@@ -45,7 +45,7 @@ Partial Public Class frmSyncRIH
             For lngC = 0 To m_recSelectA.Rows.Count - 1
                 p_dteSyncRIH = Now()
                 Application.DoEvents()
-                strRecordID = Trim(m_recSelectA.Rows(lngC).Item("RecordID").ToString())
+                strRecordID = Replace(Trim(m_recSelectA.Rows(lngC).Item("RecordID").ToString()), "'", "''")
                 Dim strWhichTable As String = Trim(m_recSelectA.Rows(lngC).Item("WhichTable").ToString())
                 m_strOnlineID = Trim(m_recSelectA.Rows(lngC).Item("OnlineID").ToString())
                 'Check To Make Sure There Is No Update Changes For The Same Post
@@ -54,8 +54,8 @@ Partial Public Class frmSyncRIH
                 strSQL = strSQL & " AND Tagged > ''"
                 strSQL = strSQL & " AND WhoFor = '" & p_strCompanyID & "'"
                 strSQL = strSQL & " AND RecordID = '" & strRecordID & "'"
-                strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
-                strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                strSQL = strSQL & " AND WhichTable = '" & Replace(strWhichTable, "'", "''") & "'"
+                strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                 m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                 m_strSQL = strSQL
                 m_strWhichRead = "Check"
@@ -68,8 +68,8 @@ Partial Public Class frmSyncRIH
                     strSQL = strSQL & " WHERE Tagged = '" & m_strSyncID & "'"
                     strSQL = strSQL & " AND WhoFor = '" & p_strCompanyID & "'"
                     strSQL = strSQL & " AND RecordID = '" & strRecordID & "'"
-                    strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
-                    strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                    strSQL = strSQL & " AND WhichTable = '" & Replace(strWhichTable, "'", "''") & "'"
+                    strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                     m_strSQL = strSQL
                     m_shoReviewsRemarks = 0
@@ -144,7 +144,7 @@ Partial Public Class frmSyncRIH
                             'Read Source Record
                             strSQL = "SELECT " & strWhichTable & ".* FROM " & strWhichTable
                             strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
-                            strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                            strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                             m_strSQL = strSQL
                             m_strWhichRead = "SyncACD"
@@ -195,7 +195,7 @@ Partial Public Class frmSyncRIH
                                     'Check Whether Record Exists
                                     strSQL = "SELECT RecordID FROM " & strWhichTable
                                     strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
-                                    strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                                    strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                                     m_strSQL = strSQL
                                     m_strWhichRead = "X"
@@ -210,7 +210,7 @@ Partial Public Class frmSyncRIH
                                         strSQL = strSQL & "RecordID, OnlineID"
                                         strSQL = strSQL & ") VALUES ("
                                         strSQL = strSQL & "'" & strRecordID & "'"
-                                        strSQL = strSQL & ", '" & m_strOnlineID & "');"
+                                        strSQL = strSQL & ", '" & Replace(m_strOnlineID, "'", "''") & "');"
                                         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                                         m_strSQL = strSQL
                                         If UCase(strWhichTable) = UCase("ReviewsRemarks") Then
@@ -262,7 +262,7 @@ Partial Public Class frmSyncRIH
                                 Next lngA
                                 'Add Post ID To SQL Statement
                                 strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
-                                strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                                strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                                 m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                                 m_strSQL = strSQL
                                 If UCase(strWhichTable) = UCase("ReviewsRemarks") Then
@@ -274,8 +274,8 @@ Partial Public Class frmSyncRIH
                                     'Delete Entry From Table So Update Log Can Be Made Again
                                     strSQL = "DELETE FROM " & m_strWhichSync
                                     strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
-                                    strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
-                                    strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "'"
+                                    strSQL = strSQL & " AND WhichTable = '" & Replace(strWhichTable, "'", "''") & "'"
+                                    strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "'"
                                     strSQL = strSQL & " AND (Tagged = '' OR Tagged IS NULL);"
                                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                                     m_strSQL = strSQL
@@ -289,8 +289,8 @@ Partial Public Class frmSyncRIH
                                             strSQL = strSQL & "RecordID, WhichTable, OnlineID, WhoFor"
                                             strSQL = strSQL & ") VALUES ("
                                             strSQL = strSQL & "'" & strRecordID & "'"
-                                            strSQL = strSQL & ", '" & strWhichTable & "'"
-                                            strSQL = strSQL & ", '" & m_strOnlineID & "'"
+                                            strSQL = strSQL & ", '" & Replace(strWhichTable, "'", "''") & "'"
+                                            strSQL = strSQL & ", '" & Replace(m_strOnlineID, "'", "''") & "'"
                                             strSQL = strSQL & ", '" & p_strOnlineUsers(shoOnline, shoUser) & "'"
                                             strSQL = strSQL & ");"
                                             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -310,8 +310,8 @@ Partial Public Class frmSyncRIH
                         strSQL = strSQL & " WHERE Tagged = '" & m_strSyncID & "'"
                         strSQL = strSQL & " AND WhoFor = '" & p_strCompanyID & "'"
                         strSQL = strSQL & " AND RecordID = '" & strRecordID & "'"
-                        strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
-                        strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                        strSQL = strSQL & " AND WhichTable = '" & Replace(strWhichTable, "'", "''") & "'"
+                        strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
                         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                         m_strSQL = strSQL
                         m_shoReviewsRemarks = 0
@@ -325,7 +325,7 @@ Partial Public Class frmSyncRIH
             If m_shoWhichOnline = 6 Then
                 strSQL = strSQL & ";"
             Else
-                strSQL = strSQL & " AND OnlineID = '" & m_strOnlineID & "';"
+                strSQL = strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
             End If
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
             m_strSQL = strSQL
