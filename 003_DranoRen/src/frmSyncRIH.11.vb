@@ -233,6 +233,7 @@ Partial Public Class frmSyncRIH
             m_ConnectionDB5.Close()
         End If
 
+        CloseConnections()
     End Sub
 
     Private Sub TimerCheck4ShutDown_Tick(sender As Object, e As EventArgs) Handles TimerCheck4ShutDown.Tick
