@@ -29,6 +29,7 @@ Partial Public Class frmSyncRI2
         Dim l_shoWhichControl As Int16
         Dim l_shoMatch As Int16
         Dim l_shoDate As Int16
+        Dim l_shoReadError As Int16
         Dim l_strFieldName(255) As String
         Dim l_strFieldType(255) As String
         Dim l_strFieldValue(255) As String
@@ -124,6 +125,7 @@ Partial Public Class frmSyncRI2
 
                     p_dteSyncRI2 = Now
                     Application.DoEvents()
+                    l_shoReadError = 0
                     For l_shoWhichControl = 1 To 2
                         p_dteSyncRI2 = Now
                         Application.DoEvents()
@@ -145,6 +147,8 @@ Partial Public Class frmSyncRI2
                             End If
                         Catch ex As Exception
                             l_shoMatch = 1
+                            ' RP<Table>1 exists for some tables only, so only RP<Table> must read.
+                            If l_shoWhichControl = 1 Then l_shoReadError = 1
                         End Try
 
                         If l_shoMatch = 0 Then
@@ -317,6 +321,19 @@ Partial Public Class frmSyncRI2
                             End If
                         End If
                     Next l_shoWhichControl
+                    ' Untagged, the row outlives the DELETE below and is synced on a later pass.
+                    If l_shoReadError = 1 Then
+                        l_strSQL = "UPDATE " & m_strWhichSync & " SET Tagged = ''"
+                        l_strSQL = l_strSQL & " WHERE Tagged = '" & m_strSyncID & "'"
+                        l_strSQL = l_strSQL & " AND WhoFor = '" & p_strCompanyID & "'"
+                        l_strSQL = l_strSQL & " AND RecordID = '" & l_strRecordID & "'"
+                        l_strSQL = l_strSQL & " AND WhichTable = '" & Replace(l_strWhichTable, "'", "''") & "'"
+                        l_strSQL = l_strSQL & " AND OnlineID = '" & Replace(m_strOnlineID, "'", "''") & "';"
+                        m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber
+                        m_strSQL = l_strSQL
+                        m_shoReviewsRemarks = 0
+                        Call WriteSyncFrom()
+                    End If
                 End If
             Next l_lngK
 
