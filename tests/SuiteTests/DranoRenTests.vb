@@ -399,3 +399,47 @@ Public Class DranoRenFirstCheckTests
         Assert.Equal("1900-01-01", r.DB2Date)
     End Sub
 End Class
+
+''' <summary>
+''' Issue 45: the history queue (DranoRenRIH) holds a Payment2 row and a ChecksIssued row whose field list
+''' (RPChecksIssued) cannot be read; once the pass has synced Payment2 and cleared its claims, stop.
+''' </summary>
+Public Class RIHFieldListRun
+    Inherits DranoRenRun
+    Public Done As Boolean
+
+    Public Sub New()
+        Try
+            Configure(Iso(Today), 0)
+            Q(W, "DROP TABLE RPChecksIssued;")
+            Q(Online, "INSERT INTO Payment2 (RecordID, OnlineID, StateName) VALUES ('H1', 'TEST1', 'down by RIH');" &
+              "INSERT INTO ChecksIssued (RecordID, OnlineID, CheckMemo) VALUES ('H2', 'TEST1', 'not read');" &
+              "INSERT INTO DranoRenRIH (RecordID, WhichTable, OnlineID, WhoFor) VALUES ('H1', 'Payment2', 'TEST1', 'TEST1'), ('H2', 'ChecksIssued', 'TEST1', 'TEST1');")
+            Start()
+            Done = WaitFor(Function() Q(Online, "SELECT COUNT(*) FROM DranoRenRIH WHERE WhichTable = 'Payment2';") = "0", 60)
+            Q(W, "UPDATE SyncIDTable SET SyncID = '';")
+            WaitForEnd()
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+End Class
+
+<Collection("DranoRen, RPShutDown")>
+Public Class DranoRenRIHFieldListTests
+    Implements IClassFixture(Of RIHFieldListRun)
+    Private ReadOnly r As RIHFieldListRun
+
+    Public Sub New(run As RIHFieldListRun)
+        r = run
+    End Sub
+
+    ''' <summary>A row whose field list fails to read stays queued for a later pass; the other row is synced.</summary>
+    <Fact>
+    Public Sub RowWhoseFieldListFailsStaysQueued()
+        Assert.True(r.Done, "the Payment2 row was not synced within 60 s")
+        Assert.Equal("down by RIH", r.Q(DranoRenRun.Main, "SELECT StateName FROM Payment2 WHERE RecordID = 'H1';"))
+        Assert.Equal("H2", r.Q(DranoRenRun.Online, "SELECT RecordID FROM DranoRenRIH;"))
+    End Sub
+End Class
