@@ -36,7 +36,7 @@ Partial Public Class FrmAccount
 			txtOJCDate.Focus()
 			Exit Sub
 		End If
-		If Trim(txtOJCPayment.Text) = "" Then
+		If Trim(txtOJCPayment.Text) = "" OrElse Not IsNumeric(txtOJCPayment.Text) Then
 			MsgBox("You need a payment amount!", MsgBoxStyle.Information)
 			txtOJCPayment.Focus()
 			Exit Sub
