@@ -950,4 +950,29 @@ Public Class FrmAccountTests
         m_Closer.Dispose()
         m_Data.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub OtherCreditorWhoseIDStartsAListedOnesIDIsTaken()
+        Dim f = NewAccount("A966")
+        WaitFor(Function() f.CmdSave.Enabled)
+        For Each c In {"C22|Beta Loans", "C2|Gamma Credit"}
+            Dim v = c.Split("|"c)
+            Online("INSERT INTO Creditors (IdNumber, C_CreditorsIDName, Active_Creditor, OnlineID) VALUES ('" & v(0) & "', '" & v(1) & "', 1, '" & DraraFenFixture.CompanyID & "')")
+        Next
+        f.CmdSave.PerformClick()
+        f = AddFromMenu("A966", True)
+        WaitFor(Function() f.CmdSave.Enabled)
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.EndsWith("#C22"))
+        Leave(f.txtPrincipalPerC2, "25")
+        Leave(f.txtOJCFeesPerC2, "0")
+        Leave(f.txtCostsPerC2, "0")
+        Click(f.cmdSaveOtherCreditors)
+        Assert.Equal(1, f.lstOtherCreditors.Items.Count)
+        m_Messages.Clear()
+        ' C2 is not the listed C22.
+        f.cboActiveCreditor2.SelectedItem = f.cboActiveCreditor2.Items.Cast(Of String).First(Function(x) x.EndsWith("#C2"))
+        Assert.Empty(m_Messages)
+        Assert.Equal("Gamma Credit C2", f.lblCreditor2Name.Text & " " & f.txtCreditor2ID.Text)
+    End Sub
+
 End Class
