@@ -259,6 +259,7 @@ Partial Public Class FrmOwedCreditors
                         If chkJudgment.Checked Then strSQL = strSQL & " OR "
                         strSQL = strSQL & " Collection = TRUE"
                     End If
+                    If Not (chkJudgment.Checked Or chkCollection.Checked) Then strSQL = strSQL & " False"
                     strSQL = strSQL & ") AND (Purged = False OR Purged IS NULL);"
 
                     m_strSQL = strSQL
