@@ -5,8 +5,8 @@ Partial Public Class frmSyncRI
 
     ''' <summary>
     ''' Writes m_strSQL to the online database whose ID matches m_strOnlineID. A failed write gets
-    ''' two more attempts, each after a pause and a reconnect check. If the third attempt fails, the
-    ''' form closes.
+    ''' two more attempts, each after a pause and a reconnect check. If the third attempt fails,
+    ''' p_shoCloseSyncRI is set: SyncRI stops at its next check and the form's timer closes it.
     ''' </summary>
     Private Sub WriteSyncTo()
         ' Only the value 1 exits here. Any other non-zero value passes this check, but every
@@ -90,7 +90,7 @@ Partial Public Class frmSyncRI
                         Catch ex3 As Exception
                             ' The message appears only when p_shoShowError = 1 and the error text
                             ' does not contain "deadlock" in any letter case. A deadlock on the
-                            ' last attempt closes the form without notice.
+                            ' last attempt sets the close flag without notice.
                             If p_shoShowError = 1 Then
                                 If InStr(UCase$(ex3.Message), UCase$("Deadlock")) = 0 Then
                                     MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "     shoDB = " & shoDB & _
@@ -99,9 +99,10 @@ Partial Public Class frmSyncRI
                                              "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example.", vbCritical)
                                 End If
                             End If
-                            ' The form closes whether or not a message was shown. The statement is
-                            ' not kept for a later attempt.
-                            Me.Close()
+                            ' The close flag is set whether or not a message was shown. SyncRI
+                            ' then stops without deleting the queue row, and the form's timer
+                            ' closes it on the UI thread.
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -143,7 +144,7 @@ Partial Public Class frmSyncRI
                                              "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example.", vbCritical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -186,7 +187,7 @@ Partial Public Class frmSyncRI
                                              "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example.", vbCritical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -228,7 +229,7 @@ Partial Public Class frmSyncRI
                                              "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example.", vbCritical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -270,7 +271,7 @@ Partial Public Class frmSyncRI
                                              "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example.", vbCritical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
