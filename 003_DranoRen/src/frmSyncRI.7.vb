@@ -85,7 +85,7 @@ Partial Public Class frmSyncRI
                                     If p_shoShowError = 1 Then
                                         ' UCase on both sides makes the match case-insensitive.
                                         ' Any message containing "deadlock" is not shown, but the
-                                        ' window still closes.
+                                        ' close flag is still set.
                                         If InStr(UCase(ex3.Message), UCase("Deadlock")) = 0 Then
                                             ' The message includes m_strErrorLine, the selected
                                             ' database number and the full SQL text, so the
@@ -95,9 +95,9 @@ Partial Public Class frmSyncRI
                                         End If
                                     End If
                                     ' Runs after the third failure whether or not a message was
-                                    ' shown, so the caller must not count on this form staying
-                                    ' open.
-                                    Me.Close()
+                                    ' shown. SyncRI then stops at its next check, and the form's
+                                    ' timer closes it on the UI thread.
+                                    p_shoCloseSyncRI = 1
                                 End Try
                             End Try
                         End Try
@@ -138,7 +138,7 @@ Partial Public Class frmSyncRI
                                                    "Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    " & "m_strSQL = " & m_strSQL & "       " & "Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                         End If
                                     End If
-                                    Me.Close()
+                                    p_shoCloseSyncRI = 1
                                 End Try
                             End Try
                         End Try
@@ -179,7 +179,7 @@ Partial Public Class frmSyncRI
                                                    "Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    " & "m_strSQL = " & m_strSQL & "       " & "Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                         End If
                                     End If
-                                    Me.Close()
+                                    p_shoCloseSyncRI = 1
                                 End Try
                             End Try
                         End Try
@@ -220,7 +220,7 @@ Partial Public Class frmSyncRI
                                                    "Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    " & "m_strSQL = " & m_strSQL & "       " & "Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                         End If
                                     End If
-                                    Me.Close()
+                                    p_shoCloseSyncRI = 1
                                 End Try
                             End Try
                         End Try
@@ -261,7 +261,7 @@ Partial Public Class frmSyncRI
                                                    "Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    " & "m_strSQL = " & m_strSQL & "       " & "Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                         End If
                                     End If
-                                    Me.Close()
+                                    p_shoCloseSyncRI = 1
                                 End Try
                             End Try
                         End Try
