@@ -17,8 +17,8 @@ Partial Public Class frmSyncRI
         If m_shoReviewsRemarks = 1 Then
             Call WriteSyncFromH()
             ' The flag is one-shot. It is cleared after a single routed write, even when that
-            ' write failed and closed the form, so it has to be set again before each history or
-            ' remark write.
+            ' write failed and set the close flag, so it has to be set again before each history
+            ' or remark write.
             m_shoReviewsRemarks = 0
             Exit Sub
         End If
@@ -71,8 +71,8 @@ Partial Public Class frmSyncRI
                         Catch ex3 As Exception
                             If p_shoShowError = 1 Then
                                 ' The match is case-insensitive and looks only at the message
-                                ' text. Any final failure whose message contains "deadlock" closes
-                                ' the form without a message, even with p_shoShowError = 1.
+                                ' text. Any final failure whose message contains "deadlock" sets
+                                ' the close flag without a message, even with p_shoShowError = 1.
                                 If InStr(UCase(ex3.Message), UCase("Deadlock")) = 0 Then
                                     ' The message carries the SQL text, stack trace and source of
                                     ' the last failure. m_strErrorLine is shown as it was last set
@@ -80,10 +80,10 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            ' The form closes on every final failure, whether or not a message was
-                            ' shown. Close does not end this method. Control returns to the caller
-                            ' normally, and nothing here signals that the write failed.
-                            Me.Close()
+                            ' Every final failure sets the close flag, whether or not a message was
+                            ' shown. Control returns to the caller normally; SyncRI then stops at
+                            ' its next check, and the form's timer closes it on the UI thread.
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -117,7 +117,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -149,7 +149,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -181,7 +181,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -213,7 +213,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -266,7 +266,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -299,7 +299,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -331,7 +331,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -363,7 +363,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
@@ -395,7 +395,7 @@ Partial Public Class frmSyncRI
                                     MsgBox("DranoRen - " & Me.Name & " - " & "Error Line Number: " & m_strErrorLine & "     m_shoWhichOnline = " & CStr(m_shoWhichOnline) & "      Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example.", MsgBoxStyle.Critical)
                                 End If
                             End If
-                            Me.Close()
+                            p_shoCloseSyncRI = 1
                         End Try
                     End Try
                 End Try
