@@ -309,7 +309,8 @@ Partial Public Class frmSyncRI
 
 
     ''' <summary>
-    ''' Works like ReadW but runs m_strSQLTick through its own adapter.
+    ''' Works like ReadW but runs m_strSQLTick through its own adapter. The third failure sets
+    ''' p_shoCloseSyncRI instead of closing the form, because SyncRI calls it on its own thread.
     ''' </summary>
     Private Sub ReadWTick()
 
@@ -354,7 +355,7 @@ Partial Public Class frmSyncRI
 
                         End If
                     End If
-                    Me.Close()
+                    p_shoCloseSyncRI = 1
                 End Try
 
             End Try
@@ -365,7 +366,8 @@ Partial Public Class frmSyncRI
 
     ''' <summary>
     ''' Runs m_strSQL as a non-query on the main connection, making up to three attempts. A Closed
-    ''' or Broken connection is reopened before the first attempt and before each retry.
+    ''' or Broken connection is reopened before the first attempt and before each retry. The third
+    ''' failure sets p_shoCloseSyncRI, so SyncRI stops at its next check and the form closes.
     ''' </summary>
     Private Sub WriteMain()
 
@@ -404,13 +406,13 @@ Partial Public Class frmSyncRI
                     If p_shoShowError = 1 Then
                         If InStr(UCase(exErr1.Message), UCase("Deadlock")) = 0 Then
                             ' Lock conflicts reported with either of these texts are also kept
-                            ' silent, matched without regard to case. The form still closes below.
+                            ' silent, matched without regard to case. The close flag is still set.
                             If InStr(UCase(exErr1.Message), UCase("could not update; currently locked")) = 0 And InStr(UCase(exErr1.Message), UCase("same data at the same time")) = 0 Then
                                 MsgBox("DranoRen - " & Me.Name & " - Error Line Number: " & m_strErrorLine & "    WriteMain sub     " & "Run Time Error Number: " & Trim$(Str$(Err.Number)) & "    " & exErr1.Message & "    " & exErr1.StackTrace & "    " & exErr1.Source & "    " & vbNewLine & "    m_strSQL = " & m_strSQL & "       Please contact support at support@vendor.example.", MsgBoxStyle.Critical)
                             End If
                         End If
                     End If
-                    Me.Close()
+                    p_shoCloseSyncRI = 1
                 End Try
             End Try
         End Try
