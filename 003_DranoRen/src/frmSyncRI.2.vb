@@ -535,7 +535,7 @@ Partial Public Class frmSyncRI
 
                             End If
 
-                            If m_shoAllDone = 0 Then
+                            If m_shoAllDone = 0 And p_shoCloseSyncRI = 0 Then
 
                                 m_strSQL = "DELETE FROM " & m_strTable
 
