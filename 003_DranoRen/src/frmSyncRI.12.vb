@@ -563,8 +563,9 @@ Partial Public Class frmSyncRI
 
     Private Sub frmDranoRenRI_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Reset on every close, whatever path closed the form, so p_shoCloseSyncRI is 0 once this
-        ' form is gone.
+        ' form is gone. The connections this form opened are closed with it.
         p_shoCloseSyncRI = 0
+        CloseConnections()
     End Sub
 
 End Class
