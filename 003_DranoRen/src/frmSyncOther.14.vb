@@ -488,5 +488,7 @@ Partial Public Class frmSyncOther
 		If m_ConnectionDB5.State = ConnectionState.Open Or m_ConnectionDB5.State = ConnectionState.Broken Then
 			m_ConnectionDB5.Close()
 		End If
+		' DB1H to DB5H are closed through CloseConnections.
+		CloseConnections()
 	End Sub
 End Class
