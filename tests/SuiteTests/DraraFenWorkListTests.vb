@@ -250,18 +250,17 @@ Public Class DraraFenWorkListTests
 
     <Fact>
     Public Sub WIP_lists_nothing_without_an_error_when_neither_judgments_nor_collections_are_to_be_seen()
-        Dim seeType = DirectCast(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen.RecoveryModule").GetField("p_strSeeType").GetValue(Nothing), Array)
         Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
             d.Sql(DraraFenFixture.Main, "INSERT INTO PreferencesSearches (OnlineID, judgment01, skiptrace_days) VALUES ('" & Co & "', 1, '30');" & Debtor("D1", "Never", "A1", ", Skiptrace_Needed", ", 1"))
             ' What the screen saves when it is closed with both boxes cleared.
-            seeType.SetValue("6", 1, 2)
+            DraraFen.RecoveryModule.p_strSeeType(1, 2) = "6"
             Try
                 Dim f = s.Open(New DraraFen.FrmWIP)
                 Assert.False(f.chkSeeJudgments.Checked Or f.chkSeeCollections.Checked)
                 Assert.Empty(f.lstSearch_01.Items)
                 Assert.Empty(s.Messages)
             Finally
-                seeType.SetValue("", 1, 2)
+                DraraFen.RecoveryModule.p_strSeeType(1, 2) = ""
             End Try
         End Using
     End Sub
