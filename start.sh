@@ -12,7 +12,7 @@ data="$(realpath -m "${2:-$root/data}")"
 
 b='\'
 [ -d "$data" ] || bash "$root/db/layout.sh" "$data"
-for p in 001_MelvaNex/src/MelvaNex 002_DraraFen/src/DraraFen 003_DranoRen/src/DranoRen 004_RPShutDown/src/RPShutDown; do
+for p in MelvaNex/MelvaNex DraraFen/DraraFen DranoRen/DranoRen RPShutDown/RPShutDown; do
   out="$root/$(dirname "$p")/bin/Debug/net48"
   name="$(basename "$p")"
   [ -f "$out/$name.exe" ] || dotnet build "$root/$p.vbproj" -nologo -v q >/dev/null || continue
