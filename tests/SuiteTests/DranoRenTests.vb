@@ -1,7 +1,7 @@
 Imports Mono.Data.Sqlite
 
 ''' <summary>
-''' A DranoRen run (issue 6) as DraraFen starts it: mono DranoRen.exe in a prepared data folder whose
+''' A DranoRen run as DraraFen starts it: mono DranoRen.exe in a prepared data folder whose
 ''' SyncIDTable names company TEST1 and online slot 1; rpssystem.mdb lists TEST1 and a second user TEST2
 ''' of the same online database, reached through OnlineDBInfo (sqloledb.map → online/company1.db and
 ''' company1h.db). frmStartUp's close runs End, so the program runs as a process; the database
@@ -231,7 +231,7 @@ Public Class DranoRenSyncTests
         Assert.Equal("D2|TEST2", r.Q(DranoRenRun.Online, "SELECT RecordID, WhoFor FROM DranoRenRI WHERE WhichTable = 'Debtors';"))
     End Sub
 
-    ''' <summary>J6 for Judgment after a sign-in (issue 32): the whole row travels each way, Amount through
+    ''' <summary>J6 for Judgment after a sign-in: the whole row travels each way, Amount through
     ''' RPJudgment and Remarks through RPJudgment1, and the one going up is queued for the other user.</summary>
     <Fact>
     Public Sub JudgmentTravelsWholeBothWaysAfterTheSignInUpgrade()
@@ -312,7 +312,7 @@ Public Class DranoRenCheckTests
 End Class
 
 ''' <summary>
-''' Issue 22: a wipe queued in the local database (as DraraFen's sign-in queues one when it re-adds the
+''' A wipe queued in the local database (as DraraFen's sign-in queues one when it re-adds the
 ''' company's 'Main' debt pool) goes up to the online database while the local Users holds only the
 ''' names the sign-in writes there (FrmLogin.AfterLogin), and the online Users keeps the user as entered.
 ''' </summary>
@@ -358,7 +358,7 @@ Public Class DranoRenWipeUpTests
 End Class
 
 ''' <summary>
-''' Issue 45: the first daily check after an upgrade, while ProgramSettings still lacks DB2Date (slot 2
+''' The first daily check after an upgrade, while ProgramSettings still lacks DB2Date (slot 2
 ''' has no online ID). The column is added and slot 2 stays off, so its empty connection does not trip
 ''' internet-down and end the program; slot 1's check is done.
 ''' </summary>
@@ -401,7 +401,7 @@ Public Class DranoRenFirstCheckTests
 End Class
 
 ''' <summary>
-''' Issue 45: the history queue (DranoRenRIH) holds a Payment2 row and a ChecksIssued row whose field list
+''' The history queue (DranoRenRIH) holds a Payment2 row and a ChecksIssued row whose field list
 ''' (RPChecksIssued) cannot be read; once the pass has synced Payment2 and cleared its claims, stop.
 ''' </summary>
 Public Class RIHFieldListRun

@@ -1,5 +1,5 @@
 ''' <summary>
-''' DraraFen's menu (issue 14) reached by a login behind the licence gate (DraraFenSession): its
+''' DraraFen's menu reached by a login behind the licence gate (DraraFenSession): its
 ''' lists, search and account jobs, against accounts seeded in the company's online database.
 ''' </summary>
 Public Class DraraFenMenuTests
@@ -76,7 +76,7 @@ Public Class DraraFenMenuTests
         Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
     End Sub
 
-    ''' <summary>Issue 33: right after the sign-in, and again after the users list, ticking "Use Next Collection
+    ''' <summary>Right after the sign-in, and again after the users list, ticking "Use Next Collection
     ''' AccountNumber" offers the prefix and next number the sign-in seeds in PreferencesOther (COLL, 1).</summary>
     <Fact>
     Public Sub UseNextCollectionAccountNumberOffersTheNextNumberAfterTheSignInAndAfterTheUsersList()
@@ -260,7 +260,7 @@ Public Class DraraFenMenuTests
         Assert.Equal("Brown, Cal,Smith, Ann|2", Names(menu.LstMain) & "|" & menu.lblListCount.Text)
     End Sub
 
-    ''' <summary>Issue 43 (FrmMenu.13.vb): a folder with an apostrophe in its name is handed to MelvaNex as it is, without a message.</summary>
+    ''' <summary>FrmMenu.13.vb: a folder with an apostrophe in its name is handed to MelvaNex as it is, without a message.</summary>
     <Fact>
     Public Sub AFolderWithAnApostropheIsHandedToMelvaNex()
         Dim menu As DraraFen.FrmMenu = ToMenu()
@@ -274,7 +274,7 @@ Public Class DraraFenMenuTests
         End Try
     End Sub
 
-    ''' <summary>Issue 43: a user without see-all rights finds by a creditor search only the creditors of accounts assigned to them, as the creditors list shows.</summary>
+    ''' <summary>A user without see-all rights finds by a creditor search only the creditors of accounts assigned to them, as the creditors list shows.</summary>
     <Fact>
     Public Sub ACreditorSearchWithoutSeeAllRightsFindsOnlyTheUsersOwnCreditors()
         DraraFenFixture.Register(m_Data)
@@ -291,7 +291,7 @@ Public Class DraraFenMenuTests
         Assert.Equal("Acme Bank", Names(menu.LstMain))
     End Sub
 
-    ''' <summary>Issue 43: the leads' total is worked out afresh each time the list is shown: once no lead is left it is $0.00.</summary>
+    ''' <summary>The leads' total is worked out afresh each time the list is shown: once no lead is left it is $0.00.</summary>
     <Fact>
     Public Sub TheLeadsTotalIsZeroOnceNoLeadIsLeft()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")

@@ -1,5 +1,5 @@
 ''' <summary>
-''' FrmOwedCreditors, creditor remittance (issue 14), opened as the menu opens it (DraraFenScreenTests.Signed):
+''' FrmOwedCreditors, creditor remittance, opened as the menu opens it (DraraFenScreenTests.Signed):
 ''' the creditors paid; the creditor statements and summary and the debtor and garnishee statements, each
 ''' printed through the report stand-in (Printed.txt) from the work tables of DraraFenW.mdb; the PDF
 ''' statements; the summary e-mailed with its PDF to an SMTP listener on this machine (Debian's aiosmtpd).

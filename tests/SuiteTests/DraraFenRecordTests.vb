@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports DraraFen.RecoveryModule
 
 ''' <summary>
-''' DraraFen's record screens (issue 13): all payments, the debtor, the score and the PowerDialer
+''' DraraFen's record screens: all payments, the debtor, the score and the PowerDialer
 ''' campaign, each opened as its caller opens it, with the globals the login leaves for a local
 ''' company database (p_shoUseLO = 1). Message boxes are answered with m_Answer and kept in m_Messages.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' DraraFen's client, address book, find, to-do and transfer screens (issue 14). Each is opened as the
+''' DraraFen's client, address book, find, to-do and transfer screens. Each is opened as the
 ''' menu opens it, behind the licence gate: DraraFenFixture registers the company, and the globals are
 ''' those the splash screen and FrmLogin leave for slot 1 (screen size, licence dates, the company and its
 ''' online database, local use, the user's permissions from his Users row, logged in), in the en-US

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' DraraFen from its start (issue 11; DraraFenSession is shared with the menu tests): FrmSplashScreen is shown in the test process as the program
+''' DraraFen from its start (DraraFenSession is shared with the menu tests): FrmSplashScreen is shown in the test process as the program
 ''' shows it, and each screen hands over to the next as the program joins them. Message boxes are
 ''' answered with m_Answer and their texts kept in m_Messages. Forms left open are hidden (their
 ''' close paths end the program), and the companions the program started are stopped by their ids.

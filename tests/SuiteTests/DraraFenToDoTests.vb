@@ -1,5 +1,5 @@
 ''' <summary>
-''' FrmToDoList (issue 14): the daily queues and the records they open, printing the scheduled
+''' FrmToDoList: the daily queues and the records they open, printing the scheduled
 ''' letters (report stand-in and mail-merge documents), labels and envelopes. The screen is the
 ''' menu's default instance, as FrmAccount reads the chosen line back from it. The queues read the
 ''' local company database; printing switches to the company's online database, as the code does.

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' DraraFen's work lists (issue 14): the needed-searches screen (FrmWIP), the maintenance screen
+''' DraraFen's work lists: the needed-searches screen (FrmWIP), the maintenance screen
 ''' (FrmMaintenance), the calling list (FrmCollection) and the admin screen's lists, each opened as the
 ''' menu opens it in the signed-in session of DraraFenScreenTests.Signed.
 ''' </summary>

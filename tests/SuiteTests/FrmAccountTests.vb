@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' DraraFen's account workspace (issue 12): FrmAccount opened as the menu opens it, behind the
+''' DraraFen's account workspace: FrmAccount opened as the menu opens it, behind the
 ''' licence gate set up by DraraFenFixture. Message boxes and dialogs (the print dialog) are answered
 ''' with m_Answer (OK unless a test sets it) and their texts kept.
 ''' </summary>

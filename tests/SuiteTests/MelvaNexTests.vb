@@ -1,4 +1,4 @@
-''' <summary>MelvaNex's jobs (issue 8), each started as DraraFen starts it: ToApps names the screen, FrmStartUp opens it.</summary>
+''' <summary>MelvaNex's jobs, each started as DraraFen starts it: ToApps names the screen, FrmStartUp opens it.</summary>
 Public Class MelvaNexTests
 
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' RPShutDown (issue 5): frmShutDown times the shutdown and frmCompactDB compacts DraraFenData.mdb and
+''' RPShutDown: frmShutDown times the shutdown and frmCompactDB compacts DraraFenData.mdb and
 ''' DraraFenH.mdb after about 14 s (a run takes some 20-25 s).
 ''' </summary>
 <Collection("DranoRen, RPShutDown")>
