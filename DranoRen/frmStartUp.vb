@@ -963,14 +963,14 @@ Public Class frmStartUp
         Dim shoJustOnce As Short
         Static dteBeginOnce As Date
         Dim blnShowSync As Boolean
-        Dim strRPSything As String
+        Dim strRPTime As String
 
         StatusTimer.Enabled = False
         TimerSyncCount.Enabled = False
 
         shoJustOnce = 0
 
-        strRPSything = ""
+        strRPTime = ""
 
         strMessage = ""
 
@@ -1087,7 +1087,7 @@ Public Class frmStartUp
             If UCase(strMessage) = UCase("True") Then
                 p_shoReLog = 1
             End If
-            strRPSything = Trim(m_recSelectTimer.Rows(0)("RPTime").ToString)
+            strRPTime = Trim(m_recSelectTimer.Rows(0)("RPTime").ToString)
             strMessage = Trim(m_recSelectTimer.Rows(0)("SyncID").ToString)
             ' An empty SyncID in a row that was read counts as a request to close normally, which
             ' leads FormClosed to start RPShutDown.exe. No row at all does not close the form.
@@ -1153,10 +1153,10 @@ Public Class frmStartUp
         Application.DoEvents()
         ' RPTime acts as a heartbeat. When it is more than 2 minutes old, p_shoReLog is set and
         ' the form closes below.
-        If IsDate(strRPSything) Then
+        If IsDate(strRPTime) Then
             ' The string-to-Date conversion uses the current culture, the same one IsDate checked
             ' it with above.
-            Dim dteDranoRen As Date = strRPSything
+            Dim dteDranoRen As Date = strRPTime
             shoRPTimeCount = 0
             ' DateDiff in minutes counts minute boundaries crossed, not elapsed time. RPTime
             ' 10:00:59 against 10:03:00 gives 3 and forces a relog after about two minutes.
@@ -1192,7 +1192,7 @@ Public Class frmStartUp
         End If
 
         m_strSyncTime = "Sync Time = " & dteSyncTime
-        m_strDranoRenTime = "DraraFen Time = " & strRPSything
+        m_strDranoRenTime = "DraraFen Time = " & strRPTime
 
         Application.DoEvents()
 
