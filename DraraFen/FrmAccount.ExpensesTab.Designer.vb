@@ -1,7 +1,7 @@
 Partial Class FrmAccount
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents TabExpense_s As TabPage
+    Friend WithEvents TabExpenses As TabPage
     Friend WithEvents txtAPR1 As TextBox
     Public WithEvents Label82 As Label
     Friend WithEvents chkChangeRate2 As CheckBox

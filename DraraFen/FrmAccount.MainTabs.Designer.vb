@@ -5,7 +5,7 @@ Partial Class FrmAccount
     Friend WithEvents TabDebtor1 As System.Windows.Forms.TabPage
     Friend WithEvents TabDebtor2 As System.Windows.Forms.TabPage
     Friend WithEvents TabCreditor As System.Windows.Forms.TabPage
-    Friend WithEvents TabJudgmen_t As System.Windows.Forms.TabPage
+    Friend WithEvents TabJudgment As System.Windows.Forms.TabPage
     Friend WithEvents TabPayments As System.Windows.Forms.TabPage
     Friend WithEvents chkDead_End1 As System.Windows.Forms.CheckBox
     Friend WithEvents txtD_SPOUSE_DL1 As System.Windows.Forms.TextBox
