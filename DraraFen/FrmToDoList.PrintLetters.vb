@@ -1209,11 +1209,11 @@ Partial Public Class FrmToDoList
             stillPrinted = CLng(Val(lblNeedToPrint.Text))
             Select Case m_shoLetter
                 Case 1
-                    lblNeedToPrint.Text = CStr(Trim(Str(stillPrinted - Val(lblRegularPaper.Text))))
+                    lblNeedToPrint.Text = Trim(Str(stillPrinted - Val(lblRegularPaper.Text)))
                 Case 2
-                    lblNeedToPrint.Text = CStr(Trim(Str(stillPrinted - Val(lblPerforatedPaper.Text))))
+                    lblNeedToPrint.Text = Trim(Str(stillPrinted - Val(lblPerforatedPaper.Text)))
                 Case 3
-                    lblNeedToPrint.Text = CStr(Trim(Str(stillPrinted - Val(lblOtherPaper.Text))))
+                    lblNeedToPrint.Text = Trim(Str(stillPrinted - Val(lblOtherPaper.Text)))
             End Select
             If lblNeedToPrint.Text = "0" Then
                 cmdPrintRegularPaper.Enabled = False
