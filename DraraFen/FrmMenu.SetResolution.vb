@@ -89,22 +89,22 @@ Partial Public Class FrmMenu
             ' Creditor entries end in a six-character tail whose last character is the database
             ' number, and this cut drops that tail. Worked layout: "Acme # 123####ABC     2" (23
             ' characters) becomes "Acme # 123####ABC".
-            Dim xCyrelor As String = Microsoft.VisualBasic.Left(lstCreditorMainList.Text, Len(lstCreditorMainList.Text) - 6)
+            Dim strOnlineID As String = Microsoft.VisualBasic.Left(lstCreditorMainList.Text, Len(lstCreditorMainList.Text) - 6)
             ' Right() keeps everything from the 1-based position of "####" onward. In the example
             ' that position is 11, giving "####ABC".
-            xCyrelor = Microsoft.VisualBasic.Right(xCyrelor, Len(xCyrelor) - InStr(xCyrelor, "####") + 1)
+            strOnlineID = Microsoft.VisualBasic.Right(strOnlineID, Len(strOnlineID) - InStr(strOnlineID, "####") + 1)
 
             ' The body always runs once. Each pass drops everything through the first '#', so the
             ' result is the text after the last '#', here "ABC". With no '#' at all, InStr is 0
             ' and the string is kept whole.
             Do
-                xCyrelor = Microsoft.VisualBasic.Right(xCyrelor, Len(xCyrelor) - InStr(xCyrelor, "#"))
-            Loop Until InStr(xCyrelor, "#") = 0
+                strOnlineID = Microsoft.VisualBasic.Right(strOnlineID, Len(strOnlineID) - InStr(strOnlineID, "#"))
+            Loop Until InStr(strOnlineID, "#") = 0
 
             ' Removes the tail (6), the "####" marker (4) and the field after it, leaving the part
             ' that carries the ID: 23 - 3 - 10 = 10 characters, "Acme # 123". The 6 here and the 6
             ' in the cut above must stay equal.
-            strIDNumber = Microsoft.VisualBasic.Left(lstCreditorMainList.Text, Len(lstCreditorMainList.Text) - Len(xCyrelor) - 10)
+            strIDNumber = Microsoft.VisualBasic.Left(lstCreditorMainList.Text, Len(lstCreditorMainList.Text) - Len(strOnlineID) - 10)
 
             ' The same last-'#' extraction as the debtor list, trimmed: "Acme # 123" gives "123".
             Do
