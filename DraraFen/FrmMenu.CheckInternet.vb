@@ -40,7 +40,7 @@ Partial Public Class FrmMenu
 
     Private Sub CmdDeleteAccount_Click(sender As Object, e As EventArgs) Handles cmdDeleteAccount.Click
         Dim shoAnswer As Short
-        Dim strAccountNumber As String = ""
+        Dim strSQL As String = ""
         Dim lngX As Long
         Dim shoY As Short
         Dim shoZ As Short
@@ -60,30 +60,30 @@ Partial Public Class FrmMenu
 
         If shoAnswer = 0 Then Exit Sub
         p_shoDataBase = 2
-        strAccountNumber = "SELECT Judgment.AccountNumber, Judgment.JD_Agreement_Name, Judgment.AwardDateDate, Judgment.Purged, Judgment.Judgment, Judgment.Solicitation"
-        strAccountNumber = strAccountNumber & " FROM Judgment"
-        strAccountNumber = strAccountNumber & " WHERE (((Judgment.AwardDateDate)<#1/1/2012#) AND ((Judgment.Purged)=True) AND ((Judgment.Solicitation)=True))"
-        strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
-        m_strSQL = strAccountNumber
+        strSQL = "SELECT Judgment.AccountNumber, Judgment.JD_Agreement_Name, Judgment.AwardDateDate, Judgment.Purged, Judgment.Judgment, Judgment.Solicitation"
+        strSQL = strSQL & " FROM Judgment"
+        strSQL = strSQL & " WHERE (((Judgment.AwardDateDate)<#1/1/2012#) AND ((Judgment.Purged)=True) AND ((Judgment.Solicitation)=True))"
+        strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
+        m_strSQL = strSQL
         m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
         m_strWhichRead = "1"
         ReadMain()
         If m_recSelect1.Rows.Count > 0 Then
             For lngX = 0 To m_recSelect1.Rows.Count - 1
                 strAccount = Trim(m_recSelect1.Rows(lngX).Item("AccountNumber").ToString)
-                strAccountNumber = "INSERT INTO AwardDateDate (AccountNumber"
-                strAccountNumber = strAccountNumber & ") VALUES ("
-                strAccountNumber = strAccountNumber & "'" & strAccount & "'"
-                strAccountNumber = strAccountNumber & ");"
+                strSQL = "INSERT INTO AwardDateDate (AccountNumber"
+                strSQL = strSQL & ") VALUES ("
+                strSQL = strSQL & "'" & strAccount & "'"
+                strSQL = strSQL & ");"
                 m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                m_strSQL = strAccountNumber
+                m_strSQL = strSQL
                 WriteMain()
             Next lngX
         End If
         Cursor.Current = Windows.Forms.Cursors.WaitCursor
-        strAccountNumber = "SELECT DISTINCT AccountNumber"
-        strAccountNumber = strAccountNumber & " FROM AwardDateDate;"
-        m_strSQL = strAccountNumber
+        strSQL = "SELECT DISTINCT AccountNumber"
+        strSQL = strSQL & " FROM AwardDateDate;"
+        m_strSQL = strSQL
         m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
         m_strWhichRead = "1"
         ReadMain()
@@ -100,20 +100,20 @@ Partial Public Class FrmMenu
                 ProgressBar3.Value = shoProgressCount
                 Application.DoEvents()
 
-                strAccountNumber = "SELECT CreditorID FROM Judgment"
-                strAccountNumber = strAccountNumber & " WHERE AccountNumber = '" & strAccount & "'"
-                strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
-                m_strSQL = strAccountNumber
+                strSQL = "SELECT CreditorID FROM Judgment"
+                strSQL = strSQL & " WHERE AccountNumber = '" & strAccount & "'"
+                strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
+                m_strSQL = strSQL
                 m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
                 m_strWhichRead = "A"
                 ReadMain()
                 strCreditorID = ""
                 If m_recSelectA.Rows.Count > 0 Then strCreditorID = Trim(m_recSelectA.Rows(0).Item("CreditorID").ToString)
 
-                strAccountNumber = "SELECT IdNumber FROM DebtorIndex"
-                strAccountNumber = strAccountNumber & " WHERE AccountNumber = '" & strAccount & "'"
-                strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
-                m_strSQL = strAccountNumber
+                strSQL = "SELECT IdNumber FROM DebtorIndex"
+                strSQL = strSQL & " WHERE AccountNumber = '" & strAccount & "'"
+                strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
+                m_strSQL = strSQL
                 m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
                 m_strWhichRead = "A"
                 ReadMain()
@@ -126,10 +126,10 @@ Partial Public Class FrmMenu
                     Next lngX
                 End If
 
-                strAccountNumber = "SELECT OnlineDocName FROM AttachedDocuments"
-                strAccountNumber = strAccountNumber & " WHERE AccountNumber = '" & strAccount & "'"
-                strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
-                m_strSQL = strAccountNumber
+                strSQL = "SELECT OnlineDocName FROM AttachedDocuments"
+                strSQL = strSQL & " WHERE AccountNumber = '" & strAccount & "'"
+                strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
+                m_strSQL = strSQL
                 m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
                 m_strWhichRead = "2"
                 ReadMain()
@@ -143,13 +143,13 @@ Partial Public Class FrmMenu
                             End Try
 
                             datToday = DateAdd(DateInterval.Day, 3, Today)
-                            strAccountNumber = "INSERT INTO DocDelete (DocName, DeleteDate"
-                            strAccountNumber = strAccountNumber & ") VALUES ("
-                            strAccountNumber = strAccountNumber & "'" & p_strAttDocsPath(p_shoDataBase) & "\" & strFilePathName & "'"
-                            strAccountNumber = strAccountNumber & ", '" & datToday & "'"
-                            strAccountNumber = strAccountNumber & ");"
+                            strSQL = "INSERT INTO DocDelete (DocName, DeleteDate"
+                            strSQL = strSQL & ") VALUES ("
+                            strSQL = strSQL & "'" & p_strAttDocsPath(p_shoDataBase) & "\" & strFilePathName & "'"
+                            strSQL = strSQL & ", '" & datToday & "'"
+                            strSQL = strSQL & ");"
                             m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                            m_strSQL = strAccountNumber
+                            m_strSQL = strSQL
                             If m_Connection.State = ConnectionState.Closed Or m_Connection.State = ConnectionState.Broken Then GetConnection()
                             m_command.CommandText = m_strSQL
                             Try
@@ -174,9 +174,9 @@ Partial Public Class FrmMenu
                     Next lngX
                 End If
 
-                strAccountNumber = "SELECT TableName FROM DranoRenDeleteA;"
+                strSQL = "SELECT TableName FROM DranoRenDeleteA;"
                 If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
-                m_strSQL = strAccountNumber
+                m_strSQL = strSQL
                 m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
                 m_strWhichRead = "W"
                 ReadDataW()
@@ -188,68 +188,68 @@ Partial Public Class FrmMenu
                     Next lngX
                 End If
                 For lngX = 1 To shoTableCount
-                    strAccountNumber = "DELETE FROM " & strTableNames(lngX) & " WHERE AccountNumber = '" & strAccount & "'"
-                    strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
+                    strSQL = "DELETE FROM " & strTableNames(lngX) & " WHERE AccountNumber = '" & strAccount & "'"
+                    strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
                     m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                    m_strSQL = strAccountNumber
+                    m_strSQL = strSQL
                     WriteMain()
                 Next lngX
-                strAccountNumber = "DELETE FROM DranoRenDeleteA"
-                strAccountNumber = strAccountNumber & " WHERE AccountNumber = '" & strAccount & "'"
-                strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "'"
-                strAccountNumber = strAccountNumber & " AND (Tagged = '' OR Tagged IS NULL);"
+                strSQL = "DELETE FROM DranoRenDeleteA"
+                strSQL = strSQL & " WHERE AccountNumber = '" & strAccount & "'"
+                strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "'"
+                strSQL = strSQL & " AND (Tagged = '' OR Tagged IS NULL);"
                 m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                m_strSQL = strAccountNumber
+                m_strSQL = strSQL
                 WriteMain()
                 'add rpsyncdelete rows
                 For shoZ = 1 To p_shoOnlineUsers(p_shoDataBase)
-                    strAccountNumber = "INSERT INTO DranoRenDeleteA (AccountNumber, OnlineID, WhoFor"
-                    strAccountNumber = strAccountNumber & ") VALUES ("
-                    strAccountNumber = strAccountNumber & "'" & strAccount & "'"
-                    strAccountNumber = strAccountNumber & ", '" & p_strHankID & "'"
-                    strAccountNumber = strAccountNumber & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
-                    strAccountNumber = strAccountNumber & ");"
+                    strSQL = "INSERT INTO DranoRenDeleteA (AccountNumber, OnlineID, WhoFor"
+                    strSQL = strSQL & ") VALUES ("
+                    strSQL = strSQL & "'" & strAccount & "'"
+                    strSQL = strSQL & ", '" & p_strHankID & "'"
+                    strSQL = strSQL & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
+                    strSQL = strSQL & ");"
                     m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                    m_strSQL = strAccountNumber
+                    m_strSQL = strSQL
                     WriteMain()
                 Next shoZ
                 If strCreditorID > "" Then
-                    strAccountNumber = "SELECT AccountNumber FROM Judgment"
-                    strAccountNumber = strAccountNumber & " WHERE CreditorID = '" & strCreditorID & "'"
-                    strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
-                    m_strSQL = strAccountNumber
+                    strSQL = "SELECT AccountNumber FROM Judgment"
+                    strSQL = strSQL & " WHERE CreditorID = '" & strCreditorID & "'"
+                    strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
+                    m_strSQL = strSQL
                     m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
                     m_strWhichRead = "A"
                     ReadMain()
                     If m_recSelectA.Rows.Count = 0 Then
-                        strAccountNumber = "UPDATE Creditors SET NeedDelete = True"
-                        strAccountNumber = strAccountNumber & " WHERE IdNumber = '" & strCreditorID & "'"
-                        strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
+                        strSQL = "UPDATE Creditors SET NeedDelete = True"
+                        strSQL = strSQL & " WHERE IdNumber = '" & strCreditorID & "'"
+                        strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
                         m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                        m_strSQL = strAccountNumber
+                        m_strSQL = strSQL
                         WriteMain()
 
                         'add rpsyncri
                         strWhichTable = "Creditors"
                         strRecordID = strCreditorID
-                        strAccountNumber = "DELETE FROM DranoRenRI"
-                        strAccountNumber = strAccountNumber & " WHERE RecordID = '" & strRecordID & "'"
-                        strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "'"
-                        strAccountNumber = strAccountNumber & " AND WhichTable = '" & strWhichTable & "'"
-                        strAccountNumber = strAccountNumber & " AND (Tagged = '' OR Tagged IS NULL)" & ";"
+                        strSQL = "DELETE FROM DranoRenRI"
+                        strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
+                        strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "'"
+                        strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
+                        strSQL = strSQL & " AND (Tagged = '' OR Tagged IS NULL)" & ";"
                         m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                        m_strSQL = strAccountNumber
+                        m_strSQL = strSQL
                         WriteMain()
                         For shoZ = 1 To p_shoOnlineUsers(p_shoDataBase)
-                            strAccountNumber = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable"
-                            strAccountNumber = strAccountNumber & ") VALUES ("
-                            strAccountNumber = strAccountNumber & "'" & strRecordID & "'"
-                            strAccountNumber = strAccountNumber & ", '" & p_strHankID & "'"
-                            strAccountNumber = strAccountNumber & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
-                            strAccountNumber = strAccountNumber & ", '" & strWhichTable & "'"
-                            strAccountNumber = strAccountNumber & ");"
+                            strSQL = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable"
+                            strSQL = strSQL & ") VALUES ("
+                            strSQL = strSQL & "'" & strRecordID & "'"
+                            strSQL = strSQL & ", '" & p_strHankID & "'"
+                            strSQL = strSQL & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
+                            strSQL = strSQL & ", '" & strWhichTable & "'"
+                            strSQL = strSQL & ");"
                             m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                            m_strSQL = strAccountNumber
+                            m_strSQL = strSQL
                             WriteMain()
                         Next shoZ
 
@@ -257,28 +257,28 @@ Partial Public Class FrmMenu
                 End If
                 For lngX = 1 To 10
                     If strIdNumber(lngX) > "" Then
-                        strAccountNumber = "SELECT IdNumber FROM DebtorIndex"
-                        strAccountNumber = strAccountNumber & " WHERE IdNumber = '" & strIdNumber(lngX) & "'"
-                        strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
-                        m_strSQL = strAccountNumber
+                        strSQL = "SELECT IdNumber FROM DebtorIndex"
+                        strSQL = strSQL & " WHERE IdNumber = '" & strIdNumber(lngX) & "'"
+                        strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
+                        m_strSQL = strSQL
                         m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
                         m_strWhichRead = "3"
                         ReadMain()
                         If m_recSelect3.Rows.Count = 0 Then
-                            strAccountNumber = "UPDATE Debtors SET NeedDelete = True WHERE IdNumber = '" & strIdNumber(lngX) & "'"
-                            strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
+                            strSQL = "UPDATE Debtors SET NeedDelete = True WHERE IdNumber = '" & strIdNumber(lngX) & "'"
+                            strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
                             m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                            m_strSQL = strAccountNumber
+                            m_strSQL = strSQL
                             WriteMain()
-                            strAccountNumber = "UPDATE DebtorsOther SET NeedDelete = True WHERE IdNumber = '" & strIdNumber(lngX) & "'"
-                            strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
+                            strSQL = "UPDATE DebtorsOther SET NeedDelete = True WHERE IdNumber = '" & strIdNumber(lngX) & "'"
+                            strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
                             m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                            m_strSQL = strAccountNumber
+                            m_strSQL = strSQL
                             WriteMain()
-                            strAccountNumber = "UPDATE Score SET NeedDelete = True WHERE IDNumber = '" & strIdNumber(lngX) & "'"
-                            strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "';"
+                            strSQL = "UPDATE Score SET NeedDelete = True WHERE IDNumber = '" & strIdNumber(lngX) & "'"
+                            strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "';"
                             m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                            m_strSQL = strAccountNumber
+                            m_strSQL = strSQL
                             WriteMain()
                             'add rpsyncri
                             For shoY = 1 To 3
@@ -286,25 +286,25 @@ Partial Public Class FrmMenu
                                 If shoY = 1 Then strWhichTable = "DebtorsOther"
                                 If shoY = 2 Then strWhichTable = "Debtors"
                                 strRecordID = strIdNumber(lngX)
-                                strAccountNumber = "DELETE FROM DranoRenRI"
-                                strAccountNumber = strAccountNumber & " WHERE RecordID = '" & strRecordID & "'"
-                                strAccountNumber = strAccountNumber & " AND OnlineID = '" & p_strHankID & "'"
-                                strAccountNumber = strAccountNumber & " AND WhichTable = '" & strWhichTable & "'"
-                                strAccountNumber = strAccountNumber & " AND (Tagged = '' OR Tagged IS NULL)" & ";"
+                                strSQL = "DELETE FROM DranoRenRI"
+                                strSQL = strSQL & " WHERE RecordID = '" & strRecordID & "'"
+                                strSQL = strSQL & " AND OnlineID = '" & p_strHankID & "'"
+                                strSQL = strSQL & " AND WhichTable = '" & strWhichTable & "'"
+                                strSQL = strSQL & " AND (Tagged = '' OR Tagged IS NULL)" & ";"
                                 m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                                m_strSQL = strAccountNumber
+                                m_strSQL = strSQL
                                 WriteData()
 
                                 For shoZ = 1 To p_shoOnlineUsers(p_shoDataBase)
-                                    strAccountNumber = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable"
-                                    strAccountNumber = strAccountNumber & ") VALUES ("
-                                    strAccountNumber = strAccountNumber & "'" & strRecordID & "'"
-                                    strAccountNumber = strAccountNumber & ", '" & p_strHankID & "'"
-                                    strAccountNumber = strAccountNumber & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
-                                    strAccountNumber = strAccountNumber & ", '" & strWhichTable & "'"
-                                    strAccountNumber = strAccountNumber & ");"
+                                    strSQL = "INSERT INTO DranoRenRI (RecordID, OnlineID, WhoFor, WhichTable"
+                                    strSQL = strSQL & ") VALUES ("
+                                    strSQL = strSQL & "'" & strRecordID & "'"
+                                    strSQL = strSQL & ", '" & p_strHankID & "'"
+                                    strSQL = strSQL & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
+                                    strSQL = strSQL & ", '" & strWhichTable & "'"
+                                    strSQL = strSQL & ");"
                                     m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                                    m_strSQL = strAccountNumber
+                                    m_strSQL = strSQL
                                     WriteData()
                                 Next shoZ
                             Next shoY
@@ -315,22 +315,22 @@ Partial Public Class FrmMenu
                     For lngX = 1 To 2
                         Select Case lngX
                             Case 1
-                                strAccountNumber = "INSERT INTO DranoRenMultA (AccountNumber, OnlineID, WhoFor"
-                                strAccountNumber = strAccountNumber & ") VALUES ("
-                                strAccountNumber = strAccountNumber & "'" & strAccount & "'"
-                                strAccountNumber = strAccountNumber & ", '" & p_strHankID & "'"
-                                strAccountNumber = strAccountNumber & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
-                                strAccountNumber = strAccountNumber & ");"
+                                strSQL = "INSERT INTO DranoRenMultA (AccountNumber, OnlineID, WhoFor"
+                                strSQL = strSQL & ") VALUES ("
+                                strSQL = strSQL & "'" & strAccount & "'"
+                                strSQL = strSQL & ", '" & p_strHankID & "'"
+                                strSQL = strSQL & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
+                                strSQL = strSQL & ");"
                             Case 2
-                                strAccountNumber = "INSERT INTO DranoRenMA (AccountNumber, OnlineID, WhoFor"
-                                strAccountNumber = strAccountNumber & ") VALUES ("
-                                strAccountNumber = strAccountNumber & "'" & strAccount & "'"
-                                strAccountNumber = strAccountNumber & ", '" & p_strHankID & "'"
-                                strAccountNumber = strAccountNumber & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
-                                strAccountNumber = strAccountNumber & ");"
+                                strSQL = "INSERT INTO DranoRenMA (AccountNumber, OnlineID, WhoFor"
+                                strSQL = strSQL & ") VALUES ("
+                                strSQL = strSQL & "'" & strAccount & "'"
+                                strSQL = strSQL & ", '" & p_strHankID & "'"
+                                strSQL = strSQL & ", '" & p_strOnlineUsers(p_shoDataBase, shoZ) & "'"
+                                strSQL = strSQL & ");"
                         End Select
                         m_strErrorLine = CStr(New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber())
-                        m_strSQL = strAccountNumber
+                        m_strSQL = strSQL
                         WriteMain()
                     Next lngX
                 Next shoZ
