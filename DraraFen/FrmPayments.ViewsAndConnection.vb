@@ -612,8 +612,7 @@ LabelError:
         Dim i As Short
         If lastIndex > -1 Then
             For i = 0 To lastIndex
-                Dim ctr As Control = getControlFromName(frm, controlName, i, separator)
-                CArray.Add(ctr)
+                CArray.Add(getControlFromName(frm, controlName, i, separator))
             Next
         End If
         Return CArray.ToArray(GetType(Control))

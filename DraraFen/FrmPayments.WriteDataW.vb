@@ -45,8 +45,7 @@ Partial Public Class FrmPayments
     Private Sub NewIDNumber()
         Dim strAddon As String = ""
         Dim lngC As Long
-        Dim lngTicks As Date = Now.ToUniversalTime
-        Dim strAllTicks As String = lngTicks.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
+        Dim strAllTicks As String = Now.ToUniversalTime.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture)
         Dim strTickLetter As String
         Dim lngTickLength As Long = Len(strAllTicks)
         For lngC = 1 To lngTickLength
