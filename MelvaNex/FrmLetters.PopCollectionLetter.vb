@@ -69,7 +69,7 @@ Partial Public Class FrmLetters
                 rdoRegC10.Enabled = False
 
                 Dim vTemp As String
-                vTemp = CStr(strFileName)
+                vTemp = strFileName
 
                 ' Each pass strips one leading folder until no backslash remains, leaving just the
                 ' file name. For example, "C:\Docs\Merge\Letter10.docx" becomes
@@ -153,7 +153,7 @@ Partial Public Class FrmLetters
 
                 Dim vTemp As String
 
-                vTemp = CStr(strFileName)
+                vTemp = strFileName
 
                 Do
                     ' Same folder-stripping loop as stage 10: only the file name is left in vTemp.
