@@ -48,7 +48,7 @@ Partial Public Class FrmLetters
     ''' Runs once the form has closed. A p_shoCloseOut of 0 means staff are going back to the
     ''' preferences screen. Any other value means the app is shutting down from here.
     ''' </summary>
-    Private Sub FrmPreferences_FormClosed(eventSender As Object, eventArgs As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmLetters_FormClosed(eventSender As Object, eventArgs As FormClosedEventArgs) Handles Me.FormClosed
         Dim strSQL As String
         ' Set before the branch so both the return path and the shutdown path record this screen
         ' as "letters".
@@ -128,7 +128,7 @@ Partial Public Class FrmLetters
     End Sub
 
 
-    Private Sub FrmPreferences_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FrmLetters_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' The maximized size is applied in Shown rather than in the designer, so the layout is
         ' done at the final size.
         Me.WindowState = FormWindowState.Maximized

@@ -231,7 +231,7 @@ ConnectError:
       Resume
     End If
   End Sub
-  Private Sub FrmPreferences_Load(sender As Object,
+  Private Sub FrmLetters_Load(sender As Object,
                                   e As EventArgs) Handles MyBase.Load
     SetResolution()
     System.Windows.Forms.Application.DoEvents()
