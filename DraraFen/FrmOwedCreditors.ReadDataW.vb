@@ -355,7 +355,7 @@ Partial Public Class FrmOwedCreditors
         EnableButtons()
     End Sub
 
-    Private Sub CmdClearCreditorsPaid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGoToAccount.Click
+    Private Sub CmdGoToAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGoToAccount.Click
         ' The flag is set before Close, so it is already in place while the form closes.
         m_shoWhereToGo = 1
         Me.Close()
