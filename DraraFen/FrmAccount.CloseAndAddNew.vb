@@ -180,7 +180,7 @@ Partial Public Class FrmAccount
             shoTest = MsgBox(strJQ, 4 + 16 + 0, strJB)
 
             ' YES
-            If shoTest = 6 Then
+            If shoTest = vbYes Then
                 CheckCreditor1()
                 SaveCreditor1()
             End If
@@ -277,7 +277,7 @@ Partial Public Class FrmAccount
 
                 shoTest = MsgBox(strJQ, 4 + 16 + 0, strJB)
 
-                If shoTest = 6 Then
+                If shoTest = vbYes Then
                     CheckDebtor1()
                     SaveDebtor1()
                     SaveDebtor1Letters()
@@ -311,7 +311,7 @@ Partial Public Class FrmAccount
 
                     shoTest = MsgBox(strJQ, 4 + 16 + 0, strJB)
 
-                    If shoTest = 6 Then
+                    If shoTest = vbYes Then
                         CheckDebtor2()
                         SaveDebtor2()
                         SaveDebtor2Letters()
@@ -357,7 +357,7 @@ Partial Public Class FrmAccount
             strJB = "Save Changes First?"
 
             shoTest = MsgBox(strJQ, 4 + 16 + 256, strJB)
-            If shoTest = 7 Then
+            If shoTest = vbNo Then
                 If m_shoIsLockedJ = 0 Then
                     CmdSave.Enabled = True
                 End If
