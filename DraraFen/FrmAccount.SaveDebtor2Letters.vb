@@ -31,7 +31,7 @@ Partial Public Class FrmAccount
             End If
             Dim decOriginalBalance As Decimal
             decOriginalBalance = CDec(lblCurrentBalance.Text)
-            decOriginalBalance = (CDec(decOriginalBalance) * Val(txtLetterSettlePer2.Text)) / 100
+            decOriginalBalance = (decOriginalBalance * Val(txtLetterSettlePer2.Text)) / 100
             txtLetterSettle2.Text = FormatCurrency(decOriginalBalance, , TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
         End If
         CheckLetter2()
