@@ -56,7 +56,7 @@ Public Class FrmBulk
         CloseConnections()
         Cursor.Current = Cursors.Default
     End Sub
-    Private Sub FrmAdmin_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub FrmBulk_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         CloseConnections()
         CloseConnections()
         FrmAdmin.Show()
