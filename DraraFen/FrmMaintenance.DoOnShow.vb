@@ -233,11 +233,11 @@ Partial Public Class FrmMaintenance
                 ' The account column holds a marker text, which keeps screen visits apart from
                 ' real accounts in the history.
                 m_strSQL = m_strSQL & "'" & "*** Maintenance Screen - In" & "'"
-                m_strSQL = m_strSQL & ", '" & Replace(CStr(p_strUserID(p_shoDataBase)), "'", "''") & "'"
+                m_strSQL = m_strSQL & ", '" & Replace(p_strUserID(p_shoDataBase), "'", "''") & "'"
                 ' CStr formats the date with the current culture settings.
                 m_strSQL = m_strSQL & ", '" & CStr(dtmNow) & "'"
                 m_strSQL = m_strSQL & ", '" & CStr(dtmDeleteDate) & "'"
-                m_strSQL = m_strSQL & ", '" & Replace(CStr(p_strOnlineID(p_shoDataBase)), "'", "''") & "'"
+                m_strSQL = m_strSQL & ", '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "'"
                 m_strSQL = m_strSQL & ");"
 
                 m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
