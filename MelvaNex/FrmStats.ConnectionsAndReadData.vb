@@ -116,8 +116,7 @@ ErrorLine:
         Cursor.Current = Cursors.Default
         intAnswer = MsgBox("Your local server is busy. Do you want to try to reconnect?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
-        ' 7 is the No answer of a Yes/No message box.
-        If intAnswer = 7 Then
+        If intAnswer = MsgBoxResult.No Then
             MsgBox("You have failed to connect to your local database. DraraFen will now close.", _
                 MsgBoxStyle.Critical)
 
@@ -159,7 +158,7 @@ ErrorLine:
         Cursor.Current = Cursors.Default
         intAnswer = MsgBox("Online server is busy. Do you want to try to reconnect?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
-        If intAnswer = 7 Then
+        If intAnswer = MsgBoxResult.No Then
             MsgBox("You need an internet connection to run DraraFen", _
                 MsgBoxStyle.Critical)
             p_shoCloseOut = 1
@@ -195,7 +194,7 @@ ErrorLine:
         Cursor.Current = Cursors.Default
         intAnswer = MsgBox("Online server is busy. Do you want to try to reconnect?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
-        If intAnswer = 7 Then
+        If intAnswer = MsgBoxResult.No Then
             MsgBox("You need an internet connection to run DraraFen", _
                 MsgBoxStyle.Critical)
             m_shoWhereToGo = 0
@@ -232,7 +231,7 @@ ErrorLine:
         Cursor.Current = Cursors.Default
         intAnswer = MsgBox("Online server is busy. Do you want to try to reconnect?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
-        If intAnswer = 7 Then
+        If intAnswer = MsgBoxResult.No Then
             MsgBox("You need an internet connection to run DraraFen", _
                 MsgBoxStyle.Critical)
             m_shoWhereToGo = 0
@@ -269,7 +268,7 @@ ErrorLine:
         Cursor.Current = Cursors.Default
         intAnswer = MsgBox("Online server is busy. Do you want to try to reconnect?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
-        If intAnswer = 7 Then
+        If intAnswer = MsgBoxResult.No Then
             MsgBox("You need an internet connection to run DraraFen", _
                 MsgBoxStyle.Critical)
             m_shoWhereToGo = 0
@@ -306,7 +305,7 @@ ErrorLine:
         Cursor.Current = Cursors.Default
         intAnswer = MsgBox("Online server is busy. Do you want to try to reconnect?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
-        If intAnswer = 7 Then
+        If intAnswer = MsgBoxResult.No Then
             MsgBox("You need an internet connection to run DraraFen", _
                 MsgBoxStyle.Critical)
             m_shoWhereToGo = 0
@@ -349,7 +348,7 @@ ErrorLine:
         Cursor.Current = Cursors.Default
         intAnswer = MsgBox("Your local server is busy (W). Do you want to try to reconnect?", _
             MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Server Busy - Retry?")
-        If intAnswer = 7 Then
+        If intAnswer = MsgBoxResult.No Then
             MsgBox("You have failed to connect to your local database. DraraFen will now close.", _
                 MsgBoxStyle.Critical)
             m_shoWhereToGo = 0
