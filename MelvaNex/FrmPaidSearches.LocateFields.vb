@@ -282,7 +282,7 @@ Err_Open:
 
     Private Sub LstAvailable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstAvailableName.Click
 
-        txtRename.Text = CStr(lstAvailableName.Text)
+        txtRename.Text = lstAvailableName.Text
         ' Stored 1-based to match the arrays.
         m_shoAvailableIndex = AvailableSlot()
         cmdRename.Enabled = True
