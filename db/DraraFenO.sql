@@ -631,7 +631,7 @@ CREATE TABLE ToSync (
 -- Creditors, ... Status, MonthlyDetailTable, MonthlyStatementsTable): layout.sh lays them out from
 -- DraraFenData.sql (the names on its line for this file), so they have the company table's columns.
 
--- Scheduled-letter work tables (FrmToDoList.6.vb:517-580, FrmToDoList.7.vb:693, :892): LetterC01-12, LetterJ01-12,
+-- Scheduled-letter work tables (FrmToDoList.ListButtons.vb:517-580, FrmToDoList.PrintLetters.vb:693, :892): LetterC01-12, LetterJ01-12,
 -- LetterS02-11, MailMergeLetterC01-25, MailMergeLetterJ01-25.
 
 CREATE TABLE LetterC01 (
@@ -1337,7 +1337,7 @@ CREATE TABLE RPTablesW (
     TableName TEXT
 );
 
--- RecordID-keyed tables (FrmLogin.18.vb:131, FrmMenu.7.vb:168, FrmAccount.65.vb)
+-- RecordID-keyed tables (FrmLogin.CheckForOnlineData.vb:131, FrmMenu.CaseNumbers.vb:168, FrmAccount.DeleteAccount.vb)
 CREATE TABLE DranoRenRI (
     HasAccountNumber YESNO,
     TableName TEXT
@@ -1355,30 +1355,30 @@ CREATE TABLE DranoRenRIH (
     TableName TEXT
 );
 
--- IDNumber-keyed tables (FrmMenu.7.vb:197, FrmAccount.65.vb:387, FrmLogin.19.vb:283)
+-- IDNumber-keyed tables (FrmMenu.CaseNumbers.vb:197, FrmAccount.DeleteAccount.vb:387, FrmLogin.CheckForLODatabase.vb:283)
 CREATE TABLE DranoRenIDNumber (
     HasAccountNumber YESNO,
     TableName TEXT
 );
 
--- AccountNumber-keyed tables (FrmMenu.7.vb:261, FrmAccount.65.vb:80)
+-- AccountNumber-keyed tables (FrmMenu.CaseNumbers.vb:261, FrmAccount.DeleteAccount.vb:80)
 CREATE TABLE DranoRenA (
     HasAccountNumber YESNO,
     TableName TEXT
 );
 
--- tables an account is deleted from (frmSyncOther.3.vb:49, FrmMenu.21.vb:177, FrmPreferences.24.vb:298)
+-- tables an account is deleted from (frmSyncOther.DranoRenDeleteA.vb:49, FrmMenu.DeleteAccount.vb:177, FrmPreferences.LoadAndDeleteRecords.vb:298)
 CREATE TABLE DranoRenDeleteA (
     TableName TEXT
 );
 
--- preference tables that are wiped and reloaded (frmSyncOther.13.vb:59)
+-- preference tables that are wiped and reloaded (frmSyncOther.SyncWipe.vb:59)
 CREATE TABLE DranoRenWipe (
     TableName TEXT
 );
 
 -- Field lists RP<Table> (and RP<Table>1, the rest of a long list) read by DranoRen (SyncRI, SyncWipe),
--- FrmToDoList.12 (merge copies) and CompanyInfo copies (RPCompanyInfo): FieldName, FieldType
+-- FrmToDoList.MarkAllDebtors (merge copies) and CompanyInfo copies (RPCompanyInfo): FieldName, FieldType
 -- (text / bit / money / datetime / numeric, as the code tests), FieldDesign (SQL type, used by
 -- FrmLogin.CheckDBMainStructure).
 
@@ -1672,7 +1672,7 @@ CREATE TABLE RPWaterfall (
 
 -- SEED ROWS (layout.sh leaves these out where it builds a schema-only copy)
 
--- One row in each hand-over table: the code only UPDATEs them (FrmMenu.13.vb PopMelvaNex, FrmLogin.5.vb AfterLogin)
+-- One row in each hand-over table: the code only UPDATEs them (FrmMenu.PopMelvaNex.vb PopMelvaNex, FrmLogin.AfterLogin.vb AfterLogin)
 -- and the readers take Rows(0) (MelvaNex FrmStartUp.vb:321, DranoRen frmStartUp.vb:165).
 INSERT INTO ToApps (WhichScreen) VALUES ('');
 INSERT INTO FromApps (SendHome, InStats, NeedPermissions) VALUES ('0', 0, '0');
@@ -1780,8 +1780,8 @@ INSERT INTO DranoRenWipe (TableName) VALUES ('LetterHeaders');
 INSERT INTO DranoRenWipe (TableName) VALUES ('StateAPRHistory');
 INSERT INTO DranoRenWipe (TableName) VALUES ('Status');
 INSERT INTO DranoRenWipe (TableName) VALUES ('UserDebtPools');
--- Not Users: the code writes users online only (MelvaNex FrmPreferences.19.vb WriteOnline) and each sign-in
--- refills the local Users with names only (FrmLogin.5.vb:97/205), which a wipe up to online would put there.
+-- Not Users: the code writes users online only (MelvaNex FrmPreferences.WriteData.vb WriteOnline) and each sign-in
+-- refills the local Users with names only (FrmLogin.AfterLogin.vb:97/205), which a wipe up to online would put there.
 
 -- The field lists (every column of the company table except its AutoNumber/ID and WipeRow).
 INSERT INTO RPAttachedDocuments (FieldName, FieldType, FieldDesign) VALUES ('AccountNumber', 'text', 'varchar(255)');

@@ -36,7 +36,7 @@
 #   c:\drarafen\application\application files   FrmSplashScreen.vb:67-81 treats its absence (Dir) as the
 #                                               first run on the machine: shortcuts, Crystal download, dialogs
 #   C:\DraraFen\Monthly, C:\DraraFen\PDF Statements   where statements are exported (FrmOwedCreditors,
-#                                               FrmAccount.76); the file names are literal too, e.g.
+#                                               FrmAccount.UserDefined); the file names are literal too, e.g.
 #                                               "C:\DraraFen\PDF Statements\Name.pdf" in DIR
 #
 set -euo pipefail

@@ -1,8 +1,8 @@
 -- zipcodes.mdb: city/state lookup by ZIP code (C:\DraraFen\zipcodes.mdb).
 --
 -- SELECT ZIPCodes.City, States.StateAbbreviation FROM States INNER JOIN ZIPCodes ON States.StateCode =
--- ZIPCodes.StateCode WHERE ZIPCodes.ZIPCode = ? (FrmAccount.69.vb:320 and four more), and StateName by
--- abbreviation (FrmAccount.70.vb:108). The product ships the ZIP code list; it is not reproduced here
+-- ZIPCodes.StateCode WHERE ZIPCodes.ZIPCode = ? (FrmAccount.SpellCheck.vb:320 and four more), and StateName by
+-- abbreviation (FrmAccount.SubmitAndGarnishmentList.vb:108). The product ships the ZIP code list; it is not reproduced here
 -- (ZIPCodes is empty, so a lookup finds nothing and the user types city and state).
 -- Declared types are the names the OleDb stand-in (stubs/OleDb) maps back to Jet types:
 -- TEXT = String (Jet TEXT and MEMO), YESNO = Boolean, DATETIME = Date, CURRENCY = Decimal,

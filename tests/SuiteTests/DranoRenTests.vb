@@ -130,7 +130,7 @@ Public Class SyncRun
               "INSERT INTO DranoRenRI2 (RecordID, WhichTable, OnlineID, WhoFor, Tagged, TagTime) VALUES ('Z1', 'Payment2', 'TEST1', 'TEST1', 'OTHER', '" & strUtcNow & "');")
             Q(Main, "INSERT INTO Debtors (IDNumber, OnlineID, D_Mailname, RecordStamp) VALUES ('D1', 'TEST1', 'Old name', '" & Iso(Now.AddDays(-1)) & "'), ('D2', 'TEST1', 'Up Jones', '" & Iso(Now) & "');" &
               "INSERT INTO DranoRenRI (RecordID, WhichTable, OnlineID, WhoFor) VALUES ('D2', 'Debtors', 'TEST1', 'TEST1');")
-            ' A Judgment row changed on each side, the local Judgment as the sign-in's upgrade leaves it (FrmLogin.11.vb).
+            ' A Judgment row changed on each side, the local Judgment as the sign-in's upgrade leaves it (FrmLogin.UpdateMainData10.vb).
             Q(Main, "ALTER TABLE Judgment DROP COLUMN PercentPrincipal2; ALTER TABLE Judgment DROP COLUMN PercentCreditorFees2; ALTER TABLE Judgment DROP COLUMN PercentCourtCosts2;" &
               "INSERT INTO Judgment (AccountNumber, OnlineID, Amount) VALUES ('J1', 'TEST1', 2500);" &
               "INSERT INTO Judgment (AccountNumber, OnlineID, Amount, Remarks) VALUES ('J2', 'TEST1', 1650, 'changed here');" &

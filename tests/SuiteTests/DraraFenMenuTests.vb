@@ -260,7 +260,7 @@ Public Class DraraFenMenuTests
         Assert.Equal("Brown, Cal,Smith, Ann|2", Names(menu.LstMain) & "|" & menu.lblListCount.Text)
     End Sub
 
-    ''' <summary>FrmMenu.13.vb: a folder with an apostrophe in its name is handed to MelvaNex as it is, without a message.</summary>
+    ''' <summary>FrmMenu.PopMelvaNex.vb: a folder with an apostrophe in its name is handed to MelvaNex as it is, without a message.</summary>
     <Fact>
     Public Sub AFolderWithAnApostropheIsHandedToMelvaNex()
         Dim menu As DraraFen.FrmMenu = ToMenu()

@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Starts MelvaNex inside the test process as DraraFen's FrmMenu.PopMelvaNex hands it a screen
-''' (FrmMenu.13.vb:99-145): ToApps, the permission tables marked 'ToTo', the company's RPSUsers row;
+''' (FrmMenu.PopMelvaNex.vb:99-145): ToApps, the permission tables marked 'ToTo', the company's RPSUsers row;
 ''' then FrmStartUp is shown and its own Shown handler opens the screen. The test's FrmStartUp is not
 ''' the default instance that the screens close on the way home, so their hand-back runs without End.
 ''' Message boxes are answered with Answer and their texts kept in Messages; file and folder dialogs pick Pick.
