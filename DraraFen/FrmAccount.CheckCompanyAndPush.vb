@@ -423,7 +423,7 @@ Partial Public Class FrmAccount
                 System.Diagnostics.Process.Start(strLink)
 
             Catch exc As Exception
-                MsgBox("Unable to open link that was clicked.", 16, Nothing)
+                MsgBox("Unable to open link that was clicked.", MsgBoxStyle.Critical, Nothing)
             End Try
         End If
 
@@ -490,7 +490,7 @@ Partial Public Class FrmAccount
                 '     03/18/08 CHG - TO WORK WITHOUT OUTLOOK 7.1.22
             Catch exc As Exception
                 ''01/14/08 CHG
-                MsgBox("Unable to open link that was clicked.", 16, Nothing)
+                MsgBox("Unable to open link that was clicked.", MsgBoxStyle.Critical, Nothing)
             End Try
 
             cmdOpenLetter1.Enabled = True
@@ -566,7 +566,7 @@ Partial Public Class FrmAccount
             End If
         Catch _Exception As Exception
             ''01/14/08 CHG
-            MsgBox("Unable to open link that was clicked.", 16, Nothing)
+            MsgBox("Unable to open link that was clicked.", MsgBoxStyle.Critical, Nothing)
         End Try
 
         ' enable buttons

@@ -177,7 +177,7 @@ Partial Public Class FrmAccount
             strJQ = "Do you want to save changes to the Creditor 1?"
             strJB = "Save Changes First?"
 
-            shoTest = MsgBox(strJQ, 4 + 16 + 0, strJB)
+            shoTest = MsgBox(strJQ, MsgBoxStyle.YesNo + MsgBoxStyle.Critical, strJB)
 
             ' YES
             If shoTest = vbYes Then
@@ -275,7 +275,7 @@ Partial Public Class FrmAccount
                 strJQ = "Do you want to save changes to " & TabDebtor1.Text & "?"
                 strJB = "Save Changes First?"
 
-                shoTest = MsgBox(strJQ, 4 + 16 + 0, strJB)
+                shoTest = MsgBox(strJQ, MsgBoxStyle.YesNo + MsgBoxStyle.Critical, strJB)
 
                 If shoTest = vbYes Then
                     CheckDebtor1()
@@ -309,7 +309,7 @@ Partial Public Class FrmAccount
                     strJQ = "Do you want to save changes to " & TabDebtor2.Text & "?"
                     strJB = "Save Changes First?"
 
-                    shoTest = MsgBox(strJQ, 4 + 16 + 0, strJB)
+                    shoTest = MsgBox(strJQ, MsgBoxStyle.YesNo + MsgBoxStyle.Critical, strJB)
 
                     If shoTest = vbYes Then
                         CheckDebtor2()
@@ -356,7 +356,7 @@ Partial Public Class FrmAccount
             strJQ = "Are you sure you want to exit without saving any changes that you may have made? (Payments and Attached Doc are already saved!)"
             strJB = "Save Changes First?"
 
-            shoTest = MsgBox(strJQ, 4 + 16 + 256, strJB)
+            shoTest = MsgBox(strJQ, MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, strJB)
             If shoTest = vbNo Then
                 If m_shoIsLockedJ = 0 Then
                     CmdSave.Enabled = True

@@ -363,12 +363,10 @@ ErrorHandler:
 
         Dim n As MsgBoxResult
         Cursor.Current = Cursors.Default
-        ' Style 36 is Yes/No buttons with a question icon; style 16 below is a critical icon with
-        ' OK.
-        n = MsgBox("Online server is busy. Do you want to try to reconnect?", 36, "Server Busy - Retry?")
+        n = MsgBox("Online server is busy. Do you want to try to reconnect?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Server Busy - Retry?")
         ' Declining closes the form with m_shoWhereToGo set to 0 and stops retrying.
         If n = MsgBoxResult.No Then
-            MsgBox("You need an internet connection to run DraraFen", 16)
+            MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
             m_shoWhereToGo = 0
             Me.Close()
             Exit Sub

@@ -225,7 +225,7 @@ Partial Public Class FrmToDoList
             System.Diagnostics.Process.Start("C:\DraraFen\Forms\Labels_Scheduled Mailings.doc")
         Catch ex As Exception
             ' 16 is MsgBoxStyle.Critical, the stop icon.
-            MsgBox("Unable to open link that was clicked.", 16)
+            MsgBox("Unable to open link that was clicked.", MsgBoxStyle.Critical)
         End Try
 
         EnableButtons()
@@ -439,14 +439,14 @@ Partial Public Class FrmToDoList
 
         ' A permission flag of 0 blocks all three print buttons before anything else is checked.
         If p_shoToDoPrintLetters(p_shoDataBase) = 0 Then
-            MsgBox("You do not have permission to print!", 16)
+            MsgBox("You do not have permission to print!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         ' The label holds the count of letters for this paper type, and "0" or empty means there
         ' is nothing to print.
         If lblRegularPaper.Text = "0" Or lblRegularPaper.Text = "" Then
-            MsgBox("You do not have any Regular Paper letters to print!", 16)
+            MsgBox("You do not have any Regular Paper letters to print!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -469,12 +469,12 @@ Partial Public Class FrmToDoList
         Dim MsgBoxResult As MsgBoxResult
 
         If p_shoToDoPrintLetters(p_shoDataBase) = 0 Then
-            MsgBox("You do not have permission to print!", 16)
+            MsgBox("You do not have permission to print!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If lblPerforatedPaper.Text = "0" Or lblPerforatedPaper.Text = "" Then
-            MsgBox("You do not have any Perforated Paper letters to print!", 16)
+            MsgBox("You do not have any Perforated Paper letters to print!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -498,12 +498,12 @@ Partial Public Class FrmToDoList
         Dim strNumber As String
 
         If p_shoToDoPrintLetters(p_shoDataBase) = 0 Then
-            MsgBox("You do not have permission to print!", 16)
+            MsgBox("You do not have permission to print!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If lblOtherPaper.Text = "0" Or lblOtherPaper.Text = "" Then
-            MsgBox("You do not have any Other Paper letters to print!", 16)
+            MsgBox("You do not have any Other Paper letters to print!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
