@@ -217,9 +217,7 @@ GetConnectionError:
 		Const cstrCaption As String = "Server Busy - Retry?"
 		Dim lngResult As Integer = MsgBox(cstrQuestion, CType(MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle), (cstrCaption))
 
-		' MsgBox returns MsgBoxResult. Its No has the same value as DialogResult.No, so this
-		' comparison holds.
-		If lngResult = System.Windows.Forms.DialogResult.No Then
+		If lngResult = MsgBoxResult.No Then
 			MsgBox("You have failed to connect to your local database. DraraFen will now close.", MsgBoxStyle.Critical)
 			m_shoWhereToGo = 0
 			Me.Close()
@@ -253,7 +251,7 @@ GetConnectionErrorDB1:
 		Const cstrCaption As String = "Server Busy - Retry?"
 		Dim lngResult As Integer = MsgBox(cstrQuestion, CType(MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle), (cstrCaption))
 
-		If lngResult = System.Windows.Forms.DialogResult.No Then
+		If lngResult = MsgBoxResult.No Then
 			MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
 			Me.Close()
 			Exit Sub
@@ -285,7 +283,7 @@ GetConnectionErrorDB2:
 		Const cstrCaption As String = "Server Busy - Retry?"
 		Dim lngResult As Integer = MsgBox(cstrQuestion, CType(MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle), (cstrCaption))
 
-		If lngResult = System.Windows.Forms.DialogResult.No Then
+		If lngResult = MsgBoxResult.No Then
 			MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
 			m_shoWhereToGo = 0
 			Me.Close()
@@ -318,7 +316,7 @@ GetConnectionErrorDB3:
 		Const cstrCaption As String = "Server Busy - Retry?"
 		Dim lngResult As Integer = MsgBox(cstrQuestion, CType(MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle), (cstrCaption))
 
-		If lngResult = System.Windows.Forms.DialogResult.No Then
+		If lngResult = MsgBoxResult.No Then
 			MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
 			m_shoWhereToGo = 0
 			Me.Close()
@@ -351,7 +349,7 @@ GetConnectionErrorDB4:
 		Const cstrCaption As String = "Server Busy - Retry?"
 		Dim lngResult As Integer = MsgBox(cstrQuestion, CType(MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle), (cstrCaption))
 
-		If lngResult = System.Windows.Forms.DialogResult.No Then
+		If lngResult = MsgBoxResult.No Then
 			MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
 			m_shoWhereToGo = 0
 			Me.Close()
@@ -384,7 +382,7 @@ GetConnectionErrorDB5:
 		Const cstrCaption As String = "Server Busy - Retry?"
 		Dim lngResult As Integer = MsgBox(cstrQuestion, CType(MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle), (cstrCaption))
 
-		If lngResult = System.Windows.Forms.DialogResult.No Then
+		If lngResult = MsgBoxResult.No Then
 			MsgBox("You need an internet connection to run DraraFen", MsgBoxStyle.Critical)
 			m_shoWhereToGo = 0
 			Me.Close()
@@ -417,7 +415,7 @@ GetConnectionErrorW:
 		Const cstrCaption As String = "Server Busy - Retry?"
 		Dim lngResult As Integer = MsgBox(cstrQuestion, CType(MsgBoxStyle.YesNo + MsgBoxStyle.Critical, MsgBoxStyle), (cstrCaption))
 
-		If lngResult = System.Windows.Forms.DialogResult.No Then
+		If lngResult = MsgBoxResult.No Then
 			MsgBox("You have failed to connect to your local database. DraraFen will now close.", MsgBoxStyle.Critical)
 			m_shoWhereToGo = 0
 			Me.Close()
