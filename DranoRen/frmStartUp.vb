@@ -2158,7 +2158,7 @@ Public Class frmStartUp
         End If
     End Sub
 
-    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles lblTestID.Click
+    Private Sub LblTestID_Click(sender As Object, e As EventArgs) Handles lblTestID.Click
 
     End Sub
 

@@ -528,7 +528,7 @@ Partial Public Class FrmAccount
 
         Cursor.Current = Cursors.Default
     End Sub
-    Private Sub LstNameList1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDocList1.Click
+    Private Sub LstDocList1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDocList1.Click
         If lstDocList1.SelectedIndex > -1 Then
             ' Remove is offered only once an entry is selected.
             cmdDelete1.Enabled = True

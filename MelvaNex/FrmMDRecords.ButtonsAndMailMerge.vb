@@ -292,7 +292,7 @@ DiaErr1:
 	Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
 		Me.Close()
 	End Sub
-	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
+	Private Sub CmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
 		PopulateMenu()
 	End Sub
 	Private Sub CloseConnections()

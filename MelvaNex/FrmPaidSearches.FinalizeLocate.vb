@@ -332,10 +332,10 @@ Partial Public Class FrmPaidSearches
         End If
     End Sub
 
-    Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstWaterfallNames.Click
+    Private Sub LstWaterfallNames_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstWaterfallNames.Click
         cmdRemoveWaterfall.Enabled = True
     End Sub
-    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstWaterfallNames.DoubleClick
+    Private Sub LstWaterfallNames_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstWaterfallNames.DoubleClick
         cmdRemoveWaterfall.Enabled = True
     End Sub
 

@@ -1009,7 +1009,7 @@ MyErrorHandler:
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles cmdSearch.Click
+    Private Sub CmdSearch_Click(sender As Object, e As EventArgs) Handles cmdSearch.Click
 
         PopulateMenu()
 
