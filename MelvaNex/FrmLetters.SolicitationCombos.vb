@@ -33,7 +33,7 @@ Partial Public Class FrmLetters
         ' The path array is offset by one from the list. Item 0 reads element 1 and item 3 reads
         ' element 4. For item 0 this value is replaced below by the chosen file, or cleared on
         ' cancel.
-        Me.txtPathS4.Text = CStr(m_strSolicitationPath(sender.SelectedIndex + 1))
+        Me.txtPathS4.Text = m_strSolicitationPath(sender.SelectedIndex + 1)
         ' Item 0 is the browse entry; every other item uses its stored path as set above.
         If sender.selectedindex = 0 Then
             OpenFileDialog1.InitialDirectory = p_strInitialDirectoryLetters
@@ -108,7 +108,7 @@ Partial Public Class FrmLetters
         Me.chkPerfS5.Enabled = True
         Me.rdoRegS5.Enabled = True
         Me.chkScheduledS5.Checked = False
-        Me.txtPathS5.Text = CStr(m_strSolicitationPath(sender.SelectedIndex + 1))
+        Me.txtPathS5.Text = m_strSolicitationPath(sender.SelectedIndex + 1)
         If sender.selectedindex = 0 Then
             OpenFileDialog1.InitialDirectory = p_strInitialDirectoryLetters
             OpenFileDialog1.Title = "Select a File"
@@ -162,7 +162,7 @@ Partial Public Class FrmLetters
         Me.chkPerfS6.Enabled = True
         Me.rdoRegS6.Enabled = True
         Me.chkScheduledS6.Checked = False
-        Me.txtPathS6.Text = CStr(m_strSolicitationPath(sender.SelectedIndex + 1))
+        Me.txtPathS6.Text = m_strSolicitationPath(sender.SelectedIndex + 1)
         If sender.selectedindex = 0 Then
             OpenFileDialog1.InitialDirectory = p_strInitialDirectoryLetters
             OpenFileDialog1.Title = "Select a File"
@@ -216,7 +216,7 @@ Partial Public Class FrmLetters
         Me.chkPerfS7.Enabled = True
         Me.rdoRegS7.Enabled = True
         Me.chkScheduledS7.Checked = False
-        Me.txtPathS7.Text = CStr(m_strSolicitationPath(sender.SelectedIndex + 1))
+        Me.txtPathS7.Text = m_strSolicitationPath(sender.SelectedIndex + 1)
         If sender.selectedindex = 0 Then
             OpenFileDialog1.InitialDirectory = p_strInitialDirectoryLetters
             OpenFileDialog1.Title = "Select a File"
@@ -270,7 +270,7 @@ Partial Public Class FrmLetters
         Me.chkPerfS8.Enabled = True
         Me.rdoRegS8.Enabled = True
         Me.chkScheduledS8.Checked = False
-        Me.txtPathS8.Text = CStr(m_strSolicitationPath(sender.SelectedIndex + 1))
+        Me.txtPathS8.Text = m_strSolicitationPath(sender.SelectedIndex + 1)
         If sender.selectedindex = 0 Then
             OpenFileDialog1.InitialDirectory = p_strInitialDirectoryLetters
             OpenFileDialog1.Title = "Select a File"
@@ -324,7 +324,7 @@ Partial Public Class FrmLetters
         Me.chkPerfS9.Enabled = True
         Me.rdoRegS9.Enabled = True
         Me.chkScheduledS9.Checked = False
-        Me.txtPathS9.Text = CStr(m_strSolicitationPath(sender.SelectedIndex + 1))
+        Me.txtPathS9.Text = m_strSolicitationPath(sender.SelectedIndex + 1)
         If sender.selectedindex = 0 Then
             OpenFileDialog1.InitialDirectory = p_strInitialDirectoryLetters
             OpenFileDialog1.Title = "Select a File"
@@ -378,7 +378,7 @@ Partial Public Class FrmLetters
         Me.chkPerfS10.Enabled = True
         Me.rdoRegS10.Enabled = True
         Me.chkScheduledS10.Checked = False
-        Me.txtPathS10.Text = CStr(m_strSolicitationPath(sender.SelectedIndex + 1))
+        Me.txtPathS10.Text = m_strSolicitationPath(sender.SelectedIndex + 1)
         If sender.selectedindex = 0 Then
             OpenFileDialog1.InitialDirectory = p_strInitialDirectoryLetters
             OpenFileDialog1.Title = "Select a File"
