@@ -366,7 +366,7 @@ Partial Public Class FrmAccount
         decPercent = CDec(Val(txtPrincipalPerC1.Text))
         If m_shoCPCount > 0 Then
             For shoCounter = 1 To m_shoCPCount
-                decPercent = decPercent + CDec(m_decPercentPrincipal(shoCounter)) * 100
+                decPercent = decPercent + m_decPercentPrincipal(shoCounter) * 100
             Next shoCounter
         End If
         decPercent = 100 - decPercent
