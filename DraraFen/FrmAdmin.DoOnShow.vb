@@ -280,9 +280,9 @@ Partial Public Class FrmAdmin
                 ReadData()
 
                 ' Pads the user name to 17 characters. For example, "Bob" gets 14 spaces and then
-                ' " 5".
+                ' " 5". A name of 17 characters or more gets no padding.
                 strDB = Space(17I)
-                strDB = Strings.Left(strDB, 17I - Len(strGroup))
+                strDB = Strings.Left(strDB, Math.Max(0I, 17I - Len(strGroup)))
                 strDB = strDB & Str(m_recSelect2.Rows.Count)
                 ' User rows start with a space, and holding-group rows do not. LstUsers_Click
                 ' trims it off.
