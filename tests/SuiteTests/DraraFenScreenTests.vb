@@ -199,6 +199,18 @@ Public Class DraraFenScreenTests
     End Sub
 
     <Fact>
+    Public Sub Admin_lists_a_user_name_longer_than_its_column()
+        Using d As New DataFolder(), s As New Signed(d)
+            d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO Users (UserName, OnlineID) VALUES ('Christopher Montgomery', '" & DraraFenFixture.CompanyID & "')")
+            Dim f = s.Open(New DraraFen.FrmAdmin)
+            Assert.Contains(" Christopher Montgomery 0", f.lstUsers.Items.Cast(Of String))
+            Assert.Contains(" Tester" & Space(11) & " 0", f.lstUsers.Items.Cast(Of String))
+            Assert.Contains(" < Select All >", f.lstUsers.Items.Cast(Of String))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Bulk_transfers_the_oldest_worked_accounts_to_a_collector()
         Using d As New DataFolder(), s As New Signed(d)
             Dim c As String = "', 'Tester', 1, '" & DraraFenFixture.CompanyID & "')"
