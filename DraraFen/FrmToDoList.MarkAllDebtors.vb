@@ -196,13 +196,15 @@ Partial Public Class FrmToDoList
                 m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber
                 m_strWhichRead = "W"
                 Call ReadDataW()
-                shoRecordCount = m_recSelectW.Rows.Count
+                'the second list's fields follow the first list's, so a record is written whole
+                If lngLoop = 1 Then shoRecordCount = 0
                 If m_recSelectW.Rows.Count > 0 Then
                     For lngLoop2 = 0 To m_recSelectW.Rows.Count - 1
-                        FieldName(lngLoop2 + 1) = Trim(m_recSelectW.Rows(lngLoop2).Item("FieldName").ToString)
-                        FieldType(lngLoop2 + 1) = Trim(m_recSelectW.Rows(lngLoop2).Item("FieldType").ToString)
+                        FieldName(shoRecordCount + lngLoop2 + 1) = Trim(m_recSelectW.Rows(lngLoop2).Item("FieldName").ToString)
+                        FieldType(shoRecordCount + lngLoop2 + 1) = Trim(m_recSelectW.Rows(lngLoop2).Item("FieldType").ToString)
                     Next lngLoop2
                 End If
+                shoRecordCount = shoRecordCount + m_recSelectW.Rows.Count
 
                 'get data from my table in MSAccess
                 strUpdate = "SELECT " & Table(lngStep) & ".* FROM " & Table(lngStep)
@@ -310,7 +312,7 @@ Partial Public Class FrmToDoList
                             m_strSQL = strUpdate
                             Call WriteDataM()
                         End If
-                        If lngStep <> 3 Then 'insert if not judgment
+                        If lngStep <> 3 And lngLoop = 2 Then 'insert if not judgment, once both field lists are read
                             'insert the data into your MSAccess table
                             strUpdate = "INSERT INTO " & Table(lngStep) & " ("
                             strUpdate = strUpdate & FieldName(1)
