@@ -71,7 +71,8 @@ Partial Public Class FrmToDoList
             Exit Sub
         End If
 
-        Dim shoAptDone As Short
+        ' The verify-addresses list is built only for a user allowed to see letters to be verified.
+        Dim shoAptDone As Short = p_shoToDoVerifyLetters(p_shoDataBase)
         Dim shoWhoDone As Short
         Dim datDateTemp As Date
         Dim strDateTemp As String
