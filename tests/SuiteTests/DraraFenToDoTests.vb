@@ -251,4 +251,30 @@ Public Class DraraFenToDoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Verify_addresses_lists_and_flags_a_debtor_whose_address_is_due()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            SeedQueues(d)
+            d.Sql(DraraFenFixture.Main, "UPDATE Debtors SET VerifiedAddress = 1 WHERE IDNumber = 'D1'")
+            Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+            Assert.Matches("^Smith, Jo +1 Main St, Towson, MD, 21204 +#D1 +####" & C & "#####1$", Assert.Single(f.lstVerifyAddresses.Items.Cast(Of String)))
+            Assert.Equal("D1", d.Sql(DraraFenFixture.Main, "SELECT IDNumber FROM Debtors WHERE NeedVerify = 1"))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Mark_all_copies_each_record_once_with_both_field_lists()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            SeedQueues(d)
+            d.Sql(DraraFenFixture.Main, "UPDATE Debtors SET Remarks = 'Call first' WHERE IDNumber = 'D1'")
+            Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+            GetType(DraraFen.FrmToDoList).GetMethod("CmdMarkAllDebtors_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.cmdMarkAllDebtors, EventArgs.Empty})
+            Dim m As String = "C:\DraraFen\DraraFenM.mdb"
+            Assert.Equal("D1|Smith|Call first" & vbLf & "D2|Jones|", d.Sql(m, "SELECT IDNumber, D_LAST_NAME, Remarks FROM Debtors ORDER BY IDNumber"))
+            Assert.Equal("A2|D1" & vbLf & "A2|D2", d.Sql(m, "SELECT AccountNumber, IDNumber FROM DebtorIndex ORDER BY IDNumber"))
+            Assert.Empty(s.Messages)
+        End Using
+    End Sub
+
 End Class
