@@ -272,9 +272,9 @@ ErrorRoutine:
         objConnection.Open()
 
         For x As Integer = 0 To objDataset1.Tables(0).Rows.Count - 1
-            txtAccountNo = objDataset1.Tables(0).Rows(x).Item(1)
+            txtAccountNo = objDataset1.Tables(0).Rows(x).Item(0)
             txtLastName = objDataset1.Tables(0).Rows(x).Item(1)
-            txtFirstName = objDataset1.Tables(0).Rows(x).Item(1)
+            txtFirstName = objDataset1.Tables(0).Rows(x).Item(2)
 
 
             ' OLE DB parameters are positional, so the values must be added in column order.
