@@ -201,7 +201,7 @@ Partial Public Class FrmPreferences
                 LineItemIRS3971 = "0"
             End If
             LineItemAccountType = Trim(m_recSelect2.Rows(0).Item("LastAccountType1").ToString)
-            If DateString > "" Or ChangeRate Then
+            If DateString > "" Then
                 strData = Strings.Left(DateString, Len(DateString) - 5)
                 pos = InStr(strData, "/")
                 strDay = "0" + Strings.Left(strData, pos - 1)
@@ -238,7 +238,7 @@ Partial Public Class FrmPreferences
                 LineItemIRS3971 = "0"
             End If
             LineItemAccountType = Trim(m_recSelect2.Rows(0).Item("LastAccountType2").ToString)
-            If DateString > "" Or ChangeRate Then
+            If DateString > "" Then
                 strData = Strings.Left(DateString, Len(DateString) - 5)
                 pos = InStr(strData, "/")
                 strDay = "0" + Strings.Left(strData, pos - 1)
@@ -273,7 +273,7 @@ Partial Public Class FrmPreferences
                 LineItemIRS3971 = "0"
             End If
             LineItemAccountType = Trim(m_recSelect2.Rows(0).Item("LastAccountType3").ToString)
-            If DateString > "" Or ChangeRate Then
+            If DateString > "" Then
                 strData = Strings.Left(DateString, Len(DateString) - 5)
                 pos = InStr(strData, "/")
                 strDay = "0" + Strings.Left(strData, pos - 1)
@@ -308,7 +308,7 @@ Partial Public Class FrmPreferences
                 LineItemIRS3971 = "0"
             End If
             LineItemAccountType = Trim(m_recSelect2.Rows(0).Item("LastAccountType4").ToString)
-            If DateString > "" Or ChangeRate Then
+            If DateString > "" Then
                 strData = Strings.Left(DateString, Len(DateString) - 5)
                 pos = InStr(strData, "/")
                 strDay = "0" + Strings.Left(strData, pos - 1)
@@ -343,7 +343,7 @@ Partial Public Class FrmPreferences
                 LineItemIRS3971 = "0"
             End If
             LineItemAccountType = Trim(m_recSelect2.Rows(0).Item("LastAccountType5").ToString)
-            If DateString > "" Or ChangeRate Then
+            If DateString > "" Then
                 strData = Strings.Left(DateString, Len(DateString) - 5)
                 pos = InStr(strData, "/")
                 strDay = "0" + Strings.Left(strData, pos - 1)
