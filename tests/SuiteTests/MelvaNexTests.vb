@@ -215,6 +215,20 @@ Public Class MelvaNexTests
     End Sub
 
     <Fact>
+    Public Sub Import_XML_to_Access_files_each_sheet_column_in_its_own_field()
+        Using d As New DataFolder(), m As New MelvaNexStart(d, "Import")
+            ' ProductTest.xml as the Excel-to-XML button writes it: a Product row per sheet line.
+            Dim ds As New DataSet
+            Dim t = ds.Tables.Add("Product")
+            t.Columns.Add("Acct") : t.Columns.Add("Last") : t.Columns.Add("First")
+            t.Rows.Add("X-1", "Doe", "John")
+            ds.WriteXml(Path.Combine(d.Dir, "C:\DraraFen\ProductTest.xml"))
+            GetType(MelvaNex.FrmImport).GetMethod("CmdXML2Access_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.Screen, {Nothing, EventArgs.Empty})
+            Assert.Equal("X-1|Doe|John", d.Sql(MelvaNexStart.Main, "SELECT AccountNumber, LastName, FirstName FROM XMLTable"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PaidSearches_defines_a_locate_populates_the_locate_file_and_finalizes()
         Using d As New DataFolder()
             d.Sql(MelvaNexStart.Main, "INSERT INTO Debtors (IdNumber, D_First_Name, D_Last_Name, D_SSN, OnlineID) VALUES ('D1', 'John', 'Doe', '111-22-3333', 'ONLINE1'); " &
@@ -775,6 +789,26 @@ Public Class MelvaNexTests
                 Assert.Equal("A1|VA" & vbLf & "A2|MD", states())
                 MelvaNexStart.Click(f.CmdCancel)
                 Assert.Equal("A1|MD" & vbLf & "A2|VA", states())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Preferences_a_new_state_rate_rebalances_an_account_with_a_rate_change_slot_left_without_a_date()
+        Using d As New DataFolder()
+            d.Sql(MelvaNexStart.Main, "INSERT INTO PreferencesOther (State1, OnlineID) VALUES ('MD', 'ONLINE1'); " &
+                  "INSERT INTO Judgment (AccountNumber, judgment, amount, apr, interestdate, OnlineID) VALUES ('A1', 1, 1000, '6', '1/1/2024', 'ONLINE1'); " &
+                  "INSERT INTO Payment1 (AccountNumber, StateName, LastPayment1, LastRebate1, LastRecoveryFees1, LastCreditorFees1, LastCourtCosts1, LastChangeRate2, LastAPR2, OnlineID) " &
+                  "VALUES ('A1', 'MD', 0, 0, 0, 0, 0, 1, '5', 'ONLINE1')")
+            Using m As New MelvaNexStart(d, "Preferences")
+                Dim f = DirectCast(m.Screen, MelvaNex.FrmPreferences)
+                f.txtNewAPR.Text = "7"
+                f.txtDate.Text = "3/1/2024"
+                f.cboStateName.SelectedItem = "MD"
+                ' The state rates panel is never shown, so its button is pressed through its handler.
+                GetType(MelvaNex.FrmPreferences).GetMethod("cmdSetRate_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {Nothing, EventArgs.Empty})
+                ' The dated rate change is kept as the account's line; the undated one is dropped.
+                Assert.Equal("2024-03-01 00:00:00|7|1|", d.Sql(MelvaNexStart.Main, "SELECT LastDate2, LastAPR2, LastChangeRate2, LastAPR3 FROM Payment1"))
             End Using
         End Using
     End Sub
