@@ -184,24 +184,23 @@ Partial Public Class FrmAccount
                 txtCostsPerC1.ReadOnly = True
                 txtCreditorOther1.ReadOnly = True
             End If
+        End If
 
-            ' Runs only when WhoOpened already names the current user and the account number does
-            ' not start with "RPS". The shown code never writes WhoOpened for a record whose owner
-            ' is blank.
-            If m_shoIsLockedC1 = 0 And Trim(Strings.Left(lblAccountNumber.Text, 3)) <> "RPS" Then
-                ' When p_shoMaster is 1, WhoOpened is set to blank instead of to the current user.
-                If p_shoMaster = 1 Then
-                    strSQL = "UPDATE Creditors SET WhoOpened = ''"
-                Else
-                    strSQL = "UPDATE Creditors SET WhoOpened = '" & Replace(p_strUserID(p_shoDataBase), "'", "''") & "'"
-                End If
-                strSQL = strSQL & " WHERE IdNumber = '" & Replace(m_strCreditor1ID, "'", "''") & "'"
-                strSQL = strSQL & " AND OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
-
-                m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
-                m_strSQL = strSQL
-                WriteOnline()
+        ' Runs when no other user holds the creditor (WhoOpened is blank or names the current user)
+        ' and the account number does not start with "RPS".
+        If m_shoIsLockedC1 = 0 And Trim(Strings.Left(lblAccountNumber.Text, 3)) <> "RPS" Then
+            ' When p_shoMaster is 1, WhoOpened is set to blank instead of to the current user.
+            If p_shoMaster = 1 Then
+                strSQL = "UPDATE Creditors SET WhoOpened = ''"
+            Else
+                strSQL = "UPDATE Creditors SET WhoOpened = '" & Replace(p_strUserID(p_shoDataBase), "'", "''") & "'"
             End If
+            strSQL = strSQL & " WHERE IdNumber = '" & Replace(m_strCreditor1ID, "'", "''") & "'"
+            strSQL = strSQL & " AND OnlineID = '" & Replace(p_strOnlineID(p_shoDataBase), "'", "''") & "';"
+
+            m_strErrorLine = New StackTrace(New StackFrame(True)).GetFrame(0).GetFileLineNumber()
+            m_strSQL = strSQL
+            WriteOnline()
         End If
 
         strTest1 = txtC_CreditorsIDName1.Text
