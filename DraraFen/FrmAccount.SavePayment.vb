@@ -153,31 +153,31 @@ Partial Public Class FrmAccount
             txtPayment5.Text = FormatCurrency(txtPayment5.Text, , , , )
         Else
             MsgBox("Write this down: There is a problem with your Payment dated " & txtDate5.Text & "    Payment: " & txtPayment5.Text & "    Rebate: " & txtRebate5.Text & "    Recovery Fees: " & txtRecoveryFees5.Text & "    Creditor Fees: " & txtCreditorFees5.Text & "    Court Costs: " & txtCourtCosts5.Text & "      Whichever field has a bad value will be deleted. Go to the View All Payments Screen to correct this!", vbCritical)
-            txtPayment5.Text = ""
+            txtPayment5.Text = "$0.00"
         End If
         If IsNumeric(txtRebate5.Text) Then
             txtRebate5.Text = FormatCurrency(txtRebate5.Text, , , , )
         Else
             MsgBox("Write this down: There is a problem with your Payment dated " & txtDate5.Text & "    Payment: " & txtPayment5.Text & "    Rebate: " & txtRebate5.Text & "    Recovery Fees: " & txtRecoveryFees5.Text & "    Creditor Fees: " & txtCreditorFees5.Text & "    Court Costs: " & txtCourtCosts5.Text & "      Whichever field has a bad value will be deleted. Go to the View All Payments Screen to correct this!", vbCritical)
-            txtRebate5.Text = ""
+            txtRebate5.Text = "$0.00"
         End If
         If IsNumeric(txtRecoveryFees5.Text) Then
             txtRecoveryFees5.Text = FormatCurrency(txtRecoveryFees5.Text, , , , )
         Else
             MsgBox("Write this down: There is a problem with your Payment dated " & txtDate5.Text & "    Payment: " & txtPayment5.Text & "    Rebate: " & txtRebate5.Text & "    Recovery Fees: " & txtRecoveryFees5.Text & "    Creditor Fees: " & txtCreditorFees5.Text & "    Court Costs: " & txtCourtCosts5.Text & "      Whichever field has a bad value will be deleted. Go to the View All Payments Screen to correct this!", vbCritical)
-            txtRecoveryFees5.Text = ""
+            txtRecoveryFees5.Text = "$0.00"
         End If
         If IsNumeric(txtCreditorFees5.Text) Then
             txtCreditorFees5.Text = FormatCurrency(txtCreditorFees5.Text, , , , )
         Else
             MsgBox("Write this down: There is a problem with your Payment dated " & txtDate5.Text & "    Payment: " & txtPayment5.Text & "    Rebate: " & txtRebate5.Text & "    Recovery Fees: " & txtRecoveryFees5.Text & "    Creditor Fees: " & txtCreditorFees5.Text & "    Court Costs: " & txtCourtCosts5.Text & "      Whichever field has a bad value will be deleted. Go to the View All Payments Screen to correct this!", vbCritical)
-            txtCreditorFees5.Text = ""
+            txtCreditorFees5.Text = "$0.00"
         End If
         If IsNumeric(txtCourtCosts5.Text) Then
             txtCourtCosts5.Text = FormatCurrency(txtCourtCosts5.Text, , , , )
         Else
             MsgBox("Write this down: There is a problem with your Payment dated " & txtDate5.Text & "    Payment: " & txtPayment5.Text & "    Rebate: " & txtRebate5.Text & "    Recovery Fees: " & txtRecoveryFees5.Text & "    Creditor Fees: " & txtCreditorFees5.Text & "    Court Costs: " & txtCourtCosts5.Text & "      Whichever field has a bad value will be deleted. Go to the View All Payments Screen to correct this!", vbCritical)
-            txtCourtCosts5.Text = ""
+            txtCourtCosts5.Text = "$0.00"
         End If
 
         If m_shoIsGarnishMarked = 1 Or chkMarked.Checked = True Then
