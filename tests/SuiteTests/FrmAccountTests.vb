@@ -281,6 +281,8 @@ Public Class FrmAccountTests
         f = AddFromMenu("A600", True)
         WaitFor(Function() f.CmdSave.Enabled)
         Assert.Equal("Acme Bank", f.txtC_CreditorsIDName1.Text)
+        ' Opened with no holder, the creditor is claimed for this user.
+        Assert.Equal("TESTER", Online("SELECT WhoOpened FROM Creditors WHERE IdNumber = '" & creditor & "'"))
         f.lstDebtorList.SelectedIndex = 0
         Click(f.cmdRemove)
         Click(f.cmdRemoveCreditor1)
@@ -909,6 +911,19 @@ Public Class FrmAccountTests
         Leave(f.txtPrincipalPerC2, "30")
         Click(f.cmdSaveOtherCreditors)
         Assert.Equal("C2|30|60 C3|10|20", Online("SELECT group_concat(CreditorID || '|' || PercentPrincipal || '|' || OweTotal, ' ') FROM (SELECT * FROM OtherCreditors ORDER BY CreditorID)"))
+    End Sub
+
+    <Fact>
+    Public Sub AFifthPaymentThatIsNotANumberIsSavedAsNoPayment()
+        Dim f = NewAccount("A967")
+        WaitFor(Function() f.CmdSave.Enabled)
+        Leave(f.txtAmount, "1000")
+        ' A motion date refused as too old leaves the payments unchecked until the next save.
+        Leave(f.txtMotionDate1, "1/1/1850")
+        f.txtPayment5.Text = "abc"
+        f.CmdSave.PerformClick()
+        Assert.Contains("Whichever field has a bad value will be deleted", String.Join(" ", m_Messages))
+        Assert.Equal("$0.00 0|1000", f.txtPayment5.Text & " " & Online("SELECT LastPayment5, CurrentBalance FROM Payment1 WHERE AccountNumber = 'A967'"))
     End Sub
 
     <Fact>
