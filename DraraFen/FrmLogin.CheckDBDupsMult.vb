@@ -54,10 +54,10 @@ Partial Public Class FrmLogin
 
 
                     strSQL = "SELECT AutoNumber FROM LetterTable WHERE"
-                    strSQL = strSQL & " LetterNumber = '" & strLetterNumber & "'"
-                    strSQL = strSQL & " AND AccountNumber = '" & strAccountNumber & "'"
-                    strSQL = strSQL & " AND OnlineID = '" & strHistory(1) & "'"
-                    strSQL = strSQL & " AND IdNumber = '" & strIdNumber & "'"
+                    strSQL = strSQL & " LetterNumber = '" & Replace(strLetterNumber, "'", "''") & "'"
+                    strSQL = strSQL & " AND AccountNumber = '" & Replace(strAccountNumber, "'", "''") & "'"
+                    strSQL = strSQL & " AND OnlineID = '" & Replace(strHistory(1), "'", "''") & "'"
+                    strSQL = strSQL & " AND IdNumber = '" & Replace(strIdNumber, "'", "''") & "'"
                     strSQL = strSQL & " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
                     strSQL = strSQL & ";"
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -112,9 +112,9 @@ Partial Public Class FrmLogin
                     strHistory(1) = Trim(m_recSelectMain9.Rows(lngCount).Item("OnlineID").ToString)
 
                     strSQL = "SELECT AutoNumber FROM DebtorIndex WHERE"
-                    strSQL = strSQL & " AccountNumber = '" & strAccountNumber & "'"
-                    strSQL = strSQL & " AND IdNumber = '" & strIdNumber & "'"
-                    strSQL = strSQL & " AND OnlineID = '" & strHistory(1) & "'"
+                    strSQL = strSQL & " AccountNumber = '" & Replace(strAccountNumber, "'", "''") & "'"
+                    strSQL = strSQL & " AND IdNumber = '" & Replace(strIdNumber, "'", "''") & "'"
+                    strSQL = strSQL & " AND OnlineID = '" & Replace(strHistory(1), "'", "''") & "'"
                     strSQL = strSQL & ";"
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                     m_strSQL = strSQL
@@ -166,9 +166,9 @@ Partial Public Class FrmLogin
                     strHistory(1) = Trim(m_recSelectMain9.Rows(lngCount).Item("OnlineID").ToString)
 
                     strSQL = "SELECT AutoNumber FROM DebtorLetters WHERE"
-                    strSQL = strSQL & " AccountNumber = '" & strAccountNumber & "'"
-                    strSQL = strSQL & " AND IdNumber = '" & strIdNumber & "'"
-                    strSQL = strSQL & " AND OnlineID = '" & strHistory(1) & "'"
+                    strSQL = strSQL & " AccountNumber = '" & Replace(strAccountNumber, "'", "''") & "'"
+                    strSQL = strSQL & " AND IdNumber = '" & Replace(strIdNumber, "'", "''") & "'"
+                    strSQL = strSQL & " AND OnlineID = '" & Replace(strHistory(1), "'", "''") & "'"
                     strSQL = strSQL & ";"
                     m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                     m_strSQL = strSQL
@@ -263,7 +263,7 @@ Partial Public Class FrmLogin
                 strCourtCosts = FormatCurrency(strCourtCosts)
 
                 strSQL = "SELECT AutoNumber FROM Payment2 WHERE"
-                strSQL = strSQL & " AccountNumber = '" & strAccountNumber & "'"
+                strSQL = strSQL & " AccountNumber = '" & Replace(strAccountNumber, "'", "''") & "'"
                 If strPaymentDate > "" Then
                     strSQL = strSQL & " AND PaymentDate = #" & strPaymentDate & "#"
                 Else
@@ -275,11 +275,11 @@ Partial Public Class FrmLogin
                 strSQL = strSQL & " AND Recovery_Fees = " & CDec(strRecoveryFees).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 strSQL = strSQL & " AND OJC_Fees = " & CDec(strOtherFees).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 strSQL = strSQL & " AND Court_Costs = " & CDec(strCourtCosts).ToString(System.Globalization.CultureInfo.InvariantCulture)
-                strSQL = strSQL & " AND APR = '" & strAPR & "'"
-                strSQL = strSQL & " AND IdNumber = '" & strIdNumber & "'"
-                strSQL = strSQL & " AND StateName = '" & strState & "'"
-                strSQL = strSQL & " AND AccountType = '" & strAccountType & "'"
-                strSQL = strSQL & " AND OnlineID = '" & strHistory(1) & "'"
+                strSQL = strSQL & " AND APR = '" & Replace(strAPR, "'", "''") & "'"
+                strSQL = strSQL & " AND IdNumber = '" & Replace(strIdNumber, "'", "''") & "'"
+                strSQL = strSQL & " AND StateName = '" & Replace(strState, "'", "''") & "'"
+                strSQL = strSQL & " AND AccountType = '" & Replace(strAccountType, "'", "''") & "'"
+                strSQL = strSQL & " AND OnlineID = '" & Replace(strHistory(1), "'", "''") & "'"
                 strSQL = strSQL & " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
                 strSQL = strSQL & ";"
                 m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -325,8 +325,8 @@ Partial Public Class FrmLogin
                         strSQL = "UPDATE Judgment SET ReviewDate10 = '" & strTodaysDate & "'"
                         strSQL = strSQL & ", ReviewDescription10 = 'Review All Payments Screen for Poss Duplicate Payments'"
                         strSQL = strSQL & ", RecordStamp = '" & Now.ToUniversalTime & "'"
-                        strSQL = strSQL & " WHERE AccountNumber = '" & strAccountNumber & "'"
-                        strSQL = strSQL & " AND OnlineID = '" & strHistory(1) & "';"
+                        strSQL = strSQL & " WHERE AccountNumber = '" & Replace(strAccountNumber, "'", "''") & "'"
+                        strSQL = strSQL & " AND OnlineID = '" & Replace(strHistory(1), "'", "''") & "';"
                         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
                         m_strSQL = strSQL
                         If p_shoReviewsRemarks = 1 Then
