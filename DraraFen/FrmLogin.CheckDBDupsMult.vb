@@ -12,7 +12,7 @@ Partial Public Class FrmLogin
         Dim strRecoveryFees, strOtherFees, strCourtCosts, strAPR As String
         Dim strTodaysDate As String = Today()
         Dim shoAnswer As Short
-        Dim shoMessage As Short
+        Dim shoMessage As Short = 1
 
         Dim lngCount, lngX As Long
         Dim shoDupsFound As Short
