@@ -282,6 +282,22 @@ Public Class DraraFenStartTests
     End Sub
 
     <Fact>
+    Public Sub ASignInToADatabaseWithoutTheDuplicateMarkerRemovesRowsRepeatedInEveryField()
+        DraraFenFixture.Register(m_Data)
+        Dim id As String = "'O''Neil-1', '7', '" & DraraFenFixture.CompanyID & "'"
+        Dim paid As String = "(" & id & ", '2024-03-05 00:00:00', 100, 0, 0, 0, 0, 0, '5', 'IL', 'Judgment')"
+        Sql(DraraFenFixture.Main, "ALTER TABLE DBChanges1 DROP COLUMN CheckDupsM11272016; INSERT INTO DebtorIndex (AccountNumber, IDNumber, OnlineID) VALUES (" & id & "), (" & id & ");" &
+            "INSERT INTO Judgment (AccountNumber, OnlineID) VALUES ('O''Neil-1', '" & DraraFenFixture.CompanyID & "');" &
+            "INSERT INTO Payment2 (AccountNumber, IDNumber, OnlineID, PaymentDate, Payment, Rebate, AppInterest, Recovery_Fees, OJC_Fees, Court_Costs, Apr, StateName, AccountType) VALUES " & paid & ", " & paid & ", " & paid & ";")
+        LogIn("tester", "secret1")
+        WaitFor(Function() Shown(Of DraraFen.FrmMenu)())
+        ' One index row is kept; of three equal payments two stay and the account is marked for review.
+        Assert.Equal("1|2|Review All Payments Screen for Poss Duplicate Payments|1", Sql(DraraFenFixture.Main, "SELECT (SELECT COUNT(*) FROM DebtorIndex) || '|' || (SELECT COUNT(*) FROM Payment2) || '|' || " &
+            "(SELECT ifnull(ReviewDescription10, '') FROM Judgment) || '|' || (SELECT COUNT(*) FROM pragma_table_info('DBChanges1') WHERE name = 'CheckDupsM11272016')"))
+        Assert.True(m_Messages.Count = 0, String.Join(vbLf, m_Messages))
+    End Sub
+
+    <Fact>
     Public Sub OneOfTheSixListedCompaniesHasOnlyItsOwnSearchDatesClearedAtSignIn()
         Const first As String = "J212086A28A20115A22A34X61QD70Q8NSK", own As String = "H2120412A11A20178A37A1GZC12RP9EZB4"
         DraraFenFixture.Register(m_Data)
