@@ -13,7 +13,7 @@ Partial Public Class FrmAccount
 
         Dim intU As Long = 0
         'Narrow Payment1 of all existing Account(s) Records
-        Dim strSQL As String = "SELECT Payment1.* FROM Payment1 WHERE AccountNumber = '" & m_strAccountNumber & "'"
+        Dim strSQL As String = "SELECT Payment1.* FROM Payment1 WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
         strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         m_strSQL = strSQL
 
@@ -116,7 +116,7 @@ Partial Public Class FrmAccount
             If dblPaidTotal = "" Then dblPaidTotal = "$0.00"
             '-----------------------
             'Account Exists In Payment1 so delete it and replace it.
-            strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & m_strAccountNumber & "'"
+            strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber().ToString
@@ -152,7 +152,7 @@ Partial Public Class FrmAccount
             strSQL = strSQL & " PaidCostsFeesExpenses, AdjPaidCostsFeesExpenses,"
             strSQL = strSQL & " PaidCostsExpenses, AdjPaidCostsExpenses"
             strSQL = strSQL & ") VALUES ("
-            strSQL = strSQL & "'" & m_strAccountNumber & "'"
+            strSQL = strSQL & "'" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentPrincipal), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
             strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentInterest), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
             strSQL = strSQL & ", '" & FormatCurrency(CDec(strCurrentRecoveryFees), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "'"
@@ -250,7 +250,7 @@ Partial Public Class FrmAccount
 
         'Narrow Judgment of all existing Account(s) Records
         strSQL = "SELECT Judgment.* FROM Judgment"
-        strSQL = strSQL & " WHERE AccountNumber = '" & m_strAccountNumber & "'"
+        strSQL = strSQL & " WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
         strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         m_strSQL = strSQL
 
@@ -305,7 +305,7 @@ Partial Public Class FrmAccount
 
             '-----------------------
             'Account Exists In Judgment so delete it and replace it.
-            strSQL = "DELETE FROM Judgment WHERE AccountNumber = '" & m_strAccountNumber & "'"
+            strSQL = "DELETE FROM Judgment WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber().ToString
@@ -328,7 +328,7 @@ Partial Public Class FrmAccount
             strSQL = strSQL & " Collected, CourtOrderedPayment,"
             strSQL = strSQL & " OnlineID"
             strSQL = strSQL & ") VALUES ("
-            strSQL = strSQL & "'" & m_strAccountNumber & "'"
+            strSQL = strSQL & "'" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & ", '" & m_strCaseNumber & "'"
             strSQL = strSQL & ", '" & m_strJC_Agreement_Name & "'"
             strSQL = strSQL & ", '" & m_strJD_Agreement_Name & "'"
@@ -346,7 +346,7 @@ Partial Public Class FrmAccount
             strSQL = strSQL & ", '" & m_strDEF3ADDRESS & "'"
             strSQL = strSQL & ", '" & m_strCOURT & "'" 'Add Court Name
             strSQL = strSQL & ", '" & UCase(m_strCOURT) & "'"
-            strSQL = strSQL & ", '" & m_strCourtAddress & "'"
+            strSQL = strSQL & ", '" & Replace(m_strCourtAddress, "'", "''") & "'"
             strSQL = strSQL & ", '" & m_strCOUNTY_PREFIX & "'"
             strSQL = strSQL & ", '" & m_strCOUNTY_POSTFIX & "'"
             strSQL = strSQL & ", '" & m_strCOUNTY & "'"
