@@ -23,7 +23,7 @@ Partial Public Class FrmAccount
         Dim strRecordID As String = ""
 
         strSQL = "SELECT D_Name4Court, RecordID FROM Name4Court WHERE IDNumber = '" & m_strCreditorID & "'"
-        strSQL = strSQL & " AND AccountNumber = '" & m_strAccountNumber & "'"
+        strSQL = strSQL & " AND AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
         strSQL = strSQL & " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
         strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         m_strSQL = strSQL
@@ -61,7 +61,7 @@ Partial Public Class FrmAccount
             strSQL = strSQL & "'" & m_strCreditorID & "'"
             strSQL = strSQL & ", '" & m_strD_Name4Court & "'"
             strSQL = strSQL & ", '" & strRecordID & "'"
-            strSQL = strSQL & ", '" & m_strAccountNumber & "'"
+            strSQL = strSQL & ", '" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & ", '" & Now.ToUniversalTime & "'"
             strSQL = strSQL & ", '" & p_strOnlineID(p_shoDataBase) & "'"
             strSQL = strSQL & ");"
@@ -92,7 +92,7 @@ Partial Public Class FrmAccount
             WriteDataW()
         End If
         strSQL = "SELECT Judgment.* FROM Judgment"
-        strSQL = strSQL & " WHERE AccountNumber = '" & m_strAccountNumber & "'"
+        strSQL = strSQL & " WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
         strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         m_strSQL = strSQL
         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -139,7 +139,7 @@ Partial Public Class FrmAccount
             strCollected = Trim(m_recSelectPrint.Rows(rowA).Item("Collected").ToString)
             strCourtOrderedPayment = Trim(m_recSelectPrint.Rows(rowA).Item("CourtOrderedPayment").ToString)
             CheckAccount()
-            strSQL = "DELETE FROM Judgment WHERE AccountNumber = '" & m_strAccountNumber & "'"
+            strSQL = "DELETE FROM Judgment WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -160,7 +160,7 @@ Partial Public Class FrmAccount
             strSQL = strSQL & " Purged, Solicitation, AccountStatus,"
             strSQL = strSQL & " Collected, CourtOrderedPayment, OnlineID"
             strSQL = strSQL & ") VALUES ("
-            strSQL = strSQL & "'" & m_strAccountNumber & "'"
+            strSQL = strSQL & "'" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & ", '" & m_strCaseNumber & "'"
             strSQL = strSQL & ", '" & m_strJC_Agreement_Name & "'"
             strSQL = strSQL & ", '" & m_strJD_Agreement_Name & "'"
@@ -178,7 +178,7 @@ Partial Public Class FrmAccount
             strSQL = strSQL & ", '" & m_strDEF3ADDRESS & "'"
             strSQL = strSQL & ", '" & m_strCOURT & "'"
             strSQL = strSQL & ", '" & UCase(m_strCOURT) & "'"
-            strSQL = strSQL & ", '" & m_strCourtAddress & "'"
+            strSQL = strSQL & ", '" & Replace(m_strCourtAddress, "'", "''") & "'"
             strSQL = strSQL & ", '" & m_strCOUNTY_PREFIX & "'"
             strSQL = strSQL & ", '" & m_strCOUNTY_POSTFIX & "'"
             strSQL = strSQL & ", '" & m_strCOUNTY & "'"
@@ -224,7 +224,7 @@ Partial Public Class FrmAccount
             m_strSQL = strSQL
             WriteDataW()
         End If
-        strSQL = "SELECT Payment1.* FROM Payment1 WHERE AccountNumber = '" & m_strAccountNumber & "'"
+        strSQL = "SELECT Payment1.* FROM Payment1 WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
         strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         m_strSQL = strSQL
         m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -281,7 +281,7 @@ Partial Public Class FrmAccount
             strSavedInterest = Trim(m_recSelectP.Rows(rowS).Item("SavedInterest").ToString)
             strOweTotal = Trim(m_recSelectP.Rows(rowS).Item("OweTotal").ToString)
             strPaidTotal = Trim(m_recSelectP.Rows(rowS).Item("PaidTotal").ToString)
-            strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & m_strAccountNumber & "'"
+            strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then GetConnectionW()
             m_strErrorLine = New System.Diagnostics.StackTrace(New System.Diagnostics.StackFrame(True)).GetFrame(0).GetFileLineNumber()
@@ -315,7 +315,7 @@ Partial Public Class FrmAccount
             strSQL = strSQL & " PaidCostsFeesExpenses, AdjPaidCostsFeesExpenses,"
             strSQL = strSQL & " PaidCostsExpenses, AdjPaidCostsExpenses"
             strSQL = strSQL & ") VALUES ("
-            strSQL = strSQL & "'" & m_strAccountNumber & "'"
+            strSQL = strSQL & "'" & Replace(m_strAccountNumber, "'", "''") & "'"
             strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentPrincipal)
             strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentInterest)
             strSQL = strSQL & ", " & SqlCurrencyOrNull(strCurrentRecoveryFees)
@@ -408,7 +408,7 @@ Partial Public Class FrmAccount
             m_strSQL = strSQL
             WriteDataW()
         End If
-        strSQL = "SELECT Payment2.* FROM Payment2 WHERE AccountNumber = '" & m_strAccountNumber & "'"
+        strSQL = "SELECT Payment2.* FROM Payment2 WHERE AccountNumber = '" & Replace(m_strAccountNumber, "'", "''") & "'"
         strSQL = strSQL & " AND (NeedDelete = FALSE OR NeedDelete IS NULL)"
         strSQL = strSQL & " AND OnlineID = '" & p_strOnlineID(p_shoDataBase) & "';"
         m_strSQL = strSQL
@@ -429,7 +429,7 @@ Partial Public Class FrmAccount
                 strSQL = strSQL & " AppInterest, Recovery_Fees, OJC_Fees, Court_Costs,"
                 strSQL = strSQL & " OnlineID"
                 strSQL = strSQL & ") VALUES ("
-                strSQL = strSQL & "'" & m_strAccountNumber & "'"
+                strSQL = strSQL & "'" & Replace(m_strAccountNumber, "'", "''") & "'"
                 If strPaymentDate > "" Then
                     strSQL = strSQL & ", '" & CDate(strPaymentDate) & "'"
                 Else
