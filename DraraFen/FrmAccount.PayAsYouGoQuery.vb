@@ -18,7 +18,7 @@ Partial Public Class FrmAccount
     ''' current database, p_strOnlineID(p_shoDataBase).
     ''' </summary>
     Private Sub Populate4Query1()
-        Dim strAccountNumber As String = ""
+        Dim strAccountNumber As String = m_strAccountNumber
         Dim strSQL As String
         ' Creditors flagged with NeedDelete are not copied. A NULL flag counts the same as FALSE.
         strSQL = "SELECT Creditors.* FROM Creditors WHERE IDNumber = '" & SqlText(m_strCreditorID) & "'"
@@ -110,7 +110,8 @@ Partial Public Class FrmAccount
         If m_recSelectPrint.Rows.Count > 0 Then
             Dim CurrentRow As Long = 0
             ' This account number, read back from the row, keys the judgment delete and insert. It
-            ' also keys the Payment1 delete and insert further down.
+            ' also keys the Payment1 delete and insert further down; without a judgment row those
+            ' keep m_strAccountNumber.
             strAccountNumber = Trim(m_recSelectPrint.Rows(CurrentRow).Item("AccountNumber").ToString)
             Dim tstrCreditorID As String = Trim(m_recSelectPrint.Rows(CurrentRow).Item("CreditorID").ToString)
             m_strCaseNumber = Trim(m_recSelectPrint.Rows(CurrentRow).Item("Casenumber").ToString)
@@ -362,8 +363,8 @@ Partial Public Class FrmAccount
             If tstrSavedInterest = "" Then tstrSavedInterest = "$0.00"
             If tstrOweTotal = "" Then tstrOweTotal = "$0.00"
             If tstrPaidTotal = "" Then tstrPaidTotal = "$0.00"
-            ' Keyed by strAccountNumber from the judgment row rather than m_strAccountNumber, so
-            ' the judgment step must run before this one.
+            ' Keyed by strAccountNumber from the judgment row, or m_strAccountNumber when the
+            ' account has no judgment row, so the judgment step must run before this one.
             strSQL = "DELETE FROM Payment1 WHERE AccountNumber = '" & SqlText(strAccountNumber) & "'"
             strSQL = strSQL & " AND OnlineID = '" & SqlText(p_strOnlineID(p_shoDataBase)) & "';"
             If m_ConnectionW.State = ConnectionState.Closed Or m_ConnectionW.State = ConnectionState.Broken Then
