@@ -290,4 +290,42 @@ Partial Public Class FrmAccountTests
             Next
         End Try
     End Sub
+
+
+    <Fact>
+    Public Sub LetterCopiesACourtAddressWithAnApostrophe()
+        Dim f = AccountToPrint("P320", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', ''); " &
+            "INSERT INTO NonScheduledLetters (Account, LetterName, LetterPath, OnlineID) VALUES (1, 'Demand', 'C:\DraraFen\Letters\Demand.rpt', '" & DraraFenFixture.CompanyID)
+        f.txtCourtAddress.Text = "1 King's Rd"
+        f.lstLetters.SelectedIndex = 0
+        MelvaNexStart.MouseClick(f.lstLetters)
+        Click(f.cmdPrint)
+        ' The account's empty amounts are copied as 0.
+        Assert.Equal("P320|1 King's Rd P320|0|0", m_Data.Sql(W, "SELECT AccountNumber, CourtAddress FROM Judgment") & " " & m_Data.Sql(W, "SELECT AccountNumber, LastPayment1, OweTotal FROM Payment1"))
+    End Sub
+
+    <Fact>
+    Public Sub JDStatementCopiesNamesAndAddressesWithApostrophes()
+        Dim f = AccountToPrint("P110", "JDStatementOfAccount) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\JD.rpt")
+        f.txtD_MAILNAME1.Text = "Jane O'Brien"
+        f.txtCourtAddress.Text = "1 King's Rd"
+        Click(f.cmdJDStatementOfAccount)
+        Assert.Equal("Jane O'Brien P110|1 King's Rd", m_Data.Sql(W, "SELECT D_MAILNAME FROM Debtors") & " " & m_Data.Sql(W, "SELECT AccountNumber, CourtAddress FROM Judgment"))
+    End Sub
+
+    <Fact>
+    Public Sub PayAsYouGoCopiesThePaymentsOfAnAccountWithoutJudgmentUnderItsNumber()
+        Dim f = AccountToPrint("P230", "PayAsYouGo) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', 'C:\DraraFen\Letters\PAYG.rpt")
+        f.txtPrincipalPerC1.Text = "50"
+        Leave(f.txtDate1, Today.ToShortDateString())
+        Leave(f.txtPayment1, "100")
+        f.CmdRecordPayment.PerformClick()
+        f.CmdSave.PerformClick()
+        Online("DELETE FROM Judgment WHERE AccountNumber = 'P230'")
+        Dim pause As Short = DraraFen.RecoveryModule.p_shoTimer
+        DraraFen.RecoveryModule.p_shoTimer = 100
+        Click(f.cmdPayAsYouGo1)
+        DraraFen.RecoveryModule.p_shoTimer = pause
+        Assert.Equal("P230|50", m_Data.Sql(W, "SELECT AccountNumber, OweTotal FROM Payment1"))
+    End Sub
 End Class
