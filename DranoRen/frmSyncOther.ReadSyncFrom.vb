@@ -490,14 +490,15 @@ Partial Public Class frmSyncOther
 
                     End Select
                 Catch exB As Exception
-                    ' Only the third failure is shown, and only when p_shoShowError is 1.
-                    ' Otherwise the method returns with no sign of the error, and the target stays
-                    ' cleared. m_strErrorLine is displayed as it stands, since this method does
-                    ' not set it.
+                    ' Only the third failure is shown, and only when p_shoShowError is 1. The
+                    ' target stays cleared, so p_shoCloseSyncOther is set: the pass stops at its
+                    ' next check of the flag, and the form closes. m_strErrorLine is displayed as
+                    ' it stands, since this method does not set it.
                     If p_shoShowError = 1 Then MsgBox("DranoRen - " & Name & " - Error Line Number: " & m_strErrorLine & "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & exB.Message & "    " & exB.StackTrace & "    " & exB.Source & "    " & vbCrLf & "    m_strSQL = " & m_strSQL & "       Please contact support at support@syncvendor.example.", MsgBoxStyle.Critical)
                     ' The name is reset here as well as on the normal exit, so a failed call
                     ' leaves no target selected for the next one.
                     m_strWhichRead = ""
+                    p_shoCloseSyncOther = 1
                     Exit Sub
                 End Try
             End Try
