@@ -245,6 +245,7 @@ Partial Public Class frmSyncOther
 
                     m_strWhichRead = "SyncWipe"
                     ReadSyncFrom()
+                    If p_shoCloseSyncOther = 1 Then Exit Sub
 
                     If m_recSelectSyncWipe.Rows.Count > 0 Then
                         For i2 = 0 To (m_recSelectSyncWipe.Rows.Count - 1)
