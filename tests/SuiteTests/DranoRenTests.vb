@@ -443,3 +443,53 @@ Public Class DranoRenRIHFieldListTests
         Assert.Equal("H2", r.Q(DranoRenRun.Online, "SELECT RecordID FROM DranoRenRIH;"))
     End Sub
 End Class
+
+''' <summary>
+''' A wipe queued online while the online Status table cannot be read (it is missing): the read fails
+''' three times and its message is dismissed with Enter (DranoRen runs as its own process); once the
+''' wipe has had time to finish, stop.
+''' </summary>
+Public Class WipeReadFailRun
+    Inherits DranoRenRun
+    Public Marked As Boolean
+
+    Public Sub New()
+        Try
+            Configure(Iso(Today), 0)
+            Q(Online, "DROP TABLE Status;")
+            Q(Main, "INSERT INTO Status (StatusName, OnlineID) VALUES ('local only', 'TEST1');")
+            Start()
+            WaitForCountPass()
+            Q(Online, "INSERT INTO DranoRenWipe (OnlineID, WhoFor) VALUES ('TEST1', 'TEST1');")
+            Marked = WaitFor(Function() Q(Main, "SELECT COUNT(*) FROM Status WHERE WipeRow <> 0;") <> "0" OrElse
+                                        Q(Online, "SELECT COUNT(*) FROM DranoRenWipe;") = "0", 30)
+            WaitFor(Function()
+                        Process.Start("xdotool", "key Return").WaitForExit()
+                        Return Q(Online, "SELECT COUNT(*) FROM DranoRenWipe;") = "0"
+                    End Function, 30)
+            Q(W, "UPDATE SyncIDTable SET SyncID = '';")
+            WaitForEnd()
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+End Class
+
+<Collection("DranoRen, RPShutDown")>
+Public Class DranoRenWipeReadFailTests
+    Implements IClassFixture(Of WipeReadFailRun)
+    Private ReadOnly r As WipeReadFailRun
+
+    Public Sub New(run As WipeReadFailRun)
+        r = run
+    End Sub
+
+    ''' <summary>A failed read of the online table stops the wipe: the local rows and the queued wipe stay.</summary>
+    <Fact>
+    Public Sub WipeWhoseOnlineReadFailsKeepsLocalRowsAndStaysQueued()
+        Assert.True(r.Marked, "the wipe did not start within 30 s")
+        Assert.Equal("local only", r.Q(DranoRenRun.Main, "SELECT StatusName FROM Status;"))
+        Assert.Equal("1", r.Q(DranoRenRun.Online, "SELECT COUNT(*) FROM DranoRenWipe;"))
+    End Sub
+End Class
