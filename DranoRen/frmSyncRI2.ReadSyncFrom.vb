@@ -626,9 +626,9 @@ Partial Public Class frmSyncRI2
                             End If
                     End Select
                 Catch Dex As Exception
-                    ' When p_shoShowError is not 1, a final failure is silent. The caller then
-                    ' finds an empty table and can't tell it apart from a query that returned no
-                    ' rows.
+                    ' When p_shoShowError is not 1, a final failure shows no message. The table
+                    ' stays cleared, so p_shoCloseSyncRI2 is set: SyncRI then stops before it
+                    ' deletes the queue rows, and the form closes.
                     If p_shoShowError = 1 Then
                         ' The message joins m_strErrorLine, the error number, the message, the
                         ' stack trace, the source and the full m_strSQL text. Style 16 shows the
@@ -640,6 +640,7 @@ Partial Public Class frmSyncRI2
                     ' again.
                     m_strWhichRead = ""
                     m_shoReviewsRemarks = 0
+                    p_shoCloseSyncRI2 = 1
                     Exit Sub
                 End Try
             End Try

@@ -174,6 +174,7 @@ Partial Public Class frmSyncRI2
                                 m_shoReviewsRemarks = 1
                             End If
                             Call ReadSyncFrom()
+                            If p_shoCloseSyncRI2 = 1 Then Exit Sub
 
                             If m_recSelectSyncACD.Rows.Count > 0 Then
                                 For l_lngJ = 1 To l_shoField
