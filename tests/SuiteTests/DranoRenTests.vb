@@ -493,3 +493,49 @@ Public Class DranoRenWipeReadFailTests
         Assert.Equal("1", r.Q(DranoRenRun.Online, "SELECT COUNT(*) FROM DranoRenWipe;"))
     End Sub
 End Class
+
+''' <summary>
+''' A Payment2 record queued online in DranoRenRI2 while the online Payment2 table cannot be read (it is
+''' missing): the read fails three times and its message is dismissed with Enter; once the pass has had
+''' time to finish, stop.
+''' </summary>
+Public Class RI2ReadFailRun
+    Inherits DranoRenRun
+    Public Claimed As Boolean
+
+    Public Sub New()
+        Try
+            Configure(Iso(Today), 0)
+            Q(Online, "DROP TABLE Payment2;" &
+              "INSERT INTO DranoRenRI2 (RecordID, WhichTable, OnlineID, WhoFor) VALUES ('R1', 'Payment2', 'TEST1', 'TEST1');")
+            Start()
+            Claimed = WaitFor(Function() Q(Online, "SELECT COUNT(*) FROM DranoRenRI2 WHERE Tagged IS NULL OR Tagged = '';") = "0", 30)
+            WaitFor(Function()
+                        Process.Start("xdotool", "key Return").WaitForExit()
+                        Return Q(Online, "SELECT COUNT(*) FROM DranoRenRI2;") = "0"
+                    End Function, 30)
+            Q(W, "UPDATE SyncIDTable SET SyncID = '';")
+            WaitForEnd()
+        Catch
+            Dispose()
+            Throw
+        End Try
+    End Sub
+End Class
+
+<Collection("DranoRen, RPShutDown")>
+Public Class DranoRenRI2ReadFailTests
+    Implements IClassFixture(Of RI2ReadFailRun)
+    Private ReadOnly r As RI2ReadFailRun
+
+    Public Sub New(run As RI2ReadFailRun)
+        r = run
+    End Sub
+
+    ''' <summary>A record whose read fails is not synced, and its queue row stays for a later pass.</summary>
+    <Fact>
+    Public Sub RecordWhoseReadFailsStaysQueued()
+        Assert.True(r.Claimed, "the queued record was not claimed within 30 s")
+        Assert.Equal("R1", r.Q(DranoRenRun.Online, "SELECT RecordID FROM DranoRenRI2;"))
+    End Sub
+End Class
