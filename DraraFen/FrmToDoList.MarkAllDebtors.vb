@@ -205,6 +205,8 @@ Partial Public Class FrmToDoList
                     Next lngLoop2
                 End If
                 shoRecordCount = shoRecordCount + m_recSelectW.Rows.Count
+                'the records are read and written once, after both lists
+                If lngLoop = 1 Then Continue For
 
                 'get data from my table in MSAccess
                 strUpdate = "SELECT " & Table(lngStep) & ".* FROM " & Table(lngStep)
@@ -312,7 +314,7 @@ Partial Public Class FrmToDoList
                             m_strSQL = strUpdate
                             Call WriteDataM()
                         End If
-                        If lngStep <> 3 And lngLoop = 2 Then 'insert if not judgment, once both field lists are read
+                        If lngStep <> 3 Then 'insert if not judgment
                             'insert the data into your MSAccess table
                             strUpdate = "INSERT INTO " & Table(lngStep) & " ("
                             strUpdate = strUpdate & FieldName(1)
