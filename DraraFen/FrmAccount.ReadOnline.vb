@@ -261,17 +261,17 @@ Partial Public Class FrmAccount
         Thread.Sleep(1100)
     End Sub
     Private Sub CmdDial11_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDial11.Click
-        ' SetText throws on an empty string, so this button needs a number in the box.
-        Clipboard.SetText(txtD_PHONE11.Text)
+        ' SetText throws on an empty string, so an empty box copies nothing.
+        If txtD_PHONE11.Text <> "" Then Clipboard.SetText(txtD_PHONE11.Text)
     End Sub
     Private Sub CmdDial21_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDial21.Click
-        Clipboard.SetText(txtD_PHONE21.Text)
+        If txtD_PHONE21.Text <> "" Then Clipboard.SetText(txtD_PHONE21.Text)
     End Sub
     Private Sub CmdDial12_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDial12.Click
-        Clipboard.SetText(txtD_PHONE12.Text)
+        If txtD_PHONE12.Text <> "" Then Clipboard.SetText(txtD_PHONE12.Text)
     End Sub
     Private Sub CmdDial22_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDial22.Click
-        Clipboard.SetText(txtD_PHONE22.Text)
+        If txtD_PHONE22.Text <> "" Then Clipboard.SetText(txtD_PHONE22.Text)
     End Sub
     Private Sub LinkLabel3_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Panel15.Visible = False

@@ -430,6 +430,8 @@ Public Class FrmAccountTests
         f.txtD_LAST_NAME1.Text = "Doe"
         f.txtD_PHONE11.Text = "(555) 010-1111"
         f.txtPhone1Date1.Text = "1/2/2020"
+        ' With no second phone yet, its dial button copies nothing and the form stays up.
+        Click(f.cmdDial21)
         f.txtD_PHONE21.Text = "(555) 020-2222"
         Click(f.CmdSwap1)
         ' Locking the debtor pickers locks adding too; unlocking frees both again.
