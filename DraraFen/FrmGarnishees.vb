@@ -310,7 +310,8 @@ Partial Public Class FrmGarnishees
             m_strWhichRead = "1"
             ReadData()
             ' Expects at least one matching row that is not marked for delete. An empty WhoOpened,
-            ' or one equal to this user, allows the delete.
+            ' or one equal to this user, allows the delete. With none, the record is already gone.
+            If m_recSelect1.Rows.Count <= 0 Then Exit Sub
             strTemp = Trim(m_recSelect1.Rows(0).Item("WhoOpened").ToString)
             If strTemp > "" Then
                 If strTemp <> p_strUserID(p_shoDataBase) Then
