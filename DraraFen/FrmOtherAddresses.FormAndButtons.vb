@@ -284,6 +284,7 @@ Partial Public Class FrmOtherAddresses
             m_strWhichRead = "1"
             ReadData()
             ' The delete goes ahead only if the record is unlocked or locked by this same user.
+            If m_recSelect1.Rows.Count <= 0 Then Exit Sub
             strWhoOpened = Trim(m_recSelect1.Rows(0).Item("WhoOpened").ToString)
             If strWhoOpened > "" Then
                 If strWhoOpened <> p_strUserID(p_shoDataBase) Then
