@@ -283,6 +283,24 @@ Public Class DraraFenScreenTests
         End Using
     End Sub
 
+    <Theory>
+    <InlineData("FrmGarnishees", "Garnishees", "lstOtherNames")>
+    <InlineData("FrmOtherAddresses", "OtherAddresses", "lstOtherNames")>
+    Public Sub Address_book_delete_of_an_entry_already_gone_ends_quietly(form As String, table As String, list As String)
+        Using d As New DataFolder(), s As New Signed(d)
+            d.Sql(DraraFenFixture.Main, "INSERT INTO " & table & " (IdNumber, " & If(table = "Garnishees", "ListName", "LastName") & ", OnlineID) VALUES ('G1', 'Harford', '" & DraraFenFixture.CompanyID & "')")
+            Dim f = s.Open(DirectCast(Activator.CreateInstance(GetType(DraraFen.FrmMenu).Assembly.GetType("DraraFen." & form)), Form))
+            Dim lst = DirectCast(Ctl(f, list), ListBox)
+            lst.SelectedIndex = 0
+            ' Removed by another user after the list was filled.
+            d.Sql(DraraFenFixture.Main, "DELETE FROM " & table)
+            DirectCast(Ctl(f, "cmdDelete"), Button).PerformClick()
+            Signed.Pump()
+            Assert.StartsWith("Do you want to delete Harford?", Assert.Single(s.Messages))
+            Assert.Equal("0", d.Sql(DraraFenFixture.Main, "SELECT count(*) FROM DranoRenRI"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Creditor_recasing_keeps_the_one_character_after_a_fixed_token()
         Using d As New DataFolder(), s As New Signed(d)
