@@ -121,6 +121,7 @@ Partial Public Class FrmMenu
                                     "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                                     "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
                                     " at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -157,6 +158,7 @@ Partial Public Class FrmMenu
                                    "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                                    "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
                                    " at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -193,6 +195,7 @@ Partial Public Class FrmMenu
                         "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                         "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
                         " at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -229,6 +232,7 @@ Partial Public Class FrmMenu
                         "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                         "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
                         " at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
@@ -266,15 +270,15 @@ Partial Public Class FrmMenu
                         "     Run Time Error Number: " & Trim(Str(Err.Number)) & "    " & ex3.Message & "    " & ex3.StackTrace & "    " & ex3.Source & "    " & vbCrLf & "    " & _
                         "m_strSQL = " & m_strSQL & "       Please contact support at support@helpdesk.example. Send error message and what you were doing" & _
                         " at the time of the error. You should now close and restart DraraFen.", MsgBoxStyle.Critical)
+                            m_shoUseDatabase = 0
                             Exit Sub
                         End Try
                     End Try
                 End Try
 
         End Select
-        ' The three Exit Sub branches above return before this line, so after a final failure
-        ' m_shoUseDatabase keeps the chosen database and the next call uses it instead of falling
-        ' back to p_shoDataBase.
+        ' The Exit Sub branches above reset m_shoUseDatabase themselves before returning, so after
+        ' a final failure too the next call falls back to p_shoDataBase.
         m_shoUseDatabase = 0
     End Sub
 
