@@ -192,6 +192,45 @@ Public Class DraraFenMenuTests
         Assert.Equal("B1,A2", Online("SELECT group_concat(AccountNumber) FROM Judgment"))
     End Sub
 
+    ''' <summary>FrmMenu.WriteDataW.vb: a change of account number picked for a second company whose online
+    ''' Judgment table is missing fails on all three attempts; the next change, picked for the first company,
+    ''' is made in the first company's database.</summary>
+    <Fact>
+    Public Sub AChangeInTheCompanyPickedAfterAFailedChangeInAnotherCompanyIsMadeThere()
+        Dim menu As DraraFen.FrmMenu = Seeded()
+        m_Answer = DialogResult.Yes
+        StopDranoRen()
+        File.Copy(Path.Combine(m_Data.Dir, "online/template.db"), Path.Combine(m_Data.Dir, "online/company2.db"))
+        Sql("online/company2.db", "DROP TABLE Judgment")
+        File.AppendAllText(Path.Combine(m_Data.Dir, "sqloledb.map"), "server.example/company2=online/company2.db" & vbLf)
+        Dim pause As Short = DraraFen.RecoveryModule.p_shoTimer
+        Dim logs As Short = DraraFen.RecoveryModule.p_shoMultipleLogs
+        Dim id As String = DraraFen.RecoveryModule.p_strOnlineID(2), db As String = DraraFen.RecoveryModule.p_strOnlinePathDB(2)
+        Try
+            DraraFen.RecoveryModule.p_shoTimer = 10
+            DraraFen.RecoveryModule.p_shoMultipleLogs = 1
+            DraraFen.RecoveryModule.p_strOnlineID(2) = "TFIXTUREAAAAAAAAAAAAAA0002"
+            DraraFen.RecoveryModule.p_strOnlinePathDB(2) = "Provider=sqloledb; Data Source=server.example; Initial Catalog=company2; User ID=u; Password=p;"
+            menu.lstNewAccount.Items.Add("Second Recovery" & Space(350) & "#2")
+            menu.txtOldNumber.Text = "a1"
+            menu.txtNewNumber.Text = "b1"
+            For Each company In {"#2", "#1"}
+                Press(menu.cmdChangeNumber)
+                menu.lstNewAccount.SelectedIndex = menu.lstNewAccount.Items.Cast(Of String).ToList().FindIndex(Function(x) x.EndsWith(company))
+                MelvaNexStart.MouseClick(menu.lstNewAccount)
+            Next
+            Assert.Contains(m_Messages, Function(x) x.StartsWith("Old Case Number A1 Does Not Exists"))
+            Assert.Equal("B1,A2", Online("SELECT group_concat(AccountNumber) FROM Judgment"))
+            Assert.StartsWith("Account Number Changed.", m_Messages.Last())
+        Finally
+            DraraFen.RecoveryModule.p_shoTimer = pause
+            DraraFen.RecoveryModule.p_shoMultipleLogs = logs
+            DraraFen.RecoveryModule.p_strOnlineID(2) = id
+            DraraFen.RecoveryModule.p_strOnlinePathDB(2) = db
+            DraraFen.RecoveryModule.p_shoDataBase = 1
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TheLicenseScreenShowsThePlanAndPaymentsAndUpdatesTheRegistration()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
