@@ -156,6 +156,20 @@ Partial Public Class FrmToDoList
                 Label3.Text = "Printing has been locked by: " & strWhoOpened
                 Panel4.BringToFront()
                 Panel4.Visible = True
+                EnableButtons()
+                lstContractsOut.Enabled = True
+                lstLatePayments.Enabled = True
+                lstAllPayments.Enabled = True
+                lstWIP.Enabled = True
+                lstVerifyAddresses.Enabled = True
+                lstExpiringAgreements.Enabled = True
+                lstExpiringSOL.Enabled = True
+                lstPossGarnishments.Enabled = True
+                lstReview.Enabled = True
+                lstGarnishment.Enabled = True
+                Panel2.Visible = False
+                Timer4.Enabled = False
+                WScriptNetwork.SetDefaultPrinter(m_strOldPrinter)
                 GoTo ExitIt
             End If
         End If

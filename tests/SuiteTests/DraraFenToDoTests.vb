@@ -85,8 +85,9 @@ Public Class DraraFenToDoTests
     End Sub
 
     ''' <summary>Opens the screen, closes the print dialog as the user's OK, and clicks a print button.</summary>
-    Private Shared Function Print(s As DraraFenScreenTests.Signed, button As String) As DraraFen.FrmToDoList
+    Private Shared Function Print(s As DraraFenScreenTests.Signed, button As String, Optional opened As Action = Nothing) As DraraFen.FrmToDoList
         Dim f = s.Open(DraraFen.My.MyProject.Forms.FrmToDoList)
+        If opened IsNot Nothing Then opened()
         Using closer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler closer.Tick, Sub()
                                         For Each fm As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().FullName.Contains("CommonDialog")).ToList()
@@ -175,6 +176,22 @@ Public Class DraraFenToDoTests
             Assert.StartsWith("You do not have permission to print!", Assert.Single(s.Messages))
         End Using
         Assert.Equal("", Printed())
+    End Sub
+
+    <Fact>
+    Public Sub Print_locked_by_another_user_after_the_screen_opened_gives_the_screen_and_printer_back()
+        Using d As New DataFolder(), s As New DraraFenScreenTests.Signed(d)
+            d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO Judgment (AccountNumber, Judgment, DebtPool, OnlineID) VALUES ('A1', 1, '', '" & C & "');" &
+                "INSERT INTO DebtorLetters (AccountNumber, IDNumber, Letter1, OnlineID) VALUES ('A1', 'D1', 1, '" & C & "');" &
+                "INSERT INTO LetterTable (AccountNumber, IDNumber, Type, LetterNumber, PrintDate, OnlineID) VALUES ('A1', 'D1', 'J', '1', '" & Today.ToShortDateString() & "', '" & C & "')")
+            Dim f = Print(s, "cmdPrintRegularPaper", Sub() d.Sql(DraraFenFixture.OnlineDb, "INSERT INTO PrintLock (WhoOpened, OnlineID) VALUES ('OTHER', '" & C & "')"))
+            Assert.Equal("Printing has been locked by: OTHER", f.Label3.Text)
+            Assert.True(f.cmdExit.Enabled AndAlso f.cmdPrintRegularPaper.Enabled AndAlso f.lstReview.Enabled)
+            Assert.False(f.Panel2.Visible OrElse f.Timer4.Enabled)
+            Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(Printed(), " SetDefaultPrinter ").Count)
+            Assert.Equal("OTHER", d.Sql(DraraFenFixture.OnlineDb, "SELECT WhoOpened FROM PrintLock"))
+            Assert.Single(s.Messages)
+        End Using
     End Sub
 
     <Fact>
