@@ -122,8 +122,8 @@ Public Class frmCompactDB
                 p_shoError2 = 1
             End Try
         End If
-        ' Up to three attempts, with 3000 ms waits between them. A failed third attempt is
-        ' ignored. p_shoError3 is set only when a reopen in the retries throws.
+        ' Up to three attempts, with 3000 ms waits between them. p_shoError3 is set when the
+        ' third attempt fails or a reopen in the retries throws.
         Try
             v_strSQLStmt = ("ALTER DATABASE PASSWORD DB_PASSWORD NULL;")
             v_oleDBCommand1.CommandText = v_strSQLStmt
@@ -148,7 +148,7 @@ Public Class frmCompactDB
                     Try
                         v_oleDBCommand1.ExecuteNonQuery()
                     Catch
-
+                        p_shoError3 = 1
                     End Try
 
                 End Try
@@ -228,7 +228,7 @@ Public Class frmCompactDB
                     Try
                         v_oleDBCommand2.ExecuteNonQuery()
                     Catch
-
+                        p_shoError6 = 1
                     End Try
                 End Try
             End Try
