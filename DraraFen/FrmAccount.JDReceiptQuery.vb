@@ -295,7 +295,7 @@ Partial Public Class FrmAccount
                     strSQL = strSQL & ", '" & m_strDEF3ADDRESS & "'"
                     strSQL = strSQL & ", '" & m_strCOURT & "'"
                     strSQL = strSQL & ", '" & UCase(m_strCOURT) & "'"
-                    strSQL = strSQL & ", '" & m_strCourtAddress & "'"
+                    strSQL = strSQL & ", '" & Replace(m_strCourtAddress, "'", "''") & "'"
                     strSQL = strSQL & ", '" & m_strCOUNTY_PREFIX & "'"
                     strSQL = strSQL & ", '" & m_strCOUNTY_POSTFIX & "'"
                     strSQL = strSQL & ", '" & m_strCOUNTY & "'"

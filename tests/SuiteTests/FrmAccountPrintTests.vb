@@ -328,4 +328,20 @@ Partial Public Class FrmAccountTests
         DraraFen.RecoveryModule.p_shoTimer = pause
         Assert.Equal("P230|50", m_Data.Sql(W, "SELECT AccountNumber, OweTotal FROM Payment1"))
     End Sub
+
+    <Fact>
+    Public Sub DebtorReceiptCopiesACourtAddressWithAnApostrophe()
+        Dim f = AccountToPrint("P330", "JCMonthlyStatement) VALUES ('" & DraraFenFixture.CompanyID & "', '0', '0', ''); " &
+            "INSERT INTO NonScheduledLetters (Account, LetterName, LetterPath, OnlineID) VALUES (1, 'Receipt', 'C:\DraraFen\Forms\MrptDebtorStatus.rpt', '" & DraraFenFixture.CompanyID)
+        f.txtCourtAddress.Text = "1 King's Rd"
+        f.rdoJudgment.Checked = True
+        Click(f.CmdLockUnlockDebtor)
+        Click(f.CmdAddNew)
+        f.txtD_LAST_NAME2.Text = "Roe"
+        f.rdoDebtor2.Checked = True
+        f.lstLetters.SelectedIndex = 0
+        MelvaNexStart.MouseClick(f.lstLetters)
+        Click(f.cmdPrint)
+        Assert.Equal("P330|1 King's Rd", m_Data.Sql(W, "SELECT AccountNumber, CourtAddress FROM Judgment"))
+    End Sub
 End Class
